@@ -1,0 +1,5 @@
+''' <summary>
+''' Declares no members and cannot be inherited.
+''' </summary>
+Public NotInheritable Class FidelityTypeSeedMarker
+End Class

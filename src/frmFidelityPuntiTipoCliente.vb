@@ -1,0 +1,43 @@
+Public Class frmFidelityPuntiTipoCliente
+    Inherits CenteredForm
+
+    Friend Function GetSelectedCustomerType() As Object
+        Return lueTipoCliente.EditValue
+    End Function
+    Friend Function GetPointsValue() As Integer
+        ' Implicit conversion rounds the Decimal to the nearest Integer, ties to even: 2.50
+        ' becomes 2, 3.50 becomes 4.
+        Return txtPunti.EditValue
+    End Function
+    Friend Function GetSpendValue() As Integer
+        Return txtEuroSpesi.EditValue
+    End Function
+
+    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
+        Try
+            ' The conversion is only a check. If it fails, the dialog stays open with focus on
+            ' this field.
+            Dim px As Integer = txtPunti.EditValue
+        Catch ex As Exception
+            Dim tdj As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Attenzione", ex,
+                                                                     "pp")
+            tdj.SetUserNotes("Immettere un numero valido: " & txtPunti.EditValue.ToString)
+            tdj.ShowErrorDialog(True)
+            txtPunti.Focus()
+            Exit Sub
+        End Try
+        Try
+            Dim px As Integer = txtEuroSpesi.EditValue
+        Catch ex As Exception
+            Dim tdj As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Attenzione", ex,
+                                                                     "ss")
+            tdj.SetUserNotes("Immettere un numero valido: " & txtEuroSpesi.EditValue.ToString)
+            tdj.ShowErrorDialog(True)
+            txtEuroSpesi.Focus()
+            Exit Sub
+        End Try
+        ' Reached only when both values convert, and closes the dialog as OK.
+        DialogResult = Windows.Forms.DialogResult.OK
+
+    End Sub
+End Class
