@@ -129,8 +129,8 @@ Partial Public NotInheritable Class AppointmentEditor
                 clients.TopReturnedObjects = 5
             End If
             ' Select is deferred, so GetClientKey runs again each time clientKeys is enumerated.
-            Dim clientKeys As IEnumerable(Of Pair3(Of Integer, Guid)) = clients.Select(AddressOf GetClientKey)
-            For Each key As Pair3(Of Integer, Guid) In clientKeys
+            Dim clientKeys As IEnumerable(Of CompositeKey(Of Integer, Guid)) = clients.Select(AddressOf GetClientKey)
+            For Each key As CompositeKey(Of Integer, Guid) In clientKeys
                 ' CustomerCodes maps each auto-complete text to a client gid: client numbers here
                 ' and card numbers below. Either form can then be typed in the same box.
                 CustomerCodes.Add(New testClass(GetMainSession(), key.Second, key.First.ToString()))

@@ -80,7 +80,7 @@ Partial Public NotInheritable Class AppointmentEditor
 
                 GetTempDocCollection().Reload()
             Catch ex As Exception
-                Dim _errore As New ErrorNotice("Errore elimina articoli eccezioni", ex, "crQp")
+                Dim _errore As New ErrorReporter("Errore elimina articoli eccezioni", ex, "crQp")
                 _errore.ShowErrorDialog(True)
             Finally
                 GetItemGrid().EndUpdate()
@@ -109,14 +109,14 @@ Partial Public NotInheritable Class AppointmentEditor
                 If String.IsNullOrWhiteSpace(Customer.tessera) Then Exit Sub
             End If
         Catch ex As Exception
-            Dim erroreFestiva As New ErrorNotice(StringDecoder.GetString(1379119841), ex, StringDecoder.GetString(1379120429))
+            Dim erroreFestiva As New ErrorReporter(StringDecoder.GetString(1379119841), ex, StringDecoder.GetString(1379120429))
             erroreFestiva.ShowErrorDialog(True)
         End Try
 
         Try
             If ActivePromotions(0).idPromozione.idTipoCliente IsNot Nothing AndAlso ActivePromotions(0).idPromozione.idTipoCliente.gid <> Customer.tipoCliente.gid Then Exit Sub
         Catch ex As Exception
-            Dim erroreFestiva As New ErrorNotice(StringDecoder.GetString(1379120288), ex, StringDecoder.GetString(1379120313))
+            Dim erroreFestiva As New ErrorReporter(StringDecoder.GetString(1379120288), ex, StringDecoder.GetString(1379120313))
             erroreFestiva.ShowErrorDialog(True)
         End Try
 
@@ -305,7 +305,7 @@ Partial Public NotInheritable Class AppointmentEditor
                         nArt.SetAmount(1)
                         PointRedemptions.Add(nArt)
                     Else
-                        Dim errorePremio As New ErrorNotice("Scarico Punti", Nothing, "Solo il Premio")
+                        Dim errorePremio As New ErrorReporter("Scarico Punti", Nothing, "Solo il Premio")
                         errorePremio.ShowErrorDialog(True)
                     End If
                 Else

@@ -533,7 +533,7 @@ Partial Public NotInheritable Class AppointmentEditor
                 bps.dataFruizione = DateTime.Now
                 bps.Save()
             Else
-                Dim report As ErrorReportForm = New ErrorReportForm(StringDecoder.GetString(1379122599), Nothing, StringDecoder.GetString(1379122566))
+                Dim report As ErrorReporter = New ErrorReporter(StringDecoder.GetString(1379122599), Nothing, StringDecoder.GetString(1379122566))
 
                 report.SetUserNotes(StringDecoder.GetString(1379122466) & i1)
                 report.ShowErrorDialog(True)

@@ -142,7 +142,7 @@ Partial Public NotInheritable Class AppointmentEditor
                         End If
                     End If
                 Catch ex As Exception
-                    Dim log As New dn_Log("Salone", ex, StringDecoder.GetString(1379128200))
+                    Dim log As New ErrorReporter("Salone", ex, StringDecoder.GetString(1379128200))
                     log.ShowErrorDialog(False)
                 End Try
             Next
@@ -298,7 +298,7 @@ Partial Public NotInheritable Class AppointmentEditor
 
                     IdxClienteTrovatoTS()
                 Catch ex As Exception
-                    Dim q As New dn_Log(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
+                    Dim q As New ErrorReporter(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
 
                     q.ShowErrorDialog(True)
                     Return False
@@ -363,7 +363,7 @@ Partial Public NotInheritable Class AppointmentEditor
                     AvailablePoints = LoyaltyPoints.GetPointsBalance(Customer, dataRiferimento)
                     GetFidelityPointsLabel().Text = AvailablePoints.ToString
                 Catch ex As Exception
-                    Dim q As New dn_Log(StringDecoder.GetString(1379115427), ex, StringDecoder.GetString(1379115404))
+                    Dim q As New ErrorReporter(StringDecoder.GetString(1379115427), ex, StringDecoder.GetString(1379115404))
                     q.ShowErrorDialog(True)
                 End Try
             Else
@@ -446,7 +446,7 @@ Partial Public NotInheritable Class AppointmentEditor
             ' Exit Sub still runs the Finally block, so the nested session is disposed here too.
             Exit Sub
         Catch ex As Exception
-            Dim q As New dn_Log("SalesTouchScreen_salvaClienteNested", ex, "[SA102]")
+            Dim q As New ErrorReporter("SalesTouchScreen_salvaClienteNested", ex, "[SA102]")
             q.ShowErrorDialog(True)
             If nuovo Then
                 ' A failed new customer gets its empty gid back, so a retry is handled as a new

@@ -247,7 +247,7 @@ Partial Public NotInheritable Class AppointmentEditor
                                 row.totRigoIvato = row.listinoIvato * row.qta
                                 row.Save()
                             Catch ex As Exception
-                                Dim dlg As New ErrorDialog(StringDecoder.GetString(1379115782), ex, StringDecoder.GetString(1379128200))
+                                Dim dlg As New ErrorReporter(StringDecoder.GetString(1379115782), ex, StringDecoder.GetString(1379128200))
                                 dlg.ShowErrorDialog(True)
                             End Try
                         Next
@@ -282,11 +282,11 @@ Partial Public NotInheritable Class AppointmentEditor
         End If
     End Sub
 
-    Private Shared Function GetClientKey(ByVal client As synoTro.dradeTor.cliente) As Pair3(Of Integer, Guid)
-        Return New Pair3(Of Integer, Guid)(client.idCliente, client.gid)
+    Private Shared Function GetClientKey(ByVal client As synoTro.dradeTor.cliente) As CompositeKey(Of Integer, Guid)
+        Return New CompositeKey(Of Integer, Guid)(client.idCliente, client.gid)
     End Function
 
-    Private Shared Function ClientKeyToString(ByVal key As Pair3(Of Integer, Guid)) As String
+    Private Shared Function ClientKeyToString(ByVal key As CompositeKey(Of Integer, Guid)) As String
         ' Only the integer id goes into the string. The Guid part is not used.
         Return CStr(key.First)
     End Function

@@ -119,7 +119,7 @@ Partial Public NotInheritable Class AppointmentEditor
         Try
             ' Any exception from the check counts as NotGenuine, so a check that fails can never
             ' clear RequireCodeCheck.
-            _genuineResult = LicenseChecker.CheckGenuine(20UI, 14UI, True, False)
+            _genuineResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             _genuineResult = synoTro.IsGenuineResult.NotGenuine
         End Try

@@ -26,7 +26,7 @@ Partial Public NotInheritable Class AppointmentForm
         Me.TextEdit2.MaskBox.AutoCompleteSource = AutoCompleteSource.CustomSource
         Me.TextEdit2.MaskBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
 
-        Dim cliCodes As IEnumerable(Of Pair3(Of Integer, Guid))
+        Dim cliCodes As IEnumerable(Of CompositeKey(Of Integer, Guid))
         Dim cliRes As IEnumerable(Of cliente)
 
         ' The LINQ queries below are deferred and each is enumerated twice, so both enumerations
@@ -34,7 +34,7 @@ Partial Public NotInheritable Class AppointmentForm
         Using t = New XPCollection(Of cliente)(uow)
 
             'Id Cliente search
-            cliCodes = From cli In t Select New Pair3(Of Integer, Guid)(cli.idCliente, cli.gid)
+            cliCodes = From cli In t Select New CompositeKey(Of Integer, Guid)(cli.idCliente, cli.gid)
             ' Each customer adds one row keyed by gid with its idCliente as text. Customers whose
             ' tessera matches add a second row with the card text.
             For Each c In cliCodes
@@ -190,10 +190,10 @@ Partial Public NotInheritable Class AppointmentForm
         Catch ee As DevExpress.Xpo.DB.Exceptions.LockingException
             ' After a locking failure the scheduler is reloaded so it shows the stored data.
             Startup.GetMainMenu().GetScheduler().RefreshData()
-            Dim f = New ErrorReport(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379106388))
+            Dim f = New ErrorReporter(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379106388))
             f.ShowErrorDialog(True)
         Catch ee As Exception
-            Dim f = New ErrorReport(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379099134))
+            Dim f = New ErrorReporter(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379099134))
             f.ShowErrorDialog(True)
         End Try
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -500,7 +500,7 @@ Partial Public NotInheritable Class AppointmentForm
         Catch ex As Exception
             If nuovo Then c.gid = Guid.Empty
             ok = False
-            Dim f = New ErrorReport(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
+            Dim f = New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
             f.ShowErrorDialog(True)
 
         Finally

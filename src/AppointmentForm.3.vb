@@ -84,7 +84,7 @@ Partial Public NotInheritable Class AppointmentForm
                             __nf8535368e3002ce34b81539f.EditValue = newClient.gid
                             ShowCustomerDetails()
                         Catch ex As Exception
-                            Dim errorDialog As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
+                            Dim errorDialog As New ErrorReporter(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
                             errorDialog.ShowErrorDialog(False)
 
                         End Try

@@ -161,7 +161,7 @@ Partial Public NotInheritable Class AppointmentForm
 
             ' Any exception from the licence call counts as NotGenuine, so a failing check leaves
             ' the visit limit enforced.
-            _genuineResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            _genuineResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             _genuineResult = synoTro.IsGenuineResult.NotGenuine
 

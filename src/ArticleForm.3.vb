@@ -78,7 +78,7 @@ Partial Public NotInheritable Class ArticleForm
                             _isChangeTracking = True
 
                         Catch ex As Exception
-                            Dim msg As New ErrorDialog(StringDecoder.GetString(1379129142), ex, StringDecoder.GetString(1379101688))
+                            Dim msg As New ErrorReporter(StringDecoder.GetString(1379129142), ex, StringDecoder.GetString(1379101688))
                             msg.ShowErrorDialog(True)
                         End Try
                     End If
@@ -152,7 +152,7 @@ Partial Public NotInheritable Class ArticleForm
 
 
                     Catch ex As Exception
-                        Dim msg As New ErrorDialog(StringDecoder.GetString(1379129142), ex, StringDecoder.GetString(1379101688))
+                        Dim msg As New ErrorReporter(StringDecoder.GetString(1379129142), ex, StringDecoder.GetString(1379101688))
                         msg.ShowErrorDialog(True)
                     End Try
                 End If
@@ -214,7 +214,7 @@ Partial Public NotInheritable Class ArticleForm
                         _isPriceChanged = True
 
                     Catch ex As Exception
-                        Dim msg As New ErrorDialog(StringDecoder.GetString(1379129142), ex, StringDecoder.GetString(1379101688))
+                        Dim msg As New ErrorReporter(StringDecoder.GetString(1379129142), ex, StringDecoder.GetString(1379101688))
                         msg.ShowErrorDialog(True)
                     End Try
                 End If
@@ -284,7 +284,7 @@ Partial Public NotInheritable Class ArticleForm
                         _isLoading = True
 
                     Catch ex As Exception
-                        Dim msg As New ErrorDialog(StringDecoder.GetString(1379101688), ex, StringDecoder.GetString(1379128200))
+                        Dim msg As New ErrorReporter(StringDecoder.GetString(1379101688), ex, StringDecoder.GetString(1379128200))
                         msg.ShowErrorDialog(True)
                     End Try
                 End If

@@ -104,7 +104,7 @@ Partial Public NotInheritable Class ArticleForm
         Try
             ' Any exception from the licence check counts as not genuine, so a failing check
             ' leaves the form unlicensed with forced edit on.
-            genuineResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            genuineResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             genuineResult = synoTro.IsGenuineResult.NotGenuine
             _isLicensed = False

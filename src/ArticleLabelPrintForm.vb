@@ -46,7 +46,7 @@ Public NotInheritable Class ArticleLabelPrintForm
         Try
             ' A failed check counts as NotGenuine. bGenuine stays True unless the result is
             ' accepted and not expired, and saved layouts are loaded only when it is False.
-            genuine = LicenseChecker.IsGenuineAtLeast(20UI, 14UI, True, False)
+            genuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 
         Catch ex As Exception
             genuine = IsGenuineResult.NotGenuine

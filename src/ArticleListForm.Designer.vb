@@ -68,7 +68,7 @@ Partial Class ArticleListForm
         Me.xpcVSCat = New DevExpress.Xpo.XPCollection(Me.components)
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
-        CType(Me.xpsGenerale, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.xpcArticoli, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.LayoutControl1.SuspendLayout()
@@ -97,7 +97,7 @@ Partial Class ArticleListForm
         'xpcArticoli
         '
         Me.xpcArticoli.ObjectType = GetType(synoTro.dradeTor.articolo)
-        Me.xpcArticoli.Session = Me.xpsGenerale
+        Me.xpcArticoli.Session = Me.Session1
         '
         'LayoutControl1
         '
@@ -172,7 +172,7 @@ Partial Class ArticleListForm
         'xpcProduttori
         '
         Me.xpcProduttori.ObjectType = GetType(synoTro.dradeTor.Produttore)
-        Me.xpcProduttori.Session = Me.xpsGenerale
+        Me.xpcProduttori.Session = Me.Session1
         '
         'colFornitore
         '
@@ -197,7 +197,7 @@ Partial Class ArticleListForm
         'xpcFornitori
         '
         Me.xpcFornitori.ObjectType = GetType(synoTro.dradeTor.fornitore)
-        Me.xpcFornitori.Session = Me.xpsGenerale
+        Me.xpcFornitori.Session = Me.Session1
         '
         'colcodiceFornitore
         '
@@ -227,7 +227,7 @@ Partial Class ArticleListForm
         'xpcCodiciIVA
         '
         Me.xpcCodiciIVA.ObjectType = GetType(synoTro.dradeTor.codiceIVA)
-        Me.xpcCodiciIVA.Session = Me.xpsGenerale
+        Me.xpcCodiciIVA.Session = Me.Session1
         '
         'colRepartoECR
         '
@@ -250,7 +250,7 @@ Partial Class ArticleListForm
         'xpcDipartimenti
         '
         Me.xpcDipartimenti.ObjectType = GetType(synoTro.dradeTor.repartoCassa)
-        Me.xpcDipartimenti.Session = Me.xpsGenerale
+        Me.xpcDipartimenti.Session = Me.Session1
         '
         'colMerceologica
         '
@@ -275,7 +275,7 @@ Partial Class ArticleListForm
         'xpcMerceologiche
         '
         Me.xpcMerceologiche.ObjectType = GetType(synoTro.dradeTor.merceologica)
-        Me.xpcMerceologiche.Session = Me.xpsGenerale
+        Me.xpcMerceologiche.Session = Me.Session1
         '
         'collistinoNetto
         '
@@ -434,7 +434,7 @@ Partial Class ArticleListForm
         'xpcVSCat
         '
         Me.xpcVSCat.ObjectType = GetType(synoTro.dradeTor.SalesCategory)
-        Me.xpcVSCat.Session = Me.xpsGenerale
+        Me.xpcVSCat.Session = Me.Session1
         '
         'LayoutControlGroup1
         '
@@ -468,9 +468,9 @@ Partial Class ArticleListForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.LayoutControl1)
         Me.Name = "ArticleListForm"
-        Me.Controls.SetChildIndex(Me.CommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl1, 0)
-        CType(Me.xpsGenerale, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.xpcArticoli, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.LayoutControl1.ResumeLayout(False)

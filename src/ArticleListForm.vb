@@ -30,7 +30,7 @@ Public NotInheritable Class ArticleListForm
 
         xpcArticoli.Criteria = CriteriaOperator.Parse(StringDecoder.GetString(1379077176), StringDecoder.GetString(1379127727))
 
-        CommandsControl.SetSearchClient(GridControl1)
+        UcGridCommands1.SetSearchClient(GridControl1)
 
         '------------------ stabilisco se posso accedere al record normalmente -----------------------
         Try
@@ -72,12 +72,12 @@ Public NotInheritable Class ArticleListForm
 
                     XtraMessageBox.Show(StringDecoder.GetString(1379036785), StringDecoder.GetString(1379107335), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-                CommandsControl.DisableAddNew()
+                UcGridCommands1.DisableAddNew()
             End If
         Catch ex As DevExpress.Xpo.DB.Exceptions.SchemaCorrectionNeededException
             ' se il database è stato modificato dopo l'ultimo salvataggio del layout, 
             ' questo è il posto più comodo per gestire l'eccezione.
-            Dim s As New MyXtraMessageBox(StringDecoder.GetString(1379013022), ex, StringDecoder.GetString(1379128200))
+            Dim s As New ErrorReporter(StringDecoder.GetString(1379013022), ex, StringDecoder.GetString(1379128200))
             s.ShowErrorDialog(False)
         End Try
 
@@ -91,7 +91,7 @@ Public NotInheritable Class ArticleListForm
         ok = False
         If xpsNestedEditor Is Nothing Then
             ' inizializzo l'unit of work
-            xpsNestedEditor = xpsGenerale.BeginNestedUnitOfWork
+            xpsNestedEditor = Session1.BeginNestedUnitOfWork
         End If
         Dim nuovoRecord As Boolean = False
 
@@ -157,7 +157,7 @@ Public NotInheritable Class ArticleListForm
     Protected Friend Overrides Sub Execute()
         ' Without dropping the identity map, Reload would hand back the cached objects instead of
         ' values reread from the database.
-        xpsGenerale.DropIdentityMap()
+        Session1.DropIdentityMap()
 
         ' aggiorno la griglia
         aggiorna()
@@ -188,7 +188,7 @@ Public NotInheritable Class ArticleListForm
                         xpcArticoli.TopReturnedObjects = 50
                         xpcArticoli.Reload()
 
-                        CommandsControl.DisableAddNew()
+                        UcGridCommands1.DisableAddNew()
 
                         XtraMessageBox.Show(StringDecoder.GetString(1379036785), StringDecoder.GetString(1379107335), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
@@ -198,7 +198,7 @@ Public NotInheritable Class ArticleListForm
                     xpcArticoli.TopReturnedObjects = 50
                     xpcArticoli.Reload()
 
-                    CommandsControl.DisableAddNew()
+                    UcGridCommands1.DisableAddNew()
 
                     XtraMessageBox.Show(StringDecoder.GetString(1379137404), StringDecoder.GetString(1379013587), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
@@ -315,19 +315,19 @@ Public NotInheritable Class ArticleListForm
 
     End Sub
 
-    Private Sub azPersonalizza() Handles CommandsControl.ShowMoreThird
+    Private Sub azPersonalizza() Handles UcGridCommands1.clickedFilters
         GridView1.ShowCustomization()
         ' per utilizzare il pannello dei comandi, bisogna gestire manualmente il salvataggio
         ' tramite questo evento
         AddHandler GridView1.HideCustomizationForm, AddressOf FormBase_HideCustomizationForm
     End Sub
 
-    Private Sub setEdit(QuesteAbilitate As Boolean) Handles CommandsControl.LockChanged
+    Private Sub setEdit(QuesteAbilitate As Boolean) Handles UcGridCommands1.CheckLocked
         ' The flag goes straight to ReadOnly, so True locks the grid.
         GridView1.OptionsBehavior.ReadOnly = QuesteAbilitate
     End Sub
 
-    Private Sub azAggiungi() Handles CommandsControl.AddNew
+    Private Sub azAggiungi() Handles UcGridCommands1.ClickbtnNew
 
         Dim LICENSE As synoTro.IsGenuineResult = IsGenuineResult.NotGenuine
         Try
@@ -353,7 +353,7 @@ Public NotInheritable Class ArticleListForm
             End If
         End If
 
-        Dim r As New articolo(xpsGenerale)
+        Dim r As New articolo(Session1)
         ' Guid.Empty makes SaveArticle treat this as a new record.
         r.gid = Guid.Empty
         Using f As ArticleForm = New ArticleForm(r, AddressOf Me.SaveArticle)
@@ -366,7 +366,7 @@ Public NotInheritable Class ArticleListForm
                 ' lookup data.
                 If f.IsCategoryAdded() Or f.IsManufacturerAdded() Or f.IsSupplierAdded() Or f.IsSalesCategoryAdded() Then
 
-                    xpsGenerale.DropIdentityMap()
+                    Session1.DropIdentityMap()
                     aggiorna()
                 End If
             End If
@@ -374,7 +374,7 @@ Public NotInheritable Class ArticleListForm
     End Sub
 
 
-    Private Sub Modifica() Handles CommandsControl.Edit
+    Private Sub Modifica() Handles UcGridCommands1.ClickbtnEdit
 
         ' siccome mi trovo a lavorare con non una Unit Of Work ma con una Nested Unit Of Work
         ' creo direttamente qui la Unit Of Work corrispondente al DataSource della griglia
@@ -398,7 +398,7 @@ Public NotInheritable Class ArticleListForm
             End If
         End Using
     End Sub
-    Private Sub Elimina() Handles CommandsControl.Delete
+    Private Sub Elimina() Handles UcGridCommands1.ClickbtnDelete
         Dim art = AppUtilities.GetFocusedRowValue(Of articolo)(GridView1)
         ' Articles referenced by any document row are never deleted.
         If art.docRigs.Count > 0 Then
@@ -419,7 +419,7 @@ Public NotInheritable Class ArticleListForm
         End If
     End Sub
 
-    Private Sub azFiltraPer() Handles CommandsControl.ShowMoreSecond
+    Private Sub azFiltraPer() Handles UcGridCommands1.ceckedFilters
 
         Using f As New frmBASE_Filter
             f.SetGridControl(GridControl1)
@@ -499,25 +499,25 @@ Public NotInheritable Class ArticleListForm
     End Sub
 
     Private Sub GridView1_ColumnFilterChanged(ByVal sender As Object, ByVal e As EventArgs) Handles GridView1.ColumnFilterChanged
-        If Not String.IsNullOrEmpty(CommandsControl.GetSearchText()) Then
+        If Not String.IsNullOrEmpty(UcGridCommands1.GetSearchText()) Then
             ' When the search text matches no row, it is tried against the barcode table. Only a
             ' single match switches to a filter on that article's idArticolo.
             If Me.GridView1.RowCount = 0 Then
 
-                Dim tabs = New XPCollection(Of CodiciABarre)(xpsGenerale, CriteriaOperator.Parse(StringDecoder.GetString(1379014400), CommandsControl.SearchControl.EditValue))
+                Dim tabs = New XPCollection(Of CodiciABarre)(Session1, CriteriaOperator.Parse(StringDecoder.GetString(1379014400), UcGridCommands1.SearchControl1.EditValue))
                 Try
                     If tabs.Count = 1 Then
 
                         ' FILTRO SILENZIOSO
-                        Dim b = CommandsControl.SearchControl.Properties.FindDelay
+                        Dim b = UcGridCommands1.SearchControl1.Properties.FindDelay
                         ' With FindDelay at 0, clearing the search text takes effect at once,
                         ' before the idArticolo filter is set. The old delay is restored
                         ' afterwards.
-                        CommandsControl.SearchControl.Properties.FindDelay = 0
-                        CommandsControl.SearchControl.EditValue = Nothing
+                        UcGridCommands1.SearchControl1.Properties.FindDelay = 0
+                        UcGridCommands1.SearchControl1.EditValue = Nothing
 
                         GridView1.ActiveFilterCriteria = CriteriaOperator.Parse("idArticolo=?", tabs.Item(0).idArticolo.idArticolo)
-                        CommandsControl.SearchControl.Properties.FindDelay = b
+                        UcGridCommands1.SearchControl1.Properties.FindDelay = b
                         ' FINE
                     End If
                 Finally
@@ -528,7 +528,7 @@ Public NotInheritable Class ArticleListForm
         End If
     End Sub
 
-    Private Sub Stampa() Handles CommandsControl.ShowMoreFirst
+    Private Sub Stampa() Handles UcGridCommands1.ClickbtnFilters
         ' IsPrintingAvailable is False when the printing library cannot be loaded. In that case
         ' the preview is skipped.
         If GridControl1.IsPrintingAvailable Then

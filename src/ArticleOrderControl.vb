@@ -346,7 +346,7 @@ Public NotInheritable Class ArticleOrderControl
 
         Catch exAll As Exception
             ' Eccezzione di importazione documento 
-            Dim logEx As ErrorReport = New ErrorReport("Errore imprevisto durante l'importazione nuovo ordine.", exAll, "Ordina")
+            Dim logEx As ErrorReporter = New ErrorReporter("Errore imprevisto durante l'importazione nuovo ordine.", exAll, "Ordina")
 
             ' Fine di blocco cursore e rimozione log
             Startup.GetMainMenu().EndBusy()

@@ -144,7 +144,7 @@ Public NotInheritable Class ArticleSelectionControl
                 ' Stays NotGenuine if the check throws, which counts as an invalid licence.
                 Dim sStatus As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
                 Try
-                    sStatus = LicenseChecker.checkProtectedLibraryEx(20UI, 14UI, True, False)
+                    sStatus = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
                 Catch ex As Exception
 
                 End Try

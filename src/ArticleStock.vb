@@ -133,7 +133,7 @@ Public NotInheritable Class ArticleStock
                 sTmpTitle = StringDecoder.GetString(1379127311)
             End Try
 
-            Dim _Mex = New ErrorReport(sTmpTitle, eExc, StringDecoder.GetString(1379128200))
+            Dim _Mex = New ErrorReporter(sTmpTitle, eExc, StringDecoder.GetString(1379128200))
             _Mex.ShowErrorDialog(True)
         End Try
     End Sub
@@ -198,7 +198,7 @@ Public NotInheritable Class ArticleStock
         End If
 
         If pArt Is Nothing Then
-            Dim _Mex = New ErrorReport(StringDecoder.GetString(1379127954), Nothing, StringDecoder.GetString(1379128200))
+            Dim _Mex = New ErrorReporter(StringDecoder.GetString(1379127954), Nothing, StringDecoder.GetString(1379128200))
             _Mex.SendSilently()
             Return 0
         End If

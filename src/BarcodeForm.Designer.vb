@@ -34,7 +34,7 @@ Partial Class BarcodeForm
         Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
-        CType(Me.DradetorMasterData, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.XpCollection1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -51,7 +51,7 @@ Partial Class BarcodeForm
         '
         'BarraStandard
         '
-        Me.BarraStandard.Size = New System.Drawing.Size(1024, 59)
+        Me.UcGridCommands1.Size = New System.Drawing.Size(1024, 59)
         '
         'GridControl1
         '
@@ -71,7 +71,7 @@ Partial Class BarcodeForm
         'XpCollection1
         '
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.CodiciABarre)
-        Me.XpCollection1.Session = Me.DradetorMasterData
+        Me.XpCollection1.Session = Me.Session1
         '
         'GridView1
         '
@@ -146,7 +146,7 @@ Partial Class BarcodeForm
         'xpcArticoli
         '
         Me.xpcArticoli.ObjectType = GetType(synoTro.dradeTor.articolo)
-        Me.xpcArticoli.Session = Me.DradetorMasterData
+        Me.xpcArticoli.Session = Me.Session1
         '
         'LayoutControl1
         '
@@ -195,9 +195,9 @@ Partial Class BarcodeForm
         Me.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.Name = "BarcodeForm"
         Me.Size = New System.Drawing.Size(1024, 468)
-        Me.Controls.SetChildIndex(Me.BarraStandard, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl1, 0)
-        CType(Me.DradetorMasterData, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.XpCollection1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()

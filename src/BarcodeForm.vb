@@ -23,14 +23,14 @@ Public NotInheritable Class BarcodeForm
         InitializeComponent()
 
         ' Setup della barra standard.
-        BarraStandard.ShowEditItem()
-        BarraStandard.ShowMoreItem()
-        BarraStandard.SetSearchClient(GridControl1)
+        UcGridCommands1.ShowEditItem()
+        UcGridCommands1.ShowMoreItem()
+        UcGridCommands1.SetSearchClient(GridControl1)
 
         ' Check Versione
         Try
             ' A failed licence check counts as not genuine, so the 200-code cap below applies.
-            userLic = LicenseChecker.IsGenuined(20UI, 14UI, True, False)
+            userLic = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             userLic = synoTro.IsGenuineResult.NotGenuine
             bLimitedVersion = False
@@ -60,7 +60,7 @@ Public NotInheritable Class BarcodeForm
             ' adding.
             XpCollection1.TopReturnedObjects = 200
             If XpCollection1.Count >= 200 Then
-                Me.BarraStandard.GetAddNewButton().Enabled = False
+                Me.UcGridCommands1.SetAddNewEnabled(False)
             End If
 
         End If
@@ -79,7 +79,7 @@ Public NotInheritable Class BarcodeForm
         result = False
 
         ' Apro un NestedUnitOfWork.
-        Using uow As NestedUnitOfWork = DradetorMasterData.BeginNestedUnitOfWork()
+        Using uow As NestedUnitOfWork = Session1.BeginNestedUnitOfWork()
 
             Try
                 ' A barcode without a linked article is refused before any field is set or saved.
@@ -110,7 +110,7 @@ Public NotInheritable Class BarcodeForm
                 ' Ripulisco il GUID.
                 cb.gid = Guid.Empty
 
-                Dim bm As BugManager = New BugManager("Attenzione si è verificato un problema, si prega di riprovare. Qualora l'errore si dovesse ripetere contattare l'assistenza.", ex, "Codice A Barre non salvato")
+                Dim bm As ErrorReporter = New ErrorReporter("Attenzione si è verificato un problema, si prega di riprovare. Qualora l'errore si dovesse ripetere contattare l'assistenza.", ex, "Codice A Barre non salvato")
                 bm.ShowErrorDialog(True)
                 result = False
 
@@ -157,7 +157,7 @@ Public NotInheritable Class BarcodeForm
 #Region "Barra Standard"
 
 
-    Private Sub BarraStandard_ClickNuovo() Handles BarraStandard.ClickNuovo
+    Private Sub BarraStandard_ClickNuovo() Handles UcGridCommands1.ClickbtnNew
 
         ' Reloads articles so the edit dialog lists current ones.
         xpcArticoli.Reload()
@@ -168,7 +168,7 @@ Public NotInheritable Class BarcodeForm
         Try
             ' The licence is checked again on every click, so a change since the form opened is
             ' applied.
-            userLic2 = LicenseChecker.IsGenuined(20UI, 14UI, True, False)
+            userLic2 = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             userLic2 = synoTro.IsGenuineResult.NotGenuine
         End Try
@@ -195,7 +195,7 @@ Public NotInheritable Class BarcodeForm
         ' ___________________________________________________________________
 
 
-        Dim newCb As New synoTro.dradeTor.CodiciABarre(DradetorMasterData)
+        Dim newCb As New synoTro.dradeTor.CodiciABarre(Session1)
 
 
         Using f As New BarcodeEditForm(newCb, AddressOf SaveBarcode)
@@ -207,7 +207,7 @@ Public NotInheritable Class BarcodeForm
         End Using
     End Sub
 
-    Private Sub BarraStandard_ClickElimina() Handles BarraStandard.ClickElimina
+    Private Sub BarraStandard_ClickElimina() Handles UcGridCommands1.ClickbtnDelete
         Dim oggetto As CodiciABarre = AppUtilities.GetFocusedRowValue(Of CodiciABarre)(GridView1)
 
         If Not oggetto Is Nothing Then

@@ -32,7 +32,7 @@ Partial Class CashDepartmentsForm
         Me.coldescrizione = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colidRepartoCassa = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colisDefault = New DevExpress.XtraGrid.Columns.GridColumn()
-        CType(Me.Data_Connection, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.LayoutControl1.SuspendLayout()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -98,7 +98,7 @@ Partial Class CashDepartmentsForm
         'XpCollection1
         '
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.repartoCassa)
-        Me.XpCollection1.Session = Me.Data_Connection
+        Me.XpCollection1.Session = Me.Session1
         '
         'colgid
         '
@@ -148,9 +148,9 @@ Partial Class CashDepartmentsForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.LayoutControl1)
         Me.Name = "dradeTor_fGruppoMerce"
-        Me.Controls.SetChildIndex(Me.CommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl1, 0)
-        CType(Me.Data_Connection, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.LayoutControl1.ResumeLayout(False)
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()

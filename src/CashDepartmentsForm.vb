@@ -19,12 +19,12 @@ Public NotInheritable Class CashDepartmentsForm
 
         Me.LayoutKey = StringDecoder.GetString(1379010654)
 
-        Me.CommandsControl.SetSearchClient(Me.GridControl1)
+        Me.UcGridCommands1.SetSearchClient(Me.GridControl1)
 
         ' Any exception from the license check counts as NotGenuine.
         Dim oResult As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Try
-            oResult = LicenseChecker.CheckGenuine(20UI, 14UI, True, False)
+            oResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             oResult = synoTro.IsGenuineResult.NotGenuine
         End Try
@@ -55,7 +55,7 @@ Public NotInheritable Class CashDepartmentsForm
     ''' objects, so changes made by raw SQL show up.
     ''' </summary>
     Protected Friend Overrides Sub Execute()
-        Me.Data_Connection.DropIdentityMap()
+        Me.Session1.DropIdentityMap()
         Me.XpCollection1.Reload()
     End Sub
 
@@ -103,8 +103,8 @@ Public NotInheritable Class CashDepartmentsForm
 
     End Sub
 
-    Private Sub MacroAdd() Handles CommandsControl.AddNew
-        Dim oAnagrafica As New synoTro.dradeTor.repartoCassa(Me.Data_Connection)
+    Private Sub MacroAdd() Handles UcGridCommands1.ClickbtnNew
+        Dim oAnagrafica As New synoTro.dradeTor.repartoCassa(Me.Session1)
         Dim bDefaultChanged As Boolean = False
         Using f As New RepartoCassaForm(oAnagrafica, AddressOf SaveEntity)
             If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -112,7 +112,7 @@ Public NotInheritable Class CashDepartmentsForm
                     ' Every department is cleared before the new one is saved, so at most one
                     ' stays marked as default.
                     If oAnagrafica.isDefault Then
-                        Me.Data_Connection.ExecuteNonQuery("UPDATE repartoCassa SET isDefault = 0")
+                        Me.Session1.ExecuteNonQuery("UPDATE repartoCassa SET isDefault = 0")
                         bDefaultChanged = True
                     End If
 
@@ -121,7 +121,7 @@ Public NotInheritable Class CashDepartmentsForm
 
                     ' Raw SQL bypasses the session cache, so cached objects would keep their old
                     ' isDefault until the map is dropped.
-                    If bDefaultChanged Then Me.Data_Connection.DropIdentityMap()
+                    If bDefaultChanged Then Me.Session1.DropIdentityMap()
                     Me.XpCollection1.Reload()
                 Catch ex As Exception
                     MessageBox.Show(frmStringhe.Errore_Save, frmStringhe.Errore_Generico, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -130,7 +130,7 @@ Public NotInheritable Class CashDepartmentsForm
         End Using
     End Sub
 
-    Private Sub MacroEdit() Handles CommandsControl.Edit
+    Private Sub MacroEdit() Handles UcGridCommands1.ClickbtnEdit
         Dim oAnagrafica As synoTro.dradeTor.repartoCassa = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.repartoCassa)(Me.GridView1)
         ' The flag is captured before editing, so only a change from not default to default resets
         ' the other departments.
@@ -145,7 +145,7 @@ Public NotInheritable Class CashDepartmentsForm
             If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Try
                     If ((Not bDefaultUnset) AndAlso (oAnagraficaChange.isDefault)) Then
-                        Me.Data_Connection.ExecuteNonQuery("UPDATE repartoCassa SET isDefault = 0")
+                        Me.Session1.ExecuteNonQuery("UPDATE repartoCassa SET isDefault = 0")
                         ' The blanket UPDATE has also cleared this record, so a fresh unit of work
                         ' reloads it and sets the flag back.
                         Using unitOfWork As New DevExpress.Xpo.UnitOfWork
@@ -163,7 +163,7 @@ Public NotInheritable Class CashDepartmentsForm
                     End If
 
 
-                    If bDefaultChanged Then Me.Data_Connection.DropIdentityMap()
+                    If bDefaultChanged Then Me.Session1.DropIdentityMap()
                     Me.XpCollection1.Reload()
                 Catch ex As Exception
                     MessageBox.Show(frmStringhe.Errore_Save, frmStringhe.Errore_Generico, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -172,7 +172,7 @@ Public NotInheritable Class CashDepartmentsForm
         End Using
     End Sub
 
-    Private Sub MacroDelete() Handles CommandsControl.Delete
+    Private Sub MacroDelete() Handles UcGridCommands1.ClickbtnDelete
         Dim oAnagrafica As synoTro.dradeTor.repartoCassa = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.repartoCassa)(Me.GridView1)
 
         ' A department still linked to articles cannot be deleted, and the user is never asked to
@@ -195,7 +195,7 @@ Public NotInheritable Class CashDepartmentsForm
 
     End Sub
 
-    Private Sub MacroFilter() Handles CommandsControl.ShowMoreSecond
+    Private Sub MacroFilter() Handles UcGridCommands1.ceckedFilters
         Using f As New synoTro.frmBASE_Filter
             f.SetGridControl(Me.GridControl1)
 
@@ -213,7 +213,7 @@ Public NotInheritable Class CashDepartmentsForm
         End Using
     End Sub
 
-    Private Sub MacroSetReadOnly(ByVal p_bEnableReadOnly As Boolean) Handles CommandsControl.LockChanged
+    Private Sub MacroSetReadOnly(ByVal p_bEnableReadOnly As Boolean) Handles UcGridCommands1.CheckLocked
         Me.GridView1.OptionsBehavior.ReadOnly = p_bEnableReadOnly
     End Sub
 
@@ -225,7 +225,7 @@ Public NotInheritable Class CashDepartmentsForm
         Dim oGenuineChecked As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
 
         Try
-            oGenuineChecked = LicenseChecker.CheckGenuine(20UI, 14UI, True, False)
+            oGenuineChecked = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -243,7 +243,7 @@ Public NotInheritable Class CashDepartmentsForm
 
     End Sub
 
-    Private Sub MacroCustomizeLayout() Handles CommandsControl.ShowMoreThird
+    Private Sub MacroCustomizeLayout() Handles UcGridCommands1.clickedFilters
         Me.GridView1.ShowCustomization()
 
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf Macro_ShowCustomization_FormClosed
@@ -259,7 +259,7 @@ Public NotInheritable Class CashDepartmentsForm
         oAnagrafica.Save()
     End Sub
 
-    Private Sub Macro_PrintPreview() Handles CommandsControl.ShowMoreFirst
+    Private Sub Macro_PrintPreview() Handles UcGridCommands1.ClickbtnFilters
         If (Me.GridControl1.IsPrintingAvailable) Then
             Me.GridControl1.ShowRibbonPrintPreview()
         End If

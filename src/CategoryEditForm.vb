@@ -61,7 +61,7 @@ Public NotInheritable Class CategoryEditForm
         Catch ex As Exception
             ' Put gid back to empty so a retry passes the check above and gets a fresh identifier.
             Me.vsCatttt.gid = Guid.Empty
-            Dim errorInfo As New ErrorInfo(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
+            Dim errorInfo As New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
             errorInfo.ShowErrorDialog(True)
         End Try
 

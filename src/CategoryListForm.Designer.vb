@@ -34,7 +34,7 @@ Partial Class CategoryListForm
         Me.RootGroup = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.GridItem = New DevExpress.XtraLayout.LayoutControlItem()
         Me.CategoryIdColumn = New DevExpress.XtraGrid.Columns.GridColumn()
-        CType(Me.Session, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MainLayout, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MainLayout.SuspendLayout()
         CType(Me.MainGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -72,7 +72,7 @@ Partial Class CategoryListForm
         'Records
         '
         Me.Records.ObjectType = GetType(synoTro.dradeTor.SalesCategory)
-        Me.Records.Session = Me.Session
+        Me.Records.Session = Me.Session1
         '
         'MainGridView
         '
@@ -165,9 +165,9 @@ Partial Class CategoryListForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.MainLayout)
         Me.Name = "jl"
-        Me.Controls.SetChildIndex(Me.CommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.MainLayout, 0)
-        CType(Me.Session, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MainLayout, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainLayout.ResumeLayout(False)
         CType(Me.MainGrid, System.ComponentModel.ISupportInitialize).EndInit()

@@ -15,16 +15,16 @@ Partial Public NotInheritable Class CategoryListForm
 
         '  Inserire qualsiasi inizializzazione aggiuntiva dopo la chiamata a InitializeComponent().
 
-        Me.CommandsControl.SetSearchClient(Me.MainGrid)
+        Me.UcGridCommands1.SetSearchClient(Me.MainGrid)
 
-        AddHandler MyBase.CommandsControl.LockChanged, AddressOf AbilitaDisabilita_readOnly
-        AddHandler MyBase.CommandsControl.ShowMoreSecond, AddressOf Sa_exec_Filter
-        AddHandler MyBase.CommandsControl.ShowMoreThird, AddressOf Sa_exec_Customize
+        AddHandler MyBase.UcGridCommands1.CheckLocked, AddressOf AbilitaDisabilita_readOnly
+        AddHandler MyBase.UcGridCommands1.ceckedFilters, AddressOf Sa_exec_Filter
+        AddHandler MyBase.UcGridCommands1.clickedFilters, AddressOf Sa_exec_Customize
 
         Dim isGenuineLocal As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Try
             ' Any exception from the license check counts as not genuine.
-            isGenuineLocal = LicenseChecker.IsGeniune31(20, 14, True, False)
+            isGenuineLocal = LicenseChecker.IsGenuine(20, 14, True, False)
         Catch ex As Exception
             isGenuineLocal = synoTro.IsGenuineResult.NotGenuine
         End Try
@@ -52,7 +52,7 @@ Partial Public NotInheritable Class CategoryListForm
     Protected Friend Overrides Sub Execute()
         ' Dropping the identity map makes the reload read current values from the database instead
         ' of returning cached objects.
-        Me.Session.DropIdentityMap()
+        Me.Session1.DropIdentityMap()
         Me.Records.Reload()
 
     End Sub
@@ -65,7 +65,7 @@ Partial Public NotInheritable Class CategoryListForm
         ' commits through the same unit; Sa_exec_Edit sets its own unit here before the edit form
         ' calls this.
         If Me.nUow Is Nothing Then
-            Me.nUow = Me.Session.BeginNestedUnitOfWork
+            Me.nUow = Me.Session1.BeginNestedUnitOfWork
         End If
         Dim newEntry As Boolean
         Try
@@ -93,7 +93,7 @@ Partial Public NotInheritable Class CategoryListForm
             success = False
 
 
-            Dim li As New ManageExceptionNoSend("Salvataggio record " & " ", ex, "jl.Sa_exec_Save")
+            Dim li As New ErrorReporter("Salvataggio record " & " ", ex, "jl.Sa_exec_Save")
             li.ShowErrorDialog(True)
 
 
@@ -113,7 +113,7 @@ Partial Public NotInheritable Class CategoryListForm
         Me.MainGridView.OptionsBehavior.ReadOnly = readOnly_read
     End Sub
 
-    Private Sub Sa_exec_Delete() Handles CommandsControl.Delete
+    Private Sub Sa_exec_Delete() Handles UcGridCommands1.ClickbtnDelete
         Dim record As synoTro.dradeTor.SalesCategory = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.SalesCategory)(Me.MainGridView)
 
         ' Categories that still have articles cannot be deleted. This is checked before the user
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class CategoryListForm
     Private Sub Sa_exec_Customize_ExitSave(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim isGenuineLocal As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Try
-            isGenuineLocal = LicenseChecker.IsGeniune31(20, 14, True, False)
+            isGenuineLocal = LicenseChecker.IsGenuine(20, 14, True, False)
         Catch ex As Exception
 
         End Try
@@ -194,11 +194,11 @@ Partial Public NotInheritable Class CategoryListForm
         record.Save()
     End Sub
 
-    Private Sub Sa_exec_New() Handles CommandsControl.AddNew
+    Private Sub Sa_exec_New() Handles UcGridCommands1.ClickbtnNew
         Dim isGenuineLocal As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Dim record As synoTro.dradeTor.SalesCategory
         Try
-            isGenuineLocal = LicenseChecker.IsGeniune31(20, 14, True, False)
+            isGenuineLocal = LicenseChecker.IsGenuine(20, 14, True, False)
         Catch ex As Exception
 
         End Try
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class CategoryListForm
             Exit Sub
         End If
 
-        record = New synoTro.dradeTor.SalesCategory(Me.Session)
+        record = New synoTro.dradeTor.SalesCategory(Me.Session1)
         record.gid = System.Guid.Empty
         Dim editFrm As New CategoryEditForm(record, AddressOf SaveItem)
         Try
@@ -230,7 +230,7 @@ Partial Public NotInheritable Class CategoryListForm
         End Try
     End Sub
 
-    Private Sub Sa_exec_Edit() Handles CommandsControl.Edit
+    Private Sub Sa_exec_Edit() Handles UcGridCommands1.ClickbtnEdit
         Dim current As synoTro.dradeTor.SalesCategory = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.SalesCategory)(Me.MainGridView)
         ' Editing uses a separate unit of work, so changes reach the grid only through the reload
         ' after OK.
@@ -243,7 +243,7 @@ Partial Public NotInheritable Class CategoryListForm
                     Try
                         Me.Records.Reload()
                     Catch ex As Exception
-                        Dim li As New ManageExceptionNoSend(StringDecoder.GetString(1379101688), ex, "jl.Sa_exec_Save")
+                        Dim li As New ErrorReporter(StringDecoder.GetString(1379101688), ex, "jl.Sa_exec_Save")
                         li.ShowErrorDialog(True)
                     End Try
                 End If
@@ -253,7 +253,7 @@ Partial Public NotInheritable Class CategoryListForm
         End If
     End Sub
 
-    Private Sub Sa_exec_Print() Handles CommandsControl.ShowMoreFirst
+    Private Sub Sa_exec_Print() Handles UcGridCommands1.ClickbtnFilters
         If Me.MainGrid.IsPrintingAvailable Then
             Me.MainGrid.ShowRibbonPrintPreview()
         End If

@@ -136,7 +136,7 @@ Partial Public NotInheritable Class ClientAccountForm
                 ' The gid is cleared so that a retry takes the create path again instead of
                 ' throwing on the check above.
                 _customer.gid = System.Guid.Empty
-                Dim nex As New ReportedException("Errore Salvataggio Dati", ex, "Errore Salvataggio Dati")
+                Dim nex As New ErrorReporter("Errore Salvataggio Dati", ex, "Errore Salvataggio Dati")
                 nex.ShowErrorDialog(True)
                 XtraMessageBox.Show("Errore Salvataggio Dati")
             Finally

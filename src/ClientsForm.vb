@@ -31,10 +31,10 @@ Public NotInheritable Class ClientsForm
 
         Me.LayoutKey = StringDecoder.GetString(1379016436)
 
-        Me.CommandsControl.SetSearchClient(GridControl1)
+        Me.UcGridCommands1.SetSearchClient(GridControl1)
         Try
             ' An exception from the check counts as not genuine, not as an error to report.
-            mIsGnuine = LicenseChecker.ControllaValiditaProdotto(20UI, 14UI, True, False)
+            mIsGnuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             mIsGnuine = IsGenuineResult.NotGenuine
         Finally
@@ -72,12 +72,12 @@ Public NotInheritable Class ClientsForm
                         XtraMessageBox.Show(StringDecoder.GetString(1379008815), StringDecoder.GetString(1379107335), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 End If
-                Me.CommandsControl.DisableAddNew()
+                Me.UcGridCommands1.DisableAddNew()
 
 
             End If
         Catch ex As SchemaCorrectionNeededException
-            Dim eri As New dxEr(String.Empty, ex, StringDecoder.GetString(1379128200))
+            Dim eri As New ErrorReporter(String.Empty, ex, StringDecoder.GetString(1379128200))
             eri.ShowErrorDialog(True)
         End Try
 
@@ -164,7 +164,7 @@ Public NotInheritable Class ClientsForm
             If pippo Then pObject.gid = Guid.Empty
             successfulClosing = False
 
-            Dim myd As New dxEr(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
+            Dim myd As New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
             myd.ShowErrorDialog(True)
             Exit Sub
         Finally
@@ -175,14 +175,14 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub nuovoCliente() Handles CommandsControl.AddNew
+    Private Sub nuovoCliente() Handles UcGridCommands1.ClickbtnNew
 
         If showOnly3Rec Then
             ' Counts clients in the database, not the capped collection, so clients hidden by the
             ' three-row cap still count.
             Dim recordInDB As Integer = Integer.Parse(CStr(Me.Session1.Evaluate(Of dradeTor.cliente)(CriteriaOperator.Parse(StringDecoder.GetString(1379123005)), Nothing)))
             If recordInDB > 3 Then
-                Me.CommandsControl.DisableAddNew()
+                Me.UcGridCommands1.DisableAddNew()
                 XtraMessageBox.Show(StringDecoder.GetString(1379008861), StringDecoder.GetString(1379119419), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -249,7 +249,7 @@ Public NotInheritable Class ClientsForm
                         Call refreshData_()
                     End If
                 Catch ex As Exception
-                    Dim myd As dxEr = New dxEr(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
+                    Dim myd As ErrorReporter = New ErrorReporter(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
                     myd.ShowErrorDialog(False)
                 End Try
 
@@ -260,7 +260,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub aggiornaCliente() Handles CommandsControl.Edit
+    Private Sub aggiornaCliente() Handles UcGridCommands1.ClickbtnEdit
 
 
         Dim riferimento As dradeTor.cliente = AppUtilities.GetFocusedRowValue(Of dradeTor.cliente)(Me.GridView1)
@@ -289,7 +289,7 @@ Public NotInheritable Class ClientsForm
                         Call refreshData_()
                     End If
                 Catch ex As Exception
-                    Dim myd As dxEr = New dxEr(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
+                    Dim myd As ErrorReporter = New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
                     myd.ShowErrorDialog(True)
                 Finally
 
@@ -315,7 +315,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub eliminaCliente() Handles CommandsControl.Delete
+    Private Sub eliminaCliente() Handles UcGridCommands1.ClickbtnDelete
 
         Dim myElimina As dradeTor.cliente = AppUtilities.GetFocusedRowValue(Of dradeTor.cliente)(Me.GridView1)
 
@@ -337,7 +337,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub filtraArticoli() Handles CommandsControl.ShowMoreSecond
+    Private Sub filtraArticoli() Handles UcGridCommands1.ceckedFilters
         Dim fl As New frmBASE_Filter
 
         Using fl
@@ -362,7 +362,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub lockCalendar(ByVal flag As Boolean) Handles CommandsControl.LockChanged
+    Private Sub lockCalendar(ByVal flag As Boolean) Handles UcGridCommands1.CheckLocked
 
         GridView1.OptionsBehavior.ReadOnly = flag
     End Sub
@@ -374,7 +374,7 @@ Public NotInheritable Class ClientsForm
     Private Sub giveMeCount(sender As Object, e As System.EventArgs)
         Dim mIsGnuine As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            mIsGnuine = LicenseChecker.ControllaValiditaProdotto(20UI, 14UI, True, False)
+            mIsGnuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
 
         End Try
@@ -397,7 +397,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub customizeLayout() Handles CommandsControl.ShowMoreThird
+    Private Sub customizeLayout() Handles UcGridCommands1.clickedFilters
 
         GridView1.ShowCustomization()
         ' Runs giveMeCount when the customization form closes.
@@ -414,7 +414,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub stampaElencoClienti() Handles CommandsControl.ShowMoreFirst
+    Private Sub stampaElencoClienti() Handles UcGridCommands1.ClickbtnFilters
 
         If GridControl1.IsPrintingAvailable Then
             GridControl1.ShowRibbonPrintPreview()

@@ -17,7 +17,7 @@ Public NotInheritable Class DataPaths
     End Function
 
     Friend Shared Function GetStoredDataRoot() As String
-        Dim settings As nassaro.com.DNSettings = SettingsProvider.GetSettings()
+        Dim settings As caltevex.com.DNSettings = SettingsProvider.GetSettings()
         Dim pathCompleto As String = StringDecoder.GetString(1379110982)
         ' The stored setting wins; the decoded default is returned when none is saved.
         pathCompleto = settings.getValue(StringDecoder.GetString(1379139318), pathCompleto, StringDecoder.GetString(1379127438))
@@ -26,7 +26,7 @@ Public NotInheritable Class DataPaths
     End Function
 
     Friend Shared Sub SetStoredDataRoot(path As String)
-        Dim settings As nassaro.com.DNSettings = SettingsProvider.GetSettings()
+        Dim settings As caltevex.com.DNSettings = SettingsProvider.GetSettings()
         settings.setValue(StringDecoder.GetString(1379139318), path, StringDecoder.GetString(1379127438))
         ' The new root is also handed to SalesReportWriter, so both stores receive the same value.
         SalesReportWriter.StoreConfiguredValue(path)

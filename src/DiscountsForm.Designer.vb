@@ -43,7 +43,7 @@ Partial Class DiscountsForm
         Me.colsconto10 = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
-        CType(Me.__n9722e951648acce51fa42e2b(), System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.LayoutControl1.SuspendLayout()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -85,7 +85,7 @@ Partial Class DiscountsForm
         'XpCollection1
         '
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.sconto)
-        Me.XpCollection1.Session = Me.__n9722e951648acce51fa42e2b()
+        Me.XpCollection1.Session = Me.Session1
         '
         'GridView1
         '
@@ -132,7 +132,7 @@ Partial Class DiscountsForm
         'xpcProduttori
         '
         Me.xpcProduttori.ObjectType = GetType(synoTro.dradeTor.Produttore)
-        Me.xpcProduttori.Session = Me.__n9722e951648acce51fa42e2b()
+        Me.xpcProduttori.Session = Me.Session1
         '
         'GridColumn4
         '
@@ -158,7 +158,7 @@ Partial Class DiscountsForm
         'xpcMerceologiche
         '
         Me.xpcMerceologiche.ObjectType = GetType(synoTro.dradeTor.merceologica)
-        Me.xpcMerceologiche.Session = Me.__n9722e951648acce51fa42e2b()
+        Me.xpcMerceologiche.Session = Me.Session1
         '
         'colsconto1
         '
@@ -291,9 +291,9 @@ Partial Class DiscountsForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.LayoutControl1)
         Me.Name = StringDecoder.GetString(1379046879)
-        Me.Controls.SetChildIndex(Me.CommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl1, 0)
-        CType(Me.__n9722e951648acce51fa42e2b(), System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.LayoutControl1.ResumeLayout(False)
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -15,13 +15,13 @@ Public NotInheritable Class DiscountsForm
 
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         Me.LayoutKey = StringDecoder.GetString(1378998382)
-        Me.CommandsControl.SetSearchClient(Me.GridControl1)
+        Me.UcGridCommands1.SetSearchClient(Me.GridControl1)
 
         Dim licenseResult As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
             ' Any exception from the check counts as NotGenuine, so a failed check leads to demo
             ' mode rather than a crash.
-            licenseResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenseResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As System.Exception
             licenseResult = IsGenuineResult.NotGenuine
         End Try
@@ -45,7 +45,7 @@ Public NotInheritable Class DiscountsForm
         ' OpenNkClose is set only when UnderConditions is False. Every other result disables the
         ' commands and shows the warning.
         If Not OpenNkClose Then
-            Me.CommandsControl.DisableAll()
+            Me.UcGridCommands1.DisableAll()
             Me.XpCollection1.TopReturnedObjects = 0
 
             Dim msgErrorMessage As String = "Comunicazione di errore" & Chr(13) _
@@ -69,7 +69,7 @@ Public NotInheritable Class DiscountsForm
     Protected Friend Overrides Sub Execute()
         ' Dropping the identity map makes the reloads read rows from the database instead of
         ' reusing objects cached in the session.
-        Me.__n9722e951648acce51fa42e2b().DropIdentityMap()
+        Me.Session1.DropIdentityMap()
         Me.xpcMerceologiche.Reload()
         Me.xpcProduttori.Reload()
         Me.XpCollection1.Reload()
@@ -83,7 +83,7 @@ Public NotInheritable Class DiscountsForm
     Friend Sub SaveRecord(ByRef sender As synoTro.dradeTor.XPO_BASE, ByRef Ret As Boolean)
         Ret = False
         If uow Is Nothing Then
-            uow = Me.__n9722e951648acce51fa42e2b().BeginNestedUnitOfWork 'CREO L'UNIT OF WORK INNESTATO PER LA TRANSAZIONE
+            uow = Me.Session1.BeginNestedUnitOfWork 'CREO L'UNIT OF WORK INNESTATO PER LA TRANSAZIONE
         End If
 
         Dim SetGuid As Boolean
@@ -132,10 +132,10 @@ Public NotInheritable Class DiscountsForm
         End Try
     End Sub
 
-    Private Sub handleBtnAdd() Handles CommandsControl.AddNew
+    Private Sub handleBtnAdd() Handles UcGridCommands1.ClickbtnNew
 
 
-        Dim newobj As New sconto(Me.__n9722e951648acce51fa42e2b())
+        Dim newobj As New sconto(Me.Session1)
 
         Using newFM As New DiscountEditForm(newobj, AddressOf SaveRecord)
             If newFM.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -144,7 +144,7 @@ Public NotInheritable Class DiscountsForm
                     Me.XpCollection1.Add(newobj)
                     Me.XpCollection1.Reload()
                 Catch exc As System.Exception
-                    Dim errorDialog As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Errore durante la fase di salvataggio dei dati:", exc, "Errore di salvataggio")
+                    Dim errorDialog As New ErrorReporter("Errore durante la fase di salvataggio dei dati:", exc, "Errore di salvataggio")
                     errorDialog.ShowErrorDialog(True)
                 End Try
             End If
@@ -152,7 +152,7 @@ Public NotInheritable Class DiscountsForm
 
     End Sub
 
-    Private Sub handleBtnEdit() Handles CommandsControl.Edit
+    Private Sub handleBtnEdit() Handles UcGridCommands1.ClickbtnEdit
 
         Dim selObj As sconto = AppUtilities.GetFocusedRowValue(Of sconto)(Me.GridView1)
         ' Edits go to a copy loaded into its own UnitOfWork by gid. SaveRecord then commits this
@@ -166,7 +166,7 @@ Public NotInheritable Class DiscountsForm
                 Try
                     Me.XpCollection1.Reload()
                 Catch exc2 As System.Exception
-                    Dim errorDialog As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Errore durante la fase di salvataggio dei dati:", exc2, "Errore di salvataggio")
+                    Dim errorDialog As New ErrorReporter("Errore durante la fase di salvataggio dei dati:", exc2, "Errore di salvataggio")
                     errorDialog.ShowErrorDialog(True)
                 End Try
             Else
@@ -178,7 +178,7 @@ Public NotInheritable Class DiscountsForm
         End Using
     End Sub
 
-    Private Sub handleBtnDelete() Handles CommandsControl.Delete
+    Private Sub handleBtnDelete() Handles UcGridCommands1.ClickbtnDelete
         Dim obj As sconto = AppUtilities.GetFocusedRowValue(Of sconto)(Me.GridView1)
         If obj.merceologica Is Nothing Then
             XtraMessageBox.Show("Non è possibile cancellare l'oggetto", "Selezionare un record", MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
@@ -190,14 +190,14 @@ Public NotInheritable Class DiscountsForm
                 Me.XpCollection1.Remove(obj)
                 Me.XpCollection1.Reload()
             Catch ex As System.Exception
-                Dim errorDialog As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1378999683), ex, "Errore di salvataggio")
+                Dim errorDialog As New ErrorReporter(StringDecoder.GetString(1378999683), ex, "Errore di salvataggio")
                 errorDialog.ShowErrorDialog(True)
             End Try
         End If
 
     End Sub
 
-    Private Sub handleBtnFilter() Handles CommandsControl.ShowMoreSecond
+    Private Sub handleBtnFilter() Handles UcGridCommands1.ceckedFilters
         Using dlg As New frmBASE_Filter
             dlg.SetGridControl(Me.GridControl1)
             dlg.GetFilterControl().FilterCriteria = Me.GridView1.ActiveFilterCriteria
@@ -212,7 +212,7 @@ Public NotInheritable Class DiscountsForm
         End Using
     End Sub
 
-    Private Sub handleBtnFullZoom(ByVal fullscreen As Boolean) Handles CommandsControl.LockChanged
+    Private Sub handleBtnFullZoom(ByVal fullscreen As Boolean) Handles UcGridCommands1.CheckLocked
         ' While LockChanged reports true, the grid cannot be edited in place.
         Me.GridView1.OptionsBehavior.ReadOnly = fullscreen
     End Sub
@@ -222,7 +222,7 @@ Public NotInheritable Class DiscountsForm
         Try
             ' If the check throws, licenseResult stays NotGenuine and the else branch below
             ' reports it.
-            licenseResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenseResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As System.Exception
 
         End Try
@@ -248,7 +248,7 @@ Public NotInheritable Class DiscountsForm
         'FINE CUSTOMIZZAZIONE CLIENTI
     End Sub
 
-    Private Sub gridCustomization_menuClick() Handles CommandsControl.ShowMoreThird
+    Private Sub gridCustomization_menuClick() Handles UcGridCommands1.clickedFilters
         Me.GridView1.ShowCustomization()
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf gr_HideCustomizationForm
 

@@ -25,7 +25,7 @@ Public NotInheritable Class ExtraOrderLoadForm
         Me.InizializeDatabase()
 
         Try
-            genuine = LicenseChecker.GetLicenseinfoEx(20UI, 14UI, True, False)
+            genuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 
         Catch ex As Exception
             genuine = IsGenuineResult.NotGenuine

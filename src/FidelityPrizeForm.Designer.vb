@@ -209,7 +209,7 @@ Partial Class FidelityPrizeForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.LayoutControl)
         Me.Name = "AR_fidelityPremi_Control"
-        Me.Controls.SetChildIndex(Me.GetCommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl, 0)
         CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControl, System.ComponentModel.ISupportInitialize).EndInit()

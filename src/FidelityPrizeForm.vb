@@ -22,14 +22,14 @@ Public NotInheritable Class FidelityPrizeForm
         ' Aggiungere qualsiasi inizializzazione dopo la chiamata a InitializeComponent().
         Me.LayoutKey = ""
 
-        Me.GetCommandsControl.SetSearchClient(GridControl)
+        Me.UcGridCommands1.SetSearchClient(GridControl)
 
         Dim result As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
             ' Any exception from the check counts as NotGenuine, so the screen falls back to the
             ' demo edition.
-            result = LicenseChecker.aer(20UI, 14UI, True, False)
+            result = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             result = IsGenuineResult.NotGenuine
         End Try
@@ -71,7 +71,7 @@ Public NotInheritable Class FidelityPrizeForm
             ' In the demo, adding stays disabled once one prize exists.
             If PrizeCollection.Count >= 1 Then
                 XtraMessageBox.Show("Modalità non registrata." & vbNewLine & "Il test può comprendere al massimo 1 premi.", "Versione dimostrativa", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Me.GetCommandsControl.SetAddNewEnabled(False)
+                Me.UcGridCommands1.SetAddNewEnabled(False)
             End If
 
         End If
@@ -117,7 +117,7 @@ Public NotInheritable Class FidelityPrizeForm
 
             p_result = False
 
-            With New dException(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
+            With New ErrorReporter(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
                 .ShowErrorDialog(True)
             End With
         Finally
@@ -127,7 +127,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub AddNew() Handles GetCommandsControl.AddNew
+    Private Sub AddNew() Handles UcGridCommands1.ClickbtnNew
 
         Dim oFidelity As New fidelityPremio(Session1)
 
@@ -142,7 +142,7 @@ Public NotInheritable Class FidelityPrizeForm
                     PrizeCollection.Reload()
 
                 Catch ex As Exception
-                    Dim d As New dException(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
+                    Dim d As New ErrorReporter(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
                     d.ShowErrorDialog(True)
                 End Try
 
@@ -153,7 +153,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub EditRecord() Handles GetCommandsControl.Edit
+    Private Sub EditRecord() Handles UcGridCommands1.ClickbtnEdit
 
         Dim oFidelity As fidelityPremio
 
@@ -180,7 +180,7 @@ Public NotInheritable Class FidelityPrizeForm
                     PrizeCollection.Reload()
 
                 Catch ex As Exception
-                    Dim d As New dException(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
+                    Dim d As New ErrorReporter(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
                     d.ShowErrorDialog(True)
                 End Try
 
@@ -190,7 +190,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub DeleteRecord() Handles GetCommandsControl.Delete
+    Private Sub DeleteRecord() Handles UcGridCommands1.ClickbtnDelete
 
         Dim oFidelity As fidelityPremio
 
@@ -208,7 +208,7 @@ Public NotInheritable Class FidelityPrizeForm
                     oFidelity.Delete()
                     PrizeCollection.Reload()
                 Catch ex As Exception
-                    Dim d As New dException("Eliminazione non riuscita.", ex, "")
+                    Dim d As New ErrorReporter("Eliminazione non riuscita.", ex, "")
                     d.ShowErrorDialog(True)
                 End Try
             End If
@@ -218,7 +218,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub PrintPREVIEW() Handles GetCommandsControl.ShowMoreFirst
+    Private Sub PrintPREVIEW() Handles UcGridCommands1.ClickbtnFilters
 
         If Me.GridControl.IsPrintingAvailable Then
             Me.GridControl.ShowRibbonPrintPreview()
@@ -226,7 +226,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub FilterDATA() Handles GetCommandsControl.ShowMoreSecond
+    Private Sub FilterDATA() Handles UcGridCommands1.ceckedFilters
 
         Using oFrmFilter As New frmBASE_Filter
             oFrmFilter.SetGridControl(GridControl)
@@ -245,7 +245,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub AbilitaControlli(ByVal p_enable As Boolean) Handles GetCommandsControl.LockChanged
+    Private Sub AbilitaControlli(ByVal p_enable As Boolean) Handles UcGridCommands1.CheckLocked
 
         ' The flag goes straight to ReadOnly, so True locks the grid.
         GridView.OptionsBehavior.ReadOnly = p_enable
@@ -261,7 +261,7 @@ Public NotInheritable Class FidelityPrizeForm
         Dim result As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
-            result = LicenseChecker.aer(20UI, 14UI, True, False)
+            result = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
 
         End Try
@@ -283,7 +283,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub FORMAT() Handles GetCommandsControl.ShowMoreThird
+    Private Sub FORMAT() Handles UcGridCommands1.clickedFilters
 
         Me.GridView.ShowCustomization()
 

@@ -14,7 +14,7 @@ Partial Public NotInheritable Class GenuineChecker
 	Friend Shared Function CheckGenuineStatus() As GenuineCheckResult
 		Dim result As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
 		Try
-			result = LicenseChecker.aer(20UI, 14UI, True, False)
+			result = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 		Catch ex As Exception
 			result = synoTro.IsGenuineResult.NotGenuine
 			Return GenuineCheckResult.NotGenuine
@@ -120,7 +120,7 @@ Partial Public NotInheritable Class GenuineChecker
 		Dim result As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
 		notLicensed = True
 		Try
-			result = LicenseChecker.aer(20UI, 14UI, True, False)
+			result = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 		Catch ex As Exception
 			result = synoTro.IsGenuineResult.NotGenuine
 		End Try
@@ -158,7 +158,7 @@ Partial Public NotInheritable Class GenuineChecker
 		Dim result As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
 		notLicensed = True
 		Try
-			result = LicenseChecker.aer(20UI, 14UI, True, False)
+			result = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 		Catch ex As Exception
 			result = synoTro.IsGenuineResult.NotGenuine
 		End Try
@@ -186,8 +186,8 @@ Partial Public NotInheritable Class GenuineChecker
 			End If
 			Return False
 		Catch ex As Exception
-			Dim errorDialog As dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd
-			errorDialog = New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379138568), ex, StringDecoder.GetString(1379128200))
+			Dim errorDialog As ErrorReporter
+			errorDialog = New ErrorReporter(StringDecoder.GetString(1379138568), ex, StringDecoder.GetString(1379128200))
 			errorDialog.ShowErrorDialog(True)
 			Return False
 		End Try

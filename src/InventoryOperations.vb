@@ -65,7 +65,7 @@ Partial Public NotInheritable Class InventoryOperations
                     uow.CommitChanges()
                 End Using
             Catch ex As Exception
-                Dim _err As New EventException(StringDecoder.GetString(1379138095), ex, StringDecoder.GetString(1379128200))
+                Dim _err As New ErrorReporter(StringDecoder.GetString(1379138095), ex, StringDecoder.GetString(1379128200))
                 _err.ShowErrorDialog(False)
             Finally
                 ' In Finally so the loader is hidden even after an error.
@@ -118,7 +118,7 @@ Partial Public NotInheritable Class InventoryOperations
                 End Using
             End Using
         Catch ex As Exception
-            Dim _err As New EventException(StringDecoder.GetString(1379138968), ex, StringDecoder.GetString(1379128200))
+            Dim _err As New ErrorReporter(StringDecoder.GetString(1379138968), ex, StringDecoder.GetString(1379128200))
             _err.ShowErrorDialog(False)
         Finally
             Startup.GetMainMenu().HideLoader()

@@ -38,7 +38,7 @@ Public NotInheritable Class LicenseControl
         Dim res As IsGenuineResult
 
         Try
-            res = LicenseChecker.CheckIsGenuine(20UI, 14UI, True, False)
+            res = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
 
             ' Any exception from the check counts as not genuine, so the check below takes the

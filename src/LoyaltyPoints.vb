@@ -123,7 +123,7 @@ Public NotInheritable Class LoyaltyPoints
                 Catch ex As Exception
                     ' The computed points are shown so the operator can enter them by hand, since
                     ' nothing has been saved.
-                    Dim dd1 As New dateAppDialog("errore creazione punti da vendita", ex, "Punti calcolati = " & punti & " aggiungere punti da interfaccia")
+                    Dim dd1 As New ErrorReporter("errore creazione punti da vendita", ex, "Punti calcolati = " & punti & " aggiungere punti da interfaccia")
                     dd1.ShowErrorDialog(True)
                     Return 0
                 End Try
@@ -131,7 +131,7 @@ Public NotInheritable Class LoyaltyPoints
                 Return punti
             Else
                 'errore!
-                Dim dd As New dateAppDialog("errore calcolo fidelity su documento", Nothing, "ID documento non trovato")
+                Dim dd As New ErrorReporter("errore calcolo fidelity su documento", Nothing, "ID documento non trovato")
                 dd.ShowErrorDialog(True)
                 Return 0
             End If
@@ -168,12 +168,12 @@ Public NotInheritable Class LoyaltyPoints
 
                     puntiDaInserire.Save()
                 Catch ex As Exception
-                    Dim dd1 As New dateAppDialog("errore creazione punti da vendita", ex, "Punti calcolati = " & punti & " aggiungere punti da interfaccia")
+                    Dim dd1 As New ErrorReporter("errore creazione punti da vendita", ex, "Punti calcolati = " & punti & " aggiungere punti da interfaccia")
                     dd1.ShowErrorDialog(True)
                 End Try
             Else
                 'errore!
-                Dim dd As New dateAppDialog("errore calcolo fidelity su documento", Nothing, "ID documento non trovato")
+                Dim dd As New ErrorReporter("errore calcolo fidelity su documento", Nothing, "ID documento non trovato")
                 dd.ShowErrorDialog(True)
             End If
         End Using
@@ -200,7 +200,7 @@ Public NotInheritable Class LoyaltyPoints
             ' The error is only reported silently. Deductions below still run, and each of them
             ' loads the document again and shows its own dialog.
             If docTes Is Nothing Then
-                Dim dd As New dateAppDialog("errore scarico punti credito", Nothing, "documento non trovato")
+                Dim dd As New ErrorReporter("errore scarico punti credito", Nothing, "documento non trovato")
                 dd.SetUserNotes("ID documento non trovato = " & iDdocteS.ToString)
                 dd.SendSilently()
             End If

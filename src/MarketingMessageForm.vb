@@ -82,7 +82,7 @@ Public NotInheritable Class MarketingMessageForm
                 For Each s In ds
                     sb.AppendFormat(StringDecoder.GetString(1379057367), s.Key, System.Web.HttpUtility.UrlDecode(s.Value), StringDecoder.GetString(1379127300))
                 Next
-                Dim params As New EventLogger(StringDecoder.GetString(1379057193), Nothing, StringDecoder.GetString(1379128200))
+                Dim params As New ErrorReporter(StringDecoder.GetString(1379057193), Nothing, StringDecoder.GetString(1379128200))
 
                 params.SetUserNotes(sb.ToString())
                 params.ShowErrorDialog(True)
@@ -220,7 +220,7 @@ Public NotInheritable Class MarketingMessageForm
             esito = True
 
         Catch ex As Exception
-            Dim parametri As New EventLogger(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
+            Dim parametri As New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
             parametri.ShowErrorDialog(True)
             If nuovo Then
                 XP.gid = Guid.Empty
@@ -254,7 +254,7 @@ Public NotInheritable Class MarketingMessageForm
                     xpcTemplates.Add(newMstTemplate)
                     xpcTemplates.Reload()
                 Catch ex As Exception
-                    Dim parametri As New EventLogger(StringDecoder.GetString(1379101688), ex, StringDecoder.GetString(1379128200))
+                    Dim parametri As New ErrorReporter(StringDecoder.GetString(1379101688), ex, StringDecoder.GetString(1379128200))
                     parametri.ShowErrorDialog(True)
                 End Try
 

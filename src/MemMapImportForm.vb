@@ -625,7 +625,7 @@ Public NotInheritable Class MemMapImportForm
         Dim risultatoControlloLicenza As IsGenuineResult
 
         Try
-            risultatoControlloLicenza = LicenseChecker.CheckLicense(20UI, 14UI, True, False)
+            risultatoControlloLicenza = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             risultatoControlloLicenza = IsGenuineResult.NotGenuine
             flagUsaCode128 = False
@@ -717,7 +717,7 @@ Public NotInheritable Class MemMapImportForm
             Startup.GetMainMenu().CloseWaitForm()
 
             'Mostro il messaggio
-            Dim dex As New ErrorDialog(
+            Dim dex As New ErrorReporter(
                 String.Format("{0}{1}", StringDecoder.GetString(1379127300), ex.Message),
                                           ex, StringDecoder.GetString(1379128200))
             dex.ShowErrorDialog(True)
@@ -775,7 +775,7 @@ Public NotInheritable Class MemMapImportForm
         Catch ex As Exception
 
             Startup.GetMainMenu().CloseWaitForm()
-            Dim dejjd As New ErrorDialog(StringDecoder.GetString(1379066868) & ex.Message,
+            Dim dejjd As New ErrorReporter(StringDecoder.GetString(1379066868) & ex.Message,
                                          ex, StringDecoder.GetString(1379128200))
             dejjd.ShowErrorDialog(True)
             Exit Sub
@@ -818,7 +818,7 @@ Public NotInheritable Class MemMapImportForm
         Catch ex As Exception
 
             Startup.GetMainMenu().CloseWaitForm()
-            Dim dejjd As New ErrorDialog(StringDecoder.GetString(1379066561),
+            Dim dejjd As New ErrorReporter(StringDecoder.GetString(1379066561),
                                          ex, StringDecoder.GetString(1379128200))
             dejjd.ShowErrorDialog(True)
 

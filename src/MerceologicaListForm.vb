@@ -16,11 +16,11 @@ Partial Public NotInheritable Class MerceologicaListForm
         ' imposto la chiave di registrazione del layout
         ' ************************************************
         Me.LayoutKey = clsEstensioni.dradeTor
-        Me.CommandsControl.SetSearchClient(Me.GridControl1)
+        Me.UcGridCommands1.SetSearchClient(Me.GridControl1)
 
         Dim nReg As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            nReg = LicenseChecker.Activate(20UI, 14UI, True, False)
+            nReg = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             nReg = IsGenuineResult.NotGenuine
         End Try
@@ -112,7 +112,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
 #Region "    *** AddNew ***       "
 
-    Private Sub _AddNew() Handles CommandsControl.AddNew
+    Private Sub _AddNew() Handles UcGridCommands1.ClickbtnNew
         Dim obj As New merceologica(Session1)
 
         Dim frm As New CategoryEditForm2(obj, AddressOf SaveEntity)
@@ -136,7 +136,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
 #Region "    *** MODIFY   ***       "
 
-    Private Sub _Modify() Handles CommandsControl.Edit
+    Private Sub _Modify() Handles UcGridCommands1.ClickbtnEdit
         Dim obj As merceologica = AppUtilities.GetFocusedRowValue(Of merceologica)(Me.GridView1)
 
         ' ************************************************
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
 #Region "    *** DeleteObject   ***       "
 
-    Private Sub _DeleteObject() Handles CommandsControl.Delete
+    Private Sub _DeleteObject() Handles UcGridCommands1.ClickbtnDelete
         Dim obj As merceologica = AppUtilities.GetFocusedRowValue(Of merceologica)(Me.GridView1)
 
         ' A category that still has linked articles cannot be deleted, so the check runs before
@@ -205,7 +205,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
 #Region "     *** _ApriFiltri    ***        "
 
-    Private Sub _ApriFiltri() Handles CommandsControl.ShowMoreSecond
+    Private Sub _ApriFiltri() Handles UcGridCommands1.ceckedFilters
         Dim frm As New frmBASE_Filter
 
         Try
@@ -231,7 +231,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
 #Region "     *** _SetReadOnly   ***     "
 
-    Private Sub _SetReadOnly(ByVal b As Boolean) Handles CommandsControl.LockChanged
+    Private Sub _SetReadOnly(ByVal b As Boolean) Handles UcGridCommands1.CheckLocked
         Me.GridView1.OptionsBehavior.ReadOnly = b
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public NotInheritable Class MerceologicaListForm
         Dim nReg As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
-            nReg = LicenseChecker.Activate(20UI, 14UI, True, False)
+            nReg = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
 
         End Try
@@ -275,7 +275,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
     End Sub
 
-    Private Sub _SetLayoutExternalControl() Handles CommandsControl.ShowMoreThird
+    Private Sub _SetLayoutExternalControl() Handles UcGridCommands1.clickedFilters
         Me.GridView1.ShowCustomization()
 
         ' **********************************
@@ -310,7 +310,7 @@ Partial Public NotInheritable Class MerceologicaListForm
     ''' <summary>
     ''' Stampa griglia
     ''' </summary>
-    Private Sub _stampagriglia() Handles CommandsControl.ShowMoreFirst
+    Private Sub _stampagriglia() Handles UcGridCommands1.ClickbtnFilters
         If Me.GridControl1.IsPrintingAvailable = True Then Me.GridControl1.ShowRibbonPrintPreview()
 
     End Sub

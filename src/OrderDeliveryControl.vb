@@ -82,7 +82,7 @@ Public NotInheritable Class OrderDeliveryControl
         'Da qui in avanti chiude l'ordine. 
         Dim result As IsGenuineResult
         Try
-            result = LicenseChecker.CheckLicense(20, 14, True, False)
+            result = LicenseChecker.IsGenuine(20, 14, True, False)
         Catch ex As Exception
             result = IsGenuineResult.NotGenuine
             Me.licenseGenuine = False

@@ -130,7 +130,7 @@ Public NotInheritable Class OrderDetailView
                         Try
                             Try
                                 ' Any exception here counts as not genuine.
-                                myrslt = LicenseChecker.aer(20UI, 14UI, True, False)
+                                myrslt = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
                             Catch ex As System.Exception
                                 myrslt = synoTro.IsGenuineResult.NotGenuine
                                 gen_hash = False

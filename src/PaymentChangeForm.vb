@@ -203,7 +203,7 @@ Public NotInheritable Class PaymentChangeForm
 
             Catch ex As Exception
 
-                Dim oErr As New ExceptionReport("", ex, "")
+                Dim oErr As New ErrorReporter("", ex, "")
                 oErr.ShowErrorDialog(True)
 
             End Try

@@ -19,12 +19,12 @@ Public NotInheritable Class ProducerListForm
 
         ' This key names the registry location where the customized layout is saved.
         Me.LayoutKey = StringDecoder.GetString(1379020091)
-        Me.GetCommandsControl.SetSearchClient(Me.Grid)
+        Me.UcGridCommands1.SetSearchClient(Me.Grid)
 
         ' controllo se il programma è registrato.
         Dim genuineResult As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Try
-            genuineResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            genuineResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             genuineResult = synoTro.IsGenuineResult.NotGenuine
         End Try
@@ -127,7 +127,7 @@ Public NotInheritable Class ProducerListForm
     End Sub
 #End Region
 
-    Private Sub wwInserisci() Handles GetCommandsControl.AddNew
+    Private Sub wwInserisci() Handles UcGridCommands1.ClickbtnNew
         ' The new producer belongs to Session1, not to the unit of work. It is saved again and
         ' added to the grid only when the dialog returns OK.
         Dim obj As New Produttore(Me.Session1)
@@ -149,7 +149,7 @@ Public NotInheritable Class ProducerListForm
     End Sub
 
 
-    Private Sub wwModifica() Handles GetCommandsControl.Edit
+    Private Sub wwModifica() Handles UcGridCommands1.ClickbtnEdit
         Dim obj As Produttore
 
         obj = AppUtilities.GetFocusedRowValue(Of Produttore)(Me.ProducersView)
@@ -183,7 +183,7 @@ Public NotInheritable Class ProducerListForm
     End Sub
 
 
-    Private Sub wwElimina() Handles GetCommandsControl.Delete
+    Private Sub wwElimina() Handles UcGridCommands1.ClickbtnDelete
         Dim obj As Produttore
         obj = AppUtilities.GetFocusedRowValue(Of Produttore)(Me.ProducersView)
 
@@ -202,7 +202,7 @@ Public NotInheritable Class ProducerListForm
     End Sub
 
 
-    Private Sub wwConsenti(enableEditing As Boolean) Handles GetCommandsControl.LockChanged
+    Private Sub wwConsenti(enableEditing As Boolean) Handles UcGridCommands1.CheckLocked
 
         ' disabilito in ogni caso sempre la modalità detail sul produttore
         Me.ProducersView.OptionsDetail.EnableMasterViewMode = False
@@ -211,7 +211,7 @@ Public NotInheritable Class ProducerListForm
     End Sub
 
 
-    Private Sub wwFiltro() Handles GetCommandsControl.ShowMoreSecond
+    Private Sub wwFiltro() Handles UcGridCommands1.ceckedFilters
         Using dlg As New synoTro.frmBASE_Filter
             Dim genuineResult As synoTro.IsGenuineResult
 
@@ -226,7 +226,7 @@ Public NotInheritable Class ProducerListForm
                 genuineResult = synoTro.IsGenuineResult.NotGenuine
                 ' If the check throws, the result stays NotGenuine and the filter is refused.
                 Try
-                    genuineResult = LicenseChecker.aer(20UI, 14UI, True, False)
+                    genuineResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
                 Catch ex As Exception
                 End Try
 
@@ -253,7 +253,7 @@ Public NotInheritable Class ProducerListForm
         RemoveHandler Me.ProducersView.HideCustomizationForm, AddressOf Me.GridView1_HideCustomizationForm
         Dim genuineResult As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Try
-            genuineResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            genuineResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -271,7 +271,7 @@ Public NotInheritable Class ProducerListForm
         Me.ProducersView.SaveLayoutToRegistry(AppConfiguration.FormatTitle(Me.LayoutKey))
     End Sub
 
-    Private Sub wwLayout() Handles GetCommandsControl.ShowMoreThird
+    Private Sub wwLayout() Handles UcGridCommands1.clickedFilters
         ' interfaccia per la modifica del layout della griglia utente
         Me.ProducersView.ShowCustomization()
         AddHandler Me.ProducersView.HideCustomizationForm, AddressOf GridView1_HideCustomizationForm
@@ -295,7 +295,7 @@ Public NotInheritable Class ProducerListForm
         gd.Save()
     End Sub
 
-    Private Sub wwStampa() Handles GetCommandsControl.ShowMoreFirst
+    Private Sub wwStampa() Handles UcGridCommands1.ClickbtnFilters
         If Me.Grid.IsPrintingAvailable Then
             Me.Grid.ShowRibbonPrintPreview()
 

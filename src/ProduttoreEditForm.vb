@@ -101,7 +101,7 @@ Public NotInheritable Class ProduttoreEditForm
 
             ' Clearing gid lets a retry pass the check before the insert instead of throwing.
             Me.produttoreCorrente.gid = Nothing
-            Dim dxError As New dxErrProvider("Attenzione", ex, "Errore durante il salvataggio dei dati")
+            Dim dxError As New ErrorReporter("Attenzione", ex, "Errore durante il salvataggio dei dati")
             dxError.ShowErrorDialog(True)
         Finally
             If Not produttoreSeq Is Nothing Then

@@ -124,7 +124,7 @@ Friend NotInheritable Class PromotionEditDialog
                 decPrendi = Decimal.Parse(txtPaghi.Text, Globalization.NumberStyles.AllowDecimalPoint)   ' es. IT: 12,69
                 decPaghi = Decimal.Parse(txtPrendi.Text, Globalization.NumberStyles.AllowDecimalPoint)  ' es. IT: 123,69
             Catch ex As Exception
-                With New welsatix_eccezione("Errore di conversione sui parametri per le promo 'NxM'", ex, "ValidateData")
+                With New ErrorReporter("Errore di conversione sui parametri per le promo 'NxM'", ex, "ValidateData")
                     .SetUserNotes(String.Format("Prendi='{0}' Paghi='{1}'", txtPaghi.Text, txtPrendi.Text))
                     .ShowErrorDialog(True)
                 End With
@@ -147,7 +147,7 @@ Friend NotInheritable Class PromotionEditDialog
                 ' decPaghi is reused here to hold the percentage.
                 decPaghi = Decimal.Parse(CStr(txtSconto.EditValue), Globalization.NumberStyles.AllowDecimalPoint)   ' es. IT: 12,69
             Catch ex As Exception
-                With New welsatix_eccezione("Errore di conversione sui parametri per le promo 'SCONTO'", ex, "ValidateData")
+                With New ErrorReporter("Errore di conversione sui parametri per le promo 'SCONTO'", ex, "ValidateData")
                     .SetUserNotes("Parametro originale = " & txtSconto.EditValue)
                     .ShowErrorDialog(True)
                 End With

@@ -111,7 +111,7 @@ Public NotInheritable Class PromotionEditForm
         Catch ex As Exception
             ' Restore the empty gid so a retry still takes the new-promotion path.
             mPromozione.gid = Guid.Empty
-            Dim mymsg As New MessageBoxDetailed("Non è stato possibile salvare i dati della promozione.", ex, "Errore sql")
+            Dim mymsg As New ErrorReporter("Non è stato possibile salvare i dati della promozione.", ex, "Errore sql")
             mymsg.ShowErrorDialog(True)
         End Try
 
@@ -136,7 +136,7 @@ Public NotInheritable Class PromotionEditForm
                     numPaghi = Decimal.Parse(Me.txtPaghi.Text, System.Globalization.NumberStyles.AllowDecimalPoint)
                     numPrendi = Decimal.Parse(Me.txtPrendi.Text, System.Globalization.NumberStyles.AllowDecimalPoint)
                 Catch ex As Exception
-                    Dim msg As New MessageBoxDetailed("Il procedimento non è andato a buon fine.", ex, "Errore durante la conversione del numero")
+                    Dim msg As New ErrorReporter("Il procedimento non è andato a buon fine.", ex, "Errore durante la conversione del numero")
                     msg.SetUserNotes(String.Format("In particolare la conversione è fallita durante l'analisi dei campi [Paghi {0} per prenderne {1}].", Me.txtPaghi.Text, Me.txtPrendi.Text))
                     msg.ShowErrorDialog(True)
                 End Try
@@ -156,7 +156,7 @@ Public NotInheritable Class PromotionEditForm
             Try
                 scontoPerc = Decimal.Parse(Me.scontoSpinEdit.EditValue, System.Globalization.NumberStyles.AllowDecimalPoint)
             Catch ex As Exception
-                Dim msg As New MessageBoxDetailed("Il procedimento non è andato a buon fine.", ex, StringDecoder.GetString(1379043785))
+                Dim msg As New ErrorReporter("Il procedimento non è andato a buon fine.", ex, StringDecoder.GetString(1379043785))
                 msg.SetUserNotes("Il valore inserito per il campo (sconto) è errato: " & Me.scontoSpinEdit.EditValue)
                 msg.ShowErrorDialog(True)
                 Me.scontoSpinEdit.Focus()
@@ -168,7 +168,7 @@ Public NotInheritable Class PromotionEditForm
                 ' becomes 2, 3.5 becomes 4.
                 numSconti = Me.puntiFidelitySpinEdit.EditValue
             Catch ex As Exception
-                Dim msg As New MessageBoxDetailed("Il procedimento non è andato a buon fine.", ex, StringDecoder.GetString(1379043785))
+                Dim msg As New ErrorReporter("Il procedimento non è andato a buon fine.", ex, StringDecoder.GetString(1379043785))
                 msg.SetUserNotes(String.Format("Il valore inserito [{0}] è errato.", Me.puntiFidelitySpinEdit.EditValue))
                 msg.ShowErrorDialog(True)
                 Me.puntiFidelitySpinEdit.Focus()

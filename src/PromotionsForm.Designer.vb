@@ -327,7 +327,7 @@ Partial Class PromotionsForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.LayoutControl)
         Me.Name = "dg"
-        Me.Controls.SetChildIndex(Me.CommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl, 0)
         CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DetailView, System.ComponentModel.ISupportInitialize).EndInit()

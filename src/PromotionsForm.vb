@@ -32,7 +32,7 @@ Public NotInheritable Class PromotionsForm
         '
         ' inizializzazione della barra degli strumenti
         '
-        Me.CommandsControl.HideCopyItem()
+        Me.UcGridCommands1.HideCopyItem()
 
         '
         ' setup del datasource per il controllo
@@ -45,14 +45,14 @@ Public NotInheritable Class PromotionsForm
         ' key. It must also match the key used when saving in saveLayoutFisso.
         Me.LayoutKey = "gestionale_visPromozione-visualizzazione"
 
-        Me.CommandsControl.SetSearchClient(Me.GridControl)
+        Me.UcGridCommands1.SetSearchClient(Me.GridControl)
 
         '
         ' controllo sulla licenza
         Dim licenzaReturn As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
-            licenzaReturn = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenzaReturn = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             licenzaReturn = IsGenuineResult.NotGenuine
             ' A failing check leaves the screen restricted, the same as a rejected licence.
@@ -96,7 +96,7 @@ Public NotInheritable Class PromotionsForm
 
             If n > 1 Then
 
-                Me.CommandsControl.SetAddNewEnabled(False)
+                Me.UcGridCommands1.SetAddNewEnabled(False)
 
                 XtraMessageBox.Show("La licenza non permette di visualizzare più di una promozione." & vbCrLf & _
                                     "Prego aggiornare il sistema informativo per potere inserire o visualizzare più di una " & "Promozione",
@@ -113,12 +113,12 @@ Public NotInheritable Class PromotionsForm
     ''' Avvia il form di inserimento di una nuova promozione
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub promozioneAdd() Handles CommandsControl.AddNew
+    Private Sub promozioneAdd() Handles UcGridCommands1.ClickbtnNew
 
         Dim licenzaReturn As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
-            licenzaReturn = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenzaReturn = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -169,7 +169,7 @@ Public NotInheritable Class PromotionsForm
     ''' Cancella l'elemento corrente
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub promozioneDelete() Handles CommandsControl.Delete
+    Private Sub promozioneDelete() Handles UcGridCommands1.ClickbtnDelete
 
         Dim pROMOZIONE As promozione = AppUtilities.GetFocusedRowValue(Of promozione)(Me.MainView)
 
@@ -198,7 +198,7 @@ Public NotInheritable Class PromotionsForm
         End If
 
     End Sub
-    Private Sub promozioneEdit() Handles CommandsControl.Edit
+    Private Sub promozioneEdit() Handles UcGridCommands1.ClickbtnEdit
         Dim DataInizioPre As DateTime
         Dim DataFinePre As DateTime
         Dim promo As promozione = AppUtilities.GetFocusedRowValue(Of promozione)(Me.MainView)
@@ -235,7 +235,7 @@ Public NotInheritable Class PromotionsForm
                         ' A failed reload is reported but does not undo the saved change.
                         Me.Promotions.Reload()
                     Catch ex As Exception
-                        Dim myError As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Errore nel refresh successivo al salvataggio.", ex, "Configuratore/gestionale/Promozione/DG.vb")
+                        Dim myError As New ErrorReporter("Errore nel refresh successivo al salvataggio.", ex, "Configuratore/gestionale/Promozione/DG.vb")
                         myError.ShowErrorDialog(True)
                     End Try
 
@@ -336,7 +336,7 @@ Public NotInheritable Class PromotionsForm
 #End Region
 
 #Region "filtro su DATI"
-    Private Sub disableColumnFilter() Handles CommandsControl.ShowMoreSecond
+    Private Sub disableColumnFilter() Handles UcGridCommands1.ceckedFilters
 
         Dim filterProducer As New frmBASE_Filter
 
@@ -367,7 +367,7 @@ Public NotInheritable Class PromotionsForm
     ''' </summary>
     ''' <param name="b"></param>
     ''' <remarks></remarks>
-    Private Sub gridViewSet_ColumnsCustomizable(ByVal b As Boolean) Handles CommandsControl.LockChanged
+    Private Sub gridViewSet_ColumnsCustomizable(ByVal b As Boolean) Handles UcGridCommands1.CheckLocked
         ' True from the lock toggle makes the grid read-only. Execute's timer later sets it back
         ' to read-only in any case.
         Me.MainView.OptionsBehavior.ReadOnly = b 'Sola lettura
@@ -381,7 +381,7 @@ Public NotInheritable Class PromotionsForm
         Dim licenzaReturn As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
-            licenzaReturn = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenzaReturn = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -404,7 +404,7 @@ Public NotInheritable Class PromotionsForm
 
     End Sub
 
-    Private Sub customizeGridView() Handles CommandsControl.ShowMoreThird
+    Private Sub customizeGridView() Handles UcGridCommands1.clickedFilters
         '
         ' e abilito la personalizzazione delle colonne
         '
@@ -413,7 +413,7 @@ Public NotInheritable Class PromotionsForm
         ' Adds one handler per call; saveLayoutFisso decides when it is removed.
         AddHandler Me.MainView.HideCustomizationForm, AddressOf saveLayoutFisso
     End Sub
-    Private Sub printGrid() Handles CommandsControl.ShowMoreFirst
+    Private Sub printGrid() Handles UcGridCommands1.ClickbtnFilters
 
         If Me.GridControl.IsPrintingAvailable = True Then
             Me.GridControl.ShowRibbonPrintPreview()
@@ -560,7 +560,7 @@ Public NotInheritable Class PromotionsForm
     ''' Per il duplicato
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub duplicato() Handles CommandsControl.Copy
+    Private Sub duplicato() Handles UcGridCommands1.ClickbtnCopia
         Dim cpromo As promozione = AppUtilities.GetFocusedRowValue(Of promozione)(Me.MainView)
         If cpromo Is Nothing Then
             XtraMessageBox.Show("Prego selezionare la promozione da duplicare.", "Duplica promozione", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -684,7 +684,7 @@ Public NotInheritable Class PromotionsForm
             End If
 
             rifiutato = False
-            Dim myError As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Errore durante il salvataggio della promozione.", ex, "Configuratore/gestionale/Promozione/DG.vb")
+            Dim myError As New ErrorReporter("Errore durante il salvataggio della promozione.", ex, "Configuratore/gestionale/Promozione/DG.vb")
             myError.ShowErrorDialog(True)
 
         Finally

@@ -47,7 +47,7 @@ Friend NotInheritable Class ReceiptExporter
                         linee.Add(String.Format(StringDecoder.GetString(1379134665), r.repartoCassa.idRepartoCassa, FormatAmount(r.listinoIvato), Math.Abs(r.qta).ToString(StringDecoder.GetString(1379123512)).Replace(","c, "."c), r.desCassa.Replace("'"c, " "c)))
                     End If
                 Catch ex As Exception
-                    Dim ocl As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379134468), ex, StringDecoder.GetString(1379128200))
+                    Dim ocl As New ErrorReporter(StringDecoder.GetString(1379134468), ex, StringDecoder.GetString(1379128200))
                     ocl.ShowErrorDialog(False)
                 End Try
             Next
@@ -139,7 +139,7 @@ Friend NotInheritable Class ReceiptExporter
                         linee.Add(String.Format(StringDecoder.GetString(1379135443), rig.idArticolo.idArticolo, rig.desCassa.Replace(StringDecoder.GetString(1379134705), StringDecoder.GetString(1379134716)).Replace("("c, " "c).Replace(")"c, " "c).Replace("/"c, "-"c)))
                     End If
                 Catch eee As Exception
-                    Dim ocl As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379135273), eee, StringDecoder.GetString(1379123370))
+                    Dim ocl As New ErrorReporter(StringDecoder.GetString(1379135273), eee, StringDecoder.GetString(1379123370))
                     ocl.ShowErrorDialog(True)
                 End Try
             Next

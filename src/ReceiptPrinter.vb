@@ -16,7 +16,7 @@ Public NotInheritable Class ReceiptPrinter
             Try
                 porta.Open()
             Catch ex As Exception
-                Dim errore As New ErrorReport("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
+                Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
             End Try
@@ -56,7 +56,7 @@ Public NotInheritable Class ReceiptPrinter
                 Catch ex As Exception
                     ' A failing line is reported and the loop goes on, so one bad line does not
                     ' stop the rest of the receipt.
-                    Dim errore As New ErrorReport("Informazioni errore per stampa Fiscale", ex, StringDecoder.GetString(1379128200))
+                    Dim errore As New ErrorReporter("Informazioni errore per stampa Fiscale", ex, StringDecoder.GetString(1379128200))
                     ' Reading riga.repartoCassa can fail again, for example when it is Nothing.
                     ' The inner handler keeps the report alive.
                     Try
@@ -113,7 +113,7 @@ Public NotInheritable Class ReceiptPrinter
             Try
                 porta.Open()
             Catch ex As Exception
-                Dim errore As New ErrorReport("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
+                Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
             End Try
@@ -132,7 +132,7 @@ Public NotInheritable Class ReceiptPrinter
 
                 Catch ex As Exception
                     ' The dialog is shown and the loop continues with the next line.
-                    Dim errore As New ErrorReport("Errore prezzo articolo", ex, StringDecoder.GetString(1379123918))
+                    Dim errore As New ErrorReporter("Errore prezzo articolo", ex, StringDecoder.GetString(1379123918))
                     errore.ShowErrorDialog(True)
                 End Try
 
@@ -150,7 +150,7 @@ Public NotInheritable Class ReceiptPrinter
             Try
                 porta.Open()
             Catch ex As Exception
-                Dim errore As New ErrorReport("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
+                Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
             End Try
@@ -169,7 +169,7 @@ Public NotInheritable Class ReceiptPrinter
             Try
                 porta.Open()
             Catch ex As Exception
-                Dim errore As New ErrorReport("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
+                Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
             End Try
@@ -188,7 +188,7 @@ Public NotInheritable Class ReceiptPrinter
             Try
                 porta.Open()
             Catch ex As Exception
-                Dim errore As New ErrorReport("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
+                Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
             End Try

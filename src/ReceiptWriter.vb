@@ -61,7 +61,7 @@ Public NotInheritable Class ReceiptWriter
 
                 Catch ex As Exception
 
-                    Dim flog_ As New fLog(StringDecoder.GetString(1379123370), ex, StringDecoder.GetString(1379128200))
+                    Dim flog_ As New ErrorReporter(StringDecoder.GetString(1379123370), ex, StringDecoder.GetString(1379128200))
                     flog_.ShowErrorDialog(False)
 
                 End Try
@@ -182,7 +182,7 @@ Public NotInheritable Class ReceiptWriter
                     tw_.WriteLine(String.Format(StringDecoder.GetString(1379123871), r_.idArt, r_.desCassa))
 
                 Catch ex As Exception
-                    Dim flog_ As New fLog(StringDecoder.GetString(1379123965), ex, StringDecoder.GetString(1379123918))
+                    Dim flog_ As New ErrorReporter(StringDecoder.GetString(1379123965), ex, StringDecoder.GetString(1379123918))
                     flog_.ShowErrorDialog(False)
                 End Try
 

@@ -15,20 +15,20 @@ Public NotInheritable Class ReportPanel
     Sub New()
 
         InitializeComponent()
-        Me.CommandsControl.SetSearchClient(GridControl1)
+        Me.UcGridCommands1.SetSearchClient(GridControl1)
 
-        AddHandler CommandsControl.AddNew, AddressOf create
-        AddHandler CommandsControl.Edit, AddressOf visualizza
-        AddHandler CommandsControl.LockChanged, AddressOf lockGrid
-        AddHandler CommandsControl.ShowMoreSecond, AddressOf configFilter
-        AddHandler CommandsControl.ShowMoreThird, AddressOf custom
+        AddHandler UcGridCommands1.ClickbtnNew, AddressOf create
+        AddHandler UcGridCommands1.ClickbtnEdit, AddressOf visualizza
+        AddHandler UcGridCommands1.CheckLocked, AddressOf lockGrid
+        AddHandler UcGridCommands1.ceckedFilters, AddressOf configFilter
+        AddHandler UcGridCommands1.clickedFilters, AddressOf custom
 
         Dim val As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
             ' Any exception from the license check counts as NotGenuine instead of stopping the
             ' panel from opening.
-            val = LicenseChecker.CheckLicense(20UI, 14UI, True, False)
+            val = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             val = IsGenuineResult.NotGenuine
         End Try
@@ -64,7 +64,7 @@ Public NotInheritable Class ReportPanel
 
         Dim val As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            val = LicenseChecker.CheckLicense(20UI, 14UI, True, False)
+            val = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
 
         End Try
@@ -159,7 +159,7 @@ Public NotInheritable Class ReportPanel
 
             result = False
 
-            Dim eccezione As New anagMakerException("Si è veriticato un errore duranrte il salvataggio...", ex, "Rollback effettuato")
+            Dim eccezione As New ErrorReporter("Si è veriticato un errore duranrte il salvataggio...", ex, "Rollback effettuato")
             eccezione.ShowErrorDialog(True)
 
         Finally
@@ -212,7 +212,7 @@ Public NotInheritable Class ReportPanel
 
     End Sub
 
-    Private Sub del() Handles CommandsControl.Delete
+    Private Sub del() Handles UcGridCommands1.ClickbtnDelete
 
         Dim tempo As fornitore
 
@@ -241,7 +241,7 @@ Public NotInheritable Class ReportPanel
     Private Sub saving(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim val As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            val = LicenseChecker.CheckLicense(20UI, 14UI, True, False)
+            val = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
 
         End Try
@@ -301,7 +301,7 @@ Public NotInheritable Class ReportPanel
 
     End Sub
 
-    Private Sub printGrid() Handles CommandsControl.ShowMoreFirst
+    Private Sub printGrid() Handles UcGridCommands1.ClickbtnFilters
 
         If Me.GridControl1.IsPrintingAvailable Then
             Me.GridControl1.ShowRibbonPrintPreview()

@@ -73,7 +73,7 @@ Friend NotInheritable Class ReportSaveCommandHandler
         'licence management
         Try
             ' Any exception from the licence check counts as NotGenuine, so nothing is saved.
-            _licenceStatus = LicenseChecker.aer(20UI, 14UI, True, False)
+            _licenceStatus = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             _licenceStatus = IsGenuineResult.NotGenuine
         End Try

@@ -37,7 +37,7 @@ Partial Friend NotInheritable Class RichEditRibbonForm
         Try
             ' A failed check counts as not genuine, so the form falls back to the same restricted
             ' settings as a rejected result.
-            result = LicenseChecker.aer(20UI, 14UI, True, False)
+            result = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             result = synoTro.IsGenuineResult.NotGenuine
             _isBusy = False

@@ -22,7 +22,7 @@ Public NotInheritable Class SalesDocumentsControl
     Public Sub New()
         Me.InitializeComponent()
         Try
-            IsGenuineRes = LicenseChecker.aer(20UI, 14UI, True, False)
+            IsGenuineRes = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 
         Catch ex As Exception
 
@@ -235,7 +235,7 @@ Public NotInheritable Class SalesDocumentsControl
         Dim IsGenuineRes As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try
-            IsGenuineRes = LicenseChecker.aer(20UI, 14UI, True, False)
+            IsGenuineRes = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 
         Catch ex As Exception
 
@@ -267,7 +267,7 @@ Public NotInheritable Class SalesDocumentsControl
                 Dim IsGenuineRes As IsGenuineResult = IsGenuineResult.NotGenuine
 
                 Try
-                    IsGenuineRes = LicenseChecker.aer(20UI, 14UI, True, False)
+                    IsGenuineRes = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
 
                 Catch ex As Exception
 

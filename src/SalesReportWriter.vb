@@ -33,7 +33,7 @@ Public NotInheritable Class SalesReportWriter
     Friend Shared Sub WriteSalonReport(ByVal docu As docTes, ByVal predocu As String, ByVal predocupunti As AppConfiguration.DocumentKind, ByVal postdocu As Spacing)
         Dim docuriga As docRig
         Dim linea As String
-        Dim _ex As dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd
+        Dim _ex As ErrorReporter
         ' False overwrites the file. A command file with the same counter suffix is replaced, not
         ' appended to.
         Using writer As New IO.StreamWriter(CombineWithStoragePath(GetCurrentLogFileName()), False)
@@ -67,7 +67,7 @@ Public NotInheritable Class SalesReportWriter
                         End If
                     End If
                 Catch ex As Exception
-                    _ex = New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379123370), ex, StringDecoder.GetString(1379128200))
+                    _ex = New ErrorReporter(StringDecoder.GetString(1379123370), ex, StringDecoder.GetString(1379128200))
                     _ex.ShowErrorDialog(False)
                 End Try
             Next

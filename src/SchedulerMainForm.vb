@@ -213,7 +213,7 @@ Partial Public NotInheritable Class SchedulerMainForm
     Private Sub SchedulerMainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' Any exception from the check is treated the same as a NotGenuine result.
-            resultCheckSoftware = LicenseChecker.CheckGenuine(20UI, 14UI, True, False)
+            resultCheckSoftware = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             resultCheckSoftware = synoTro.IsGenuineResult.NotGenuine
         End Try
@@ -419,7 +419,7 @@ Partial Public NotInheritable Class SchedulerMainForm
                 End If
                 SchedulerStorage1.RefreshData()
             Catch ex As Exception
-                Dim signal As SignalForm = New SignalForm("Errore di sistema dovuto al database", ex, "Cancellazione di un appuntamento")
+                Dim signal As ErrorReporter = New ErrorReporter("Errore di sistema dovuto al database", ex, "Cancellazione di un appuntamento")
                 signal.ShowErrorDialog(True)
             End Try
 

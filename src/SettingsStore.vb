@@ -95,7 +95,7 @@ Public NotInheritable Class SettingsStore
 
         Dim risultato As IsGenuineResult
         Try
-            risultato = LicenseChecker.CheckGenuine(20UI, 14UI, True, False)
+            risultato = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             risultato = IsGenuineResult.NotGenuine
         End Try

@@ -11,16 +11,16 @@ Public NotInheritable Class StaffListForm
 
     Public Sub New()
         InitializeComponent()
-        Me.CommandsControl.SetSearchClient(Me.GridControl1)
-        AddHandler MyBase.CommandsControl.AddNew, AddressOf NewProcess
-        AddHandler MyBase.CommandsControl.Edit, AddressOf EditProcess
-        AddHandler MyBase.CommandsControl.LockChanged, AddressOf ReadOnlyProcess
-        AddHandler MyBase.CommandsControl.ShowMoreSecond, AddressOf FilterProcess
-        AddHandler MyBase.CommandsControl.ShowMoreThird, AddressOf customLayoutProcess
+        Me.UcGridCommands1.SetSearchClient(Me.GridControl1)
+        AddHandler MyBase.UcGridCommands1.ClickbtnNew, AddressOf NewProcess
+        AddHandler MyBase.UcGridCommands1.ClickbtnEdit, AddressOf EditProcess
+        AddHandler MyBase.UcGridCommands1.CheckLocked, AddressOf ReadOnlyProcess
+        AddHandler MyBase.UcGridCommands1.ceckedFilters, AddressOf FilterProcess
+        AddHandler MyBase.UcGridCommands1.clickedFilters, AddressOf customLayoutProcess
         ' A check that throws counts as not genuine. p2 stays True, the limited mode, unless the
         ' license is accepted and the date is not expired.
         Try
-            genuine = LicenseChecker.aer(20UI, 14UI, True, False)
+            genuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             genuine = IsGenuineResult.NotGenuine
         End Try
@@ -39,7 +39,7 @@ Public NotInheritable Class StaffListForm
     Private Sub NewProcess()
         Dim genuine As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            genuine = LicenseChecker.aer(20UI, 14UI, True, False)
+            genuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -63,7 +63,7 @@ Public NotInheritable Class StaffListForm
 
         ' The new profile is created in the form's Session and added to the grid only if the
         ' dialog returns OK.
-        Dim b As New synoTro.dradeTor.staff(Me.Session)
+        Dim b As New synoTro.dradeTor.staff(Me.Session1)
         With b
             .gid = Guid.Empty
             Dim f As New StaffEditForm(b,
@@ -81,7 +81,7 @@ Public NotInheritable Class StaffListForm
 
         ' Reuses a pending unit of work. It is disposed only after a successful commit, so after a
         ' failure the next save attempt from the same dialog commits through the same one.
-        If Me.uow Is Nothing Then Me.uow = Me.Session.BeginNestedUnitOfWork()
+        If Me.uow Is Nothing Then Me.uow = Me.Session1.BeginNestedUnitOfWork()
         Dim isnew As Boolean
         Try
 
@@ -103,7 +103,7 @@ Public NotInheritable Class StaffListForm
             ' and creation date.
             If isnew Then cnt.gid = Guid.Empty
             OK = False
-            Dim xm As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
+            Dim xm As New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
             xm.ShowErrorDialog(True)
         Finally
             If OK Then
@@ -135,7 +135,7 @@ Public NotInheritable Class StaffListForm
                     Try
                         XpCollection1.Reload()
                     Catch ex As Exception
-                        Dim xm As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd(StringDecoder.GetString(1379101688), ex, StringDecoder.GetString(1379128200))
+                        Dim xm As New ErrorReporter(StringDecoder.GetString(1379101688), ex, StringDecoder.GetString(1379128200))
                         xm.ShowErrorDialog(True)
                     End Try
                 End If
@@ -143,7 +143,7 @@ Public NotInheritable Class StaffListForm
         End With
     End Sub
 
-    Private Sub DeleteProcess() Handles CommandsControl.Delete
+    Private Sub DeleteProcess() Handles UcGridCommands1.ClickbtnDelete
         Dim b As staff = AppUtilities.GetFocusedRowValue(Of staff)(Me.GridView1)
 
         ' Profiles referenced by accounting documents cannot be deleted; this check runs before
@@ -168,7 +168,7 @@ Public NotInheritable Class StaffListForm
 
         Dim genuine As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            genuine = LicenseChecker.aer(20UI, 14UI, True, False)
+            genuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -222,7 +222,7 @@ Public NotInheritable Class StaffListForm
         r.Save()
     End Sub
 
-    Private Sub StampaProcess() Handles CommandsControl.ShowMoreFirst
+    Private Sub StampaProcess() Handles UcGridCommands1.ClickbtnFilters
         If Me.GridControl1.IsPrintingAvailable Then
             Me.GridControl1.ShowRibbonPrintPreview()
         End If
@@ -231,7 +231,7 @@ Public NotInheritable Class StaffListForm
     Protected Friend Overrides Sub Execute()
         ' Dropping the identity map discards cached objects, so Reload reads current database
         ' values, including those committed by EditProcess in its separate UnitOfWork.
-        Me.Session.DropIdentityMap()
+        Me.Session1.DropIdentityMap()
         Me.XpCollection1.Reload()
     End Sub
 

@@ -74,7 +74,7 @@ Public NotInheritable Class SubscriptionForm
             'prendo l'articolo dell'abbonamento
             If _abb.articoli.Count <> 1 Then
                 'ERRORE, dovrei trovare solo un articolo
-                Dim x As New dxErrorBox("identificato più di un articolo associato all'abbonamento: è previsto soltanto ed unicamente un articolo per abbonamento", _
+                Dim x As New ErrorReporter("identificato più di un articolo associato all'abbonamento: è previsto soltanto ed unicamente un articolo per abbonamento", _
                                         Nothing, _
                                         "In genere questo è un problema software e non certo umano, contattare il tecnico specializzato")
                 ' This check also fires when no article is attached at all.
@@ -415,7 +415,7 @@ Public NotInheritable Class SubscriptionForm
                             ' Clearing the gid makes the subscription count as new again on the
                             ' next attempt.
                             _abb.gid = Guid.Empty
-                            Dim x As New dxErrorBox(StringDecoder.GetString(1379092448), ex, StringDecoder.GetString(1379092432))
+                            Dim x As New ErrorReporter(StringDecoder.GetString(1379092448), ex, StringDecoder.GetString(1379092432))
                             x.ShowErrorDialog(True)
 
                             Exit Sub
@@ -479,7 +479,7 @@ Public NotInheritable Class SubscriptionForm
                         .Save()
                     Catch ex As Exception
                         _abb.gid = Guid.Empty
-                        Dim x As New dxErrorBox(StringDecoder.GetString(1379092448), ex, StringDecoder.GetString(1379092432))
+                        Dim x As New ErrorReporter(StringDecoder.GetString(1379092448), ex, StringDecoder.GetString(1379092432))
                         x.ShowErrorDialog(True)
 
                         Exit Sub
@@ -491,7 +491,7 @@ Public NotInheritable Class SubscriptionForm
                 ' Resetting the gid undoes the assignment made above, so a later save starts over
                 ' as new.
                 _abb.gid = Guid.Empty
-                Dim x As New dxErrorBox(StringDecoder.GetString(1379092220), ex, "Segnalare questo errore al tecnico specializzato")
+                Dim x As New ErrorReporter(StringDecoder.GetString(1379092220), ex, "Segnalare questo errore al tecnico specializzato")
                 x.ShowErrorDialog(True)
             End Try
 

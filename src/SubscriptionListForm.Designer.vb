@@ -36,7 +36,7 @@ Partial Class SubscriptionListForm
         Me.RootGroup = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.GridItem = New DevExpress.XtraLayout.LayoutControlItem()
         Me.RefreshTimer = New System.Windows.Forms.Timer(Me.components)
-        CType(Me.dradeTorDB, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DetailView, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MainGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SubscriptionSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -49,7 +49,7 @@ Partial Class SubscriptionListForm
         '
         'GetCommandsControl
         '
-        Me.GetCommandsControl.Size = New System.Drawing.Size(871, 59)
+        Me.UcGridCommands1.Size = New System.Drawing.Size(871, 59)
         '
         'DetailView
         '
@@ -104,7 +104,7 @@ Partial Class SubscriptionListForm
         'SubscriptionSource
         '
         Me.SubscriptionSource.ObjectType = GetType(synoTro.dradeTor.abbonamento)
-        Me.SubscriptionSource.Session = Me.dradeTorDB
+        Me.SubscriptionSource.Session = Me.Session1
         '
         'MainView
         '
@@ -190,9 +190,9 @@ Partial Class SubscriptionListForm
         Me.Margin = New System.Windows.Forms.Padding(3, 5, 3, 5)
         Me.Name = "SubscriptionListForm"
         Me.Size = New System.Drawing.Size(871, 469)
-        Me.Controls.SetChildIndex(Me.GetCommandsControl, 0)
+        Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.MainLayout, 0)
-        CType(Me.dradeTorDB, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DetailView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MainGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SubscriptionSource, System.ComponentModel.ISupportInitialize).EndInit()

@@ -26,7 +26,7 @@ Public NotInheritable Class SubscriptionListForm
         ' The layout is saved under this same string id, so changing one means changing the other.
         Me.LayoutKey = StringDecoder.GetString(1379035911)
 
-        GetCommandsControl.SetSearchClient(Me.MainGrid)
+        UcGridCommands1.SetSearchClient(Me.MainGrid)
 
         'ESEMPIO
         Dim esitoGenuine As IsGenuineResult = IsGenuineResult.NotGenuine
@@ -58,10 +58,10 @@ Public NotInheritable Class SubscriptionListForm
             Me.SubscriptionSource.TopReturnedObjects = 1
 
             'ATTEnZIONE ADESSO VERIFICAME IN QUALCHE MODO CHE NON CE NE SIANO ALTRI
-            Dim count As Integer = Integer.Parse(CStr(Me.dradeTorDB.Evaluate(Of abbonamento)(CriteriaOperator.Parse("count(gid)"), Nothing)))
+            Dim count As Integer = Integer.Parse(CStr(Me.Session1.Evaluate(Of abbonamento)(CriteriaOperator.Parse("count(gid)"), Nothing)))
 
             If count > 1 Then
-                GetCommandsControl.SetAddNewEnabled(False)
+                UcGridCommands1.SetAddNewEnabled(False)
                 XtraMessageBox.Show(StringDecoder.GetString(1379035928), StringDecoder.GetString(1379119419), MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
@@ -72,7 +72,7 @@ Public NotInheritable Class SubscriptionListForm
     Protected Friend Overrides Sub Execute()
         ' Dropping the identity map first makes Reload read database values instead of cached
         ' objects.
-        Me.dradeTorDB.DropIdentityMap()
+        Me.Session1.DropIdentityMap()
         Me.SubscriptionSource.Reload()
 
         ' The timer fires once and puts the grid back to read-only.
@@ -88,7 +88,7 @@ Public NotInheritable Class SubscriptionListForm
 
 
         If unitaDiLavoro Is Nothing Then
-            unitaDiLavoro = Me.dradeTorDB.BeginNestedUnitOfWork
+            unitaDiLavoro = Me.Session1.BeginNestedUnitOfWork
         End If
 
         Dim mineFresh As Boolean
@@ -112,7 +112,7 @@ Public NotInheritable Class SubscriptionListForm
                 a_NewREC.gid = Guid.Empty
             End If
             a_RESULT = False
-            Dim miViewResultMessage As New frmDEV_ResultMessage("Errore in salvataggio", ex, StringDecoder.GetString(1379128200))
+            Dim miViewResultMessage As New ErrorReporter("Errore in salvataggio", ex, StringDecoder.GetString(1379128200))
 
             miViewResultMessage.ShowErrorDialog(True)
         Finally
@@ -127,7 +127,7 @@ Public NotInheritable Class SubscriptionListForm
 
     End Sub
 
-    Private Sub fxt_adAggiungi() Handles GetCommandsControl.AddNew
+    Private Sub fxt_adAggiungi() Handles UcGridCommands1.ClickbtnNew
         'ESEMPIO per impedire l'inserimento
 
         Dim provaGenuine As IsGenuineResult = IsGenuineResult.NotGenuine
@@ -155,7 +155,7 @@ Public NotInheritable Class SubscriptionListForm
             End If
         End If
 
-        Dim miaNuovaAbbonamento As New abbonamento(Me.dradeTorDB)
+        Dim miaNuovaAbbonamento As New abbonamento(Me.Session1)
         ' Empty gid marks the record as new for SaveSubscription.
         miaNuovaAbbonamento.gid = Guid.Empty
         'ESEMPIO PASSANDO UN METODO DI AGGIORNAMENTO CHE VERRà CHIAMATO AL RITORNO CON LO SAVE Die.Save()
@@ -168,7 +168,7 @@ Public NotInheritable Class SubscriptionListForm
             End If
         End Using
     End Sub
-    Private Sub fxt_adAggiornaDati() Handles GetCommandsControl.Edit
+    Private Sub fxt_adAggiornaDati() Handles UcGridCommands1.ClickbtnEdit
         Dim Record As abbonamento = Nothing
         Record = AppUtilities.GetFocusedRowValue(Of abbonamento)(Me.MainView)
 
@@ -188,10 +188,10 @@ Public NotInheritable Class SubscriptionListForm
                     Try
                         ' Needed because the commit happened in another unit of work; otherwise
                         ' the cached grid objects would show old values.
-                        Me.dradeTorDB.DropIdentityMap()
+                        Me.Session1.DropIdentityMap()
                         Me.SubscriptionSource.Reload()
                     Catch ex As Exception
-                        Dim miViewResultMessage As New frmDEV_ResultMessage("Attenzione errore in ricaricamento dati senza salvare", ex, StringDecoder.GetString(1379128200))
+                        Dim miViewResultMessage As New ErrorReporter("Attenzione errore in ricaricamento dati senza salvare", ex, StringDecoder.GetString(1379128200))
                         miViewResultMessage.ShowErrorDialog(True)
                     End Try
                 End If
@@ -199,7 +199,7 @@ Public NotInheritable Class SubscriptionListForm
         End If
     End Sub
 
-    Private Sub fxt_adCancella() Handles GetCommandsControl.Delete
+    Private Sub fxt_adCancella() Handles UcGridCommands1.ClickbtnDelete
         Dim RECORDelete As abbonamento = Nothing
         RECORDelete = AppUtilities.GetFocusedRowValue(Of abbonamento)(Me.MainView)
         If RECORDelete IsNot Nothing Then
@@ -213,7 +213,7 @@ Public NotInheritable Class SubscriptionListForm
         End If
     End Sub
 
-    Private Sub fxt_adFormatta() Handles GetCommandsControl.ShowMoreSecond
+    Private Sub fxt_adFormatta() Handles UcGridCommands1.ceckedFilters
         Using F As New frmBASE_Filter
             F.SetGridControl(Me.MainGrid)
 
@@ -230,7 +230,7 @@ Public NotInheritable Class SubscriptionListForm
         End Using
     End Sub
 
-    Private Sub permettiModifica(ByVal a_bValue As Boolean) Handles GetCommandsControl.LockChanged
+    Private Sub permettiModifica(ByVal a_bValue As Boolean) Handles UcGridCommands1.CheckLocked
         Me.MainView.OptionsBehavior.ReadOnly = a_bValue
         Me.DetailView.OptionsBehavior.ReadOnly = a_bValue
 
@@ -261,7 +261,7 @@ Public NotInheritable Class SubscriptionListForm
         RemoveHandler Me.MainView.HideCustomizationForm, AddressOf MainView_HideCustomizationForm
     End Sub
 
-    Private Sub fxt_adPersonalizza() Handles GetCommandsControl.ShowMoreThird
+    Private Sub fxt_adPersonalizza() Handles UcGridCommands1.clickedFilters
         Me.MainView.ShowCustomization()
         ' Removing first keeps repeated opens from attaching the handler twice, which would save
         ' twice.

@@ -65,7 +65,7 @@ Partial Public Class SupplierEditForm
             If seq IsNot Nothing Then seq.Commit()
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
-            Dim ee As New dlgErrore("Salvataggio fallito.", ex, "Chiudi")
+            Dim ee As New ErrorReporter("Salvataggio fallito.", ex, "Chiudi")
             ee.ShowErrorDialog(True)
             ' Clearing the gid lets a retried save pass the check above and run the new-record
             ' path again.

@@ -95,7 +95,7 @@ Public NotInheritable Class SystemSettings
                     report.picAziLogo.Sizing = DevExpress.XtraPrinting.ImageSizeMode.ZoomImage
                     report.picAziLogo.Visible = True
                 Catch ex As Exception
-                    Dim errore As New ErrorReport("Logo non disponibile", ex, StringDecoder.GetString(1379129433))
+                    Dim errore As New ErrorReporter("Logo non disponibile", ex, StringDecoder.GetString(1379129433))
                     errore.ShowErrorDialog(True)
                 End Try
             Catch ex As Exception

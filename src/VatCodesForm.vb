@@ -19,12 +19,12 @@ Public NotInheritable Class VatCodesForm
         InitializeComponent()
 
         LayoutKey = StringDecoder.GetString(1379008601)
-        CommandsControl.SetSearchClient(GridControl1)
+        UcGridCommands1.SetSearchClient(GridControl1)
 
         'verifico se la licenza prevede impostazioni che non puo gestire
         Dim licenseResult As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            licenseResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenseResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             ' Any exception from the license check counts as not genuine, so the form still opens,
             ' only in restricted mode.
@@ -48,7 +48,7 @@ Public NotInheritable Class VatCodesForm
         ' EditVatCode opens this unit of work before the dialog; for a new record a nested one of
         ' DefaultUOW is opened here instead.
         If _nestedUOW Is Nothing Then
-            _nestedUOW = DefaultUOW.BeginNestedUnitOfWork()
+            _nestedUOW = Session1.BeginNestedUnitOfWork()
         End If
 
         Dim isNew As Boolean
@@ -78,20 +78,20 @@ Public NotInheritable Class VatCodesForm
         End Try
     End Sub
 
-    Private Sub AddNewVatCode() Handles CommandsControl.AddNew
-        Dim vatCode As New codiceIVA(DefaultUOW)
+    Private Sub AddNewVatCode() Handles UcGridCommands1.ClickbtnNew
+        Dim vatCode As New codiceIVA(Session1)
         Using editForm As New VatCodeEditForm(vatCode, New SalonEditForm.RecordStateHandler(AddressOf SaveRecord))
             If editForm.ShowDialog() = DialogResult.OK Then
                 Try
                     ' The stored statement runs before isDefault is set and saved again, so this
                     ' record keeps the flag.
                     If vatCode.isDefault Then
-                        DefaultUOW.ExecuteNonQuery(StringDecoder.GetString(1379009511))
+                        Session1.ExecuteNonQuery(StringDecoder.GetString(1379009511))
                         vatCode.isDefault = True
                         vatCode.Save()
                         XpCollection1.Add(vatCode)
                         ' Drops cached objects so the reload reads the values the statement wrote.
-                        DefaultUOW.DropIdentityMap()
+                        Session1.DropIdentityMap()
                     End If
                     XpCollection1.Reload()
                 Catch ex As Exception
@@ -101,7 +101,7 @@ Public NotInheritable Class VatCodesForm
         End Using
     End Sub
 
-    Private Sub EditVatCode() Handles CommandsControl.Edit
+    Private Sub EditVatCode() Handles UcGridCommands1.ClickbtnEdit
         Dim vatCode As codiceIVA
         Dim wasDefault As Boolean
         Dim selected As codiceIVA
@@ -118,8 +118,8 @@ Public NotInheritable Class VatCodesForm
             If editForm.ShowDialog() = DialogResult.OK Then
                 Try
                     If Not wasDefault AndAlso vatCode.isDefault Then
-                        DefaultUOW.ExecuteNonQuery(StringDecoder.GetString(1379009511))
-                        DefaultUOW.DropIdentityMap()
+                        Session1.ExecuteNonQuery(StringDecoder.GetString(1379009511))
+                        Session1.DropIdentityMap()
                     End If
                     ' Reloads the record in a fresh unit of work and sets isDefault again after
                     ' the statement has run.
@@ -143,7 +143,7 @@ Public NotInheritable Class VatCodesForm
         End Using
     End Sub
 
-    Private Sub DeleteVatCode() Handles CommandsControl.Delete
+    Private Sub DeleteVatCode() Handles UcGridCommands1.ClickbtnDelete
         Dim vatCode As codiceIVA
 
         vatCode = AppUtilities.GetFocusedRowValue(Of codiceIVA)(GridView1)
@@ -164,7 +164,7 @@ Public NotInheritable Class VatCodesForm
         End If
     End Sub
 
-    Private Sub ShowFilter() Handles CommandsControl.ShowMoreSecond
+    Private Sub ShowFilter() Handles UcGridCommands1.ceckedFilters
         Using filterForm As New frmBASE_Filter()
             filterForm.SetGridControl(GridControl1)
             filterForm.GetFilterControl().FilterCriteria = GridView1.ActiveFilterCriteria
@@ -178,7 +178,7 @@ Public NotInheritable Class VatCodesForm
         End Using
     End Sub
 
-    Private Sub LockGrid(ByVal locked As Boolean) Handles CommandsControl.LockChanged
+    Private Sub LockGrid(ByVal locked As Boolean) Handles UcGridCommands1.CheckLocked
         GridView1.OptionsBehavior.ReadOnly = locked
     End Sub
 
@@ -188,7 +188,7 @@ Public NotInheritable Class VatCodesForm
 
         Dim licenseResult As IsGenuineResult = IsGenuineResult.NotGenuine
         Try
-            licenseResult = LicenseChecker.aer(20UI, 14UI, True, False)
+            licenseResult = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
         End Try
 
@@ -207,7 +207,7 @@ Public NotInheritable Class VatCodesForm
         GridView1.SaveLayoutToRegistry(AppConfiguration.FormatTitle(LayoutKey))
     End Sub
 
-    Private Sub ShowColumnChooser() Handles CommandsControl.ShowMoreThird
+    Private Sub ShowColumnChooser() Handles UcGridCommands1.clickedFilters
         GridView1.ShowCustomization()
         AddHandler GridView1.HideCustomizationForm, AddressOf GridView1_HideCustomizationForm
     End Sub
@@ -221,7 +221,7 @@ Public NotInheritable Class VatCodesForm
         vatCode.Save()
     End Sub
 
-    Private Sub ShowPrintPreview() Handles CommandsControl.ShowMoreFirst
+    Private Sub ShowPrintPreview() Handles UcGridCommands1.ClickbtnFilters
         If GridControl1.IsPrintingAvailable Then
             GridControl1.ShowRibbonPrintPreview()
         End If

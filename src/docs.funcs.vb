@@ -22,7 +22,7 @@ Public NotInheritable Class SalesDocumentBuilder
         ' If the license check throws, lic stays False, and that value is passed to every stock
         ' movement.
         Try
-            isGenuine = LicenseChecker.CheckLicense(20UI, 14UI, True, False)
+            isGenuine = LicenseChecker.IsGenuine(20UI, 14UI, True, False)
         Catch ex As Exception
             lic = False
         End Try

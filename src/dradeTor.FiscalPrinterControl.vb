@@ -95,7 +95,7 @@ Public NotInheritable Class FiscalPrinterControl
         Try
             scriviOrdine(s.ToString)
         Catch ex As Exception
-            Dim d As New WaitLog(StringDecoder.GetString(1379010508), ex, StringDecoder.GetString(1379128200))
+            Dim d As New ErrorReporter(StringDecoder.GetString(1379010508), ex, StringDecoder.GetString(1379128200))
             d.ShowErrorDialog(False)
         End Try
 
@@ -110,7 +110,7 @@ Public NotInheritable Class FiscalPrinterControl
         Try
             scriviOrdine(s.ToString)
         Catch ex As Exception
-            Dim d As New WaitLog(StringDecoder.GetString(1379010508), ex, StringDecoder.GetString(1379128200))
+            Dim d As New ErrorReporter(StringDecoder.GetString(1379010508), ex, StringDecoder.GetString(1379128200))
             d.ShowErrorDialog(False)
         End Try
     End Sub
@@ -142,7 +142,7 @@ Public NotInheritable Class FiscalPrinterControl
         Try
             scriviOrdine(s.ToString)
         Catch ex As Exception
-            Dim d As New WaitLog(StringDecoder.GetString(1379010508), ex, StringDecoder.GetString(1379128200))
+            Dim d As New ErrorReporter(StringDecoder.GetString(1379010508), ex, StringDecoder.GetString(1379128200))
             d.ShowErrorDialog(False)
         End Try
 

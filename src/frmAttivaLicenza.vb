@@ -21,7 +21,7 @@ Public Class frmAttivaLicenza
             Catch ex As ConfigError
                 XtraMessageBox.Show("Si è verificato un errore nella configurazione della licenza. Contatta il Supporto Tecnico.", "Info Scadenza", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Catch ex As Exception
-                Dim we As New ErrorReport("Errore Conversione DateTime (Eventi) in Ore e minuti in frmAttivaLicenza.cmdAttiva_Click", ex, "Licenza")
+                Dim we As New ErrorReporter("Errore Conversione DateTime (Eventi) in Ore e minuti in frmAttivaLicenza.cmdAttiva_Click", ex, "Licenza")
                 we.ShowErrorDialog(False)
                 ' Raw exception text is shown only in test mode.
                 If AppConfiguration.IsTestMode() Then XtraMessageBox.Show(ex.Message)

@@ -104,7 +104,7 @@ Public Class frmFidelityConfigurazione
                     selected.Delete()
                     XpCollection1.Reload()
                 Catch ex As Exception
-                    Dim jc As New JMessage("Errore durante eliminazione", ex, "Eliminazione")
+                    Dim jc As New ErrorReporter("Errore durante eliminazione", ex, "Eliminazione")
                     jc.ShowErrorDialog(True)
                 Finally
                     ' This is in Finally so the grid is unlocked even when the delete throws.
@@ -120,7 +120,7 @@ Public Class frmFidelityConfigurazione
             ' error dialog rather than an exception.
             Diagnostics.Process.Start("http://www.software-house.example/fidelity.pdf")
         Catch ex As Exception
-            Dim jmsg As New JMessage("Errore apertura file aiuto", Nothing, "File lista eventi")
+            Dim jmsg As New ErrorReporter("Errore apertura file aiuto", Nothing, "File lista eventi")
             jmsg.ShowErrorDialog(True)
         End Try
     End Sub

@@ -19,7 +19,7 @@ Public Class frmFidelityPuntiTipoCliente
             ' this field.
             Dim px As Integer = txtPunti.EditValue
         Catch ex As Exception
-            Dim tdj As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Attenzione", ex,
+            Dim tdj As New ErrorReporter("Attenzione", ex,
                                                                      "pp")
             tdj.SetUserNotes("Immettere un numero valido: " & txtPunti.EditValue.ToString)
             tdj.ShowErrorDialog(True)
@@ -29,7 +29,7 @@ Public Class frmFidelityPuntiTipoCliente
         Try
             Dim px As Integer = txtEuroSpesi.EditValue
         Catch ex As Exception
-            Dim tdj As New dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd("Attenzione", ex,
+            Dim tdj As New ErrorReporter("Attenzione", ex,
                                                                      "ss")
             tdj.SetUserNotes("Immettere un numero valido: " & txtEuroSpesi.EditValue.ToString)
             tdj.ShowErrorDialog(True)

@@ -1,7 +1,7 @@
 Partial Public Class frmInternetError
 
     Private Sub cmdActivateOnline_Click(sender As Object, e As EventArgs) Handles cmdActivateOnline.Click
-        _GenuineResult = LicenseChecker.aer(90, 14, True, False)
+        _GenuineResult = LicenseChecker.IsGenuine(90, 14, True, False)
         ' OK only means a retry ran, not that it succeeded; the caller must check GenuineResult.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub

@@ -128,7 +128,7 @@ Partial Public Class frmMenu
     ''' <summary>
     ''' In Visual Basic the bound is the upper index, so this holds 11 slots, 0 to 10.
     ''' </summary>
-    Private ReadOnly _navigationItems(10) As AppForm
+    Private ReadOnly _navigationItems(10) As CenteredForm
 
     Public Sub New()
         BuildMainLayout()
@@ -144,7 +144,7 @@ Partial Public Class frmMenu
         Try
             ' Any exception from the check is caught below and treated as a non-genuine licence,
             ' so the form still opens.
-            _licenseStatus = LicenseChecker.CheckLicense(20, 14, True, False)
+            _licenseStatus = LicenseChecker.IsGenuine(20, 14, True, False)
         Catch ex As Exception
             _licenseStatus = IsGenuineResult.NotGenuine
         End Try
@@ -202,7 +202,7 @@ Partial Public Class frmMenu
             ' The panel is created hidden and never shown from this constructor.
             _hiddenPanel = New SchedulerMainForm() With {.Visible = False}
         Catch ex As Exception
-            Dim mf As New CForm(StringDecoder.GetString(1379069096), ex, StringDecoder.GetString(1379069071))
+            Dim mf As New ErrorReporter(StringDecoder.GetString(1379069096), ex, StringDecoder.GetString(1379069071))
             mf.ShowErrorDialog(True)
         End Try
 

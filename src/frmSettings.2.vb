@@ -217,7 +217,7 @@ Partial Public Class frmSettings
             ' Errors are shown through eLoggerDialog and never rethrown to the form.
             DatabaseSeeder.ConnectAndPurge()
         Catch ex As Exception
-            Dim eld As eLoggerDialog = New eLoggerDialog("Impossibile trovare la cartella del plugin GPS", ex, "Load available gps")
+            Dim eld As ErrorReporter = New ErrorReporter("Impossibile trovare la cartella del plugin GPS", ex, "Load available gps")
             eld.ShowErrorDialog(True)
         End Try
 
@@ -361,7 +361,7 @@ Partial Public Class frmSettings
                 If AppConfiguration.IsTestMode() Then
                     MsgBox(ex.Message)
                 End If
-                Dim eld As eLoggerDialog = New eLoggerDialog(StringDecoder.GetString(1379030528), ex, "hide_message")
+                Dim eld As ErrorReporter = New ErrorReporter(StringDecoder.GetString(1379030528), ex, "hide_message")
                 eld.ShowErrorDialog(True)
             End Try
         End If

@@ -115,8 +115,8 @@ Partial Public Class frmSettings
                 Me.StatusEdit.Text = SalesReportWriter.GetStoredStatus()
             End If
         Catch ex As Exception
-            Dim report As ErrorReport
-            report = New ErrorReport(StringDecoder.GetString(1379029330), ex, StringDecoder.GetString(1379029172))
+            Dim report As ErrorReporter
+            report = New ErrorReporter(StringDecoder.GetString(1379029330), ex, StringDecoder.GetString(1379029172))
             report.ShowErrorDialog(True)
         End Try
         ' Compares combo positions, not ExportMode members. Positions 4 and 5 must stay aligned

@@ -73,7 +73,7 @@ Public Class frmSuggerimenti
             End Using
         Catch ex As Exception
             ' Any exception leaves the form open with the typed text.
-            Dim errorDialog = New frmMsgBox("errore non gestito: ", ex, "Errore")
+            Dim errorDialog = New ErrorReporter("errore non gestito: ", ex, "Errore")
             errorDialog.ShowErrorDialog(True)
         End Try
 

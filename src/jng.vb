@@ -336,6 +336,10 @@ Public NotInheritable Class ErrorReporter
         Return Res
     End Function
 
+    Public Sub SetUserNotes(ByVal notes As String)
+        Me._errorMessage = notes
+    End Sub
+
     Public Sub SendSilently()
         Me.BuildErrorMessage()
         ' A fixed prefix marks reports that were sent without the form.

@@ -145,7 +145,7 @@ tryAgain:
             Else
                 ' With an unknown workstation the error is shown, but the counter is still created
                 ' without a workstation link.
-                Dim mex As New ErrorMessage(StringDecoder.GetString(1379130335), Nothing, StringDecoder.GetString(1379128200))
+                Dim mex As New ErrorReporter(StringDecoder.GetString(1379130335), Nothing, StringDecoder.GetString(1379128200))
                 mex.ShowErrorDialog(True)
             End If
         End If

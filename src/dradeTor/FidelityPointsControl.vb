@@ -35,7 +35,7 @@ Public NotInheritable Class FidelityPointsControl
             Session1.DropIdentityMap()
             XpView1.Reload()
         Catch ex As Exception
-            Dim Excp As New ExceptionEventArgs("Scattato in RefreshView", ex, StringDecoder.GetString(1379011125))
+            Dim Excp As New ErrorReporter("Scattato in RefreshView", ex, StringDecoder.GetString(1379011125))
             Excp.ShowErrorDialog(True)
         Finally
             ' Runs even when loading fails, so BeginUpdate never leaves the grid frozen.
