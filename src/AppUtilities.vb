@@ -9,14 +9,12 @@ Public NotInheritable Class AppUtilities
     ''' </summary>
     Friend Shared Function GetStatusLabel(pTipoStampa As AppConfiguration.DocumentKind) As String
         Select Case pTipoStampa
-            Case AppConfiguration.DocumentKind.PrefattaIntestazione
+            Case AppConfiguration.DocumentKind.Fattura
                 Return StringDecoder.GetString(1379113109)
-            Case AppConfiguration.DocumentKind.PrefattaUltimaCopia
+            Case AppConfiguration.DocumentKind.NotaDiCredito
                 Return StringDecoder.GetString(1379113186)
-            Case AppConfiguration.DocumentKind.PrefattaEstesa
+            Case AppConfiguration.DocumentKind.NotaDiDebito
                 Return StringDecoder.GetString(1379113203)
-            Case AppConfiguration.DocumentKind.Estesa
-                Return StringDecoder.GetString(1379113160)
         End Select
 
         Return StringDecoder.GetString(1379113174)

@@ -116,7 +116,7 @@ Partial Public NotInheritable Class AppointmentEditor
         PromotionCatalog = New XPCollection(Of promozioneArticolo)(GetMainSession())
         PromotionCatalog.Criteria = CriteriaOperator.Parse(StringDecoder.GetString(1379119376), New Object() {PromotionRules.DiscountKind.Sconto, Today, Today})
         PromotionCatalog.Load()
-        Startup.GetMainMenu().UpdateMenu()
+        Startup.GetMainMenu().refreshData()
     End Sub
 
     Private Sub LoadCustomerAutoComplete()

@@ -378,7 +378,7 @@ Partial Public NotInheritable Class AppointmentEditor
         DocumentNumber = counter.ReadNextValue(True)
 
         GetStatusLabel().Text = String.Format(StringDecoder.GetString(1379122162), DocumentNumber)
-        Startup.GetMainMenu().GetDocumentPage().Caption = String.Format(StringDecoder.GetString(1379122123), DocumentNumber)
+        Startup.GetMainMenu().GetPage4().Caption = String.Format(StringDecoder.GetString(1379122123), DocumentNumber)
 
         ' Numbers 1 to 5 still pass. From 6 on, printing, confirming and exporting are disabled
         ' when the code check is required.

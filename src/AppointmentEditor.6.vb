@@ -544,6 +544,28 @@ Partial Public NotInheritable Class AppointmentEditor
         dbImpostazioni.setValue("SalesTouchScreenAssociaRapp", CStr(value), StringDecoder.GetString(1379123794))
     End Sub
 
+    ' Till options; ExportMode follows the order of the settings dialog's combo.
+    Public Enum ExportMode
+        CommandFile
+        SalonReport
+        ReceiptExport
+        ReceiptPrinter
+        ReceiptWriter
+        SaleTicket
+        XmlCommand
+    End Enum
+    Public Enum FocusTarget
+        None = -1
+        Article
+        Customer
+    End Enum
+    Public Enum ButtonMode
+        Checked
+        Hidden
+        Unchecked
+        CustomerDependent
+    End Enum
+
     ''' <summary>
     ''' Each of these settings reads back its default when nothing is stored. Enum values are stored
     ''' as their integer text.

@@ -189,7 +189,7 @@ Partial Public NotInheritable Class AppointmentForm
 
         Catch ee As DevExpress.Xpo.DB.Exceptions.LockingException
             ' After a locking failure the scheduler is reloaded so it shows the stored data.
-            Startup.GetMainMenu().GetScheduler().RefreshData()
+            Startup.GetMainMenu().GetNotificationForm().RefreshData()
             Dim f = New ErrorReporter(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379106388))
             f.ShowErrorDialog(True)
         Catch ee As Exception
@@ -369,7 +369,7 @@ Partial Public NotInheritable Class AppointmentForm
 
         Using searchForm As New frmRicercaArticoli(True, CType(Me.ResourcesEdit.EditValue, Guid), False)
             If searchForm.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
-                Dim art As articolo = Me.uow.GetObjectByKey(Of articolo)(searchForm.SelectedGid)
+                Dim art As articolo = Me.uow.GetObjectByKey(Of articolo)(searchForm.gid)
 
                 If art IsNot Nothing Then AddArticleLine(art)
             End If

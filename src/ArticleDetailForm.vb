@@ -38,7 +38,7 @@ Partial Public NotInheritable Class ArticleDetailForm
             Try
                 ' Keypad setup runs inside Begin/EndUpdate so the layout is recalculated once.
                 ' Finally guarantees EndUpdate even if setup throws.
-                Me.UcTastierinoNumerico1.awp()
+                Me.UcTastierinoNumerico1.RestoreLayout()
             Finally
                 .EndUpdate()
             End Try
@@ -308,18 +308,18 @@ Partial Public NotInheritable Class ArticleDetailForm
         End Select
     End Sub
     Private Sub OnKeyPressed(tx As String) Handles UcTastierinoNumerico1.KeyPressed
-        NumericKeypad.awv(Me.LayoutControl1, tx)
+        NumericKeypad.PostEvent(Me.LayoutControl1, tx)
     End Sub
-    Private Sub OnEnter() Handles UcTastierinoNumerico1.Enter
-        NumericKeypad.aww()
+    Private Sub OnEnter() Handles UcTastierinoNumerico1.EnterPressed
+        NumericKeypad.Cancel()
     End Sub
-    Private Sub OnBackSpace() Handles UcTastierinoNumerico1.BackSpace
-        Me.UcTastierinoNumerico1.awx(Me.LayoutControl1)
+    Private Sub OnBackSpace() Handles UcTastierinoNumerico1.BackSpacePressed
+        Me.UcTastierinoNumerico1.Minus(Me.LayoutControl1)
     End Sub
-    Private Sub OnLeftArrow() Handles UcTastierinoNumerico1.LeftArrow
-        NumericKeypad.awy(Me.LayoutControl1)
+    Private Sub OnLeftArrow() Handles UcTastierinoNumerico1.LeftArrowPressed
+        NumericKeypad.MoveCursorLeft(Me.LayoutControl1)
     End Sub
-    Private Sub OnRightArrow() Handles UcTastierinoNumerico1.RightArrow
-        NumericKeypad.awz(Me.LayoutControl1)
+    Private Sub OnRightArrow() Handles UcTastierinoNumerico1.RightArrowPressed
+        NumericKeypad.MoveCursorRight(Me.LayoutControl1)
     End Sub
 End Class

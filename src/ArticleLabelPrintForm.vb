@@ -137,7 +137,7 @@ Public NotInheritable Class ArticleLabelPrintForm
 
                 ' OpenApp is paired with CloseApp in PreviewRibbonForm_Shown. The handler must be
                 ' attached before ShowRibbonPreviewDialog, which blocks until the preview closes.
-                Startup.GetMainMenu().OpenApp()
+                Startup.GetMainMenu().ShowWaitForm()
                 AddHandler printTool.PreviewRibbonForm.Shown, AddressOf PreviewRibbonForm_Shown
                 printTool.ShowRibbonPreviewDialog()
             End Using
@@ -159,7 +159,7 @@ Public NotInheritable Class ArticleLabelPrintForm
             End If
             rpt.ReportPrintOptions.BlankDetailCount = CInt(txtSkip.EditValue)
             Using printTool As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
-                Startup.GetMainMenu().OpenApp()
+                Startup.GetMainMenu().ShowWaitForm()
                 AddHandler printTool.PreviewRibbonForm.Shown, AddressOf PreviewRibbonForm_Shown
                 printTool.ShowRibbonPreviewDialog()
             End Using
@@ -193,6 +193,6 @@ Public NotInheritable Class ArticleLabelPrintForm
     End Sub
 
     Private Sub PreviewRibbonForm_Shown(ByVal sender As Object, ByVal e As EventArgs)
-        Startup.GetMainMenu().CloseApp()
+        Startup.GetMainMenu().CloseWaitForm()
     End Sub
 End Class

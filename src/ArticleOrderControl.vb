@@ -225,8 +225,8 @@ Public NotInheritable Class ArticleOrderControl
         '' Procedura di copia ordine Temporaneo in ordine di acquisto
 
         ' Inizzializza cursore di blocco su evento di inserimento
-        Startup.GetMainMenu().StartBusy()
-        Startup.GetMainMenu().SetBusyMessage("Temporaneo copiato in ordine ...")
+        Startup.GetMainMenu().ShowWaitForm()
+        Startup.GetMainMenu().SetWaitCaption("Temporaneo copiato in ordine ...")
         ' Declared outside the Try so the Finally can dispose it. It stays Nothing if the failure
         ' happens before the counter is created.
         Dim fnc As ConstantCounter = Nothing
@@ -349,7 +349,7 @@ Public NotInheritable Class ArticleOrderControl
             Dim logEx As ErrorReporter = New ErrorReporter("Errore imprevisto durante l'importazione nuovo ordine.", exAll, "Ordina")
 
             ' Fine di blocco cursore e rimozione log
-            Startup.GetMainMenu().EndBusy()
+            Startup.GetMainMenu().CloseWaitForm()
 
             ' Chiamata procedura di mostra errore 
             logEx.ShowErrorDialog(True)
@@ -358,7 +358,7 @@ Public NotInheritable Class ArticleOrderControl
             Exit Sub
         Finally
             ' Chiude cursore
-            Startup.GetMainMenu().EndBusy()
+            Startup.GetMainMenu().CloseWaitForm()
 
             ' Chiusura oggetto di numerazione per liberare il progressivo
             If fnc IsNot Nothing Then fnc.Dispose()

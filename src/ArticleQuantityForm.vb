@@ -31,7 +31,7 @@ Public NotInheritable Class ArticleQuantityForm
 
 #Region "GESTIONE TASTIERINO"
     Private Sub gestisciClickSuTasto(ByVal text As String) Handles UcTastierinoNumerico1.KeyPressed
-        NumericKeypad.Keys_Pressed(Me.LayoutControl1, text)
+        NumericKeypad.PostEvent(Me.LayoutControl1, text)
     End Sub
 
     Private Sub gestisciTastoEnterPremuto() Handles UcTastierinoNumerico1.EnterPressed

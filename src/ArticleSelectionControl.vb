@@ -138,7 +138,7 @@ Public NotInheritable Class ArticleSelectionControl
         Dim frm As New synoTro.frmBASE_Filter()
         Try
             frm.SetGridControl(Me.GridControl1)
-            frm.GetFilterControl.FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            frm.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
 
             If frm.ShowDialog(Startup.GetMainMenu()) = DialogResult.OK Then
                 ' Stays NotGenuine if the check throws, which counts as an invalid licence.
@@ -159,7 +159,7 @@ Public NotInheritable Class ArticleSelectionControl
                     MessageBox.Show("Licenza non valida.", "Protezione", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
-                Me.GridView1.ActiveFilterCriteria = frm.GetFilterControl.FilterCriteria
+                Me.GridView1.ActiveFilterCriteria = frm.FilterControl1.FilterCriteria
 
             End If
         Finally

@@ -269,13 +269,13 @@ Public NotInheritable Class ArticleStock
                     ' one (merceologica Nothing). Each is used only when exactly one row matches.
                     ' Otherwise a warning is shown and 0 is returned.
                     If scontoMerce.Count = 1 Then
-                        Return DiscountHelper.erm(scontoMerce.ElementAtOrDefault(0), pCliente.tipoCliente.gid)
+                        Return DiscountHelper.GetDiscountValue(scontoMerce.ElementAtOrDefault(0), pCliente.tipoCliente.gid)
                     End If
 
 
                     Dim scontoFiltroTuty = From i In oXpColl Where i.merceologica Is Nothing
                     If scontoFiltroTuty.Count = 1 Then
-                        Return DiscountHelper.erm(scontoFiltroTuty.ElementAtOrDefault(0), pCliente.tipoCliente.gid)
+                        Return DiscountHelper.GetDiscountValue(scontoFiltroTuty.ElementAtOrDefault(0), pCliente.tipoCliente.gid)
                     End If
 
 

@@ -78,7 +78,7 @@ Public NotInheritable Class BarcodeEditForm
             Using FRAR As New synoTro.frmRicercaArticoli
                 ' Cancelling the search leaves the product unchanged.
                 If FRAR.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                    LookUpEdit1.EditValue = FRAR.SelectedGid
+                    LookUpEdit1.EditValue = FRAR.gid
                 End If
             End Using
         End If

@@ -199,14 +199,14 @@ Public NotInheritable Class CashDepartmentsForm
         Using f As New synoTro.frmBASE_Filter
             f.SetGridControl(Me.GridControl1)
 
-            f.GetFilterControl().FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            f.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
 
             If (f.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK) Then
                 ' In demo mode the dialog still opens, but its criteria are thrown away.
                 If (bDemoVersion) Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(frmStringhe.Filter_NOT_ENABLED, frmStringhe.Demo_Version, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Me.GridView1.ActiveFilterCriteria = f.GetFilterControl().FilterCriteria
+                    Me.GridView1.ActiveFilterCriteria = f.FilterControl1.FilterCriteria
                 End If
 
             End If

@@ -170,14 +170,14 @@ Partial Public NotInheritable Class CategoryListForm
         Try
             fltFrm.SetGridControl(Me.MainGrid)
             ' The dialog opens with the grid's current filter.
-            fltFrm.GetFilterControl.FilterCriteria = Me.MainGridView.ActiveFilterCriteria
+            fltFrm.FilterControl1.FilterCriteria = Me.MainGridView.ActiveFilterCriteria
             Dim result = fltFrm.ShowDialog(Startup.GetMainMenu())
             If result = Windows.Forms.DialogResult.OK Then
                 ' In demo mode the dialog can be used, but its result is never applied.
                 If Me.IAmNotGenuine Then
                     DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.Messages.msgbox_correntementeNONsenzaFiltroDEMO_TXT, My.Resources.Messages.componenteNONinstallatoDEMO_TXT, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Me.MainGridView.ActiveFilterCriteria = fltFrm.GetFilterControl.FilterCriteria
+                    Me.MainGridView.ActiveFilterCriteria = fltFrm.FilterControl1.FilterCriteria
                 End If
             End If
 

@@ -346,7 +346,7 @@ Public NotInheritable Class ClientsForm
             fl.SetGridControl(GridControl1)
 
 
-            fl.GetFilterControl.FilterCriteria = GridView1.ActiveFilterCriteria
+            fl.FilterControl1.FilterCriteria = GridView1.ActiveFilterCriteria
             If fl.ShowDialog(Startup.GetMainMenu()) = DialogResult.OK Then
                 'gestione del filtro
                 If showOnly3Rec Then
@@ -354,7 +354,7 @@ Public NotInheritable Class ClientsForm
                     Exit Sub
                 End If
 
-                GridView1.ActiveFilterCriteria = fl.GetFilterControl.FilterCriteria
+                GridView1.ActiveFilterCriteria = fl.FilterControl1.FilterCriteria
 
             End If
 

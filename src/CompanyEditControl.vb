@@ -38,7 +38,7 @@ Public NotInheritable Class CompanyEditControl
         Try
             Call company.Save()
             ' Runs only if Save succeeds; on failure the message shows and the screen stays open.
-            Call Startup.GetMainMenu().ng_NavigationPane.Controller.Back()
+            Call Startup.GetMainMenu().GetWindowsUIView().Controller.Back()
         Catch ex As Exception
             Call DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
         End Try

@@ -200,13 +200,13 @@ Public NotInheritable Class DiscountsForm
     Private Sub handleBtnFilter() Handles UcGridCommands1.ceckedFilters
         Using dlg As New frmBASE_Filter
             dlg.SetGridControl(Me.GridControl1)
-            dlg.GetFilterControl().FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            dlg.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
             If (dlg.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK) Then
                 ' In demo mode the dialog still opens, but the chosen criteria are not applied.
                 If UnderConditions Then
                     XtraMessageBox.Show("Filtro non disponibile in modalità DEMO", StringDecoder.GetString(1379119419), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Me.GridView1.ActiveFilterCriteria = dlg.GetFilterControl().FilterCriteria
+                    Me.GridView1.ActiveFilterCriteria = dlg.FilterControl1.FilterCriteria
                 End If
             End If
         End Using

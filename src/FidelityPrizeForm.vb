@@ -230,14 +230,14 @@ Public NotInheritable Class FidelityPrizeForm
 
         Using oFrmFilter As New frmBASE_Filter
             oFrmFilter.SetGridControl(GridControl)
-            oFrmFilter.GetFilterControl.FilterCriteria = GridView.ActiveFilterCriteria
+            oFrmFilter.FilterControl1.FilterCriteria = GridView.ActiveFilterCriteria
             If oFrmFilter.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 ' In the demo the filter dialog still opens, but its result is discarded.
                 If oIsFreeVersion Then
                     DevExpress.XtraEditors.XtraMessageBox.Show("Funzione non attivata in questa versione dimostrativa", "Versione dimostrativa", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 Else
-                    GridView.ActiveFilterCriteria = oFrmFilter.GetFilterControl.FilterCriteria
+                    GridView.ActiveFilterCriteria = oFrmFilter.FilterControl1.FilterCriteria
                 End If
 
             End If

@@ -21,8 +21,8 @@ Partial Public NotInheritable Class InventoryOperations
                 criteria = CriteriaOperator.Parse(StringDecoder.GetString(1379138272), uow.GetObjectByKey(Of Produttore)(gid))
             End If
 
-            Startup.GetMainMenu().ShowLoader()
-            Startup.GetMainMenu().SetLoaderCaption(StringDecoder.GetString(1379138293))
+            Startup.GetMainMenu().ShowWaitForm()
+            Startup.GetMainMenu().SetWaitCaption(StringDecoder.GetString(1379138293))
 
             Try
                 Using mCollection As XPCollection(Of articolo) = New XPCollection(Of articolo)(uow, criteria)
@@ -60,7 +60,7 @@ Partial Public NotInheritable Class InventoryOperations
                             uow.CommitChanges()
                         End If
                         pos += 1
-                        Startup.GetMainMenu().SetLoaderStatus(String.Format(StringDecoder.GetString(1379138263), pos, cnt))
+                        Startup.GetMainMenu().SetWaitDescription(String.Format(StringDecoder.GetString(1379138263), pos, cnt))
                     Next
                     uow.CommitChanges()
                 End Using
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class InventoryOperations
                 _err.ShowErrorDialog(False)
             Finally
                 ' In Finally so the loader is hidden even after an error.
-                Startup.GetMainMenu().HideLoader()
+                Startup.GetMainMenu().CloseWaitForm()
             End Try
         End Using
     End Sub
@@ -92,7 +92,7 @@ Partial Public NotInheritable Class InventoryOperations
             Return False
         End If
 
-        Startup.GetMainMenu().ShowLoader()
+        Startup.GetMainMenu().ShowWaitForm()
         Try
             Using _uow As New UnitOfWork
                 Using collection As New XPCollection(Of inventario)(_uow)
@@ -107,7 +107,7 @@ Partial Public NotInheritable Class InventoryOperations
                             affected += 1
                         End If
                         pos += 1
-                        Startup.GetMainMenu().SetLoaderStatus(String.Format(StringDecoder.GetString(1379138263), pos, ccnt))
+                        Startup.GetMainMenu().SetWaitDescription(String.Format(StringDecoder.GetString(1379138263), pos, ccnt))
 
                         ' The batch test uses the number of adjusted rows, not pos.
                         If affected Mod 100 = 0 Then
@@ -121,7 +121,7 @@ Partial Public NotInheritable Class InventoryOperations
             Dim _err As New ErrorReporter(StringDecoder.GetString(1379138968), ex, StringDecoder.GetString(1379128200))
             _err.ShowErrorDialog(False)
         Finally
-            Startup.GetMainMenu().HideLoader()
+            Startup.GetMainMenu().CloseWaitForm()
         End Try
 
         Return True

@@ -21,7 +21,7 @@ Public NotInheritable Class InventoryView
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SimpleButton1.Click
         If XtraMessageBox.Show("Abbandonare la modifica corrente?", "Esci", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If InventoryOperations.ExecuteSchemaScript() Then
-                Startup.GetMainMenu().WindowsUIView1.ActivateContainer(Startup.GetMainMenu().WindowsUIView1.ActiveContentContainer.Parent)
+                Startup.GetMainMenu().GetWindowsUIView().ActivateContainer(Startup.GetMainMenu().GetWindowsUIView().ActiveContentContainer.Parent)
             End If
         End If
     End Sub
@@ -29,7 +29,7 @@ Public NotInheritable Class InventoryView
     Private Sub cmdConferma_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdConferma.Click
         If InventoryOperations.ReconcileStock() Then
             InventoryOperations.ExecuteSchemaScript()
-            Startup.GetMainMenu().WindowsUIView1.ActivateContainer(Startup.GetMainMenu().WindowsUIView1.ActiveContentContainer.Parent)
+            Startup.GetMainMenu().GetWindowsUIView().ActivateContainer(Startup.GetMainMenu().GetWindowsUIView().ActiveContentContainer.Parent)
         End If
     End Sub
 
@@ -50,7 +50,7 @@ Public NotInheritable Class InventoryView
     Private Sub cmdFilter_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdFilter.Click
         Using filtri As New frmBASE_Filter
             filtri.SetGridControl(Me.GridControl1)
-            filtri.GetFilterControl().FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            filtri.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
             If filtri.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 ' Starts as NotGenuine so that an exception from IsGenuine counts as an invalid
                 ' licence.
@@ -71,7 +71,7 @@ Public NotInheritable Class InventoryView
                 End If
                 ' The new filter applies only after both licence checks pass. Cancel or a failed
                 ' check keeps the current filter.
-                GridView1.ActiveFilterCriteria = filtri.GetFilterControl().FilterCriteria
+                GridView1.ActiveFilterCriteria = filtri.FilterControl1.FilterCriteria
             End If
         End Using
 

@@ -108,8 +108,8 @@ Public NotInheritable Class OrderDetailView
             ' the one attached.
             If DevExpress.XtraEditors.XtraMessageBox.Show(String.Format("Il file '{0}' esiste già! Vuoi uscrirlo?", IO.Path.GetFileName(nf)), "Cosa fare", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then ovw = True
         End If
-        Startup.GetMainMenu().hlu()
-        Startup.GetMainMenu().hlx("generazione e invio file")
+        Startup.GetMainMenu().ShowWaitForm()
+        Startup.GetMainMenu().SetWaitCaption("generazione e invio file")
         If Not ovw Then
             Using exp As New OrderReport(oid)
                 exp.ExportToPdf(nf)

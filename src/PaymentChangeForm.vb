@@ -99,23 +99,23 @@ Public NotInheritable Class PaymentChangeForm
 
 
 #Region "UcTastierinoNumerico1"
-    Private Sub AddText(ByVal ch As String) Handles UcTastierinoNumerico1.AddNumber
-        NumericKeypad.AppendText(LayoutControl1, ch)
+    Private Sub AddText(ByVal ch As String) Handles UcTastierinoNumerico1.KeyPressed
+        NumericKeypad.PostEvent(LayoutControl1, ch)
     End Sub
 
 
-    Private Sub Enter() Handles UcTastierinoNumerico1.Enter
+    Private Sub Enter() Handles UcTastierinoNumerico1.EnterPressed
         ' The Enter keystroke moves focus on from txtImportoRicevuto, which runs its validation.
         SendKeys.Send("{ENTER}")
     End Sub
 
-    Private Sub Ancora() Handles UcTastierinoNumerico1.Again
-        UcTastierinoNumerico1.RemoveLastChar(LayoutControl1)
+    Private Sub Ancora() Handles UcTastierinoNumerico1.BackSpacePressed
+        UcTastierinoNumerico1.Minus(LayoutControl1)
     End Sub
 
 
-    Private Sub Canc() Handles UcTastierinoNumerico1.Delete
-        NumericKeypad.MoveCaretLeft(LayoutControl1)
+    Private Sub Canc() Handles UcTastierinoNumerico1.LeftArrowPressed
+        NumericKeypad.MoveCursorLeft(LayoutControl1)
     End Sub
 
 #End Region

@@ -92,7 +92,7 @@ Public NotInheritable Class ProducerListForm
             If insertMode Then
                 ' Runs only for new producers, after the code is assigned and before the unit of
                 ' work is committed.
-                DiscountHelper.erj(obj.Session, CType(obj, Produttore))
+                DiscountHelper.CreateDiscount(obj.Session, CType(obj, Produttore))
             End If
 
             Me.uow.CommitChanges()
@@ -219,7 +219,7 @@ Public NotInheritable Class ProducerListForm
             dlg.SetGridControl(Me.Grid)
             ' The dialog starts from the current filter. It is replaced only on OK, and only if
             ' the licence check passes.
-            dlg.GetFilterControl().FilterCriteria = Me.ProducersView.ActiveFilterCriteria
+            dlg.FilterControl1.FilterCriteria = Me.ProducersView.ActiveFilterCriteria
             If dlg.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 ' assegno il filtro impostato alla dataview principale per poter attivare la ricerca
                 ' solo se il programma è registrato e non scaduto.
@@ -240,7 +240,7 @@ Public NotInheritable Class ProducerListForm
                     Return
                 End If
 
-                Me.ProducersView.ActiveFilterCriteria = dlg.GetFilterControl().FilterCriteria
+                Me.ProducersView.ActiveFilterCriteria = dlg.FilterControl1.FilterCriteria
             End If
         End Using
 

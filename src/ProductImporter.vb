@@ -199,7 +199,7 @@ Public NotInheritable Class ProductImporter
         ' The wait dialog is closed before the message box appears. OK with nothing staged means
         ' the sheet held no new producers.
         If newImportProduttori.Count = 0 Then
-            Startup.GetMainMenu().CloseWaitDialog()
+            Startup.GetMainMenu().CloseWaitForm()
             XtraMessageBox.Show(StringDecoder.GetString(1379136968), StringDecoder.GetString(1379136821), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return DialogResult.OK
         End If
@@ -342,7 +342,7 @@ Public NotInheritable Class ProductImporter
         Next
 
         If newImportMerceologiche.Count = 0 Then
-            Startup.GetMainMenu().CloseWaitDialog()
+            Startup.GetMainMenu().CloseWaitForm()
             XtraMessageBox.Show(StringDecoder.GetString(1379136613), StringDecoder.GetString(1379136605), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return DialogResult.OK
         End If
@@ -420,19 +420,19 @@ Public NotInheritable Class ProductImporter
 
         ' The wait dialog and its row counter are shown only for sheets over 200 used rows.
         If maxRows > 200 Then
-            Startup.GetMainMenu().ShowWaitDialog()
-            Startup.GetMainMenu().SetWaitMessage(StringDecoder.GetString(1379137286))
+            Startup.GetMainMenu().ShowWaitForm()
+            Startup.GetMainMenu().SetWaitCaption(StringDecoder.GetString(1379137286))
         End If
 
         For i As Integer = 1 To maxRows - 1
             If maxRows > 200 Then
-                Startup.GetMainMenu().SetWaitSubMessage(String.Format(StringDecoder.GetString(1379137378), i, maxRows))
+                Startup.GetMainMenu().SetWaitDescription(String.Format(StringDecoder.GetString(1379137378), i, maxRows))
             End If
             ' i counts worksheet rows from 1, so rejected rows use up the limit too. With a limit
             ' of 50, rows 1 to 50 are handled and row 51 ends the loop. Articles already staged
             ' are still shown for review.
             If importLimited AndAlso i > importLimitedNum Then
-                Startup.GetMainMenu().CloseWaitDialog()
+                Startup.GetMainMenu().CloseWaitForm()
                 XtraMessageBox.Show(StringDecoder.GetString(1379137404), StringDecoder.GetString(1379137286), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit For
             End If
@@ -669,11 +669,11 @@ Public NotInheritable Class ProductImporter
                 Else
                     msg = String.Format(StringDecoder.GetString(1379137141), row(codIva.da.indice).Value.NumericValue, StringDecoder.GetString(1379127300))
                 End If
-                Startup.GetMainMenu().CloseWaitDialog()
+                Startup.GetMainMenu().CloseWaitForm()
                 If XtraMessageBox.Show(msg, StringDecoder.GetString(1379137981), MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.No Then
                     Return DialogResult.Abort
                 Else
-                    Startup.GetMainMenu().ShowWaitDialog()
+                    Startup.GetMainMenu().ShowWaitForm()
                 End If
                 Continue For
             End If
@@ -901,7 +901,7 @@ Public NotInheritable Class ProductImporter
         Next
 
         If newImportArticoli.Count = 0 Then
-            Startup.GetMainMenu().CloseWaitDialog()
+            Startup.GetMainMenu().CloseWaitForm()
             XtraMessageBox.Show(StringDecoder.GetString(1379137891), StringDecoder.GetString(1379137863), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return DialogResult.OK
         End If
@@ -993,7 +993,7 @@ Public NotInheritable Class ProductImporter
             ' + 1 = 1) and row 2 stops the loop, so at most one row is handled. With
             ' availableSlots 1 or more, the first row already stops it.
             If importLimited AndAlso (availableSlots + i) > 1 Then
-                Startup.GetMainMenu().CloseWaitDialog()
+                Startup.GetMainMenu().CloseWaitForm()
                 XtraMessageBox.Show(StringDecoder.GetString(1379137656), StringDecoder.GetString(1379137785), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit For
             End If
@@ -1052,7 +1052,7 @@ Public NotInheritable Class ProductImporter
         Next
 
         If newImportFornitori.Count = 0 Then
-            Startup.GetMainMenu().CloseWaitDialog()
+            Startup.GetMainMenu().CloseWaitForm()
             XtraMessageBox.Show(StringDecoder.GetString(1379138449), StringDecoder.GetString(1379138555), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return DialogResult.OK
         End If

@@ -87,7 +87,7 @@ Public NotInheritable Class ProduttoreEditForm
                 produttoreSeq = New ConstantCounter(Me.CurrentSession.DataLayer, StringResources.GetPrimaryLabel(), StringResources.GetSecondaryLabel(), Guid.Empty)
                 .idProduttore = produttoreSeq.Increment(False)
                 .Save()
-                DiscountHelper.CommitTransaction(.Session, Me.produttoreCorrente)
+                DiscountHelper.CreateDiscount(.Session, Me.produttoreCorrente)
 
                 ' The counter is committed only after the record's transaction, so a failure in
                 ' Save or CommitTransaction skips it.

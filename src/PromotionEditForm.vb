@@ -259,7 +259,7 @@ Public NotInheritable Class PromotionEditForm
                 Dim checkResult As List(Of TextRecord) = New List(Of TextRecord)
                 Dim dubbi As String
                 ' A gid with no matching articolo is skipped without appearing in the report.
-                For Each gid In frmRicerca.SelectedGids
+                For Each gid In frmRicerca.gids
                     Dim art As articolo
                     art = CurrentSession.GetObjectByKey(Of articolo)(gid)
                     ' Controllo se l'articolo è presente ed in particolare se presenta i requisiti di gruppo omogeneo
@@ -301,7 +301,7 @@ Public NotInheritable Class PromotionEditForm
                 Next
                 ' This runs whenever the search returned any gid, even if every article was
                 ' rejected by the check above.
-                If frmRicerca.SelectedGids.Count > 0 Then
+                If frmRicerca.gids.Count > 0 Then
                     ' Salvo le modifiche se ho almeno aggiunto un articolo
                     If (CurrentSession.GetType = GetType(DevExpress.Xpo.NestedUnitOfWork)) Then
                         DirectCast(CurrentSession, DevExpress.Xpo.NestedUnitOfWork).CommitChanges()

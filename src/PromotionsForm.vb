@@ -345,7 +345,7 @@ Public NotInheritable Class PromotionsForm
             ' inizializzazione del filtro
             '
             filterProducer.SetGridControl(Me.GridControl)
-            filterProducer.GetFilterControl().FilterCriteria = Me.MainView.ActiveFilterCriteria
+            filterProducer.FilterControl1.FilterCriteria = Me.MainView.ActiveFilterCriteria
 
             If filterProducer.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 ' In restricted mode the filter dialog still opens, but its criteria are dropped.
@@ -354,7 +354,7 @@ Public NotInheritable Class PromotionsForm
                 Else
                     '
                     ' impostazione del criterio per la sorgente dati
-                    Me.MainView.ActiveFilterCriteria = filterProducer.GetFilterControl().FilterCriteria
+                    Me.MainView.ActiveFilterCriteria = filterProducer.FilterControl1.FilterCriteria
                 End If
             End If
         Finally

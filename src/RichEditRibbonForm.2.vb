@@ -60,7 +60,7 @@ Partial Friend NotInheritable Class RichEditRibbonForm
     End Sub
 
     Private Sub RichEditRibbonForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Startup.GetMainMenu().hlw()
+        Startup.GetMainMenu().CloseWaitForm()
     End Sub
 
     Friend Sub SetEditorText(value As String)

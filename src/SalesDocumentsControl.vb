@@ -261,7 +261,7 @@ Public NotInheritable Class SalesDocumentsControl
         Using filtraPer As New frmBASE_Filter
             filtraPer.SetGridControl(GridControl1)
             ' The dialog opens with the grid's current filter.
-            filtraPer.GetFilterControl().FilterCriteria = GridView1.ActiveFilterCriteria
+            filtraPer.FilterControl1.FilterCriteria = GridView1.ActiveFilterCriteria
 
             If filtraPer.ShowDialog(Startup.GetMainMenu()) = System.Windows.Forms.DialogResult.OK Then
                 Dim IsGenuineRes As IsGenuineResult = IsGenuineResult.NotGenuine
@@ -286,7 +286,7 @@ Public NotInheritable Class SalesDocumentsControl
                 End If
 
                 ' The filter is applied only after OK and a passing licence check.
-                GridView1.ActiveFilterCriteria = filtraPer.GetFilterControl().FilterCriteria
+                GridView1.ActiveFilterCriteria = filtraPer.FilterControl1.FilterCriteria
 
             End If
         End Using

@@ -26,6 +26,17 @@ Partial Public Class SalonEditForm
             Close()
         End If
     End Sub
+    Protected Friend Function GetSession() As DevExpress.Xpo.Session
+        Return Session1
+    End Function
+    Protected Friend Function GetBarManager() As DevExpress.XtraBars.BarManager
+        Return BarManager1
+    End Function
+    ' Hooks the edit forms override; the base does nothing.
+    Protected Friend Overridable Sub mostra()
+    End Sub
+    Protected Friend Overridable Sub __na946c59c7eabecd03684f8c1()
+    End Sub
     Protected Friend Sub ShowDateCaptions(dtDataCreazione As Date, dtDataUltimaModifica As Date)
         ' The short date format follows the current culture, and the time part is dropped.
         lblDataCreazione.Caption = "Data creazione: " & dtDataCreazione.ToShortDateString

@@ -197,7 +197,7 @@ Public NotInheritable Class StaffListForm
         Dim tmp As New synoTro.frmBASE_Filter
         Using tmp
             tmp.SetGridControl(Me.GridControl1)
-            tmp.GetFilterControl().FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            tmp.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
             ' The filter dialog also opens in limited mode, but the chosen criteria are then
             ' discarded.
             If tmp.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
@@ -205,7 +205,7 @@ Public NotInheritable Class StaffListForm
                     XtraMessageBox.Show("Filtri disattivati nella versione attuale ", "Filtro elenchi", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Asterisk)
 
                 Else
-                    Me.GridView1.ActiveFilterCriteria = tmp.GetFilterControl().FilterCriteria
+                    Me.GridView1.ActiveFilterCriteria = tmp.FilterControl1.FilterCriteria
                 End If
             End If
         End Using

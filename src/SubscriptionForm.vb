@@ -509,7 +509,7 @@ Public NotInheritable Class SubscriptionForm
 
             If x.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 'devo andare sul db a cercare gli articoli che mi vengono proposti
-                For Each gid In x.SelectedGids
+                For Each gid In x.gids
                     Dim articolo As synoTro.dradeTor.articolo = CurrentSession.GetObjectByKey(Of synoTro.dradeTor.articolo)(gid)
                     If articolo IsNot Nothing Then
                         Dim abbArticolo As New synoTro.dradeTor.abbonamentoArticoli(CurrentSession)
@@ -525,7 +525,7 @@ Public NotInheritable Class SubscriptionForm
 
                 ' Commits whenever anything was picked, even if every key was skipped. Only the
                 ' exact types NestedUnitOfWork and UnitOfWork are committed.
-                If x.SelectedGids.Count > 0 Then
+                If x.gids.Count > 0 Then
 
                     If CurrentSession.[GetType]() Is GetType(DevExpress.Xpo.NestedUnitOfWork) Then
                         Dim uow As DevExpress.Xpo.NestedUnitOfWork = CType(CurrentSession, DevExpress.Xpo.NestedUnitOfWork)

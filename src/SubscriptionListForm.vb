@@ -217,14 +217,14 @@ Public NotInheritable Class SubscriptionListForm
         Using F As New frmBASE_Filter
             F.SetGridControl(Me.MainGrid)
 
-            F.GetFilterControl.FilterCriteria = Me.MainView.ActiveFilterCriteria
+            F.FilterControl1.FilterCriteria = Me.MainView.ActiveFilterCriteria
 
             If F.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 ' In demo mode the dialog still opens, but its filter is thrown away.
                 If IsDemo Then
                     XtraMessageBox.Show(StringDecoder.GetString(1379036437), StringDecoder.GetString(1379119419), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Me.MainView.ActiveFilterCriteria = F.GetFilterControl.FilterCriteria
+                    Me.MainView.ActiveFilterCriteria = F.FilterControl1.FilterCriteria
                 End If
             End If
         End Using

@@ -167,13 +167,13 @@ Public NotInheritable Class VatCodesForm
     Private Sub ShowFilter() Handles UcGridCommands1.ceckedFilters
         Using filterForm As New frmBASE_Filter()
             filterForm.SetGridControl(GridControl1)
-            filterForm.GetFilterControl().FilterCriteria = GridView1.ActiveFilterCriteria
+            filterForm.FilterControl1.FilterCriteria = GridView1.ActiveFilterCriteria
             If filterForm.ShowDialog(Startup.GetMainMenu()) = DialogResult.OK Then
                 ' In restricted mode the filter dialog still opens, but its result is discarded.
                 If _bRestricted Then
                     Return
                 End If
-                GridView1.ActiveFilterCriteria = filterForm.GetFilterControl().FilterCriteria
+                GridView1.ActiveFilterCriteria = filterForm.FilterControl1.FilterCriteria
             End If
         End Using
     End Sub

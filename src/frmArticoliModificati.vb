@@ -84,8 +84,8 @@ Public Class frmArticoliModificati
 
     Private Sub cmdImporta_Click(sender As System.Object, e As System.EventArgs) Handles cmdImporta.Click
 
-        Startup.GetMainMenu().Progress_Reset()
-        Startup.GetMainMenu().Progress_Message("Aggiornamento articoli in corso...")
+        Startup.GetMainMenu().ShowWaitForm()
+        Startup.GetMainMenu().SetWaitCaption("Aggiornamento articoli in corso...")
 
         Using S1 As New UnitOfWork
             ' Only rows with no RegistrazEff are applied; the filter is cleared again at the end
@@ -126,14 +126,14 @@ Public Class frmArticoliModificati
 
                 End If
 
-                Startup.GetMainMenu().Progress_Step(String.Format("Aggiornamento articoli in corso...{0} di {1}", count, cMax))
+                Startup.GetMainMenu().SetWaitDescription(String.Format("Aggiornamento articoli in corso...{0} di {1}", count, cMax))
 
             Next
 
             S1.CommitChanges()
         End Using
 
-        Startup.GetMainMenu().Progress_Stop()
+        Startup.GetMainMenu().CloseWaitForm()
         Me.ArtMods.Filter = Nothing
         Me.DialogResult = Windows.Forms.DialogResult.OK
 

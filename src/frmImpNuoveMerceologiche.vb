@@ -157,7 +157,7 @@ Public Class frmImpNuoveMerceologiche
     End Property
 
     Private Sub frmImportaProduttori_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Startup.GetMainMenu().refresh()
+        Startup.GetMainMenu().refreshData()
     End Sub
 
 End Class

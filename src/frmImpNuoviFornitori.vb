@@ -131,7 +131,7 @@ Public Class frmImpNuoviFornitori
     End Property
 
     Private Sub frmImpNuoviFornitori_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
-        Startup.GetMainMenu().hlw()
+        Startup.GetMainMenu().CloseWaitForm()
     End Sub
 
     Public ReadOnly Property errorMessage As String

@@ -65,8 +65,8 @@ Public Class frmImportWizard
         If EsisteFileImport() = True Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
-            Startup.GetMainMenu().OpenDatabase()
-            Startup.GetMainMenu().SetParameterByCode(ResEnglish.DatabaseParamSchedaSQLLite)
+            Startup.GetMainMenu().ShowWaitForm()
+            Startup.GetMainMenu().SetWaitCaption(ResEnglish.DatabaseParamSchedaSQLLite)
         Else
             XtraMessageBox.Show(ResEnglish.NonEsisteFileSelezionato, ResEnglish.AttenzioneApostrofo, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Stop)
         End If

@@ -9,35 +9,6 @@ Imports DevExpress.XtraBars.Docking2010.Views.WindowsUI
 Partial Public Class frmMenu
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents settingsTile As Tile
-    Friend WithEvents manageIssuedDocumentsTile As Tile
-    Friend WithEvents manageIssuedDocumentsDocument As Document
-    Friend WithEvents statisticsTileContainer As TileContainer
-    Friend WithEvents statisticsTile As Tile
-    Friend WithEvents dailySummaryTile As Tile
-    Friend WithEvents monthlyVatSummaryTile As Tile
-    Friend WithEvents vatCodesTile As Tile
-    Friend WithEvents vatCodesDocument As Document
-    Friend WithEvents generalStatisticsTile As Tile
-    Friend WithEvents appointmentStatisticsTile As Tile
-    Friend WithEvents birthdayWorker As BackgroundWorker
-    Friend WithEvents birthdayAlerter As AlertControl
-    Friend WithEvents birthdaysTile As Tile
-    Friend WithEvents birthdaysDocument As Document
-    Friend WithEvents marketingTileContainer As TileContainer
-    Friend WithEvents subscriptionsTile As Tile
-    Friend WithEvents subscriptionsDocument As Document
-    Friend WithEvents promotionsTile As Tile
-    Friend WithEvents promotionsDocument As Document
-    Friend WithEvents loyaltyTileContainer As TileContainer
-    Friend WithEvents loyaltyTile As Tile
-    Friend WithEvents loyaltyRewardsTile As Tile
-    Friend WithEvents loyaltyRewardsDocument As Document
-    Friend WithEvents loyaltyPointsTile As Tile
-    Friend WithEvents loyaltyPointsDocument As Document
-    Friend WithEvents loyaltyConfigTile As Tile
-    Friend WithEvents discountsTile As Tile
-    Friend WithEvents discountsDocument As Document
 
     ''' <summary>
     ''' Creates one subscription and an article for it priced 40 that does not move stock. A 5-unit
@@ -86,7 +57,7 @@ Partial Public Class frmMenu
     ''' When the view releases a screen's control, its shortcuts are removed so keys no longer reach
     ''' it.
     ''' </summary>
-    Private Sub OnControlReleasing(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.ControlReleasingEventArgs)
+    Private Sub OnControlReleasing(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.ControlReleasingEventArgs) Handles WindowsUIView1.ControlReleasing
         DetachKeyHandlers()
 
     End Sub
@@ -101,10 +72,12 @@ Partial Public Class frmMenu
 
     End Sub
 
-    Private Sub OnNavigationChanged(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.NavigationEventArgs)
+    Private Sub OnNavigationChanged(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.NavigationEventArgs) Handles WindowsUIView1.NavigatedTo
         ' Drop the previous screen's key handlers first. AddHandler does not check for duplicates,
         ' so re-adding on every navigation would fire each handler once per visit.
         DetachKeyHandlers()
+        ' A tile container has no document.
+        If e.Document Is Nothing Then Exit Sub
         ' Screens implementing IRunnable reload their data each time they are navigated to, not
         ' only when first created.
         Dim ctrl As IRunnable = TryCast(e.Document.Control, IRunnable)
@@ -128,9 +101,9 @@ Partial Public Class frmMenu
     ''' active or its control is not yet created.
     ''' </summary>
     Public Sub refreshData()
-        If GetWindowsUIView.ActiveDocument IsNot Nothing Then
-            If GetWindowsUIView.ActiveDocument.Control IsNot Nothing Then
-                Dim ctrl As IRunnable = TryCast(GetWindowsUIView.ActiveDocument.Control, IRunnable)
+        If WindowsUIView1.ActiveDocument IsNot Nothing Then
+            If WindowsUIView1.ActiveDocument.Control IsNot Nothing Then
+                Dim ctrl As IRunnable = TryCast(WindowsUIView1.ActiveDocument.Control, IRunnable)
                 If ctrl IsNot Nothing Then ctrl.Execute()
             End If
         End If
@@ -141,7 +114,7 @@ Partial Public Class frmMenu
     ''' Builds each screen lazily from its document Tag when the view first needs it. Adding a
     ''' document means adding a branch here with the same tag id.
     ''' </summary>
-    Private Sub OnQueryDocumentControl(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.QueryControlEventArgs)
+    Private Sub OnQueryDocumentControl(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.QueryControlEventArgs) Handles WindowsUIView1.QueryControl
         Dim x As String = e.Document.Tag.ToString()
         If (x = StringDecoder.GetString(1379069011)) Then
             e.Control = New SalesPanel
@@ -248,6 +221,14 @@ Partial Public Class frmMenu
     ''' <summary>
     ''' Returns Nothing while the scheduler window is not open.
     ''' </summary>
+    Friend Function GetWindowsUIView() As WindowsUIView
+        Return WindowsUIView1
+    End Function
+
+    Friend Function GetPage4() As Page
+        Return pgeEmissioneDocumento
+    End Function
+
     Friend Function GetNotificationForm() As SchedulerMainForm
         Return _hiddenPanel
     End Function
@@ -292,16 +273,16 @@ Partial Public Class frmMenu
         End Try
     End Sub
 
-    Private Sub OnExitButtonClick(sender As System.Object, e As DevExpress.XtraBars.Docking2010.ButtonEventArgs)
+    Private Sub OnExitButtonClick(sender As System.Object, e As DevExpress.XtraBars.Docking2010.ButtonEventArgs) Handles pgeMain.ButtonClick
         Application.Exit()
     End Sub
 
-    Private Sub OnHomeTileClick(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
-        ' Returns to the main tile container.
-        GetWindowsUIView.ActivateContainer(GetTileContainer2)
+    Private Sub OnHomeTileClick(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs) Handles tleImportaDati.Click
+        ' Opens the import container.
+        WindowsUIView1.ActivateContainer(cntImportazioneDati)
     End Sub
 
-    Private Sub OnImportTileClick(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs)
+    Private Sub OnImportTileClick(sender As System.Object, e As DevExpress.XtraBars.Docking2010.Views.WindowsUI.TileClickEventArgs) Handles tleImportaArticoli.Click
 
         Using frmWizard As New frmImportWizard
 
@@ -324,5 +305,13 @@ Partial Public Class frmMenu
         End Using
     End Sub
 
+    Private Sub OnPriceListTileClick(sender As System.Object, e As TileClickEventArgs) Handles tleAggiornaListini.Click
+        Using w As New wizardAgg
+            If w.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            Using f As New frmAggiornaDaXLS With {.fileName = w.fileName, .idProduttore = w.idProduttore}
+                f.ShowDialog(Me)
+            End Using
+        End Using
+    End Sub
 
 End Class

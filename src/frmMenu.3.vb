@@ -10,35 +10,35 @@ Partial Public Class frmMenu
 
 #Region "menu"
 
-    Private Sub ActivateFirstContainer(ByVal sender As Object, ByVal e As TileClickEventArgs)
-        Me.GetWindowsUIView().ActivateContainer(Me.GetTileContainer5())
+    Private Sub ActivateFirstContainer(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleStampe.Click
+        Me.WindowsUIView1.ActivateContainer(Me.cntStampe)
     End Sub
 
-    Private Sub OpenFirstTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub OpenFirstTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleModificaStampe.Click
         OpenChildForm(StringDecoder.GetString(1379048279))
     End Sub
 
-    Private Sub OpenSecondTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub OpenSecondTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleModificaEsistenza.Click
         OpenChildForm(StringDecoder.GetString(1379048112))
     End Sub
 
     Private Sub HandleFunctionKeys(ByVal sender As Object, ByVal e As KeyEventArgs)
 
         ' With no active document, the function keys do nothing.
-        If Me.GetWindowsUIView().ActiveDocument Is Nothing Then Exit Sub
+        If Me.WindowsUIView1.ActiveDocument Is Nothing Then Exit Sub
 
         If e.KeyCode = Keys.F5 Then
-            Dim r As AppointmentEditor = TryCast(Me.GetWindowsUIView().ActiveDocument.Control, AppointmentEditor)
+            Dim r As AppointmentEditor = TryCast(Me.WindowsUIView1.ActiveDocument.Control, AppointmentEditor)
             If r IsNot Nothing Then
                 r.EditArticle()
             End If
         ElseIf e.KeyCode = Keys.F6 Then
-            Dim r As AppointmentEditor = TryCast(Me.GetWindowsUIView().ActiveDocument.Control, AppointmentEditor)
+            Dim r As AppointmentEditor = TryCast(Me.WindowsUIView1.ActiveDocument.Control, AppointmentEditor)
             If r IsNot Nothing Then
                 r.RedeemFidelityPoints()
             End If
         ElseIf e.KeyCode = Keys.F8 Then
-            Dim r As AppointmentEditor = TryCast(Me.GetWindowsUIView().ActiveDocument.Control, AppointmentEditor)
+            Dim r As AppointmentEditor = TryCast(Me.WindowsUIView1.ActiveDocument.Control, AppointmentEditor)
             If r IsNot Nothing Then
                 If r.GetMainLayout().ActiveControl IsNot Nothing Then
                     ' Focus inside the container with this name means an article search. Any other
@@ -53,7 +53,7 @@ Partial Public Class frmMenu
                 End If
             End If
         ElseIf e.KeyCode = Keys.F9 Then
-            Dim btnSalva As AppointmentEditor = TryCast(Me.GetWindowsUIView().ActiveDocument.Control, AppointmentEditor)
+            Dim btnSalva As AppointmentEditor = TryCast(Me.WindowsUIView1.ActiveDocument.Control, AppointmentEditor)
             If btnSalva IsNot Nothing Then
                 btnSalva.GetSaveButton().PerformClick()
             End If
@@ -65,11 +65,11 @@ Partial Public Class frmMenu
     ''' Digits typed while the order document is active become order lines. Handled stops them from
     ''' also reaching the focused editor.
     ''' </summary>
-    Private Sub HandleNumericKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
-        If Me.GetWindowsUIView().ActiveDocument Is Nothing Then Exit Sub
+    Private Sub HandleNumericKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+        If Me.WindowsUIView1.ActiveDocument Is Nothing Then Exit Sub
 
-        If Me.GetWindowsUIView().ActiveDocument.ControlName = StringDecoder.GetString(1379046030) Then
-            Dim documento As ArticleOrderControl = Me.GetWindowsUIView().ActiveDocument.Control
+        If Me.WindowsUIView1.ActiveDocument.ControlName = StringDecoder.GetString(1379046030) Then
+            Dim documento As ArticleOrderControl = Me.WindowsUIView1.ActiveDocument.Control
 
             If IsNumeric(e.KeyChar) Then
                 ' With no focused control, the digit still becomes an order line.
@@ -100,11 +100,11 @@ Partial Public Class frmMenu
 
     Private Sub HandleControlUpKey(ByVal sender As Object, ByVal e As KeyEventArgs)
 
-        If Me.GetWindowsUIView().ActiveDocument Is Nothing Then Exit Sub
+        If Me.WindowsUIView1.ActiveDocument Is Nothing Then Exit Sub
 
         If e.Control = True And e.KeyCode = Keys.Up Then
-            If Me.GetWindowsUIView().ActiveDocument.ControlName = StringDecoder.GetString(1379046030) Then
-                Dim documento As ArticleOrderControl = Me.GetWindowsUIView().ActiveDocument.Control
+            If Me.WindowsUIView1.ActiveDocument.ControlName = StringDecoder.GetString(1379046030) Then
+                Dim documento As ArticleOrderControl = Me.WindowsUIView1.ActiveDocument.Control
 
                 documento.GetOrderQtyButton().PerformClick()
                 e.Handled = True
@@ -115,15 +115,15 @@ Partial Public Class frmMenu
 
     Private Sub OpenArticleSearchOnF8(ByVal sender As Object, ByVal e As KeyEventArgs)
 
-        If Not Me.GetWindowsUIView().ActiveDocument Is Nothing Then
-            If Me.GetWindowsUIView().ActiveDocument.Tag.ToString = StringDecoder.GetString(1379046830) Then
+        If Not Me.WindowsUIView1.ActiveDocument Is Nothing Then
+            If Me.WindowsUIView1.ActiveDocument.Tag.ToString = StringDecoder.GetString(1379046830) Then
                 If e.KeyCode = Keys.F8 Then
-                    Dim ctrl As ExtraOrderLoadForm = Me.GetWindowsUIView().ActiveDocument.Control
+                    Dim ctrl As ExtraOrderLoadForm = Me.WindowsUIView1.ActiveDocument.Control
 
                     Using frm As New frmRicercaArticoli
                         ' The lookup changes only when the dialog is confirmed with OK.
                         If frm.ShowDialog(Me) = DialogResult.OK Then
-                            ctrl.GetArticleLookup().EditValue = frm.SelectedGid
+                            ctrl.GetArticleLookup().EditValue = frm.gid
                         End If
                     End Using
                 End If
@@ -237,44 +237,44 @@ Partial Public Class frmMenu
         Return instance
     End Function
 
-    Private Sub OpenThirdTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub OpenThirdTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleRiepilogoGiornaliero.Click
         OpenChildForm(StringDecoder.GetString(1379048017))
     End Sub
 
-    Private Sub OpenFourthTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub OpenFourthTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleRiepilogoIVAMensile.Click
         OpenChildForm(StringDecoder.GetString(1379048876))
     End Sub
 
-    Private Sub ShowSettingsDialog(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub ShowSettingsDialog(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleImpostazioni.Click
         Using r As New frmSettings
             r.ShowDialog(Me)
         End Using
     End Sub
 
     Private Sub ActivateSecondContainer(ByVal sender As Object, ByVal e As TileClickEventArgs)
-        Me.GetWindowsUIView().ActivateContainer(Me.GetSecondaryTileContainer())
+        Me.WindowsUIView1.ActivateContainer(Me.cntMarketing)
     End Sub
 
-    Private Sub OpenFifthTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub OpenFifthTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleStatistichGenerali.Click
 
 
         OpenChildForm(StringDecoder.GetString(1379048836))
     End Sub
-    Private Sub OpenSixthTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub OpenSixthTileForm(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleStatisticheAppuntamenti.Click
 
         OpenChildForm(StringDecoder.GetString(1379048931))
     End Sub
-    Private Sub ActivateThirdContainer(ByVal sender As Object, ByVal e As TileClickEventArgs)
-        Me.GetWindowsUIView().ActivateContainer(Me.GetTertiaryTileContainer())
+    Private Sub ActivateThirdContainer(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleFidelity.Click
+        Me.WindowsUIView1.ActivateContainer(Me.cntFidelity)
     End Sub
 
-    Private Sub ShowFidelityConfiguration(ByVal sender As Object, ByVal e As TileClickEventArgs)
+    Private Sub ShowFidelityConfiguration(ByVal sender As Object, ByVal e As TileClickEventArgs) Handles tleFidelityConfig.Click
         Using F As New frmFidelityConfigurazione
             F.ShowDialog(Me)
         End Using
     End Sub
 
-    Private Sub CountClientsInDateRange(ByVal sender As Object, ByVal e As DoWorkEventArgs)
+    Private Sub CountClientsInDateRange(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgwCompleanni.DoWork
         ' Both bounds are today moved to the year 1900, and each birth date is moved to 1900 the
         ' same way, so the year drops out and only day and month are compared. Example: today 14
         ' Mar 2024 becomes 14 Mar 1900, and a birth date of 14 Mar 1985 also becomes 14 Mar 1900,
@@ -292,13 +292,13 @@ Partial Public Class frmMenu
         End Using
 
     End Sub
-    Private Sub ShowBirthdayAlert(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs)
+    Private Sub ShowBirthdayAlert(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgwCompleanni.RunWorkerCompleted
         Try
             ' If the worker threw, reading e.Result throws, and the empty Catch below means no
             ' alert is shown.
             Dim count As Integer = CType(e.Result, Integer)
             If count > 0 Then
-                Me.GetAlertNotifier().AllowHtmlText = True
+                Me.alrCompleanni.AllowHtmlText = True
                 Dim message As String = String.Empty
                 ' A single customer gets its own message; otherwise the count is formatted into
                 ' the text.
@@ -308,7 +308,7 @@ Partial Public Class frmMenu
                     message = String.Format(StringDecoder.GetString(1379048744), count)
                 End If
                 Dim info As New AlertInfo(StringDecoder.GetString(1379048723), message, LocalizedResources.ResourceImage107)
-                Me.GetAlertNotifier().Show(Me, info)
+                Me.alrCompleanni.Show(Me, info)
             End If
         Catch ex As Exception
         End Try
@@ -316,7 +316,7 @@ Partial Public Class frmMenu
     End Sub
 
     Friend Sub ShowAlertWindow(ByRef caption As String, ByRef message As String, pin As Boolean, ByRef picture As System.Drawing.Image)
-        Me.GetAlertNotifier().AllowHtmlText = True
+        Me.alrCompleanni.AllowHtmlText = True
 
         ' picture is ByRef, so the caller's variable also receives the default image.
         If picture Is Nothing Then picture = LocalizedResources.ResourceImage038
@@ -325,17 +325,17 @@ Partial Public Class frmMenu
         If pin = True Then
             ' The handler is attached for the next alert only and removes itself, so only that
             ' alert opens pinned.
-            AddHandler Me.GetAlertNotifier().FormLoad, AddressOf OnAlertFormLoad
+            AddHandler Me.alrCompleanni.FormLoad, AddressOf OnAlertFormLoad
         End If
 
-        Me.GetAlertNotifier().Show(Me, info)
+        Me.alrCompleanni.Show(Me, info)
     End Sub
 
     Private Sub OnAlertFormLoad(ByVal sender As Object, ByVal e As AlertFormLoadEventArgs)
         ' Keeps the last pinned alert so CloseAlertWindow can close it.
         _alertForm = e.AlertForm
         e.Buttons.PinButton.SetDown(True)
-        RemoveHandler Me.GetAlertNotifier().FormLoad, AddressOf OnAlertFormLoad
+        RemoveHandler Me.alrCompleanni.FormLoad, AddressOf OnAlertFormLoad
     End Sub
 
     Friend Sub CloseAlertWindow()

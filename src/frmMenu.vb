@@ -186,14 +186,14 @@ Partial Public Class frmMenu
 
                 ' The server date is read again here rather than reused from IsDateExpired, so the
                 ' shown date and the day count both come from this call.
-                GetPage1().Subtitle = String.Format(StringDecoder.GetString(1379069417), GenuineChecker.GetServerValue(), DataScadenza, Messaggio)
+                pgeMain.Subtitle = String.Format(StringDecoder.GetString(1379069417), GenuineChecker.GetServerValue(), DataScadenza, Messaggio)
             Else
                 ' An expired licence shows the server value and date without any remaining-days
                 ' warning.
-                GetPage1().Subtitle = String.Format(StringDecoder.GetString(1379069246), GenuineChecker.GetServerValue(), GenuineChecker.GetServerDate())
+                pgeMain.Subtitle = String.Format(StringDecoder.GetString(1379069246), GenuineChecker.GetServerValue(), GenuineChecker.GetServerDate())
             End If
         Else
-            GetPage1().Subtitle = StringDecoder.GetString(1379069271)
+            pgeMain.Subtitle = StringDecoder.GetString(1379069271)
         End If
 
         ' A failure here shows an error dialog but does not stop construction, and _hiddenPanel
@@ -207,10 +207,10 @@ Partial Public Class frmMenu
         End Try
 
         'Avvia la verifica compleanni
-        If Not GetLoadWorker().IsBusy AndAlso SystemSettings.LoadStoredFlag() Then
+        If Not bgwCompleanni.IsBusy AndAlso SystemSettings.LoadStoredFlag() Then
             ' RunWorkerAsync throws if the worker is already running, so the IsBusy check comes
             ' first. The birthday check also runs only when the stored flag is set.
-            GetLoadWorker().RunWorkerAsync()
+            bgwCompleanni.RunWorkerAsync()
         End If
     End Sub
 End Class

@@ -128,7 +128,7 @@ Public Class frmModificaStampe
         Dim ldati As List(Of dati.stampaArticoli) = New List(Of dati.stampaArticoli)
         ' The connection is opened before the report is built, and the Finally block releases it
         ' even if the designer throws.
-        Startup.GetMainMenu().EstabilishConnection()
+        Startup.GetMainMenu().ShowWaitForm()
         Try
             Using printableComponent As New rptBarCode(ldati)
                 ' The path is resolved only when percorso is empty or whitespace.
@@ -156,7 +156,7 @@ Public Class frmModificaStampe
                 End Using
             End Using
         Finally
-            Startup.GetMainMenu().ReleaseConnection()
+            Startup.GetMainMenu().CloseWaitForm()
         End Try
         ' These lines run only when no exception escapes the Try. Clearing them keeps values from
         ' one edit out of the next ReportSaveCommandHandler.
@@ -165,7 +165,7 @@ Public Class frmModificaStampe
     End Sub
     Private Sub ApriFinestraFrontalini(ByVal percorso As String)
         Dim ldati As List(Of dati.stampaArticoli) = New List(Of dati.stampaArticoli)
-        Startup.GetMainMenu().EstabilishConnection()
+        Startup.GetMainMenu().ShowWaitForm()
         Try
             Try
                 Using printableComponent As New rptFrontalini(ldati)
@@ -190,14 +190,14 @@ Public Class frmModificaStampe
             Catch ex As Exception
             End Try
         Finally
-            Startup.GetMainMenu().ReleaseConnection()
+            Startup.GetMainMenu().CloseWaitForm()
         End Try
         stampa = String.Empty
         tipo = String.Empty
     End Sub
     Private Sub ApriFinestraClienti(ByVal percorso As String)
         Dim ldati As List(Of dradeTor.cliente) = New List(Of dradeTor.cliente)
-        Startup.GetMainMenu().EstabilishConnection()
+        Startup.GetMainMenu().ShowWaitForm()
         Try
             Try
                 Using printableComponent As New rptTesseraClienti
@@ -221,7 +221,7 @@ Public Class frmModificaStampe
             Catch ex As Exception
             End Try
         Finally
-            Startup.GetMainMenu().ReleaseConnection()
+            Startup.GetMainMenu().CloseWaitForm()
         End Try
         stampa = String.Empty
         tipo = String.Empty
@@ -229,7 +229,7 @@ Public Class frmModificaStampe
 
     Private Sub ApriFinestraInformativaPrivacy(ByVal percorso As String)
         Dim ldati As List(Of dradeTor.cliente) = New List(Of dradeTor.cliente)
-        Startup.GetMainMenu().EstabilishConnection()
+        Startup.GetMainMenu().ShowWaitForm()
         Try
             Try
                 Using printableComponent As New rptInformativaPrivacy
@@ -262,14 +262,14 @@ Public Class frmModificaStampe
             Catch ex As Exception
             End Try
         Finally
-            Startup.GetMainMenu().ReleaseConnection()
+            Startup.GetMainMenu().CloseWaitForm()
         End Try
         stampa = String.Empty
         tipo = String.Empty
     End Sub
     Private Function SplashHandler() As Object
 
-        Startup.GetMainMenu().ReleaseConnection()
+        Startup.GetMainMenu().CloseWaitForm()
 
     End Function
 End Class

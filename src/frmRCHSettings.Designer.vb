@@ -93,7 +93,7 @@ Partial Class frmRCHSettings
         '
         'cmdApply
         '
-        Me.cmdApply.Image = Global.synoTro.ImageResources.ResourceImage008
+        Me.cmdApply.Image = Global.synoTro.LocalizedResources.ResourceImage008
         Me.cmdApply.Location = New System.Drawing.Point(244, 457)
         Me.cmdApply.Name = "cmdApply"
         Me.cmdApply.Size = New System.Drawing.Size(229, 38)
@@ -104,7 +104,7 @@ Partial Class frmRCHSettings
         'cmdCancel
         '
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.cmdCancel.Image = Global.synoTro.ImageResources.ResourceImage020
+        Me.cmdCancel.Image = Global.synoTro.LocalizedResources.ResourceImage020
         Me.cmdCancel.Location = New System.Drawing.Point(12, 457)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(228, 38)
@@ -152,7 +152,7 @@ Partial Class frmRCHSettings
         '
         Me.txtInputPath.Location = New System.Drawing.Point(12, 108)
         Me.txtInputPath.Name = "txtInputPath"
-        Me.txtInputPath.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Global.synoTro.ImageResources.ResourceImage075, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "", Nothing, Nothing, True)})
+        Me.txtInputPath.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Global.synoTro.LocalizedResources.ResourceImage075, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, "", Nothing, Nothing, True)})
         Me.txtInputPath.Size = New System.Drawing.Size(461, 22)
         Me.txtInputPath.StyleController = Me.LayoutControl1
         Me.txtInputPath.TabIndex = 6
@@ -172,7 +172,7 @@ Partial Class frmRCHSettings
         Me.txtExePath.EditValue = String.Empty
         Me.txtExePath.Location = New System.Drawing.Point(12, 190)
         Me.txtExePath.Name = "txtExePath"
-        Me.txtExePath.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Global.synoTro.ImageResources.ResourceImage075, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject2, "", Nothing, Nothing, True)})
+        Me.txtExePath.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "", -1, True, True, False, DevExpress.XtraEditors.ImageLocation.MiddleCenter, Global.synoTro.LocalizedResources.ResourceImage075, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject2, "", Nothing, Nothing, True)})
         Me.txtExePath.Properties.EditValueChangedFiringMode = DevExpress.XtraEditors.Controls.EditValueChangedFiringMode.Buffered
         Me.txtExePath.Size = New System.Drawing.Size(461, 22)
         Me.txtExePath.StyleController = Me.LayoutControl1

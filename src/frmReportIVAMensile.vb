@@ -33,7 +33,7 @@ Public Class frmReportIVAMensile
 
                 ' hlu runs only after the empty check; its counterpart hlw runs from showHandler
                 ' once the preview form appears.
-                Call Startup.GetMainMenu().hlu()
+                Call Startup.GetMainMenu().ShowWaitForm()
 
                 'prendo tutte le righe; evito di fare il caricamento di dati non necessari
                 Using xRighe As New XPCollection(Of dradeTor.docRig)(xSession)
@@ -71,7 +71,7 @@ Public Class frmReportIVAMensile
     End Sub
 
     Private Sub showHandler(sender As Object, e As System.EventArgs)
-        Call Startup.GetMainMenu().hlw()
+        Call Startup.GetMainMenu().CloseWaitForm()
     End Sub
 
 End Class

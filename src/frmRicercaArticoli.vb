@@ -157,13 +157,13 @@ Public Class frmRicercaArticoli
         If m_multiSelect = True Then
             If GridView1.SelectedRowsCount > 0 Then
                 Dim gids As New List(Of Guid)
-                Startup.GetMainMenu().begin()
-                Startup.GetMainMenu().write_("seleziono gid articoli")
+                Startup.GetMainMenu().ShowWaitForm()
+                Startup.GetMainMenu().SetWaitCaption("seleziono gid articoli")
                 For i As Integer = 0 To GridView1.SelectedRowsCount - 1
                     gids.Add(CType(CType(GridView1.GetRow(GridView1.GetSelectedRows(i)), dradeTor.articolo), dradeTor.XPO_BASE).gid)
                 Next
                 m_gids = gids.ToArray
-                Startup.GetMainMenu().conclude()
+                Startup.GetMainMenu().CloseWaitForm()
 
             End If
         Else

@@ -79,7 +79,7 @@ Partial Class frmRicercaPremioFedelta
         '
         'cmdAnnulla
         '
-        Me.cmdAnnulla.Image = ImageResources.CancelImage
+        Me.cmdAnnulla.Image = LocalizedResources.ResourceImage020
         Me.cmdAnnulla.Location = New System.Drawing.Point(3, 455)
         Me.cmdAnnulla.Name = "cmdAnnulla"
         Me.cmdAnnulla.Size = New System.Drawing.Size(354, 38)

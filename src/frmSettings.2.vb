@@ -23,11 +23,11 @@ Partial Public Class frmSettings
         Dim settings As caltevex.com.DNSettings = SettingsProvider.GetSettings()
         AppConfiguration.SetStartupFlag(GetStartupCheckEdit().Checked)
         DataPaths.SetStoredDataRoot(CStr(GetDataRootEdit().EditValue))
-        AppointmentEditor.SetSyncEnabled(GetSyncCheckEdit().Checked)
-        AppointmentEditor.SetFocusTarget(CType(GetFocusTargetCombo().SelectedIndex, AppointmentEditor.FocusTarget))
-        AppointmentEditor.SetButtonMode(CType(GetButtonModeCombo().SelectedIndex, AppointmentEditor.ButtonMode))
+        AppointmentEditor.AssociaRapportino(GetSyncCheckEdit().Checked)
+        AppointmentEditor.initFocus(CType(GetFocusTargetCombo().SelectedIndex, AppointmentEditor.FocusTarget))
+        AppointmentEditor.selRef(CType(GetButtonModeCombo().SelectedIndex, AppointmentEditor.ButtonMode))
         ArticleStock.SetStoredPrecision(CInt(GetPrecisionSpinEdit().EditValue))
-        AppointmentEditor.SetExportMode(CType(GetExportModeCombo().SelectedIndex, AppointmentEditor.ExportMode))
+        AppointmentEditor.selStampa(CType(GetExportModeCombo().SelectedIndex, AppointmentEditor.ExportMode))
 
         ' Only modes 1, 2, 3 and 5 write extra fields. Modes 0 and 4 store just the mode itself.
         Select Case GetExportModeCombo().SelectedIndex
@@ -52,8 +52,8 @@ Partial Public Class frmSettings
                 SaleTicketWriter.SetLogPath(GetFolderPathEdit().Text)
         End Select
 
-        AppointmentEditor.SetProfileName(GetProfileNameEdit().Text)
-        AppointmentEditor.SetModeFlag(CBool(GetModeRadioGroup().EditValue))
+        AppointmentEditor.memoPredefinito(GetProfileNameEdit().Text)
+        AppointmentEditor.onlyDifference(CBool(GetModeRadioGroup().EditValue))
 
         Startup.SetFontSizeSetting(CDbl(GetLanguageRadioGroup().EditValue))
         ' The dialog only appears when the edited path differs from _databasePath. An unchanged
@@ -322,8 +322,8 @@ Partial Public Class frmSettings
         ' Archives are unlocked before operators. The success message does not check any result,
         ' and exceptions from either call reach the caller.
         If XtraMessageBox.Show("Procedi con lo sblocco di tutti gli archivi?", "Sblocco archivi", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-            DiscountHelper.UnlockArchives()
-            DiscountHelper.UnlockOperators()
+            DiscountHelper.EnsureDiscounts()
+            DiscountHelper.RemoveDuplicateDiscounts()
             XtraMessageBox.Show("Sblocco di tutti gli archivi avvenuto con successo", "Sblocco archivi", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub

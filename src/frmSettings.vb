@@ -93,15 +93,15 @@ Partial Public Class frmSettings
         Me.ServerNameEdit.EditValue = AppConfiguration.GetServerName()
         Me.AutoLaunchCheckEdit.Checked = AppConfiguration.GetStartupFlag()
         Me.DataRootEdit.EditValue = DataPaths.GetStoredDataRoot()
-        Me.ExportEnabledCheckEdit.Checked = AppointmentEditor.GetExportEnabled()
-        Me.ExportFormatComboBox.SelectedIndex = AppointmentEditor.GetExportFormat()
-        Me.ExportTargetComboBox.SelectedIndex = AppointmentEditor.GetExportTarget()
+        Me.ExportEnabledCheckEdit.Checked = AppointmentEditor.AssociaRapportino()
+        Me.ExportFormatComboBox.SelectedIndex = AppointmentEditor.initFocus()
+        Me.ExportTargetComboBox.SelectedIndex = AppointmentEditor.selRef()
         Me.PrecisionEdit.EditValue = ArticleStock.GetStoredPrecision()
-        Me.ExportModeComboBox.SelectedIndex = AppointmentEditor.GetExportMode()
+        Me.ExportModeComboBox.SelectedIndex = AppointmentEditor.selStampa()
         ' A bad stored port name or counter is reported here, and loading continues with the
         ' folder path and the remaining fields.
         Try
-            If AppointmentEditor.GetExportMode() = AppointmentEditor.ExportMode.SerialPort Then
+            If AppointmentEditor.selStampa() = AppointmentEditor.ExportMode.ReceiptPrinter Then
                 ' Drops the first three characters of the stored port name and parses the rest as
                 ' a one-based number. For example, "COM3" gives 3, which selects index 2. A
                 ' shorter or non-numeric name throws into the handler below.
@@ -111,7 +111,7 @@ Partial Public Class frmSettings
                 Me.PortComboBox.SelectedIndex = SalesReportWriter.GetStoredCounter() - 1
             End If
             ' In other modes StatusEdit keeps whatever text it already had.
-            If AppointmentEditor.GetExportMode() = AppointmentEditor.ExportMode.SalesReport Then
+            If AppointmentEditor.selStampa() = AppointmentEditor.ExportMode.SalonReport Then
                 Me.StatusEdit.Text = SalesReportWriter.GetStoredStatus()
             End If
         Catch ex As Exception
@@ -126,8 +126,8 @@ Partial Public Class frmSettings
         ElseIf Me.ExportModeComboBox.SelectedIndex = 5 Then
             Me.FolderPathEdit.EditValue = SaleTicketWriter.GetLogPath()
         End If
-        Me.ProfileNameEdit.EditValue = AppointmentEditor.GetProfileName()
-        Me.ModeRadioGroup.EditValue = AppointmentEditor.GetMode()
+        Me.ProfileNameEdit.EditValue = AppointmentEditor.memoPredefinito()
+        Me.ModeRadioGroup.EditValue = AppointmentEditor.onlyDifference()
         Me.LanguageRadioGroup.EditValue = Startup.GetFontSizeSetting()
         Me.PathEdit.EditValue = AppConfiguration.GetCustomFolder()
         ' Keeps the folder as loaded, separate from later edits made in PathEdit.

@@ -37,7 +37,7 @@ Public Class frmSuggerimenti
                 Using request As Chilkat.HttpRequest = New Chilkat.HttpRequest()
                     request.AddParam("nome", rsa.EncryptStringENC(nome, False))
                     request.AddParam("email", txtRichiesta.Text)
-                    request.AddParam("titolo_finestra", InstanceProvider.GetIgInstance().Info.Title)
+                    request.AddParam("titolo_finestra", My.Application.Info.Title)
                     request.AddParam("datcorr", AppVersionInfo.BuildVersionString())
                     request.AddParam("codice", rsa.EncryptStringENC(AppConfiguration.GetServerName(), False))
 

@@ -13,7 +13,7 @@ Public Class frmVariazioneEsistenza
         If e.KeyCode = Keys.F8 Then
             Using fR As New frmRicercaArticoli
                 If fR.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                    lueArticolo.EditValue = fR.SelectedGid
+                    lueArticolo.EditValue = fR.gid
                 End If
             End Using
         End If

@@ -64,7 +64,7 @@ Friend NotInheritable Class SaleTicketWriter
                     ' Item at the higher price plus a separate discount line, only for a positive
                     ' quantity when listinoNettoIvato is above listinoIvato. Example: 50 and 40
                     ' with qty 2 give the item at 50 and a discount of (50 - 40) * 2 = 20.
-                    If AppointmentEditor.IsDiscountPrintEnabled() AndAlso (righe.qta > 0 And (righe.listinoNettoIvato - righe.listinoIvato) > 0) Then
+                    If AppointmentEditor.onlyDifference() AndAlso (righe.qta > 0 And (righe.listinoNettoIvato - righe.listinoIvato) > 0) Then
                         '-prodotti e servizi venduti con numero Merenda
                         writer.WriteLine(String.Format(StringDecoder.GetString(1379134317), righe.desCassa, righe.qta.ToString(StringDecoder.GetString(1379123512)), righe.listinoNettoIvato.ToString(StringDecoder.GetString(1379123512)), righe.repartoCassa.idRepartoCassa))
                         '-sconto
@@ -124,7 +124,7 @@ Friend NotInheritable Class SaleTicketWriter
                 Case AppConfiguration.DocumentKind.NORMALE
                     '-versione normale non e' la copia del cliente
                     writer.WriteLine(StringDecoder.GetString(1379134144))
-                Case AppConfiguration.DocumentKind.BUONO_SCONTO, AppConfiguration.DocumentKind.CONVENZIONE
+                Case AppConfiguration.DocumentKind.NotaDiCredito, AppConfiguration.DocumentKind.NotaDiDebito
                     '-la copia in piu' e' il buono sconto
                     writer.WriteLine(StringDecoder.GetString(1379134163))
             End Select
@@ -289,7 +289,7 @@ Public NotInheritable Class ErrorReporter
             Me._errorName = StringDecoder.GetString(1379124617)
         End If
         Dim exc As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly
-        Me._AppTitle = InstanceProvider.GetIgInstance().Info.Title
+        Me._AppTitle = My.Application.Info.Title
         Me._AppVersion = exc.GetName.Version
     End Sub
 
@@ -335,10 +335,6 @@ Public NotInheritable Class ErrorReporter
         End Using
         Return Res
     End Function
-
-    Public Sub SetUserNotes(ByVal notes As String)
-        Me._errorMessage = notes
-    End Sub
 
     Public Sub SendSilently()
         Me.BuildErrorMessage()
@@ -404,7 +400,7 @@ Public NotInheritable Class ErrorReporter
                     ' the matching private key to read it.
                     req.AddParam(StringDecoder.GetString(1379125146), oRsa.EncryptStringENC(RegistrationNum, False))
                     req.AddParam(StringDecoder.GetString(1379125220), oRsa.EncryptStringENC(Me._formattedMessage, False))
-                    req.AddParam(StringDecoder.GetString(1379125235), oRsa.EncryptStringENC(InstanceProvider.GetIgInstance().Info.Title, False))
+                    req.AddParam(StringDecoder.GetString(1379125235), oRsa.EncryptStringENC(My.Application.Info.Title, False))
                     req.AddParam(StringDecoder.GetString(1379125242), oRsa.EncryptStringENC(AppVersionInfo.BuildVersionString(), False))
                     req.AddParam(StringDecoder.GetString(1379125188), oRsa.EncryptStringENC(AppConfiguration.GetServerName(), False))
 

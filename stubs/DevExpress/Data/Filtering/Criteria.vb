@@ -480,8 +480,7 @@ Namespace DevExpress.Data.Filtering
             End If
             If TypeOf a Is DateTime OrElse TypeOf b Is DateTime Then
                 Dim da, db As DateTime
-                If DateTime.TryParse(Str(a), CultureInfo.InvariantCulture, DateTimeStyles.None, da) AndAlso DateTime.TryParse(Str(b), CultureInfo.InvariantCulture, DateTimeStyles.None, db) Then Return da.CompareTo(db)
-                If TypeOf a Is DateTime AndAlso TypeOf b Is DateTime Then Return CDate(a).CompareTo(CDate(b))
+                If ToDate(a, da) AndAlso ToDate(b, db) Then Return da.CompareTo(db)
             End If
             If TypeOf a Is Guid OrElse TypeOf b Is Guid Then
                 Dim ga, gb As Guid
@@ -490,9 +489,19 @@ Namespace DevExpress.Data.Filtering
             If TypeOf a Is Byte() AndAlso TypeOf b Is Byte() Then Return If(DirectCast(a, Byte()).SequenceEqual(DirectCast(b, Byte())), 0, 1)
             If IsNum(a) OrElse IsNum(b) Then
                 Dim x, y As Decimal
-                If Decimal.TryParse(Str(a), NumberStyles.Any, CultureInfo.InvariantCulture, x) AndAlso Decimal.TryParse(Str(b), NumberStyles.Any, CultureInfo.InvariantCulture, y) Then Return x.CompareTo(y)
+                If ToDec(a, x) AndAlso ToDec(b, y) Then Return x.CompareTo(y)
             End If
             Return String.Compare(Str(a), Str(b), StringComparison.OrdinalIgnoreCase)
+        End Function
+
+        Private Function ToDec(ByVal v As Object, ByRef d As Decimal) As Boolean
+            If IsNum(v) Then d = Convert.ToDecimal(v) : Return True
+            Return Decimal.TryParse(Str(v), NumberStyles.Number, CultureInfo.CurrentCulture, d)
+        End Function
+
+        Private Function ToDate(ByVal v As Object, ByRef d As DateTime) As Boolean
+            If TypeOf v Is DateTime Then d = CDate(v) : Return True
+            Return DateTime.TryParse(Str(v), CultureInfo.CurrentCulture, DateTimeStyles.None, d) OrElse DateTime.TryParse(Str(v), CultureInfo.InvariantCulture, DateTimeStyles.None, d)
         End Function
 
         Friend Function IsLike(ByVal s As String, ByVal pattern As String) As Boolean

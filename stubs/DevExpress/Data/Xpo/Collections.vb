@@ -67,7 +67,7 @@ Namespace DevExpress.Xpo.Helpers
     ''' Binding support shared by the XPO lists: IBindingList and ITypedList over a list of rows.
     Public MustInherit Class BindingListBase
         Inherits Component
-        Implements IBindingList, ITypedList
+        Implements IBindingList, ITypedList, ICancelAddNew
         Public Event ListChanged As ListChangedEventHandler Implements IBindingList.ListChanged
 
         Friend MustOverride Function Rows() As IList
@@ -163,6 +163,14 @@ Namespace DevExpress.Xpo.Helpers
         Private Function AddNew() As Object Implements IBindingList.AddNew
             Return NewCore()
         End Function
+        Private Sub CancelNew(ByVal index As Integer) Implements ICancelAddNew.CancelNew
+            If index < 0 OrElse index >= Count Then Return
+            Dim o = TryCast(Rows()(index), PersistentBase)
+            RemoveCore(Rows()(index))
+            If o IsNot Nothing AndAlso o.IsNew Then o.Delete()
+        End Sub
+        Private Sub EndNew(ByVal index As Integer) Implements ICancelAddNew.EndNew
+        End Sub
         Private ReadOnly Property AllowEdit As Boolean Implements IBindingList.AllowEdit
             Get
                 Return Editable
@@ -406,7 +414,7 @@ Namespace DevExpress.Xpo
         End Function
 
         Private Function BackReference() As XPMemberInfo
-            Return ObjectClassInfo.PersistentProperties.FirstOrDefault(Function(m) m.ReferenceType IsNot Nothing AndAlso m.AssociationName = OwnerMember.AssociationName AndAlso m.MemberType.IsInstanceOfType(Owner))
+            Return OwnerMember.BackReference()
         End Function
 
         Private Sub Track(ByVal o As Object)
@@ -454,6 +462,12 @@ Namespace DevExpress.Xpo
             End Get
         End Property
 
+        Public ReadOnly Property [Object](ByVal index As Integer) As Object
+            Get
+                Return Rows()(index)
+            End Get
+        End Property
+
         Friend Overrides Function AddCore(ByVal value As Object) As Integer
             If Owner IsNot Nothing Then
                 Items()
@@ -486,7 +500,7 @@ Namespace DevExpress.Xpo
         Friend Overrides Function Props() As PropertyDescriptorCollection
             Dim t = ObjectType
             If t Is Nothing Then Return New PropertyDescriptorCollection(Nothing)
-            Dim l = TypeDescriptor.GetProperties(t).Cast(Of PropertyDescriptor)().Where(Function(p) p.IsBrowsable).ToList()
+            Dim l = TypeDescriptor.GetProperties(t).Cast(Of PropertyDescriptor)().Where(Function(p) p.IsBrowsable AndAlso Not GetType(XPBaseCollection).IsAssignableFrom(p.PropertyType)).ToList()
             If Not String.IsNullOrEmpty(DisplayableProperties) Then
                 For Each name In DisplayableProperties.Split(";"c).Select(Function(n) n.Trim())
                     If name.Contains(".") AndAlso Not l.Any(Function(p) p.Name = name) Then l.Add(New Helpers.PathDescriptor(name, XpoUtil.PathType(t, name), t))
@@ -687,11 +701,6 @@ Namespace DevExpress.Xpo
                 Add(p)
             Next
         End Sub
-        Default Public Overloads ReadOnly Property Item(ByVal name As String) As ViewProperty
-            Get
-                Return Me.FirstOrDefault(Function(p) String.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase))
-            End Get
-        End Property
     End Class
 
     Public Class ViewRecord
@@ -874,7 +883,6 @@ Namespace DevExpress.Xpo
         Public Property ObjectType As Type
         Public Property FixedFilterCriteria As CriteriaOperator
         Public Property DisplayableProperties As String
-        Public Property DefaultSorting As String
         Public Property AllowNew As Boolean
         Public Property AllowEdit As Boolean
         Public Property AllowRemove As Boolean
@@ -898,7 +906,8 @@ Namespace DevExpress.Xpo
         End Property
 
         Public Sub Reload()
-            _list = Nothing
+            If _list Is Nothing Then Return
+            _list.Session = If(Session, XpoDefault.Session) : _list.ObjectType = ObjectType : _list.Criteria = FixedFilterCriteria
         End Sub
 
         Public ReadOnly Property ContainsListCollection As Boolean Implements IListSource.ContainsListCollection
@@ -908,13 +917,7 @@ Namespace DevExpress.Xpo
         End Property
 
         Public Function GetList() As IList Implements IListSource.GetList
-            If _list Is Nothing Then
-                Dim sorts = If(DefaultSorting, "").Split(";"c, ","c).Where(Function(s) s.Trim() <> "").Select(Function(s)
-                                                                                                          Dim p = s.Trim().Split(" "c)
-                                                                                                          Return New SortProperty(p(0), If(p.Length > 1 AndAlso p(1).StartsWith("desc", StringComparison.OrdinalIgnoreCase), SortingDirection.Descending, SortingDirection.Ascending))
-                                                                                                      End Function).ToArray()
-                _list = New XPCollection(If(Session, XpoDefault.Session), ObjectType, FixedFilterCriteria, sorts) With {.DisplayableProperties = DisplayableProperties}
-            End If
+            If _list Is Nothing Then _list = New XPCollection(If(Session, XpoDefault.Session), ObjectType, FixedFilterCriteria) With {.DisplayableProperties = DisplayableProperties}
             Return _list
         End Function
     End Class

@@ -70,9 +70,9 @@ Namespace DevExpress.Xpo
             End Set
         End Property
 
-        Friend Shared Function DefaultLayer() As IDataLayer
+        Friend Shared Function DefaultLayer(ByVal autoCreate As AutoCreateOption) As IDataLayer
             If DataLayer IsNot Nothing Then Return DataLayer
-            If _default Is Nothing Then _default = GetDataLayer(ConnectionString, AutoCreateOption.DatabaseAndSchema)
+            If _default Is Nothing Then _default = GetDataLayer(ConnectionString, autoCreate)
             Return _default
         End Function
 

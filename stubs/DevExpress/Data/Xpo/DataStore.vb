@@ -177,6 +177,7 @@ Namespace DevExpress.Xpo.DB
             If TypeOf v Is Decimal Then Return CDbl(v)
             If TypeOf v Is [Enum] Then Return Convert.ToInt64(v)
             If TypeOf v Is TimeSpan Then Return DirectCast(v, TimeSpan).TotalSeconds
+            If TypeOf v Is Color Then Return DirectCast(v, Color).ToArgb()
             If TypeOf v Is Char Then Return v.ToString()
             If TypeOf v Is Image Then
                 Using ms As New MemoryStream()
@@ -275,6 +276,7 @@ Namespace DevExpress.Xpo.DB
             End Select
             If t Is GetType(Guid) Then Return "GUID"
             If t Is GetType(TimeSpan) Then Return "DOUBLE"
+            If t Is GetType(Color) Then Return "INT"
             Return "BLOB"
         End Function
 

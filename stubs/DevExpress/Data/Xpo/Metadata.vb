@@ -44,7 +44,7 @@ Namespace DevExpress.Xpo.Metadata
         Friend Shared Function IsSimple(ByVal t As Type) As Boolean
             t = If(Nullable.GetUnderlyingType(t), t)
             Return t.IsPrimitive OrElse t.IsEnum OrElse t Is GetType(String) OrElse t Is GetType(Decimal) OrElse t Is GetType(DateTime) OrElse t Is GetType(Guid) OrElse
-                t Is GetType(TimeSpan) OrElse t Is GetType(Byte()) OrElse GetType(Image).IsAssignableFrom(t)
+                t Is GetType(TimeSpan) OrElse t Is GetType(Byte()) OrElse t Is GetType(Color) OrElse GetType(Image).IsAssignableFrom(t)
         End Function
 
         Public ReadOnly Property ReferenceType As XPClassInfo
@@ -53,6 +53,18 @@ Namespace DevExpress.Xpo.Metadata
                 Return XPClassInfo.Of(MemberType)
             End Get
         End Property
+
+        Private _back As XPMemberInfo, _backDone As Boolean
+
+        ''' For an association collection: the reference member of its element class that points back at the owner.
+        Friend Function BackReference() As XPMemberInfo
+            If Not _backDone AndAlso ElementType IsNot Nothing Then
+                Dim refs = XPClassInfo.Of(ElementType).PersistentProperties.Where(Function(x) x.ReferenceType IsNot Nothing AndAlso x.MemberType.IsAssignableFrom(Owner.ClassType)).ToList()
+                _back = If(refs.FirstOrDefault(Function(x) x.AssociationName IsNot Nothing AndAlso x.AssociationName = AssociationName), If(refs.Count = 1, refs(0), Nothing))
+                _backDone = True
+            End If
+            Return _back
+        End Function
 
         Public Function GetValue(ByVal obj As Object) As Object
             Return If(_prop IsNot Nothing, _prop.GetValue(obj, Nothing), _field.GetValue(obj))
@@ -176,6 +188,7 @@ Namespace DevExpress.Xpo.Metadata
                 If TypeOf value Is Byte() Then Return New Guid(DirectCast(value, Byte()))
                 Return New Guid(value.ToString())
             End If
+            If u Is GetType(Color) Then Return Color.FromArgb(Convert.ToInt32(value))
             If u Is GetType(TimeSpan) Then Return TimeSpan.FromSeconds(Convert.ToDouble(value))
             If u Is GetType(DateTime) AndAlso TypeOf value Is String Then Return DateTime.Parse(CStr(value), Globalization.CultureInfo.InvariantCulture)
             If u Is GetType(Boolean) AndAlso TypeOf value Is String Then Return CStr(value) <> "0" AndAlso Not String.Equals(CStr(value), "false", StringComparison.OrdinalIgnoreCase)

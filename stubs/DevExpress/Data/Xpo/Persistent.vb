@@ -159,17 +159,17 @@ Namespace DevExpress.Xpo
         Private Sub SyncAssociation(ByVal propertyName As String, ByVal oldValue As Object, ByVal newValue As Object)
             If Not (TypeOf oldValue Is PersistentBase OrElse TypeOf newValue Is PersistentBase) Then Return
             Dim m = ClassInfo.FindMember(propertyName)
-            If m Is Nothing OrElse m.AssociationName Is Nothing Then Return
-            If oldValue IsNot Nothing Then DirectCast(oldValue, PersistentBase).AssociationChanged(m.AssociationName, Me, False)
-            If newValue IsNot Nothing Then DirectCast(newValue, PersistentBase).AssociationChanged(m.AssociationName, Me, True)
+            If m Is Nothing OrElse m.ReferenceType Is Nothing Then Return
+            If oldValue IsNot Nothing Then DirectCast(oldValue, PersistentBase).AssociationChanged(m, Me, False)
+            If newValue IsNot Nothing Then DirectCast(newValue, PersistentBase).AssociationChanged(m, Me, True)
         End Sub
 
         ''' Keeps this owner's loaded association collection in step when a child's reference changes.
-        Friend Sub AssociationChanged(ByVal association As String, ByVal child As PersistentBase, ByVal added As Boolean)
+        Friend Sub AssociationChanged(ByVal reference As XPMemberInfo, ByVal child As PersistentBase, ByVal added As Boolean)
             If _collections Is Nothing Then Return
             For Each kv In _collections
                 Dim m = ClassInfo.FindMember(kv.Key)
-                If m IsNot Nothing AndAlso m.AssociationName = association Then kv.Value.AssociationSync(child, added)
+                If m IsNot Nothing AndAlso m.BackReference() Is reference Then kv.Value.AssociationSync(child, added)
             Next
         End Sub
 

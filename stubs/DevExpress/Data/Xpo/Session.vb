@@ -33,7 +33,7 @@ Namespace DevExpress.Xpo
 
         Public Property DataLayer As IDataLayer
             Get
-                If _layer Is Nothing Then _layer = XpoDefault.DefaultLayer()
+                If _layer Is Nothing Then _layer = XpoDefault.DefaultLayer(AutoCreateOption)
                 Return _layer
             End Get
             Set(ByVal value As IDataLayer)
@@ -47,6 +47,7 @@ Namespace DevExpress.Xpo
             End Get
         End Property
 
+        Public Property AutoCreateOption As AutoCreateOption = AutoCreateOption.DatabaseAndSchema
         Public Property TrackPropertiesModifications As Boolean
         Public Property IsObjectModifiedOnNonPersistentPropertyChange As Boolean?
         Public Property IsConnected As Boolean
@@ -370,7 +371,7 @@ Namespace DevExpress.Xpo
                     If m.IsAggregated Then
                         DeleteCore(child)
                     Else
-                        Dim back = child.ClassInfo.PersistentProperties.FirstOrDefault(Function(x) x.AssociationName = m.AssociationName AndAlso x.ReferenceType IsNot Nothing)
+                        Dim back = m.BackReference()
                         If back IsNot Nothing AndAlso back.GetValue(child) Is o Then back.SetValue(child, Nothing) : MarkToSave(child)
                     End If
                 Next
@@ -379,7 +380,7 @@ Namespace DevExpress.Xpo
                 If m.ReferenceType Is Nothing Then Continue For
                 Dim r = TryCast(m.GetValue(o), PersistentBase)
                 If r Is Nothing Then Continue For
-                If m.IsAggregated Then DeleteCore(r) Else If m.AssociationName IsNot Nothing Then r.AssociationChanged(m.AssociationName, o, False)
+                If m.IsAggregated Then DeleteCore(r) Else r.AssociationChanged(m, o, False)
             Next
             Unmark(o)
             If Not o.IsNew Then ToDelete.Add(o)
@@ -514,14 +515,6 @@ Namespace DevExpress.Xpo
         Public Sub DropIdentityMap()
             _map.Clear()
         End Sub
-
-        Public Function IsNewObject(ByVal obj As Object) As Boolean
-            Return DirectCast(obj, PersistentBase).IsNew
-        End Function
-
-        Public Function GetObjectsToSave() As ICollection
-            Return ToSave.ToList()
-        End Function
 
         Public Function BeginNestedUnitOfWork() As NestedUnitOfWork
             Return New NestedUnitOfWork(Me)

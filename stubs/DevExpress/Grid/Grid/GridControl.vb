@@ -147,7 +147,6 @@ Namespace Global.DevExpress.XtraGrid
                 child = master.ReadField(row, node.RelationName)
             End If
             dv.SetDataSource(child, "")
-            dv.MasterView = master
             master.DetailShownFor = If(row Is Nothing, ColumnView.InvalidRowHandle, h)
             detailCaption.Text = master.RelationCaption(h, rel, node.RelationName)
             If row IsNot Nothing Then master.RaiseMasterRowExpanded(h, rel)

@@ -106,7 +106,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
                 Return OptionsFind.FindFilterColumns
             End Get
         End Property
-        Friend Overrides ReadOnly Property OptionsMultiSelect As Boolean
+        Friend Overrides ReadOnly Property MultiSelect As Boolean
             Get
                 Return OptionsSelection.MultiSelect
             End Get
@@ -116,12 +116,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
                 Return OptionsView.ShowFooter
             End Get
         End Property
-        Friend Overrides ReadOnly Property AllowDeleteRowsKey As Boolean
-            Get
-                Return OptionsBehavior.AllowDeleteRows = DefaultBoolean.True AndAlso CanEditView
-            End Get
-        End Property
-        Friend Overrides Function ExtraPreviewField() As String
+        Friend Overrides Function PreviewField() As String
             Return If(OptionsView.ShowPreview AndAlso PreviewFieldName <> "", PreviewFieldName, Nothing)
         End Function
         Friend Overrides Sub ApplyOptions(g As DataGridView)
@@ -142,13 +137,15 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
             If ht.Type = DataGridViewHitTestType.Cell OrElse ht.Type = DataGridViewHitTestType.RowHeader Then
                 hi.RowHandle = RowHandleAt(ht.RowIndex)
                 hi.InRow = hi.RowHandle <> InvalidRowHandle
+                hi.HitTest = If(hi.InRow, GridHitTest.RowIndicator, GridHitTest.None)
                 If ht.Type = DataGridViewHitTestType.Cell Then
                     hi.Column = TryCast(Grid.Columns(ht.ColumnIndex).Tag, GridColumn)
                     hi.InRowCell = hi.InRow AndAlso hi.Column IsNot Nothing
+                    If hi.InRowCell Then hi.HitTest = GridHitTest.RowCell
                 End If
             ElseIf ht.Type = DataGridViewHitTestType.ColumnHeader Then
                 hi.Column = TryCast(Grid.Columns(ht.ColumnIndex).Tag, GridColumn)
-                hi.InColumn = True
+                hi.HitTest = GridHitTest.Column
             End If
             Return hi
         End Function
@@ -162,9 +159,20 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
             End If
             Return New GridViewInfo(rows)
         End Function
-        Public Function CalcHitInfo(x As Integer, y As Integer) As GridHitInfo
-            Return CalcHitInfo(New Point(x, y))
-        End Function
+        ' A list of the columns to show or hide; closing it raises HideCustomizationForm.
+        Public Sub ShowCustomization()
+            Dim f As New Form With {.Text = "Customization", .FormBorderStyle = FormBorderStyle.SizableToolWindow, .Width = 260, .Height = 360, .StartPosition = FormStartPosition.CenterParent}
+            Dim list As New CheckedListBox With {.Dock = DockStyle.Fill, .CheckOnClick = True}
+            Dim cols = Columns.Where(Function(c) c.OptionsColumn.ShowInCustomizationForm).ToList()
+            For Each c In cols
+                list.Items.Add(c.HeaderText, c.Visible)
+            Next
+            AddHandler list.ItemCheck, Sub(s, e) cols(e.Index).Visible = e.NewValue = CheckState.Checked
+            f.Controls.Add(list)
+            AddHandler f.FormClosed, Sub() RaiseEvent HideCustomizationForm(Me, EventArgs.Empty)
+            f.Show(GridControl?.FindForm())
+        End Sub
+        Public Event HideCustomizationForm As EventHandler
 
         ' Master-detail: the detail view of the focused row is shown under the rows (see GridControl).
         Friend DetailShownFor As Integer = InvalidRowHandle
@@ -189,13 +197,20 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
 End Namespace
 
 Namespace Global.DevExpress.XtraGrid.Views.Grid.ViewInfo
+    Public Enum GridHitTest
+        None
+        Row
+        RowCell
+        RowIndicator
+        Column
+    End Enum
     Public Class GridHitInfo
+        Public Property HitTest As GridHitTest
         Public Property HitPoint As Point
         Public Property RowHandle As Integer
         Public Property Column As GridColumn
         Public Property InRow As Boolean
         Public Property InRowCell As Boolean
-        Public Property InColumn As Boolean
     End Class
     ' The rows on screen.
     Public Class GridViewInfo
@@ -246,11 +261,6 @@ Namespace Global.DevExpress.XtraGrid.Views.Card
         Friend Overrides ReadOnly Property CanEditView As Boolean
             Get
                 Return True
-            End Get
-        End Property
-        Friend Overrides ReadOnly Property FindColumns As String
-            Get
-                Return "*"
             End Get
         End Property
     End Class

@@ -3,15 +3,16 @@
 Imports System.Drawing.Printing
 Imports System.Xml.Linq
 Imports DevExpress.Data
+Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
 
 Namespace Global.DevExpress.XtraGrid
     Friend NotInheritable Class GridPrinter
         Public Shared Function CreateDocument(view As ColumnView) As PrintDocument
-            Dim doc As New PrintDocument With {.DocumentName = If(view?.ViewCaption, "Grid")}
+            Dim doc As New PrintDocument With {.DocumentName = If(view?.Name, "Grid")}
             Dim rows = If(view Is Nothing, New List(Of String()), view.TextTable())
-            Dim widths = If(view Is Nothing, New Integer() {}, view.ColumnWidths())
+            Dim widths = If(view Is Nothing, New Integer() {}, view.VisibleColumns.Select(Function(c) c.Width).ToArray())
             Dim index = 1
             AddHandler doc.BeginPrint, Sub() index = 1
             AddHandler doc.PrintPage, Sub(s, e)
@@ -49,18 +50,6 @@ End Namespace
 
 Namespace Global.DevExpress.XtraGrid.Views.Base
     Partial Public MustInherit Class ColumnView
-        Public Sub SaveLayoutToXml(fileName As String)
-            LayoutXml().Save(fileName)
-        End Sub
-        Public Sub RestoreLayoutFromXml(fileName As String)
-            ApplyLayoutXml(XElement.Load(fileName))
-        End Sub
-        Public Sub SaveLayoutToStream(stream As Stream)
-            LayoutXml().Save(stream)
-        End Sub
-        Public Sub RestoreLayoutFromStream(stream As Stream)
-            ApplyLayoutXml(XElement.Load(stream))
-        End Sub
         ' A path under HKEY_CURRENT_USER (or starting with a hive name); the layout is its "Layout" value.
         Public Sub SaveLayoutToRegistry(path As String)
             Using k = OpenKey(path, True)
@@ -83,28 +72,29 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         End Function
         Private Function LayoutXml() As XElement
             Return New XElement("View", New XAttribute("Name", If(Name, "")),
-                                New XElement("Filter", ActiveFilterString),
+                                New XElement("Filter", If(ReferenceEquals(ActiveFilterCriteria, Nothing), "", ActiveFilterCriteria.ToString())),
                                 Columns.Select(Function(c) New XElement("Column", New XAttribute("Name", If(c.Name, "")), New XAttribute("FieldName", c.FieldName),
                                     New XAttribute("Visible", c.Visible), New XAttribute("VisibleIndex", c.VisibleIndex), New XAttribute("Width", c.Width),
-                                    New XAttribute("SortOrder", c.SortOrder.ToString()), New XAttribute("SortIndex", c.SortIndex), New XAttribute("GroupIndex", c.GroupIndex))))
+                                    New XAttribute("SortOrder", SortInfo.OrderOf(c).ToString()), New XAttribute("SortIndex", SortInfo.ToList().FindIndex(Function(si) si.Column Is c)), New XAttribute("GroupIndex", c.GroupIndex))))
         End Function
         Private Sub ApplyLayoutXml(x As XElement)
             BeginUpdate()
             Try
                 Dim sorts As New List(Of KeyValuePair(Of Integer, GridColumnSortInfo))
                 For Each e In x.Elements("Column")
-                    Dim c = If(Columns.ColumnByName(CStr(e.Attribute("Name"))), Columns.ColumnByFieldName(CStr(e.Attribute("FieldName"))))
+                    Dim c = If(Columns.FirstOrDefault(Function(cc) cc.Name <> "" AndAlso cc.Name = CStr(e.Attribute("Name"))), Columns(CStr(e.Attribute("FieldName"))))
                     If c Is Nothing Then Continue For
                     c.Width = CInt(e.Attribute("Width"))
                     c.Visible = CBool(e.Attribute("Visible"))
-                    c.SetRawVisibleIndex(If(c.Visible, CInt(e.Attribute("VisibleIndex")), -1))
+                    c.RawIndex = If(c.Visible, CInt(e.Attribute("VisibleIndex")), -1)
                     c.GroupIndex = CInt(e.Attribute("GroupIndex"))
                     Dim so = CType([Enum].Parse(GetType(ColumnSortOrder), CStr(e.Attribute("SortOrder"))), ColumnSortOrder)
                     If so <> ColumnSortOrder.None Then sorts.Add(New KeyValuePair(Of Integer, GridColumnSortInfo)(CInt(e.Attribute("SortIndex")), New GridColumnSortInfo(c, so)))
                 Next
-                SortInfo.ClearAndAddRange(sorts.OrderBy(Function(s) s.Key).Select(Function(s) s.Value).ToArray())
+                SortInfo.Clear()
+                SortInfo.AddRange(sorts.OrderBy(Function(s) s.Key).Select(Function(s) s.Value).ToArray())
                 Dim f = CStr(x.Element("Filter"))
-                If Not String.IsNullOrEmpty(f) Then ActiveFilterString = f
+                If Not String.IsNullOrEmpty(f) Then ActiveFilterCriteria = CriteriaOperator.Parse(f)
             Finally
                 EndUpdate()
             End Try

@@ -118,6 +118,9 @@ Namespace Global.DevExpress.XtraReports.UserDesigner
         Public Sub RemoveCommandHandler(handler As ICommandHandler)
             handlers.Remove(handler)
         End Sub
+        Friend Function HasHandler(command As ReportCommand) As Boolean
+            Return handlers.Any(Function(h) h.CanHandleCommand(command, True))
+        End Function
         Public Sub SetCommandVisibility(command As ReportCommand, visibility As CommandVisibility)
             vis(command) = visibility
             btnSave.Visible = GetCommandVisibility(ReportCommand.SaveFile) <> CommandVisibility.None
@@ -192,12 +195,7 @@ Namespace Global.DevExpress.XtraReports.UserDesigner
         ' On closing with unsaved changes, the Closing command goes to the handlers; with none, the user is asked.
         Friend Sub OnClosing(e As FormClosingEventArgs)
             If _panel Is Nothing OrElse _panel.Report Is Nothing OrElse _panel.ReportState <> ReportState.Changed Then Return
-            Dim handled = False
-            For Each h In handlers
-                Dim useNext = True
-                If h.CanHandleCommand(ReportCommand.Closing, useNext) Then handled = True
-            Next
-            If Not handled Then
+            If Not _panel.HasHandler(ReportCommand.Closing) Then
                 Select Case MessageBox.Show(Form, "Save the changes to the report?", Form.Text, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                     Case DialogResult.Cancel : e.Cancel = True : Return
                     Case DialogResult.No : Return

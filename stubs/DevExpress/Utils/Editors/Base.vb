@@ -151,6 +151,10 @@ Namespace Global.DevExpress.XtraEditors
             If fInner IsNot Nothing Then Return fInner.Focus()
             Return MyBase.Focus()
         End Function
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If fInner IsNot Nothing AndAlso fInner.CanFocus AndAlso Not fInner.Focused Then fInner.Focus()
+        End Sub
         Protected Overrides Sub [Select](directed As Boolean, forward As Boolean)
             If fInner IsNot Nothing Then fInner.Select() Else MyBase.Select(directed, forward)
         End Sub
@@ -223,13 +227,7 @@ Namespace Global.DevExpress.XtraEditors
             If Not e.Cancel Then OnValidated(EventArgs.Empty)
             Return Not e.Cancel
         End Function
-        Public Sub Reset()
-            EditValue = Nothing
-        End Sub
         Public Overridable Sub SelectAll()
-        End Sub
-        Public Sub SendKey(e As KeyEventArgs)
-            OnKeyDown(e)
         End Sub
 
         Public Custom Event EditValueChanged As EventHandler

@@ -1,4 +1,4 @@
-' Stand-in for DevExpress.XtraEditors miscellaneous controls (tile elements, progress bars, SearchControl, TokenEdit, FilterControl, font edit item).
+' Stand-in for DevExpress.XtraEditors miscellaneous controls (tile elements, progress bars, SearchControl, TokenEdit, FilterControl, font edit item) and DevExpress.Utils.Drawing.GraphicsCache.
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Drawing
 Imports DevExpress.XtraEditors.Controls
@@ -226,7 +226,7 @@ Namespace Global.DevExpress.XtraEditors
     ' Tokens listed in a ListBox; EditValue is the tokens' values joined by the first separator.
     Public Class TokenEdit
         Inherits BaseEdit
-        Private ReadOnly list As New ListBox With {.IntegralHeight = False, .MultiColumn = True}
+        Private ReadOnly list As New ListBox With {.IntegralHeight = False}
         Private ReadOnly selected As New List(Of TokenEditToken)
         Public Sub New()
             SetInner(list)
@@ -320,9 +320,6 @@ Namespace Global.DevExpress.XtraEditors.Repository
     End Class
     Public Class RepositoryItemSearchControl
         Inherits RepositoryItemButtonEdit
-        Public Sub New()
-            Buttons.Clear()
-        End Sub
         Public Property Client As Object
         Public Property FindDelay As Integer = 1000
         Public Property ShowClearButton As Boolean = True

@@ -149,7 +149,7 @@ Namespace Global.DevExpress.XtraEditors
             n.Increment = If(p.ReadOnly, 0D, p.Increment)
             n.Minimum = If(p.MinValue = 0 AndAlso p.MaxValue = 0, Decimal.MinValue, p.MinValue)
             n.Maximum = If(p.MinValue = 0 AndAlso p.MaxValue = 0, Decimal.MaxValue, Math.Max(p.MinValue, p.MaxValue))
-            n.DecimalPlaces = If(p.IsFloatValue, DecimalsOf(p), 0)
+            n.DecimalPlaces = If(p.IsFloatValue, Math.Max(0, DecimalsOf(p)), 0)
             n.TextAlign = If(p.Appearance.TextOptions.HAlignment = HorzAlignment.Near, HorizontalAlignment.Left, HorizontalAlignment.Right)
         End Sub
         Private Shared Function DecimalsOf(p As RepositoryItemSpinEdit) As Integer
@@ -157,17 +157,24 @@ Namespace Global.DevExpress.XtraEditors
             Dim m = System.Text.RegularExpressions.Regex.Match(If(f, ""), "^[nNfFcCpP](\d+)$")
             If m.Success Then Return CInt(m.Groups(1).Value)
             If f IsNot Nothing AndAlso f.Contains(".") Then Return f.Length - f.LastIndexOf("."c) - 1
-            Return 2
+            Return -1
         End Function
         Protected Overrides Sub ShowValue(value As Object)
             Dim n = Nud
             If value Is Nothing OrElse TypeOf value Is DBNull Then n.Text = "" : Return
             Dim d = Convert.ToDecimal(value)
+            If Properties.IsFloatValue AndAlso DecimalsOf(Properties) < 0 Then n.DecimalPlaces = Math.Max(n.DecimalPlaces, Math.Min(4, (Decimal.GetBits(d)(3) >> 16) And &HFF))
             n.Value = Math.Min(n.Maximum, Math.Max(n.Minimum, d))
         End Sub
         Protected Overrides Sub OnInnerTextChanged()
+            If Not Nud.ContainsFocus OrElse Properties.ReadOnly Then Return
+            Dim e As New ConvertEditValueEventArgs(Nud.Text)
             Dim d As Decimal
-            If Nud.Focused AndAlso Decimal.TryParse(Nud.Text, d) Then SetValueFromUser(ToValueType(d))
+            If Properties.RaiseParseEditValue(Me, e) Then
+                SetValueFromUser(e.Value)
+            ElseIf Decimal.TryParse(Nud.Text, d) Then
+                SetValueFromUser(ToValueType(d))
+            End If
         End Sub
         Public Property Value As Decimal
             Get
@@ -555,8 +562,6 @@ Namespace Global.DevExpress.XtraEditors.Repository
         Inherits RepositoryItemDateEdit
         Public Sub New()
             DisplayFormat.FormatString = "t" : EditFormat.FormatString = "t"
-            Buttons.Clear()
-            Buttons.Add(New EditorButton)
         End Sub
         Public Property TimeEditStyle As TimeEditStyle
         Public Property TouchUIMinuteIncrement As Integer = 1

@@ -282,6 +282,9 @@ Namespace Global.DevExpress.XtraEditors
         End Property
     End Class
 
+End Namespace
+
+Namespace Global.DevExpress.XtraEditors.Controls
     Public Class CloseUpEventArgs
         Inherits EventArgs
         Public Sub New(value As Object)
@@ -389,10 +392,6 @@ End Namespace
 Namespace Global.DevExpress.XtraEditors.Repository
     Public Class RepositoryItemPopupBase
         Inherits RepositoryItemButtonEdit
-        Public Sub New()
-            Buttons.Clear()
-            Buttons.Add(New EditorButton(ButtonPredefines.Combo))
-        End Sub
         Public Property PopupFormSize As Size
         Public Property PopupFormMinSize As Size
         Public Property PopupSizeable As Boolean = True

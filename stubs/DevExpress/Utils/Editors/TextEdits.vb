@@ -246,6 +246,9 @@ Namespace Global.DevExpress.XtraEditors
             End If
         End Sub
     End Class
+End Namespace
+
+Namespace Global.DevExpress.XtraEditors.Controls
     Public Class OpenLinkEventArgs
         Inherits EventArgs
         Public Sub New(value As Object)
@@ -342,7 +345,6 @@ Namespace Global.DevExpress.XtraEditors.Repository
         Inherits RepositoryItemTextEdit
         Public Sub New()
             AddHandler Buttons.CollectionChanged, Sub() OnPropertiesChanged()
-            Buttons.Add(New EditorButton)
         End Sub
         Public ReadOnly Property Buttons As New EditorButtonCollection
         Public Property ButtonsStyle As BorderStyles

@@ -170,17 +170,6 @@ Namespace Global.DevExpress.Utils
         Inherits AppearanceObject
     End Class
 
-    Public Class AppearanceDefault
-        Public Property ForeColor As Color
-        Public Property BackColor As Color
-        Public Property Font As Font
-        Public Sub New()
-        End Sub
-        Public Sub New(foreColor As Color, backColor As Color)
-            Me.ForeColor = foreColor : Me.BackColor = backColor
-        End Sub
-    End Class
-
     Public Class StateAppearances
         Public ReadOnly Property Normal As New AppearanceObject
         Public ReadOnly Property Hovered As New AppearanceObject

@@ -1,0 +1,23 @@
+' Strongly typed access to ResEnglish.resx (texts of the import wizard).
+Friend NotInheritable Class ResEnglish
+    Private Shared ReadOnly rm As New Global.System.Resources.ResourceManager("synoTro.ResEnglish", GetType(ResEnglish).Assembly)
+    Friend Shared ReadOnly Property WizardControlCancelText As String = rm.GetString(NameOf(WizardControlCancelText))
+    Friend Shared ReadOnly Property WizardControlFinishText As String = rm.GetString(NameOf(WizardControlFinishText))
+    Friend Shared ReadOnly Property WizardControlNextText As String = rm.GetString(NameOf(WizardControlNextText))
+    Friend Shared ReadOnly Property WizardControlPreviousText As String = rm.GetString(NameOf(WizardControlPreviousText))
+    Friend Shared ReadOnly Property GuidaToSelezionaFileDaImportare As String = rm.GetString(NameOf(GuidaToSelezionaFileDaImportare))
+    Friend Shared ReadOnly Property GuidaImportFile As String = rm.GetString(NameOf(GuidaImportFile))
+    Friend Shared ReadOnly Property GuidaToSelezioneFileDaImportare As String = rm.GetString(NameOf(GuidaToSelezioneFileDaImportare))
+    Friend Shared ReadOnly Property GuidaTo As String = rm.GetString(NameOf(GuidaTo))
+    Friend Shared ReadOnly Property GuidaToCambiaNome As String = rm.GetString(NameOf(GuidaToCambiaNome))
+    Friend Shared ReadOnly Property DataBaseSQLite As String = rm.GetString(NameOf(DataBaseSQLite))
+    Friend Shared ReadOnly Property CampoImportWizardName As String = rm.GetString(NameOf(CampoImportWizardName))
+    Friend Shared ReadOnly Property CampoImportWizardText As String = rm.GetString(NameOf(CampoImportWizardText))
+    Friend Shared ReadOnly Property CampoGuidaToUsaFiltro As String = rm.GetString(NameOf(CampoGuidaToUsaFiltro))
+    Friend Shared ReadOnly Property TestoGuidaFileNonTrovato As String = rm.GetString(NameOf(TestoGuidaFileNonTrovato))
+    Friend Shared ReadOnly Property AttenzioneApostrofo As String = rm.GetString(NameOf(AttenzioneApostrofo))
+    Friend Shared ReadOnly Property DatabaseParamSchedaSQLLite As String = rm.GetString(NameOf(DatabaseParamSchedaSQLLite))
+    Friend Shared ReadOnly Property NonEsisteFileSelezionato As String = rm.GetString(NameOf(NonEsisteFileSelezionato))
+    Friend Shared ReadOnly Property NessunaCategoriaSelezionata As String = rm.GetString(NameOf(NessunaCategoriaSelezionata))
+    Friend Shared ReadOnly Property Importazione As String = rm.GetString(NameOf(Importazione))
+End Class
