@@ -22,21 +22,22 @@ Public NotInheritable Class ActivationClient
         Try
             bytes = Encoding.UTF8.GetBytes(postData.ToString())
         Catch ex As Exception
-            result.SetSource(RecordData.SourceRecord.Fail)
+            result.SetSource(RecordData.SourceRecord.Stop_Sign)
             result.SetLabel(ex.Message)
             Return result
         End Try
 
         request.ContentType = "application/x-www-form-urlencoded"
         request.ContentLength = bytes.Length
-        Dim stream As Stream = request.GetRequestStream()
-        stream.Write(bytes, 0, bytes.Length)
-        stream.Close()
+        Dim stream As Stream
         Dim response As WebResponse = Nothing
         Try
+            stream = request.GetRequestStream()
+            stream.Write(bytes, 0, bytes.Length)
+            stream.Close()
             response = request.GetResponse()
         Catch ex As WebException
-            result.SetSource(RecordData.SourceRecord.Fail)
+            result.SetSource(RecordData.SourceRecord.Stop_Sign)
             result.SetLabel(ex.Message)
             Return result
         End Try
@@ -50,13 +51,13 @@ Public NotInheritable Class ActivationClient
         If body.Length > 0 Then
             Dim pairs As String() = body.Split(New Char() {"&"c})
             For Each entry As String In pairs
-                Dim parts As String() = entry.Split(New Char() {"="c})
-                values.Add(parts(0), parts(1))
+                Dim parts As String() = entry.Split(New Char() {"="c}, 2)
+                values(parts(0)) = If(parts.Length > 1, parts(1), String.Empty)
             Next
 
             If values.ContainsKey("Valid") Then
                 If values("Valid").ToUpper() = "YES" Then
-                    result.SetSource(RecordData.SourceRecord.OK)
+                    result.SetSource(RecordData.SourceRecord.Information)
                     Try
                         result.SetAmount(Decimal.Parse(values("MaxNbrePresence"), System.Globalization.CultureInfo.InvariantCulture))
                         result.SetTotal(CInt(values("MaxNbrePostes")))
@@ -65,11 +66,11 @@ Public NotInheritable Class ActivationClient
                         result.SetLabel(ex.Message)
                     End Try
                 Else
-                    result.SetSource(RecordData.SourceRecord.Fail)
+                    result.SetSource(RecordData.SourceRecord.Stop_Sign)
                 End If
             End If
         Else
-            result.SetSource(RecordData.SourceRecord.Fail)
+            result.SetSource(RecordData.SourceRecord.Stop_Sign)
             result.SetLabel(StringDecoder.GetString(1379112736))
         End If
 

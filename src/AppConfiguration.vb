@@ -3,16 +3,11 @@
 ''' </summary>
 Public NotInheritable Class AppConfiguration
 
-    ' One kind of sale document; the printers name the same values their own way (the aliases).
+    ' The kind of sale document the till prints (AppointmentEditor.DocumentTemplateValue).
     Public Enum DocumentKind
-        NORMALE
         Fattura
         NotaDiCredito
         NotaDiDebito
-        Contanti = NORMALE : CartaDiCredito = NotaDiCredito : FirmaElettronica = NotaDiDebito
-        doppio = NORMALE : singolo = NotaDiCredito : terzo = NotaDiDebito
-        Chiuso = NORMALE : NonRiscosso = NotaDiCredito : Anomalo = NotaDiDebito
-        SCONTRINO_FISCALE = NORMALE : SCONTRINO_FISCALE_NONFISCALE = NotaDiCredito : SCONTRINO_FISCALE_NONFISCALE_POS = NotaDiDebito
     End Enum
 
     Friend Shared Function IsTestMode() As Boolean

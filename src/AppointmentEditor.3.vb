@@ -8,39 +8,6 @@ Partial Public NotInheritable Class AppointmentEditor
     Inherits DevExpress.XtraEditors.XtraUserControl
     Implements IRunnable
 
-    Friend WithEvents emptySpaceItem As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents barManager As DevExpress.XtraBars.BarManager
-    Friend WithEvents bar As DevExpress.XtraBars.Bar
-    Friend WithEvents barStaticItemOne As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents barStaticItemTwo As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents barStaticItemThree As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents topDock As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents bottomDock As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents leftDock As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents rightDock As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents receiptSpeakerCheck As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents receiptSpeakerLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents lastVisitLabel As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents lastVisitLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents layoutGroupTwo As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents layoutGroupFour As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents layoutGroupFive As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents staffCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents staffLookUp As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents staffLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents suspendedLabel As System.Windows.Forms.Label
-    Friend WithEvents suspendedLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents deleteRowButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents deleteRowLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents fidelityButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents fidelityDownloadLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents barStaticItemFour As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents fidelityPointsLabel As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents fidelityLayout As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents discountColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents netPriceColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents clientIdEdit As DevExpress.XtraEditors.ButtonEdit
-    Private WithEvents tempDocCollection2 As DevExpress.Xpo.XPCollection(Of synoTro.tmp.tmpDoc)
 
     ''' <summary>
     ''' Restricted mode only: six or more matching documents for today disable printing, saving and
@@ -75,14 +42,14 @@ Partial Public NotInheritable Class AppointmentEditor
         ' typed is only validated again.
         If Startup.GetCurrentAppointment() IsNot Nothing Then
             ClearDocument()
-            clientIdEdit.Text = Startup.GetCurrentAppointment().cliente.idCliente.ToString()
+            GetClientIdEdit().Text = Startup.GetCurrentAppointment().cliente.idCliente.ToString()
             ' This is called directly with a new CancelEventArgs, so a cancellation set by the
             ' validator has no effect here.
-            ValidateClientId(clientIdEdit, New CancelEventArgs())
+            idCliente_Validated(GetClientIdEdit(), New CancelEventArgs())
             AddArticlesFromAppointment()
-            staffLookUp.EditValue = Startup.GetCurrentAppointment().resource.gid
+            GetStaffLookup().EditValue = Startup.GetCurrentAppointment().resource.gid
         Else
-            ValidateClientId(clientIdEdit, New CancelEventArgs())
+            idCliente_Validated(GetClientIdEdit(), New CancelEventArgs())
         End If
         CheckDailyLimit()
         RefreshStatus()
@@ -119,10 +86,49 @@ Partial Public NotInheritable Class AppointmentEditor
         Startup.GetMainMenu().refreshData()
     End Sub
 
+    ' Every article code and barcode, each pointing at its article, for ValidateArticleCode.
+    Private Sub LoadArticleCodes()
+        For Each article As articolo In New XPCollection(Of articolo)(GetMainSession())
+            _clientTestList.Add(New testClass(GetMainSession(), article.gid, article.idArticolo))
+        Next
+        For Each code As CodiciABarre In New XPCollection(Of CodiciABarre)(GetMainSession())
+            If code.idArticolo IsNot Nothing Then _clientTestList.Add(New testClass(GetMainSession(), code.idArticolo.gid, code.codiceABarre))
+        Next
+    End Sub
+
+    ' The sale starts on the initial customer, which also loads the customer panel and services.
+    Private Sub InitializeLookups()
+        GetStaffCollection().Reload()
+        GetLookupCollection().Reload()
+        RipristinaClienteIniziale()
+    End Sub
+
+    Private Sub RefreshStatus()
+        GetStatusItemOne().Caption = Today.ToLongDateString()
+        GetStatusItemTwo().Caption = _exportMode.ToString()
+        GetStatusItemThree().Caption = String.Format("Righe: {0}", GetTempDocCollection().Count)
+        GetStatusItemFour().Caption = If(RequireCodeCheck, "Versione di prova", String.Empty)
+    End Sub
+
+    ' Drops the article filters the last sale left on the promotions and reloads today's.
+    Private Sub UpdatePromotionState()
+        If ActivePromotions Is Nothing Then Return
+        ActivePromotions.Filter = Nothing
+        ActivePromotions.Reload()
+        PromotionCatalog.Filter = Nothing
+        PromotionCatalog.Reload()
+    End Sub
+
+    ' The customer's services are read again and the sessions picked for the last sale forgotten.
+    Private Sub ReloadSubscriptions()
+        _selectedIds.Clear()
+        If ClientServices IsNot Nothing Then ClientServices.Reload()
+    End Sub
+
     Private Sub LoadCustomerAutoComplete()
-        clientIdEdit.MaskBox.AutoCompleteCustomSource.Clear()
-        clientIdEdit.MaskBox.AutoCompleteSource = AutoCompleteSource.CustomSource
-        clientIdEdit.MaskBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        GetClientIdEdit().MaskBox.AutoCompleteCustomSource.Clear()
+        GetClientIdEdit().MaskBox.AutoCompleteSource = AutoCompleteSource.CustomSource
+        GetClientIdEdit().MaskBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
         Using clients As New XPCollection(Of cliente)(GetMainSession())
             If RequireCodeCheck Then
                 ' In restricted mode the query itself returns at most five clients.
@@ -141,18 +147,18 @@ Partial Public NotInheritable Class AppointmentEditor
                     Exit For
                 End If
             Next
-            clientIdEdit.MaskBox.AutoCompleteCustomSource.AddRange(clientKeys.Select(AddressOf ClientKeyToString).ToArray())
+            GetClientIdEdit().MaskBox.AutoCompleteCustomSource.AddRange(clientKeys.Select(AddressOf ClientKeyToString).ToArray())
             ' Only clients with a card number get a card entry. This sequence is enumerated twice,
             ' once by the loop and once by AddRange.
             Dim cardClients As IEnumerable(Of cliente) = clients.AsEnumerable().Where(AddressOf HasCardNumber).Select(AddressOf SelectClient)
             For Each client As cliente In cardClients
                 CustomerCodes.Add(New testClass(GetMainSession(), client.gid, client.tessera))
             Next
-            clientIdEdit.MaskBox.AutoCompleteCustomSource.AddRange(cardClients.Select(AddressOf GetCardNumber).ToArray())
+            GetClientIdEdit().MaskBox.AutoCompleteCustomSource.AddRange(cardClients.Select(AddressOf GetCardNumber).ToArray())
         End Using
     End Sub
 
-    Private Sub ValidateArticleCode(sender As Object, e As CancelEventArgs)
+    Private Sub ValidateArticleCode(sender As Object, e As CancelEventArgs) Handles _barCodeEdit.Validating
         ' An empty code is accepted without cancelling, so the user can leave the field blank.
         If GetTitleEdit().Text = String.Empty Then
             Return

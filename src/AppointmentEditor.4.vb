@@ -164,7 +164,7 @@ Partial Public NotInheritable Class AppointmentEditor
 
                 lastRigoPromo.Save()
                 DocumentGroups(itmAcq).SetCurrentDocument(lastRigoPromo)
-                GetMainCollection().Reload()
+                GetTempDocCollection().Reload()
             Else
                 Dim curRigo As tmpDoc = GetReadSession().GetObjectByKey(Of tmpDoc)(DocumentGroups(itmAcq).GetCurrentDocument().Oid)
                 If curRigo IsNot Nothing Then
@@ -175,7 +175,7 @@ Partial Public NotInheritable Class AppointmentEditor
                     curRigo.totRigoIvato = curRigo.listinoIvato * curRigo.qta
                     curRigo.Save()
                 End If
-                GetMainCollection().Reload()
+                GetTempDocCollection().Reload()
             End If
         Else
             ' The quantity fell below one full group, so the existing discount row is removed and
@@ -184,7 +184,7 @@ Partial Public NotInheritable Class AppointmentEditor
                 Dim curRigo As tmpDoc = GetReadSession().GetObjectByKey(Of tmpDoc)(DocumentGroups(itmAcq).GetCurrentDocument().Oid)
                 curRigo.Delete()
                 DocumentGroups(itmAcq).SetCurrentDocument(Nothing)
-                GetMainCollection().Reload()
+                GetTempDocCollection().Reload()
             End If
         End If
     End Sub
@@ -370,11 +370,8 @@ Partial Public NotInheritable Class AppointmentEditor
                 art.staff = staffScelto.nomeVisualizzato
             End If
         Else
-            art.gidStaff = CType(GetStaffLookup().EditValue, Guid)
-            Dim staffLookup As LookUpEdit = GetStaffLookup()
-            Dim staffScelto As staff = AppUtilities.GetLookUpValue(Of staff)(staffLookup)
-            SetStaffLookup(staffLookup)
-            art.staff = staffScelto.nomeVisualizzato
+            art.gidStaff = operatore.gid
+            art.staff = operatore.nomeVisualizzato
         End If
         art.Save()
         ' For a subscription, each included article already present in the sale gets an extra row

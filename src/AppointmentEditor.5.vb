@@ -122,7 +122,7 @@ Partial Public NotInheritable Class AppointmentEditor
         Return GetItemGridView().GetFocusedRow()
     End Function
 
-    Private Sub OnPreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs)
+    Private Sub OnPreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles _gridControl.PreviewKeyDown
         If e.KeyCode = Keys.Delete Then
             DeleteFocusedRow()
         End If
@@ -141,54 +141,51 @@ Partial Public NotInheritable Class AppointmentEditor
                 Return
             End If
 
-            If XtraMessageBox.Show(StringDecoder.GetString(1379121418), StringDecoder.GetString(1379121519), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-
-                ' Rows with this article code cannot be deleted here.
-                If row.idArticolo = StringDecoder.GetString(1379127699) Then
-                    XtraMessageBox.Show(StringDecoder.GetString(1379121281), StringDecoder.GetString(1379121349), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Return
-                End If
-
-                Dim index As Integer = 0
-                ' Walking backwards keeps RemoveAt from shifting entries not yet checked. Every
-                ' entry tied to the deleted row by Oid is removed.
-                For index = PointRedemptions.Count - 1 To 0 Step -1
-                    If PointRedemptions(index).GetDocument().Oid = row.Oid Then
-                        PointRedemptions.RemoveAt(index)
-                    End If
-                Next
-                For index = PointAccruals.Count - 1 To 0 Step -1
-                    If PointAccruals(index).GetDocument().Oid = row.Oid Then
-                        PointAccruals.RemoveAt(index)
-                    End If
-                Next
-
-                GetTempDocCollection().Remove(GetItemGridView().GetFocusedRow())
-
-                ' The promotion of the group that held the row is recalculated, so the remaining
-                ' rows get updated prices.
-                For Each k As articolo In DocumentGroups.Keys
-                    If k.idArticolo = row.idArticolo Then
-                        DocumentGroups.Item(k).GetDocuments().Remove(row)
-                        ApplyPromotion(k, Nothing)
-                    End If
-                Next
-                RefreshTotals()
-                GetTitleEdit().Focus()
+            ' Rows with this article code cannot be deleted here.
+            If row.idArticolo = StringDecoder.GetString(1379127699) Then
+                XtraMessageBox.Show(StringDecoder.GetString(1379121281), StringDecoder.GetString(1379121349), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return
             End If
+
+            Dim index As Integer = 0
+            ' Walking backwards keeps RemoveAt from shifting entries not yet checked. Every
+            ' entry tied to the deleted row by Oid is removed.
+            For index = PointRedemptions.Count - 1 To 0 Step -1
+                If PointRedemptions(index).GetDocument().Oid = row.Oid Then
+                    PointRedemptions.RemoveAt(index)
+                End If
+            Next
+            For index = PointAccruals.Count - 1 To 0 Step -1
+                If PointAccruals(index).GetDocument().Oid = row.Oid Then
+                    PointAccruals.RemoveAt(index)
+                End If
+            Next
+
+            GetTempDocCollection().Remove(GetItemGridView().GetFocusedRow())
+
+            ' The promotion of the group that held the row is recalculated, so the remaining
+            ' rows get updated prices.
+            For Each k As articolo In DocumentGroups.Keys
+                If k.idArticolo = row.idArticolo Then
+                    DocumentGroups.Item(k).GetDocuments().Remove(row)
+                    ApplyPromotion(k, Nothing)
+                End If
+            Next
+            RefreshTotals()
+            GetTitleEdit().Focus()
 
         End If
     End Sub
 
-    Private Sub OnSelectionChanged(sender As Object, e As EventArgs)
+    Private Sub OnSelectionChanged(sender As Object, e As EventArgs) Handles _gridView.SelectionChanged
         RefreshTotals()
     End Sub
 
-    Private Sub OnListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs)
+    Private Sub OnListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles _tempDocCollection2.ListChanged
         RefreshTotals()
     End Sub
 
-    Private Sub OnValidatingEditor(sender As Object, e As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs)
+    Private Sub OnValidatingEditor(sender As Object, e As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs) Handles _gridView.ValidatingEditor
         Dim columnName As String = GetItemGridView().FocusedColumn.Name
         ' Answering No marks the value invalid. OnInvalidValue then suppresses the error for this
         ' column and closes the editor, so the edit is dropped without a message.
@@ -198,7 +195,7 @@ Partial Public NotInheritable Class AppointmentEditor
         End If
     End Sub
 
-    Private Sub OnInvalidValue(sender As Object, e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs)
+    Private Sub OnInvalidValue(sender As Object, e As DevExpress.XtraEditors.Controls.InvalidValueExceptionEventArgs) Handles _gridView.InvalidValueException
         Dim columnName As String = GetItemGridView().FocusedColumn.Name
         If columnName = StringDecoder.GetString(1379108890) Then
             e.ExceptionMode = DevExpress.XtraEditors.Controls.ExceptionMode.Ignore
@@ -207,7 +204,7 @@ Partial Public NotInheritable Class AppointmentEditor
         End If
     End Sub
 
-    Private Sub OnCellValueChanged(sender As Object, e As CellValueChangedEventArgs)
+    Private Sub OnCellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles _gridView.CellValueChanged
         RecalculateFocusedRow(True)
     End Sub
 
@@ -242,7 +239,7 @@ Partial Public NotInheritable Class AppointmentEditor
             row = GetFocusedRow2()
 
             ' An unknown VAT code leaves the rate and gross price unchanged and shows an error.
-            Dim vat As codiceIVA = GetLookupCollection().Lookup(row.idIva)
+            Dim vat As codiceIVA = GetMainSession().GetObjectByKey(Of codiceIVA)(row.idIva)
 
             If Not vat Is Nothing Then
                 row.percIva = vat.percentuale
@@ -340,7 +337,7 @@ Partial Public NotInheritable Class AppointmentEditor
     End Sub
 
 
-    Private Sub ConfirmClearDocument(sender As Object, e As EventArgs)
+    Private Sub ConfirmClearDocument(sender As Object, e As EventArgs) Handles _cancelButton.Click
         If XtraMessageBox.Show(StringDecoder.GetString(1379122102), StringDecoder.GetString(1379122075), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             ClearDocument()
         End If
@@ -384,7 +381,7 @@ Partial Public NotInheritable Class AppointmentEditor
         ' when the code check is required.
         If RequireCodeCheck = True AndAlso DocumentNumber > 5 Then
             GetPrintButton().Enabled = False
-            GetConfirmButton().Enabled = False
+            GetSaveButton().Enabled = False
             GetExportButton().Enabled = False
             XtraMessageBox.Show(StringDecoder.GetString(1379121974), StringDecoder.GetString(1379121991), MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
@@ -392,7 +389,7 @@ Partial Public NotInheritable Class AppointmentEditor
         Return DocumentNumber
     End Function
 
-    Private Sub OnPaymentTypeThree(sender As Object, e As EventArgs)
+    Private Sub OnPaymentTypeThree(sender As Object, e As EventArgs) Handles _posButton.Click
         DocumentTemplateValue = AppConfiguration.DocumentKind.NotaDiCredito
         SaveSale()
     End Sub
@@ -400,17 +397,17 @@ Partial Public NotInheritable Class AppointmentEditor
     ''' <summary>
     ''' SaveSale reads DocumentTemplateValue, so the kind must be set first.
     ''' </summary>
-    Private Sub OnPaymentTypeOne(sender As Object, e As EventArgs)
+    Private Sub OnPaymentTypeOne(sender As Object, e As EventArgs) Handles _f9Button.Click
         DocumentTemplateValue = AppConfiguration.DocumentKind.Fattura
         SaveSale()
     End Sub
 
-    Private Sub OnPaymentTypeTwo(sender As Object, e As EventArgs)
+    Private Sub OnPaymentTypeTwo(sender As Object, e As EventArgs) Handles _creditCardButton.Click
         DocumentTemplateValue = AppConfiguration.DocumentKind.NotaDiDebito
         SaveSale()
     End Sub
 
-    Private Sub OnValidateBeforeSave(sender As Object, e As EventArgs)
+    Private Sub OnValidateBeforeSave(sender As Object, e As EventArgs) Handles _invoiceButton.Click
         If GetTempDocCollection().Count = 0 Then
             XtraMessageBox.Show(StringDecoder.GetString(1379122007), StringDecoder.GetString(1379121844), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
@@ -454,7 +451,7 @@ Partial Public NotInheritable Class AppointmentEditor
             Dim speakerForm As frmScontrinoParlante = New frmScontrinoParlante
             Try
                 ' Only customers with id 100 or more get their CF prefilled.
-                If Customer.idCliente > 99 Then speakerForm.datiCliente = Customer.CF
+                If Customer IsNot Nothing AndAlso Customer.idCliente > 99 Then speakerForm.datiCliente = Customer.CF
                 If speakerForm.ShowDialog = DialogResult.OK Then
                     Memo = speakerForm.datiCliente.Trim
                 Else
@@ -485,7 +482,7 @@ Partial Public NotInheritable Class AppointmentEditor
             _stampante = CreateFidelityResult(doc.gid, doc.tipoDoc, doc.dataDoc)
         End If
 
-        PrintSaleDocument(doc, _stampante)
+        StampaDocumento(doc, _stampante)
 
         If SubscriptionArticles.Count > 0 Then
             For Each k As articolo In SubscriptionArticles
@@ -544,7 +541,7 @@ Partial Public NotInheritable Class AppointmentEditor
             Startup.GetCurrentAppointment().outSalone = DateTime.Now
             ' Convert.ToInt32 rounds the minutes half to even: 44.5 minutes gives 44, and 45.5
             ' gives 46.
-            Startup.GetCurrentAppointment().durataEffettiva = Convert.ToInt32(DateTime.Now.Subtract(Startup.GetCurrentAppointment().inSalone).TotalMinutes)
+            Startup.GetCurrentAppointment().durataEffettiva = Convert.ToInt32(DateTime.Now.Subtract(Startup.GetCurrentAppointment().inSalone.GetValueOrDefault(DateTime.Now)).TotalMinutes)
             Startup.GetCurrentAppointment().Save()
             ' Cleared so that a later sale does not close the same appointment again.
             Startup.SetCurrentAppointment(Nothing)
@@ -554,7 +551,7 @@ Partial Public NotInheritable Class AppointmentEditor
         ' The loyalty step runs only for Fattura, not for debit or credit notes.
         If DocumentTemplateValue = AppConfiguration.DocumentKind.Fattura Then
             ' inizio la fidelizzazione
-            If IsLoyaltyEnabled() Then
+            If LoyaltyPoints.GetFlagPrimary() Then
                 Dim changeForm As PaymentChangeForm = New PaymentChangeForm(Customer)
                 Try
                     Try
@@ -615,7 +612,7 @@ Partial Public NotInheritable Class AppointmentEditor
         u = New ArticleDetailForm(i, GetMainSession())
         Try
             If u.ShowDialog(Me.ParentForm) = DialogResult.OK Then
-                If u.GetDescriptionSource() = ArticleStock.DescriptionSource.ProdottoMiscellaneo Then
+                If u.GetDescriptionSource() = ArticleStock.DescriptionSource.importi Then
                     ' SOLO PRODOTTO MISCELLANEO
                     i.codiceIVA = u.GetSelectedVat()
                     i.listinoNetto = u.GetNetPrice()
@@ -638,12 +635,12 @@ Partial Public NotInheritable Class AppointmentEditor
 
     End Sub
 
-    Private Sub OnFocusChanged(sender As Object, e As EventArgs)
+    Private Sub OnFocusChanged(sender As Object, e As EventArgs) Handles MyBase.Enter
 
         If Not GetMainLayout().ActiveControl Is Nothing AndAlso GetMainLayout().ActiveControl.Parent.Name = StringDecoder.GetString(1379110261) Then
-            FocusGridTarget()
+            SetFocusOnGrid()
         Else
-            FocusDefaultTarget()
+            azionePostCommand()
         End If
 
 

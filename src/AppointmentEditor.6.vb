@@ -38,21 +38,21 @@ Partial Public NotInheritable Class AppointmentEditor
         End Using
     End Sub
 
-    Private Sub uxIIQuantita_Click(sender As Object, e As EventArgs)
+    Private Sub uxIIQuantita_Click(sender As Object, e As EventArgs) Handles _searchButton.Click
         IIQuantita()
     End Sub
     Private Sub IIQuantita()
 
-        Using f As New frmInserisciQuantità
+        Using f As New ArticleQuantityForm(String.Empty, "1")
             If (f.ShowDialog(ParentForm) = System.Windows.Forms.DialogResult.OK) Then
                 ' The quantity is only stored here and is applied by the next article entry.
-                PendingQuantity = f.qta
+                PendingQuantity = f.GetQuantity()
                 GetTitleEdit().Focus()
             End If
         End Using
     End Sub
 
-    Private Sub iVisualSearch_Click(sender As Object, e As EventArgs)
+    Private Sub iVisualSearch_Click(sender As Object, e As EventArgs) Handles _visualSearchButton.Click
         Using frm As New frmVisualSearch
             If frm.ShowDialog(ParentForm) = System.Windows.Forms.DialogResult.OK Then
                 Dim art As articolo = GetMainSession().GetObjectByKey(Of articolo)(frm.selectedId)
@@ -63,11 +63,11 @@ Partial Public NotInheritable Class AppointmentEditor
         End Using
     End Sub
 
-    Private Sub DeleteRow_Click(sender As Object, e As EventArgs)
+    Private Sub DeleteRow_Click(sender As Object, e As EventArgs) Handles _deleteRowButton.Click
         DeleteFocusedRow()
     End Sub
 
-    Private Sub RedeemPoints_Click(sender As Object, e As EventArgs)
+    Private Sub RedeemPoints_Click(sender As Object, e As EventArgs) Handles _fidelityButton.Click
         RedeemFidelityPoints()
     End Sub
 
@@ -85,16 +85,16 @@ Partial Public NotInheritable Class AppointmentEditor
                 SalesReportWriter.WriteSalonReport(action, Memo, DocumentTemplateValue, margini)
             Case ExportMode.ReceiptExport
                 Dim f As New ReceiptExporter
-                f.PrintDocument(action, Memo, DocumentTemplateValue, margini)
+                f.PrintReceipt(action, Memo, DocumentTemplateValue, margini)
             Case ExportMode.ReceiptPrinter
                 Dim f As New ReceiptPrinter
                 f.PrintReceipt(action, Memo, DocumentTemplateValue, margini)
             Case ExportMode.ReceiptWriter
                 Dim f As New ReceiptWriter
-                f.PrintDocument(action, Memo, DocumentTemplateValue, margini)
+                f.WriteReceipt(action, Memo, DocumentTemplateValue, margini)
             Case ExportMode.SaleTicket
                 Dim f As New SaleTicketWriter
-                f.PrintDocument(action, Memo, DocumentTemplateValue, margini)
+                f.WriteSaleTicket(action, Memo, DocumentTemplateValue, margini)
             Case ExportMode.XmlCommand
                 StampaCommander(action)
         End Select
@@ -208,7 +208,7 @@ Partial Public NotInheritable Class AppointmentEditor
 
 #Region "Cliente"
 
-    Private Sub idCliente_Validated(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub idCliente_Validated(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles _clientIdEdit.Validating
         ' Clearing the field falls back to the initial customer rather than leaving no customer.
         If String.IsNullOrWhiteSpace(GetClientIdEdit().Text) Then
             RipristinaClienteIniziale()
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class AppointmentEditor
         ' CustomerCodes holds both the customer number and the card code of each customer, so
         ' either one can be typed. Only an exact single match counts; zero or several matches are
         ' handled as not found.
-        CustomerCodes.Filter = CriteriaOperator.Parse("[idTessera] = ?", GetClientIdEdit().Text)
+        CustomerCodes.Filter = CriteriaOperator.Parse("[barcode] = ?", GetClientIdEdit().Text)
         If CustomerCodes.Count = 1 Then
             Customer = GetMainSession().GetObjectByKey(Of cliente)(CustomerCodes(0).id)
         End If
@@ -322,7 +322,7 @@ Partial Public NotInheritable Class AppointmentEditor
         Return True
     End Function
 
-    Private Sub uxIIRicercaCliente_ButtonClick(sender As Object, e As ButtonPressedEventArgs)
+    Private Sub uxIIRicercaCliente_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles _clientIdEdit.ButtonClick
         If CreaCliente() Then
             GetTitleEdit().Focus()
         End If
@@ -461,7 +461,7 @@ Partial Public NotInheritable Class AppointmentEditor
         End Try
     End Sub
 
-    Private Sub idCliente_OpenLink(sender As Object, e As OpenLinkEventArgs)
+    Private Sub idCliente_OpenLink(sender As Object, e As OpenLinkEventArgs) Handles _customerLinkEdit.OpenLink
         If IsNothing(Customer) Then
             XtraMessageBox.Show("Selezionare un cliente.", "Identificativo non utilizzabile", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
@@ -481,7 +481,7 @@ Partial Public NotInheritable Class AppointmentEditor
     End Sub
 #End Region
 
-    Private Sub uxVisualSearch_ShowPopup(sender As Object, e As EventArgs)
+    Private Sub uxVisualSearch_ShowPopup(sender As Object, e As EventArgs) Handles _checkoutButton.Click
         GetFilterFlyout().ShowBeakForm(False)
     End Sub
 
@@ -641,6 +641,11 @@ Partial Public NotInheritable Class AppointmentEditor
         scelta = dbImpostazioni.getValue("SalesTouchScreenOnlyDifference", scelta, StringDecoder.GetString(1379123794))
         dbImpostazioni = Nothing
         Return scelta
+    End Function
+
+    ' The receipt speaker checks the length of the tax code or VAT number while this is on.
+    Friend Shared Function _funzionePagoPA() As Boolean
+        Return SettingsProvider.GetSettings().getValue("SalesTouchScreenPagoPA", True, StringDecoder.GetString(1379123794))
     End Function
 
     Friend Shared Sub onlyDifference(value As Boolean)

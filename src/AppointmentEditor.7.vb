@@ -29,7 +29,7 @@ Partial Public NotInheritable Class AppointmentEditor
         dbs.setValue(StringDecoder.GetString(1379115962), CStr(Value), StringDecoder.GetString(1379123794))
     End Sub
 
-    Private Sub OnGridRowChanging(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub OnGridRowChanging(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles _gridView.ShowingEditor
 
         ' Editing is refused on the net price column and on columns whose cleaned name starts with
         ' the decoded prefix.
@@ -106,11 +106,11 @@ Partial Public NotInheritable Class AppointmentEditor
 
     End Sub
 
-    Private Sub OnConvertEditValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ConvertEditValueEventArgs)
+    Private Sub OnConvertEditValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ConvertEditValueEventArgs) Handles _currencyEdit.ParseEditValue, _calcRepository.ParseEditValue
         AppUtilities.NormalizeDecimalEdit(e)
     End Sub
 
-    Private Sub OnRecalculateClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnRecalculateClick(ByVal sender As Object, ByVal e As EventArgs) Handles _cashButton.Click
         ' TryParse overwrites this value. The initial value is never used as a payment.
         Dim paid As Decimal = Decimal.MinValue
         If Decimal.TryParse(GetDescriptionEdit().Text, NumberStyles.Currency, Threading.Thread.CurrentThread.CurrentCulture, paid) Then
@@ -147,6 +147,9 @@ Partial Public NotInheritable Class AppointmentEditor
                             ' missing amount and those rows' quantity are gathered here so that
                             ' other rows can take it on.
                             Dim item As synoTro.tmp.tmpDoc = GetTempDocCollection().[Object](i)
+                            If Not picker.GetSelectedOids().Contains(item.Oid) Then
+                                Continue For
+                            End If
                             If item.listinoIvato < share Then
                                 shortfall = shortfall + (share - item.listinoIvato) * item.qta
                                 shortQty = CInt(shortQty + item.qta)
@@ -227,13 +230,13 @@ Partial Public NotInheritable Class AppointmentEditor
                                     If row.qta = 1 Then
                                         row.listinoIvato = row.listinoIvato - shortfallRest
                                         applied = applied + shortfallRest
-                                        shortfall = shortfall - shortfallRest
+                                        shortfallRest = 0
                                     ElseIf row.qta > 1 Then
                                         Dim restPerUnit As Decimal = CDec(Math.Truncate(CDbl(shortfallRest / row.qta) * 100) / 100)
                                         If CDbl(restPerUnit) >= 0.01 Then
                                             row.listinoIvato = row.listinoIvato - restPerUnit
                                             applied = applied + restPerUnit * row.qta
-                                            shortfall = shortfall - restPerUnit * row.qta
+                                            shortfallRest = shortfallRest - restPerUnit * row.qta
                                         End If
                                     End If
                                 End If
@@ -264,7 +267,7 @@ Partial Public NotInheritable Class AppointmentEditor
 
                 ' The reload runs between BeginUpdate and EndUpdate so the grid repaints once with
                 ' the saved prices.
-                GetItemGridControl().BeginUpdate()
+                GetItemGrid().BeginUpdate()
                 Try
                     GetTempDocCollection().Reload()
                 Catch ex As Exception
@@ -272,7 +275,7 @@ Partial Public NotInheritable Class AppointmentEditor
                         Debugger.Break()
                     End If
                 Finally
-                    GetItemGridControl().EndUpdate()
+                    GetItemGrid().EndUpdate()
                 End Try
                 ' Totals are refreshed after the reload so they reflect the rows as saved.
                 RefreshTotals()

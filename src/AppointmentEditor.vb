@@ -111,7 +111,7 @@ Partial Public NotInheritable Class AppointmentEditor
         ' Removing an item from this collection, for example by deleting a grid row, deletes the
         ' stored tmpDoc too, not just its place in the list.
         GetTempDocCollection().DeleteObjectOnRemove = True
-        GetGridControl().DataSource = GetTempDocCollection()
+        GetItemGrid().DataSource = GetTempDocCollection()
         ' The grid is bound before Reload, so the rows already stored in the local store show as
         ' soon as the control opens.
         GetTempDocCollection().Reload()
@@ -136,9 +136,9 @@ Partial Public NotInheritable Class AppointmentEditor
 
         ' These ReadOnly fields can only be set in the constructor; _focusTarget's None
         ' initializer is overwritten here.
-        _exportMode = GetExportMode()
-        _focusTarget = GetFocusTarget()
-        _buttonMode = GetButtonMode()
+        _exportMode = selStampa()
+        _focusTarget = initFocus()
+        _buttonMode = selRef()
         ' This runs before the lists below exist, so anything reached from this call sees them as
         ' Nothing.
         Startup.SetCurrentContext(Me)

@@ -15,39 +15,39 @@ Partial Public NotInheritable Class AppointmentForm
 
     Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This must exist before LoadCustomerAutoComplete, which adds rows to it.
-        _appointmentRows = New XPCollection(Of testClass)(uow, False)
+        _appointmentRows = New XPCollection(Of testClass)(_dataSession, False)
         LoadCustomerAutoComplete()
     End Sub
 
 
     Private Sub LoadCustomerAutoComplete()
 
-        Me.TextEdit2.MaskBox.AutoCompleteCustomSource.Clear()
-        Me.TextEdit2.MaskBox.AutoCompleteSource = AutoCompleteSource.CustomSource
-        Me.TextEdit2.MaskBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        Me.Nombre.MaskBox.AutoCompleteCustomSource.Clear()
+        Me.Nombre.MaskBox.AutoCompleteSource = AutoCompleteSource.CustomSource
+        Me.Nombre.MaskBox.AutoCompleteMode = AutoCompleteMode.SuggestAppend
 
         Dim cliCodes As IEnumerable(Of CompositeKey(Of Integer, Guid))
         Dim cliRes As IEnumerable(Of cliente)
 
         ' The LINQ queries below are deferred and each is enumerated twice, so both enumerations
         ' must stay inside this Using, while the collection is alive.
-        Using t = New XPCollection(Of cliente)(uow)
+        Using t = New XPCollection(Of cliente)(_dataSession)
 
             'Id Cliente search
             cliCodes = From cli In t Select New CompositeKey(Of Integer, Guid)(cli.idCliente, cli.gid)
             ' Each customer adds one row keyed by gid with its idCliente as text. Customers whose
             ' tessera matches add a second row with the card text.
             For Each c In cliCodes
-                _appointmentRows.Add(New testClass(uow, c.Second, CStr(c.First)))
+                _appointmentRows.Add(New testClass(_dataSession, c.Second, CStr(c.First)))
             Next
-            Me.TextEdit2.MaskBox.AutoCompleteCustomSource.AddRange(cliCodes.Select(Function(s) CType(s.First, String)).ToArray)
+            Me.Nombre.MaskBox.AutoCompleteCustomSource.AddRange(cliCodes.Select(Function(s) CType(s.First, String)).ToArray)
 
             'Tessera search
-            cliRes = From cli In t Where cli.tessera.IndexOf("tesseraa") >= 0 Select cli
+            cliRes = From cli In t Where Not String.IsNullOrWhiteSpace(cli.tessera) Select cli
             For Each c In cliRes
-                _appointmentRows.Add(New testClass(uow, c.gid, c.tessera))
+                _appointmentRows.Add(New testClass(_dataSession, c.gid, c.tessera))
             Next
-            Me.TextEdit2.MaskBox.AutoCompleteCustomSource.AddRange(cliRes.Select(Function(s) s.tessera).ToArray)
+            Me.Nombre.MaskBox.AutoCompleteCustomSource.AddRange(cliRes.Select(Function(s) s.tessera).ToArray)
 
         End Using
 
@@ -56,22 +56,20 @@ Partial Public NotInheritable Class AppointmentForm
     Friend Sub AssignSession(ByVal s As DevExpress.Xpo.Session)
 
         ' EndUpdate is in Finally, so the grid is released even if the reload fails.
-        Me.gridControl1.BeginUpdate()
+        Me.EtQuery.BeginUpdate()
         Try
-            Me.uowNested.Dispose()
-            uow = Nothing
+            Me.Session1.Dispose()
+            Session1 = s
 
-            uow = s
-
-            Me.myTmpArticoli.Session = uowNested
-            Me.myTmpArticoli.LoadingEnabled = True
-            Me.myTmpArticoli.Reload()
+            Me.XpoDemo.Session = Session1
+            Me.XpoDemo.LoadingEnabled = True
+            Me.XpoDemo.Reload()
 
         Catch ex As Exception
             ' Errors are shown only in test mode. Otherwise they are ignored.
             If AppConfiguration.IsTestMode() Then MsgBox(ex.Message)
         Finally
-            Me.gridControl1.EndUpdate()
+            Me.EtQuery.EndUpdate()
         End Try
 
     End Sub
@@ -91,31 +89,32 @@ Partial Public NotInheritable Class AppointmentForm
         ' While the lock is held, UpdateDisplayTimes returns at once, so filling the editors does
         ' not write times back.
         BeginLock()
-        StatusesEdit.Storage = _schedulerControl.Storage
-        LabelsEdit.Storage = _schedulerControl.Storage
-        ResourcesEdit.Storage = _schedulerControl.Storage
+        AppointmentStatus.Storage = _schedulerControl.Storage
+        AppointmentLabel.Storage = _schedulerControl.Storage
+        AppointmentResource.Storage = _schedulerControl.Storage
 
         Try
             If _appointmentController.GetEditedClient() Is Nothing Then
-                idclienteEdit.EditValue = Nothing
+                LueCliente.EditValue = Nothing
             Else
-                idclienteEdit.EditValue = _appointmentController.GetEditedClient().gid
-                TextEdit2.EditValue = _appointmentController.GetEditedClient().idCliente
+                LueCliente.EditValue = _appointmentController.GetEditedClient().gid
+                Nombre.EditValue = _appointmentController.GetEditedClient().idCliente
 
                 _selectedClient = _appointmentController.GetEditedClient()
             End If
 
-            StatusesEdit.Status = GetAppointmentStorage().Statuses(_appointmentController.StatusId)
-            LabelsEdit.Label = GetAppointmentStorage().Labels(_appointmentController.LabelId)
-            DescriptionMemoEdit.Text = _appointmentController.Description
+            AppointmentStatus.Status = GetAppointmentStorage().Statuses(_appointmentController.StatusId)
+            AppointmentLabel.Label = GetAppointmentStorage().Labels(_appointmentController.LabelId)
+            Notas.Text = _appointmentController.Description
         Finally
             EndLock()
         End Try
+        ' HrCta is the start and Fecha the end: the designer's rule keeps HrCta <= Fecha.
         ' This rebuilds the same instant from date plus time-of-day ticks. The result's Kind is
         ' Unspecified.
-        DateDa.DateTime = New DateTime(_appointmentController.DisplayStart.Date.Ticks + _appointmentController.DisplayStart.TimeOfDay.Ticks)
-        DateA.DateTime = New DateTime(_appointmentController.DisplayEnd.Date.Ticks + _appointmentController.DisplayEnd.TimeOfDay.Ticks)
-        ResourcesEdit.ResourceId = _appointmentController.ResourceId
+        HrCta.DateTime = New DateTime(_appointmentController.DisplayStart.Date.Ticks + _appointmentController.DisplayStart.TimeOfDay.Ticks)
+        Fecha.DateTime = New DateTime(_appointmentController.DisplayEnd.Date.Ticks + _appointmentController.DisplayEnd.TimeOfDay.Ticks)
+        AppointmentResource.ResourceId = _appointmentController.ResourceId
         ' This runs after EndLock, so this call actually updates the times.
         UpdateDisplayTimes()
     End Sub
@@ -126,29 +125,29 @@ Partial Public NotInheritable Class AppointmentForm
         End If
         BeginLock()
         Try
-            DateDa.EditValue = New DateTime(_appointmentController.DisplayStart.Ticks)
-            DateA.EditValue = New DateTime(_appointmentController.DisplayEnd.Ticks)
+            HrCta.EditValue = New DateTime(_appointmentController.DisplayStart.Ticks)
+            Fecha.EditValue = New DateTime(_appointmentController.DisplayEnd.Ticks)
         Finally
             EndLock()
         End Try
     End Sub
 
     Private Sub SyncStatus()
-        Dim currentStatus As AppointmentStatus = StatusesEdit.Status
+        Dim currentStatus As AppointmentStatus = AppointmentStatus.Status
         Dim newStatus As AppointmentStatus = _appointmentController.UpdateAppointmentStatus(currentStatus)
         ' The status is reassigned only when the controller returns a different object.
         If Not Object.ReferenceEquals(newStatus, currentStatus) Then
-            StatusesEdit.Status = newStatus
+            AppointmentStatus.Status = newStatus
         End If
     End Sub
 
 
     Private Function ValidateInput() As Boolean
-        Dim success As Boolean = DxValidationProvider.Validate()
+        Dim success As Boolean = DxValidationProvider1.Validate()
         If Not success Then
             Return False
         End If
-        If idclienteEdit.EditValue Is Nothing Then
+        If LueCliente.EditValue Is Nothing Then
             XtraMessageBox.Show(StringDecoder.GetString(1379121801), StringDecoder.GetString(1379106544), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
             Return False
         End If
@@ -156,26 +155,26 @@ Partial Public NotInheritable Class AppointmentForm
         ' When no customer was resolved earlier, it is loaded here from the key, so
         ' SaveAppointment has one to assign.
         If _selectedClient Is Nothing Then
-            _selectedClient = _dataSession.GetObjectByKey(Of cliente)(idclienteEdit.EditValue)
+            _selectedClient = _dataSession.GetObjectByKey(Of cliente)(LueCliente.EditValue)
         End If
 
         Return True
     End Function
 
-    Private Sub SaveAppointment(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveAppointment(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdImprimir1.Click
         If Not ValidateInput() Then Return
         If _selectedClient IsNot Nothing Then
             _appointmentController.Subject = _selectedClient.NomeCognome
         End If
         ' Every field is copied to the controller before the conflict check, so the check sees the
         ' edited times and resource.
-        _appointmentController.SetStatus(StatusesEdit.Status)
-        _appointmentController.Description = DescriptionMemoEdit.Text
-        _appointmentController.SetLabel(LabelsEdit.Label)
-        _appointmentController.ResourceId = ResourcesEdit.ResourceId
-        _appointmentController.DisplayStart = DateDa.DateTime
+        _appointmentController.SetStatus(AppointmentStatus.Status)
+        _appointmentController.Description = Notas.Text
+        _appointmentController.SetLabel(AppointmentLabel.Label)
+        _appointmentController.ResourceId = AppointmentResource.ResourceId
+        _appointmentController.DisplayStart = HrCta.DateTime
 
-        _appointmentController.DisplayEnd = DateA.DateTime
+        _appointmentController.DisplayEnd = Fecha.DateTime
 
         _appointmentController.SetEditedClient(_selectedClient)
         ' On a conflict the method returns without setting DialogResult, so the form stays open
@@ -186,17 +185,17 @@ Partial Public NotInheritable Class AppointmentForm
         End If
         Try
             _appointmentController.ApplyChanges()
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
         Catch ee As DevExpress.Xpo.DB.Exceptions.LockingException
             ' After a locking failure the scheduler is reloaded so it shows the stored data.
-            Startup.GetMainMenu().GetNotificationForm().RefreshData()
+            Startup.GetMainMenu().GetNotificationForm().RefreshData2()
             Dim f = New ErrorReporter(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379106388))
             f.ShowErrorDialog(True)
         Catch ee As Exception
             Dim f = New ErrorReporter(StringDecoder.GetString(1379106400), ee, StringDecoder.GetString(1379099134))
             f.ShowErrorDialog(True)
         End Try
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Protected Function GetAppointmentStorage() As AppointmentStorage
@@ -211,13 +210,13 @@ Partial Public NotInheritable Class AppointmentForm
 
 
 #Region "Search"
-    Private Sub OnVisualSearchClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnVisualSearchClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdModificarCita.Click
         Dim visualSearch As New frmVisualSearch
         Try
             If visualSearch.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 ' A missing article, for instance one deleted meanwhile, shows a message instead
                 ' of adding a line.
-                Dim art As articolo = Me.uow.GetObjectByKey(Of articolo)(visualSearch.selectedId)
+                Dim art As articolo = Me._dataSession.GetObjectByKey(Of articolo)(visualSearch.selectedId)
 
                 If art IsNot Nothing Then
                     AddArticleLine(art)
@@ -235,7 +234,7 @@ Partial Public NotInheritable Class AppointmentForm
         If _isReadOnly Then Return
 
         Dim riga As tmpAAs.tmpAA
-        riga = New tmpAAs.tmpAA(Me.uowNested)
+        riga = New tmpAAs.tmpAA(Me.Session1)
         riga.idArticolo = articolo.idArticolo
         riga.gidArticolo = articolo.gid
         riga.descrizione = articolo.descrizione
@@ -245,7 +244,7 @@ Partial Public NotInheritable Class AppointmentForm
         riga.minuti = articolo.minuti
         ' The line is saved into the nested unit only, not committed to the parent session.
         riga.Save()
-        Me.myTmpArticoli.Add(riga)
+        Me.XpoDemo.Add(riga)
         UpdateTotalMinutes()
         Me._multiplier = 1
     End Sub
@@ -266,30 +265,30 @@ Partial Public NotInheritable Class AppointmentForm
             ' The row is deleted in the unit and removed from the bound collection, so the grid
             ' and the total both drop it.
             rigaDaEliminare.Delete()
-            Me.myTmpArticoli.Remove(rigaDaEliminare)
+            Me.XpoDemo.Remove(rigaDaEliminare)
             UpdateTotalMinutes()
         End If
     End Sub
 
-    Private Sub OnPreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
+    Private Sub OnPreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles EtQuery.PreviewKeyDown
         If e.KeyCode = Keys.Delete Then
             RemoveSelectedLine()
         End If
     End Sub
 
-    Private Sub OnDeleteClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdLimpiar.Click
         RemoveSelectedLine()
     End Sub
 
     Private Sub UpdateTotalMinutes()
         ' An empty list gives a total of zero without evaluating the expression.
-        If Me.myTmpArticoli.Count = 0 Then
+        If Me.XpoDemo.Count = 0 Then
             _counter = 0
         Else
             Try
                 ' The expression is evaluated over the lines in the nested unit. Any failure
                 ' leaves the total at zero and the end time as it was.
-                _counter = CInt(uowNested.Evaluate(Of tmpAAs.tmpAA)(CriteriaOperator.Parse(StringDecoder.GetString(1379098764)), Nothing))
+                _counter = CInt(Session1.Evaluate(Of tmpAAs.tmpAA)(CriteriaOperator.Parse(StringDecoder.GetString(1379098764)), Nothing))
                 ApplyExtraMinutes()
             Catch ex As Exception
                 _counter = 0
@@ -301,14 +300,14 @@ Partial Public NotInheritable Class AppointmentForm
         ' The end time is the start plus the total minutes. For example, a 10:00 start with 45
         ' minutes gives 10:45. A total of zero leaves the end time unchanged.
         If _counter > 0 Then
-            Me.DateA.EditValue = DateAdd(DateInterval.Minute, _counter, CType(Me.DateDa.EditValue, Date))
+            Me.Fecha.EditValue = DateAdd(DateInterval.Minute, _counter, CType(Me.HrCta.EditValue, Date))
         End If
     End Sub
 
-    Private Sub OnQuantityClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Using inserisciQuantita = New frmInserisciQuantità
+    Private Sub OnQuantityClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdBorrarCita.Click
+        Using inserisciQuantita = New ArticleQuantityForm(String.Empty, "1")
             If inserisciQuantita.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
-                Me._multiplier = inserisciQuantita.qta
+                Me._multiplier = inserisciQuantita.GetQuantity()
             Else
                 ' Cancelling the quantity dialog resets the quantity to 1.
                 Me._multiplier = 1
@@ -316,11 +315,11 @@ Partial Public NotInheritable Class AppointmentForm
         End Using
     End Sub
 
-    Private Sub OnArticleSearchClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnArticleSearchClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdModificar.Click
         SearchArticle()
     End Sub
 
-    Private Sub OnRefreshTotals(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRefreshTotals(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridView1.CellValueChanged, HrCta.EditValueChanged
         UpdateTotalMinutes()
     End Sub
 
@@ -329,13 +328,13 @@ Partial Public NotInheritable Class AppointmentForm
         Using search As New frmRicercaClienti()
             If search.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 Try
-                    Me.idclienteEdit.EditValue = search.RecordGuid
+                    Me.LueCliente.EditValue = search.gid
                     ShowCustomerDetails()
 
                 Catch ex As Exception
                     ' If applying the search result fails, the customer and its details are
                     ' cleared.
-                    Me.idclienteEdit.EditValue = Nothing
+                    Me.LueCliente.EditValue = Nothing
                     ShowCustomerDetails()
                 End Try
 
@@ -353,23 +352,23 @@ Partial Public NotInheritable Class AppointmentForm
         ' If the layout control is not a ContainerControl, c stays Nothing and the article search
         ' runs.
         Try
-            c = CType(Me.LayoutControl1, ContainerControl).ActiveControl
+            c = CType(Me.LayoutControlMain, ContainerControl).ActiveControl
         Catch ex As InvalidCastException
 
         End Try
 
         If c IsNot Nothing Then
-            ' When focus is in the customer key editor or inside TextEdit2, the same key opens the
+            ' When focus is in the customer key editor or inside Nombre, the same key opens the
             ' customer search instead of the article search.
-            If c.Name = idclienteEdit.Name Or c.Parent.Name = Me.TextEdit2.Name Then
+            If c.Name = LueCliente.Name Or c.Parent.Name = Me.Nombre.Name Then
                 SearchCustomer()
                 Return
             End If
         End If
 
-        Using searchForm As New frmRicercaArticoli(True, CType(Me.ResourcesEdit.EditValue, Guid), False)
+        Using searchForm As New frmRicercaArticoli(True, CType(Me.AppointmentResource.EditValue, Guid), False)
             If searchForm.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
-                Dim art As articolo = Me.uow.GetObjectByKey(Of articolo)(searchForm.gid)
+                Dim art As articolo = Me._dataSession.GetObjectByKey(Of articolo)(searchForm.gid)
 
                 If art IsNot Nothing Then AddArticleLine(art)
             End If
@@ -388,21 +387,21 @@ Partial Public NotInheritable Class AppointmentForm
         Dim cliente As cliente = LoadCustomerByKey()
         If cliente IsNot Nothing Then
             Me._selectedClient = cliente
-            Me.TextEdit2.Text = cliente.idCliente.ToString()
-            Me.TextEdit1.Text = cliente.note
+            Me.Nombre.Text = cliente.idCliente.ToString()
+            Me.Recurso.Text = cliente.note
             ' The balance row is shown only when the unpaid balance is above zero, and hidden
             ' otherwise.
             If cliente.sospeso > 0 Then
-                Me.laySospeso.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                Me.txtSospeso.EditValue = cliente.sospeso
+                Me.LaySospeso.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
+                Me.TxtSospeso.EditValue = cliente.sospeso
             Else
-                Me.laySospeso.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+                Me.LaySospeso.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             End If
 
             ' A visit count of zero or less shows the fixed text. The no-show count shows it only
             ' when negative, so zero no-shows displays as 0.
-            creditoEdit.Text = If(AppointmentQueries.CountRecentAppointments(cliente) <= 0, StringDecoder.GetString(1379134808), AppointmentQueries.CountRecentAppointments(cliente).ToString)
-            TextEdit7.Text = If(AppointmentQueries.CountRecentNoShows(cliente) < 0, StringDecoder.GetString(1379134808), AppointmentQueries.CountRecentNoShows(cliente).ToString)
+            HnCita.Text = If(AppointmentQueries.CountRecentAppointments(cliente) <= 0, StringDecoder.GetString(1379134808), AppointmentQueries.CountRecentAppointments(cliente).ToString)
+            HnTurno.Text = If(AppointmentQueries.CountRecentNoShows(cliente) < 0, StringDecoder.GetString(1379134808), AppointmentQueries.CountRecentNoShows(cliente).ToString)
 
 
             ' This loads only the newest document for the customer: descending sort with one
@@ -413,11 +412,11 @@ Partial Public NotInheritable Class AppointmentForm
                 coll.Load()
                 If coll.Count = 1 Then
 
-                    Me.DateEdit1.Text = coll(0).dataDoc.ToShortDateString
-                    Me.LookUpEdit1.Text = If(coll(0).staff IsNot Nothing, coll(0).staff.nomeVisualizzato, String.Empty)
+                    Me.Opcnl1.Text = coll(0).dataDoc.ToShortDateString
+                    Me.Opcnl2.Text = If(coll(0).staff IsNot Nothing, coll(0).staff.nomeVisualizzato, String.Empty)
                 Else
-                    Me.DateEdit1.Text = String.Empty
-                    Me.LookUpEdit1.Text = String.Empty
+                    Me.Opcnl1.Text = String.Empty
+                    Me.Opcnl2.Text = String.Empty
                 End If
 
             Finally
@@ -426,12 +425,12 @@ Partial Public NotInheritable Class AppointmentForm
 
 
         Else
-            Me.TextEdit2.Text = String.Empty
-            Me.TextEdit1.Text = String.Empty
-            Me.LookUpEdit1.Text = String.Empty
-            Me.DateEdit1.Text = String.Empty
-            Me.creditoEdit.Text = String.Empty
-            Me.TextEdit7.Text = String.Empty
+            Me.Nombre.Text = String.Empty
+            Me.Recurso.Text = String.Empty
+            Me.Opcnl2.Text = String.Empty
+            Me.Opcnl1.Text = String.Empty
+            Me.HnCita.Text = String.Empty
+            Me.HnTurno.Text = String.Empty
         End If
 
     End Sub
@@ -441,21 +440,21 @@ Partial Public NotInheritable Class AppointmentForm
         cliente = Nothing
         Try
             ' Any lookup failure yields Nothing, which clears the customer details.
-            cliente = _dataSession.GetObjectByKey(Of cliente)(idclienteEdit.EditValue)
+            cliente = _dataSession.GetObjectByKey(Of cliente)(LueCliente.EditValue)
         Catch ex As Exception
 
         End Try
         Return cliente
     End Function
 
-    Private Sub OnCustomerChanged(sender As Object, e As EventArgs)
+    Private Sub OnCustomerChanged(sender As Object, e As EventArgs) Handles LueCliente.EditValueChanged
         ' Details are reloaded only when no customer is held or the key differs from the held
         ' customer's gid.
         If Me._selectedClient Is Nothing Then
             ShowCustomerDetails()
             Return
         End If
-        If Me._selectedClient.gid <> CType(idclienteEdit.EditValue, Guid) Then
+        If Me._selectedClient.gid <> CType(LueCliente.EditValue, Guid) Then
             ShowCustomerDetails()
         End If
     End Sub
@@ -512,7 +511,7 @@ Partial Public NotInheritable Class AppointmentForm
         End Try
     End Sub
 
-    Private Sub OnOpenCustomerClick(sender As Object, e As EventArgs)
+    Private Sub OnOpenCustomerClick(sender As Object, e As EventArgs) Handles CmdImprimir.Click
         If _selectedClient IsNot Nothing Then
 
             ' Customers with idCliente below 100 are not opened for editing.
@@ -522,7 +521,7 @@ Partial Public NotInheritable Class AppointmentForm
             End If
 
             ' The customer dialog runs inside a nested unit of work on the form's session.
-            Using uow.BeginNestedUnitOfWork()
+            Using _dataSession.BeginNestedUnitOfWork()
                 Using fcliente As New ClientAccountForm(_selectedClient, AddressOf SaveRecord)
                     If fcliente.ShowDialog(Me.ParentForm) = System.Windows.Forms.DialogResult.OK Then
                         ShowCustomerDetails()
@@ -537,7 +536,7 @@ Partial Public NotInheritable Class AppointmentForm
     ''' On first show, focus goes to the customer code field.
     ''' </summary>
     Private Sub OnNoteFocus(sender As Object, e As EventArgs) Handles Me.Shown
-        TextEdit2.Focus()
+        Nombre.Focus()
     End Sub
 #End Region
 

@@ -24,33 +24,33 @@ Partial Public NotInheritable Class AppointmentForm
     ''' search text so the next keystroke replaces it.
     ''' </summary>
     Private Sub ResetInput()
-        __nf8535368e3002ce34b81539f.EditValue = SystemSettings.GetPrimaryGuid()
+        LueCliente.EditValue = SystemSettings.GetPrimaryGuid()
         ShowCustomerDetails()
-        __n8b499b30bf2cb464a917b583.SelectAll()
+        Nombre.SelectAll()
     End Sub
     ''' <summary>
     ''' Blank text resets instead of filtering. The search text goes in as a criteria parameter, not
     ''' as part of the criteria string. The filter stays on _appointmentRows afterwards, because
     ''' rows is the same collection.
     ''' </summary>
-    Private Sub OnSearchValidating(sender As Object, e As EventArgs)
-        If String.IsNullOrWhiteSpace(__n8b499b30bf2cb464a917b583.Text) Then
+    Private Sub OnSearchValidating(sender As Object, e As EventArgs) Handles Nombre.Validating
+        If String.IsNullOrWhiteSpace(Nombre.Text) Then
             ResetInput()
             Return
         End If
 
         Dim rows = _appointmentRows
         Dim filterText As String = StringDecoder.GetString(1379119163)
-        rows.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse(filterText, __n8b499b30bf2cb464a917b583.Text)
+        rows.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse(filterText, Nombre.Text)
         ' Only an exact single match selects a customer. Zero or several matches both lead to the
         ' create-customer path.
         If _appointmentRows.Count = 1 Then
-            __nf8535368e3002ce34b81539f.EditValue = _appointmentRows(0).id
-            __n88bff1c5cd011a39836db4dd.Focus()
+            LueCliente.EditValue = _appointmentRows(0).id
+            AppointmentResource.Focus()
             ShowCustomerDetails()
         Else
             If _enforceVisitLimit Then
-                Dim visitCount As Integer = Integer.Parse(__n7a617acacd2a9249b153ad25.Evaluate(Of cliente)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379123005)), Nothing))
+                Dim visitCount As Integer = Integer.Parse(_dataSession.Evaluate(Of cliente)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379123005)), Nothing))
                 ' A count of 3 still passes. A count of 4 or more blocks creation and resets the
                 ' input.
                 If visitCount > 3 Then
@@ -60,8 +60,8 @@ Partial Public NotInheritable Class AppointmentForm
                 End If
             End If
 
-            If XtraMessageBox.Show(String.Format(StringDecoder.GetString(1379123033), __n8b499b30bf2cb464a917b583.Text, StringDecoder.GetString(1379127300)), StringDecoder.GetString(1379122918), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                Dim newClient As New cliente(__n130c5c5ae894cccaa3276101.Session)
+            If XtraMessageBox.Show(String.Format(StringDecoder.GetString(1379123033), Nombre.Text, StringDecoder.GetString(1379127300)), StringDecoder.GetString(1379122918), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                Dim newClient As New cliente(XpoCliente.Session)
 
                 ' Using disposes the dialog on OK and on cancel alike.
                 Using dialog = New ClientAccountForm(newClient, AddressOf SaveRecord)
@@ -70,18 +70,18 @@ Partial Public NotInheritable Class AppointmentForm
                             ' Lookup rows are added only after Save succeeds. If Save throws,
                             ' nothing is added and the error dialog is shown instead.
                             newClient.Save()
-                            _appointmentRows.Add(New testClass(__n7a617acacd2a9249b153ad25, newClient.gid, newClient.idCliente))
+                            _appointmentRows.Add(New testClass(_dataSession, newClient.gid, newClient.idCliente))
                             ' A second row keyed by the loyalty card lets either the code or the
                             ' card find the new customer.
                             If Not String.IsNullOrWhiteSpace(newClient.tessera) Then
-                                _appointmentRows.Add(New testClass(__n7a617acacd2a9249b153ad25, newClient.gid, newClient.tessera))
+                                _appointmentRows.Add(New testClass(_dataSession, newClient.gid, newClient.tessera))
                             End If
 
-                            __n8b499b30bf2cb464a917b583.Text = newClient.idCliente
-                            __n130c5c5ae894cccaa3276101.Add(newClient)
+                            Nombre.Text = newClient.idCliente
+                            XpoCliente.Add(newClient)
 
-                            __n130c5c5ae894cccaa3276101.Reload()
-                            __nf8535368e3002ce34b81539f.EditValue = newClient.gid
+                            XpoCliente.Reload()
+                            LueCliente.EditValue = newClient.gid
                             ShowCustomerDetails()
                         Catch ex As Exception
                             Dim errorDialog As New ErrorReporter(StringDecoder.GetString(1379122880), ex, StringDecoder.GetString(1379128200))
@@ -101,9 +101,9 @@ Partial Public NotInheritable Class AppointmentForm
     ''' <summary>
     ''' Handled stops Enter from being processed further after it triggers validation.
     ''' </summary>
-    Private Sub OnSearchKeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub OnSearchKeyDown(sender As Object, e As KeyEventArgs) Handles Nombre.KeyDown
         If e.KeyCode = Keys.Enter Then
-            __n8b499b30bf2cb464a917b583.DoValidate()
+            Nombre.DoValidate()
             e.Handled = True
         ElseIf e.KeyCode = Keys.F8 Then
             Call SearchCustomer()
@@ -119,9 +119,9 @@ Partial Public NotInheritable Class AppointmentForm
     Friend Sub SetReadOnly(value As Boolean)
         _isReadOnly = value
         If (_isReadOnly) Then
-            __n2629443da38eb6b8a3f13986.Enabled = False
+            Nombre.Enabled = False
 
-            __n010fdae68d65b7a2fc734c4a.Enabled = False
+            Fecha.Enabled = False
         End If
     End Sub
 
@@ -129,7 +129,7 @@ Partial Public NotInheritable Class AppointmentForm
     ''' <summary>
     ''' New appointments are ignored. Read-only mode shows a message and deletes nothing.
     ''' </summary>
-    Private Sub OnDeleteClick2(sender As Object, e As EventArgs)
+    Private Sub OnDeleteClick2(sender As Object, e As EventArgs) Handles CmdQuery.Click
         If Not _appointmentController.IsNewAppointment Then
             If _isReadOnly Then
                 XtraMessageBox.Show(StringDecoder.GetString(1379098667), StringDecoder.GetString(1379098649), MessageBoxButtons.OK, MessageBoxIcon.Information)

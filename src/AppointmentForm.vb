@@ -5,80 +5,6 @@ Imports DevExpress.XtraScheduler
 Partial Public NotInheritable Class AppointmentForm
     Inherits CenteredForm
 
-    Friend WithEvents _mainSession As DevExpress.Xpo.Session
-    Friend WithEvents _xpCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _layoutControl As DevExpress.XtraLayout.LayoutControl
-    Friend WithEvents _layoutGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _layoutItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _barManager As DevExpress.XtraBars.BarManager
-    Friend WithEvents _bar2 As DevExpress.XtraBars.Bar
-    Friend WithEvents _barStaticItem As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents _dockTop As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents _dockBottom As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents _dockLeft As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents _dockRight As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents _resourceEdit As DevExpress.XtraScheduler.UI.AppointmentResourceEdit
-    Friend WithEvents _layoutItemResource As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _endDateEdit As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents _startDateEdit As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents _layoutItemStart As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItemEnd As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _statusEdit As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
-    Friend WithEvents _layoutItemStatus As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _labelEdit As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
-    Friend WithEvents _layoutItemLabel As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _confirmButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _cancelButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _layoutItemConfirm As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItemCancel As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _memoEdit As DevExpress.XtraEditors.MemoEdit
-    Friend WithEvents _layoutItemMemo As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _visualSearchButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _gridControl As DevExpress.XtraGrid.GridControl
-    Friend WithEvents _gridView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents _layoutItemGrid As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItemVisualSearch As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _appointmentsCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _tempSession As DevExpress.Xpo.Session
-    Friend WithEvents _oidColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _articleIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _articleGroupColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _descriptionColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _quantityColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _minutesColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _searchByDescriptionButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _layoutItemF8 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _quantityButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _layoutItemQuantity As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _validationProvider As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
-    Friend WithEvents _clientIdEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _layoutItemClientId As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _clientLookup As DevExpress.XtraEditors.SearchLookUpEdit
-    Friend WithEvents _clientLookupView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents _clientColumn1 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _clientColumn2 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _clientColumn3 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _clientColumn4 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _clientColumn5 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _lastVisitEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _layoutItemLastVisit As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _lastStaffEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _layoutItemLastStaff As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _clientNotesEdit As DevExpress.XtraEditors.MemoEdit
-    Friend WithEvents _layoutItemNotes As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _openClientCardButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _layoutItemOpenCard As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _deleteRowButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _layoutItemDeleteRow As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _noShowEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _appointmentCountEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _lastVisitGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _layoutItemAppointments As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItemNoShow As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _deleteAppointmentButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _layoutItemDeleteAppointment As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _suspendedEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _laySospeso As DevExpress.XtraLayout.LayoutControlItem
 
 #Region "variables"
 
@@ -129,8 +55,8 @@ Partial Public NotInheritable Class AppointmentForm
         _dataSession = s
         ' The session has to be set before Load, so the rows come from the caller's session s and
         ' not from one set up by the designer.
-        _appointmentsCollection.Session = s
-        _appointmentsCollection.Load()
+        XpoCliente.Session = s
+        XpoCliente.Load()
         EndLock()
 
         ' Add any initialization after the InitializeComponent() call.
@@ -149,12 +75,12 @@ Partial Public NotInheritable Class AppointmentForm
         ' Read-only mode disables the start date, client lookup, grid and both search buttons; end
         ' date, status, label, memo and the other buttons are left as they are here.
         If SoloLettura Then
-            Me._startDateEdit.Enabled = False
-            Me._clientLookup.Enabled = False
+            Me.HrCta.Enabled = False
+            Me.LueCliente.Enabled = False
             _isReadOnly = True
-            Me._gridControl.Enabled = False
-            Me._visualSearchButton.Enabled = False
-            Me._searchByDescriptionButton.Enabled = False
+            Me.EtQuery.Enabled = False
+            Me.CmdModificarCita.Enabled = False
+            Me.CmdModificar.Enabled = False
         End If
 
         Try

@@ -122,7 +122,7 @@ Partial Class ArticleDetailForm
         '
         'UcTastierinoNumerico1
         '
-        Me.UcTastierinoNumerico1.axb(False)
+        Me.UcTastierinoNumerico1.SetMaintenance(False)
         Me.UcTastierinoNumerico1.Location = New System.Drawing.Point(12, 148)
         Me.UcTastierinoNumerico1.Name = "UcTastierinoNumerico1"
         Me.UcTastierinoNumerico1.Size = New System.Drawing.Size(800, 219)

@@ -48,12 +48,12 @@ Partial Public NotInheritable Class ArticleDetailForm
         Try
             ' If no default code exists, FindObject returns Nothing and reading gid throws. The
             ' catch only informs the operator and leaves the lookup on its null text.
-            Me.cboIva.EditValue = CType(Me.sessGlobale.FindObject(GetType(codiceIVA), CriteriaOperator.Parse("standard=?", True)), codiceIVA).gid
+            Me.cboIva.EditValue = CType(Me.sessGlobale.FindObject(GetType(codiceIVA), CriteriaOperator.Parse("isDefault=?", True)), codiceIVA).gid
         Catch ex As Exception
             XtraMessageBox.Show("Codice IVA predefinito non trovato!", "Erroe di programmazione", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
         Try
-            Me.cboDipartimento.EditValue = Me.sessGlobale.FindObject(Of repartoCassa)(CriteriaOperator.Parse("standard=?", True)).gid
+            Me.cboDipartimento.EditValue = Me.sessGlobale.FindObject(Of repartoCassa)(CriteriaOperator.Parse("isDefault=?", True)).gid
         Catch ex As Exception
             XtraMessageBox.Show("Dipartimento predefinito non trovato!", "Erroe di programmazione", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -63,8 +63,8 @@ Partial Public NotInheritable Class ArticleDetailForm
     Private Sub ArticleDetailForm_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         ' A preset description sends the operator straight to the gross price. The focus change is
         ' posted with BeginInvoke so it runs after Shown has finished.
-        If Not String.IsNullOrWhiteSpace(AppointmentEditor.dka()) Then
-            Me.txtDescrizione.Text = AppointmentEditor.dka()
+        If Not String.IsNullOrWhiteSpace(AppointmentEditor.memoPredefinito()) Then
+            Me.txtDescrizione.Text = AppointmentEditor.memoPredefinito()
             Me.txtPrezzoIvato.Focus()
             Me.BeginInvoke(New MethodInvoker(Sub()
                                                  Me.LayoutControl1.FocusHelper.FocusElement(Me.layPrezzoIvato, True)
@@ -87,7 +87,7 @@ Partial Public NotInheritable Class ArticleDetailForm
             If String.IsNullOrWhiteSpace(Me.MemoEdit1.EditValue) Then
                 XtraMessageBox.Show("Dati testo incompleti!")
             Else
-                Me.MemoEdit1.Text.TrimEnd(vbCrLf.ToCharArray())
+                Me.MemoEdit1.Text = Me.MemoEdit1.Text.TrimEnd(vbCrLf.ToCharArray())
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             End If
         End If

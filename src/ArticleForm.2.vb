@@ -6,12 +6,12 @@ Partial Public NotInheritable Class ArticleForm
     Inherits SalonEditForm
 
     Private Sub LoadDefaultSelections(sender As Object, e As EventArgs) Handles MyBase.Load
-        _autoCompleteCheck.Checked = ReadStoredBoolSetting()
+        CheckEdit1.Checked = ReadStoredBoolSetting()
 
         ' Only a record whose gid is still Guid.Empty gets the defaults and an editable
         ' stock-on-hand field. A record that already has a gid keeps its stored values.
         If _currentArticle.gid = Guid.Empty Then
-            _stockOnHandEdit.ReadOnly = False
+            TextEdit10.ReadOnly = False
 
             '''''''''''''''''''''''''''''''''''''''''
             '' LETTURA DEL CODICE IVA DEFAULT
@@ -24,7 +24,7 @@ Partial Public NotInheritable Class ArticleForm
                 Dim _codiceIvaDefault As codiceIVA = CurrentSession.FindObject(GetType(codiceIVA), CriteriaOperator.Parse(StringDecoder.GetString(1379091509), True))
                 ' The lookup is set by gid and the record by object, so the visible selection and
                 ' the bound property agree from the start.
-                _vatCodesLookup.EditValue = _codiceIvaDefault.gid
+                LookUpEdit3.EditValue = _codiceIvaDefault.gid
                 _currentArticle.codiceIVA = _codiceIvaDefault
             Catch ex As Exception
 
@@ -34,7 +34,7 @@ Partial Public NotInheritable Class ArticleForm
                 ' This block has its own Try, so a missing tax code default does not stop the till
                 ' department default from being applied, and the reverse.
                 Dim _repartoDefault As repartoCassa = CurrentSession.FindObject(GetType(repartoCassa), CriteriaOperator.Parse(StringDecoder.GetString(1379091509), True))
-                _cashDeptsLookup.EditValue = _repartoDefault.gid
+                LookUpEdit4.EditValue = _repartoDefault.gid
                 _currentArticle.repartoCassa = _repartoDefault
             Catch ex As Exception
 

@@ -11,7 +11,7 @@ Partial Public NotInheritable Class ArticleForm
 
 
 #Region "Eventi barra degli strumenti"
-    Private Sub CreateSupplierOnNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub CreateSupplierOnNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles LookUpEdit2.ProcessNewValue
         If Not String.IsNullOrWhiteSpace(e.DisplayValue.ToString) Then
             ' The limit check runs when the program is unlicensed or editing is forced. Any
             ' failure of the check also stops the creation.
@@ -61,16 +61,16 @@ Partial Public NotInheritable Class ArticleForm
                                 ' here. The saved supplier is fetched again by key into
                                 ' CurrentSession before it is put in the list and on the article.
                                 Dim gimp As fornitore = CurrentSession.GetObjectByKey(Of fornitore)(imp.gid)
-                                GetXpCollection6().Add(gimp)
-                                GetXpCollection6().Reload()
-                                GetLookUpEdit2().EditValue = gimp.gid
-                                GetLookUpEdit2().Text = gimp.descrizione
+                                XpCollection6.Add(gimp)
+                                XpCollection6.Reload()
+                                LookUpEdit2.EditValue = gimp.gid
+                                LookUpEdit2.Text = gimp.descrizione
                                 _currentArticle.fornitore = gimp
                             Else
-                                GetXpCollection6().Add(imp)
-                                GetXpCollection6().Reload()
-                                GetLookUpEdit2().EditValue = imp.gid
-                                GetLookUpEdit2().Text = imp.descrizione
+                                XpCollection6.Add(imp)
+                                XpCollection6.Reload()
+                                LookUpEdit2.EditValue = imp.gid
+                                LookUpEdit2.Text = imp.descrizione
                                 _currentArticle.fornitore = imp
                             End If
 
@@ -89,16 +89,16 @@ Partial Public NotInheritable Class ArticleForm
 
         Else
             ' Blank or whitespace text clears the supplier selection.
-            GetLookUpEdit2().EditValue = Nothing
+            LookUpEdit2.EditValue = Nothing
         End If
     End Sub
 
-    Private Sub CreateCategoryOnNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub CreateCategoryOnNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles LookUpEdit5.ProcessNewValue
 
         ' Only an exactly empty string clears the category. Whitespace-only text goes on to the
         ' creation prompt.
         If e.DisplayValue.ToString = String.Empty Then
-            GetLookUpEdit5().EditValue = Nothing
+            LookUpEdit5.EditValue = Nothing
             Return
         End If
 
@@ -131,18 +131,18 @@ Partial Public NotInheritable Class ArticleForm
                         If wrkSession IsNot Nothing Then
 
                             Dim gimp As merceologica = CurrentSession.GetObjectByKey(Of merceologica)(imp.gid)
-                            GetXpCollection5().Add(gimp)
-                            GetXpCollection5().Reload()
+                            XpCollection5.Add(gimp)
+                            XpCollection5.Reload()
 
 
-                            Me.GetLookUpEdit5().Text = gimp.descrizione
+                            Me.LookUpEdit5.Text = gimp.descrizione
                             _currentArticle.merceologica = gimp
 
                         Else
-                            GetXpCollection5().Add(imp)
-                            GetXpCollection5().Reload()
+                            XpCollection5.Add(imp)
+                            XpCollection5.Reload()
 
-                            Me.GetLookUpEdit5().Text = imp.descrizione
+                            Me.LookUpEdit5.Text = imp.descrizione
                             _currentArticle.merceologica = imp
 
                         End If
@@ -165,7 +165,7 @@ Partial Public NotInheritable Class ArticleForm
         End If
     End Sub
 
-    Private Sub CreateManufacturerOnNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub CreateManufacturerOnNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles LookUpEdit1.ProcessNewValue
 
 
         ' Empty text returns without clearing the manufacturer lookup.
@@ -199,14 +199,14 @@ Partial Public NotInheritable Class ArticleForm
 
                         If wrkSession IsNot Nothing Then
                             Dim gimp As Produttore = CurrentSession.GetObjectByKey(Of Produttore)(imp.gid)
-                            GetManufacturerCollection().Add(gimp)
-                            GetManufacturerCollection().Reload()
-                            GetLookUpEdit1().Text = gimp.descrizione
+                            XpCollection2.Add(gimp)
+                            XpCollection2.Reload()
+                            LookUpEdit1.Text = gimp.descrizione
                             _currentArticle.produttore = gimp
                         Else
-                            GetManufacturerCollection().Add(imp)
-                            GetManufacturerCollection().Reload()
-                            GetLookUpEdit1().Text = imp.descrizione
+                            XpCollection2.Add(imp)
+                            XpCollection2.Reload()
+                            LookUpEdit1.Text = imp.descrizione
                             _currentArticle.produttore = imp
                         End If
 
@@ -227,7 +227,7 @@ Partial Public NotInheritable Class ArticleForm
     End Sub
 
 
-    Private Sub CreateSalesCategoryOnNewValue(sender As Object, e As ProcessNewValueEventArgs)
+    Private Sub CreateSalesCategoryOnNewValue(sender As Object, e As ProcessNewValueEventArgs) Handles LookUpEdit6.ProcessNewValue
         If e.DisplayValue.ToString = String.Empty Then
             Return
         End If
@@ -262,20 +262,20 @@ Partial Public NotInheritable Class ArticleForm
                         If wrkSession IsNot Nothing Then
 
                             Dim gimp As SalesCategory = CurrentSession.GetObjectByKey(Of SalesCategory)(imp.gid)
-                            GetXpCollection7().Add(gimp)
-                            GetXpCollection7().Reload()
+                            XpCollection7.Add(gimp)
+                            XpCollection7.Reload()
 
-                            Me.GetLookUpEdit6().EditValue = gimp.gid
-                            Me.GetLookUpEdit6().Text = gimp.descrizione
+                            Me.LookUpEdit6.EditValue = gimp.gid
+                            Me.LookUpEdit6.Text = gimp.descrizione
 
 
                             _currentArticle.vsCat = gimp
                         Else
-                            GetXpCollection7().Add(imp)
-                            GetXpCollection7().Reload()
+                            XpCollection7.Add(imp)
+                            XpCollection7.Reload()
 
-                            GetLookUpEdit6().Text = imp.descrizione
-                            GetLookUpEdit6().EditValue = imp.gid
+                            LookUpEdit6.Text = imp.descrizione
+                            LookUpEdit6.EditValue = imp.gid
                             _currentArticle.vsCat = imp
 
                         End If
@@ -297,7 +297,7 @@ Partial Public NotInheritable Class ArticleForm
         End If
     End Sub
 
-    Private Sub RecalculateOnVatTextChanged(sender As Object, e As System.EventArgs)
+    Private Sub RecalculateOnVatTextChanged(sender As Object, e As System.EventArgs) Handles TextEdit5.Validated, TextEdit8.Validated
         Dim tx As TextEdit = CType(sender, TextEdit)
         If tx.Text = String.Empty Then
             Return
@@ -317,7 +317,7 @@ Partial Public NotInheritable Class ArticleForm
 
         Try
             ' Without a selected VAT code, no price is recalculated.
-            ali = CType(Me.GetLookUpEdit3().GetSelectedDataRow, codiceIVA)
+            ali = CType(Me.LookUpEdit3.GetSelectedDataRow, codiceIVA)
             ' This is set for the whole update and cleared in Finally, even on early return or
             ' error.
             _isArticleLocked = True
@@ -328,10 +328,10 @@ Partial Public NotInheritable Class ArticleForm
             Dim snetto As TextEdit = Nothing
             ' TextEdit5 feeds TextEdit6 and TextEdit8 feeds TextEdit9. Only these two senders are
             ' expected.
-            If tx.Name = Me.GetTextEdit5().Name Then
-                snetto = Me.GetTextEdit6()
-            ElseIf tx.Name = Me.GetTextEdit8().Name Then
-                snetto = Me.GetTextEdit9()
+            If tx.Name = Me.TextEdit5.Name Then
+                snetto = Me.TextEdit6
+            ElseIf tx.Name = Me.TextEdit8.Name Then
+                snetto = Me.TextEdit9
 
             End If
 
@@ -355,7 +355,7 @@ Partial Public NotInheritable Class ArticleForm
             Return
         End If
 
-        If GetDXValidationProvider1().Validate() Then
+        If DXValidationProvider1.Validate() Then
             If SaveHandler2 IsNot Nothing Then
                 Dim saved As Boolean = False
                 Dim handler As SalonEditForm.RecordStateHandler = SaveHandler2
@@ -369,7 +369,7 @@ Partial Public NotInheritable Class ArticleForm
                         ' Uses the current culture. A sign is accepted, but only a quantity above
                         ' zero adjusts stock, so zero, negative or unparseable text skips the
                         ' adjustment.
-                        If Decimal.TryParse(GetTextEdit10().Text, NumberStyles.AllowLeadingWhite Or NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, quantity) AndAlso quantity > 0 Then
+                        If Decimal.TryParse(TextEdit10.Text, NumberStyles.AllowLeadingWhite Or NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint Or NumberStyles.AllowThousands, CultureInfo.CurrentCulture, quantity) AndAlso quantity > 0 Then
                             ' The stock change runs in a nested unit of work on a copy of the
                             ' article fetched by gid. CommitChanges pushes the change into
                             ' CurrentSession, and MyBase.salvaDati below then saves it.
@@ -415,7 +415,7 @@ Partial Public NotInheritable Class ArticleForm
     End Sub
 
     'Modifica dell'imponibile dovuta all'aliquota
-    Private Sub RecalculatePricesOnChanged(sender As Object, e As System.EventArgs)
+    Private Sub RecalculatePricesOnChanged(sender As Object, e As System.EventArgs) Handles TextEdit6.Validated, TextEdit9.Validated
         Dim tx As TextEdit = CType(sender, TextEdit)
 
         If String.IsNullOrWhiteSpace(tx.Text) Then
@@ -426,21 +426,21 @@ Partial Public NotInheritable Class ArticleForm
 
         Try
 
-            ali = CType(Me.GetLookUpEdit3().GetSelectedDataRow, codiceIVA)
+            ali = CType(Me.LookUpEdit3.GetSelectedDataRow, codiceIVA)
             If ali Is Nothing Then
                 Return
             End If
-            If tx.Name = Me.GetTextEdit6().Name Then
+            If tx.Name = Me.TextEdit6.Name Then
 
                 ' The text shows the formatted value, while EditValue and the article receive the
                 ' unformatted decimal result.
-                GetTextEdit5().Text = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale).ToString(StringDecoder.GetString(1379109762))
-                GetTextEdit5().EditValue = AppUtilities.SubtractAmounts(Decimal.Parse(GetTextEdit6().Text, NumberStyles.Currency), ali.percentuale)
-                _currentArticle.listinoNetto = AppUtilities.SubtractAmounts(Decimal.Parse(GetTextEdit6().Text, NumberStyles.Currency), ali.percentuale)
-            ElseIf tx.Name = Me.GetTextEdit9().Name Then
+                TextEdit5.Text = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale).ToString(StringDecoder.GetString(1379109762))
+                TextEdit5.EditValue = AppUtilities.SubtractAmounts(Decimal.Parse(TextEdit6.Text, NumberStyles.Currency), ali.percentuale)
+                _currentArticle.listinoNetto = AppUtilities.SubtractAmounts(Decimal.Parse(TextEdit6.Text, NumberStyles.Currency), ali.percentuale)
+            ElseIf tx.Name = Me.TextEdit9.Name Then
 
-                GetTextEdit8().Text = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale).ToString(StringDecoder.GetString(1379109762))
-                GetTextEdit8().EditValue = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale)
+                TextEdit8.Text = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale).ToString(StringDecoder.GetString(1379109762))
+                TextEdit8.EditValue = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale)
                 _currentArticle.prezzoAcquisto = AppUtilities.SubtractAmounts(Decimal.Parse(tx.Text, NumberStyles.Currency), ali.percentuale)
             End If
         Catch ex As Exception
@@ -450,13 +450,13 @@ Partial Public NotInheritable Class ArticleForm
 
     End Sub
 
-    Private Sub LoadManufacturerAndCategoryFromCodes(sender As Object, e As System.EventArgs)
-        If AppConfiguration.GetStartupFlag() AndAlso GetTextEdit2().Text.Length > 0 Then
+    Private Sub LoadManufacturerAndCategoryFromCodes(sender As Object, e As System.EventArgs) Handles TextEdit2.Validated
+        If AppConfiguration.GetStartupFlag() AndAlso TextEdit2.Text.Length > 0 Then
             ' The first two characters are the manufacturer code, and characters three and four
             ' are the category number. For example, "0512" gives code "05" and category 5. These
             ' Substring calls and the CInt below sit outside the Try blocks and need at least four
             ' characters, with the last two numeric.
-            Dim strbCode1 As String = GetTextEdit2().Text.Substring(0, 2)
+            Dim strbCode1 As String = TextEdit2.Text.Substring(0, 2)
             Dim objCat As Integer
 
             'The produttore
@@ -466,18 +466,18 @@ Partial Public NotInheritable Class ArticleForm
                 ' before the .gid access throws. The field is left cleared, and the message shows
                 ' the code.
                 _currentArticle.produttore = CType(CurrentSession.FindObject(GetType(Produttore), CriteriaOperator.Parse(StringDecoder.GetString(1379101201), strbCode1)), Produttore)
-                GetLookUpEdit1().EditValue = _currentArticle.produttore.gid
+                LookUpEdit1.EditValue = _currentArticle.produttore.gid
             Catch ex As Exception
                 MessageBox.Show(StringDecoder.GetString(1379101282) & strbCode1, StringDecoder.GetString(1379104826), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
             'La categoria
-            objCat = CInt(GetTextEdit2().Text.Substring(2, 2))
+            objCat = CInt(TextEdit2.Text.Substring(2, 2))
 
             Try
 
                 _currentArticle.merceologica = CType(CurrentSession.FindObject(GetType(merceologica), CriteriaOperator.Parse(StringDecoder.GetString(1379136524), objCat)), merceologica)
-                GetLookUpEdit5().EditValue = _currentArticle.merceologica.gid
+                LookUpEdit5.EditValue = _currentArticle.merceologica.gid
 
 
             Catch ex As Exception
@@ -487,7 +487,7 @@ Partial Public NotInheritable Class ArticleForm
 
     End Sub
 
-    Private Sub ConvertDecimalEditValue(ByVal sender As Object, ByVal e As ConvertEditValueEventArgs)
+    Private Sub ConvertDecimalEditValue(ByVal sender As Object, ByVal e As ConvertEditValueEventArgs) Handles TextEdit5.ParseEditValue, TextEdit6.ParseEditValue, TextEdit8.ParseEditValue, TextEdit9.ParseEditValue
         ' For null, DBNull or blank values, Handled stays False, so the editor keeps its own
         ' conversion.
         If e.Value Is Nothing Or e.Value Is DBNull.Value Or String.IsNullOrWhiteSpace(CStr(e.Value & String.Empty)) Then
@@ -518,10 +518,10 @@ Partial Public NotInheritable Class ArticleForm
         e.Handled = True
     End Sub
 
-    Private Sub ResetMinimumStockWhenZero(sender As Object, e As System.EventArgs)
+    Private Sub ResetMinimumStockWhenZero(sender As Object, e As System.EventArgs) Handles TextEdit7.Validated
         ' A null EditValue converts to 0 here. Zero returns early, so the value 0 written below
         ' does not show the message again.
-        If CInt(GetTextEdit7().EditValue) = 0 Then
+        If CInt(TextEdit7.EditValue) = 0 Then
             Return
         End If
 
@@ -529,24 +529,24 @@ Partial Public NotInheritable Class ArticleForm
         ' editor and the article.
         If Not _isLicensed OrElse _forceEdit Then
             XtraMessageBox.Show(StringDecoder.GetString(1379102201), StringDecoder.GetString(1379119419), MessageBoxButtons.OK, MessageBoxIcon.Information)
-            GetTextEdit7().EditValue = 0
+            TextEdit7.EditValue = 0
             _currentArticle.scortaMinima = 0
         End If
 
     End Sub
 
-    Private Sub FillCashDescription(sender As Object, e As System.EventArgs)
-        If String.IsNullOrWhiteSpace(GetTextEdit1().Text) Then
+    Private Sub FillCashDescription(sender As Object, e As System.EventArgs) Handles TextEdit1.Validated
+        If String.IsNullOrWhiteSpace(TextEdit1.Text) Then
             Return
         End If
 
         ' The cash description is filled only when blank, so text the user typed is never
         ' overwritten.
-        If String.IsNullOrWhiteSpace(GetTextEdit3().Text) Then
+        If String.IsNullOrWhiteSpace(TextEdit3.Text) Then
             ' The text is cut to the length given by ArticleStock.GetStoredPrecision().
-            Dim tmp As String = TextUtils.Truncate(GetTextEdit1().Text, ArticleStock.GetStoredPrecision())
-            GetTextEdit3().Text = tmp
-            Me.GetTextEdit3().EditValue = tmp
+            Dim tmp As String = TextUtils.Truncate(TextEdit1.Text, ArticleStock.GetStoredPrecision())
+            TextEdit3.Text = tmp
+            Me.TextEdit3.EditValue = tmp
             _currentArticle.descrizioneCassa = tmp
         End If
     End Sub
@@ -577,19 +577,19 @@ Partial Public NotInheritable Class ArticleForm
 
 #Region "cambi e modifiche"
 
-    Private Sub UpdateEditEnabledState(sender As Object, e As System.EventArgs)
+    Private Sub UpdateEditEnabledState(sender As Object, e As System.EventArgs) Handles ToggleSwitch1.Toggled
         ' The two groups are always opposite. When the switch is on, TextEdit7, TextEdit10 and
         ' SpinEdit1 are enabled and SpinEdit2 is disabled, and the reverse when it is off.
-        If GetToggleSwitch1().IsOn Then
-            GetSpinEdit2().Enabled = False
-            GetTextEdit7().Enabled = True
-            GetTextEdit10().Enabled = True
-            GetSpinEdit1().Enabled = True
+        If ToggleSwitch1.IsOn Then
+            SpinEdit2.Enabled = False
+            TextEdit7.Enabled = True
+            TextEdit10.Enabled = True
+            SpinEdit1.Enabled = True
         Else
-            GetSpinEdit2().Enabled = True
-            GetTextEdit7().Enabled = False
-            GetTextEdit10().Enabled = False
-            GetSpinEdit1().Enabled = False
+            SpinEdit2.Enabled = True
+            TextEdit7.Enabled = False
+            TextEdit10.Enabled = False
+            SpinEdit1.Enabled = False
         End If
 
     End Sub

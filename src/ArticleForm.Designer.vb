@@ -69,7 +69,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem21 = New DevExpress.XtraLayout.LayoutControlItem
         Me.EmptySpaceItem2 = New DevExpress.XtraLayout.EmptySpaceItem
         Me.DXValidationProvider1 = New DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider(Me._components)
-        CType(Me.Session, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.XpCollection1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataLayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.DataLayoutControl1.SuspendLayout()
@@ -133,7 +133,7 @@ Partial Class ArticleForm
         '
         Me.XpCollection1.LoadingEnabled = False
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.articolo)
-        Me.XpCollection1.Session = Me.Session
+        Me.XpCollection1.Session = Me.Session1
         '
         'DataLayoutControl1
         '
@@ -173,9 +173,9 @@ Partial Class ArticleForm
         'CheckEdit1
         '
         Me.CheckEdit1.Location = New System.Drawing.Point(338, 12)
-        Me.CheckEdit1.MenuManager = Me.BarManager
+        Me.CheckEdit1.MenuManager = Me.BarManager1
         Me.CheckEdit1.Name = "chkNonTrasferisubile"
-        Me.CheckEdit1.Properties.Caption = "Non Trasferibile"
+        Me.CheckEdit1.Properties.Caption = "Codice automatico"
         Me.CheckEdit1.Size = New System.Drawing.Size(309, 19)
         Me.CheckEdit1.StyleController = Me.DataLayoutControl1
         Me.CheckEdit1.TabIndex = 26
@@ -183,19 +183,19 @@ Partial Class ArticleForm
         '
         'LookUpEdit6
         '
-        Me.LookUpEdit6.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "gruppoMerce", True))
+        Me.LookUpEdit6.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "vsCat", True))
         Me.LookUpEdit6.Location = New System.Drawing.Point(173, 172)
-        Me.LookUpEdit6.MenuManager = Me.BarManager
+        Me.LookUpEdit6.MenuManager = Me.BarManager1
         Me.LookUpEdit6.Name = "luGruppoMerce"
         Me.LookUpEdit6.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.LookUpEdit6.Properties.Appearance.Options.UseFont = True
         Me.LookUpEdit6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LookUpEdit6.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("id", "id", 88, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 100, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.LookUpEdit6.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idCategoria", "Codice", 88, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 100, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
         Me.LookUpEdit6.Properties.DataSource = Me.XpCollection7
-        Me.LookUpEdit6.Properties.DisplayMember = "Descrizione"
-        Me.LookUpEdit6.Properties.NullText = "Inserisci un Gruppo Merce"
+        Me.LookUpEdit6.Properties.DisplayMember = "descrizione"
+        Me.LookUpEdit6.Properties.NullText = "Inserisci una Categoria"
         Me.LookUpEdit6.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.LookUpEdit6.Properties.ValueMember = "id"
+        Me.LookUpEdit6.Properties.ValueMember = "gid"
         Me.LookUpEdit6.Size = New System.Drawing.Size(787, 28)
         Me.LookUpEdit6.StyleController = Me.DataLayoutControl1
         Me.LookUpEdit6.TabIndex = 25
@@ -203,14 +203,14 @@ Partial Class ArticleForm
         'XpCollection7
         '
         Me.XpCollection7.ObjectType = GetType(synoTro.dradeTor.SalesCategory)
-        Me.XpCollection7.Session = Me.Session
+        Me.XpCollection7.Session = Me.Session1
         '
         'SpinEdit2
         '
-        Me.SpinEdit2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "fattore", True))
+        Me.SpinEdit2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "minuti", True))
         Me.SpinEdit2.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SpinEdit2.Location = New System.Drawing.Point(173, 368)
-        Me.SpinEdit2.MenuManager = Me.BarManager
+        Me.SpinEdit2.MenuManager = Me.BarManager1
         Me.SpinEdit2.Name = "txtFattore"
         Me.SpinEdit2.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.SpinEdit2.Properties.Appearance.Options.UseFont = True
@@ -221,13 +221,13 @@ Partial Class ArticleForm
         '
         'TextEdit9
         '
-        Me.TextEdit9.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "sconto", True))
+        Me.TextEdit9.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "prezzoAcquistoIvato", True))
         Me.TextEdit9.Location = New System.Drawing.Point(652, 300)
-        Me.TextEdit9.MenuManager = Me.BarManager
+        Me.TextEdit9.MenuManager = Me.BarManager1
         Me.TextEdit9.Name = "txtSalutoNonApplicabile"
         Me.TextEdit9.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit9.Properties.Appearance.Options.UseFont = True
-        Me.TextEdit9.Properties.DisplayFormat.FormatString = "p2"
+        Me.TextEdit9.Properties.DisplayFormat.FormatString = "c2"
         Me.TextEdit9.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.TextEdit9.Properties.EditFormat.FormatString = "n2"
         Me.TextEdit9.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -237,13 +237,13 @@ Partial Class ArticleForm
         '
         'TextEdit8
         '
-        Me.TextEdit8.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "NonApplicabileSconto", True))
+        Me.TextEdit8.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "prezzoAcquisto", True))
         Me.TextEdit8.Location = New System.Drawing.Point(173, 300)
-        Me.TextEdit8.MenuManager = Me.BarManager
+        Me.TextEdit8.MenuManager = Me.BarManager1
         Me.TextEdit8.Name = "txtScontoNonApplicabile"
         Me.TextEdit8.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit8.Properties.Appearance.Options.UseFont = True
-        Me.TextEdit8.Properties.DisplayFormat.FormatString = "p2"
+        Me.TextEdit8.Properties.DisplayFormat.FormatString = "c2"
         Me.TextEdit8.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.TextEdit8.Properties.EditFormat.FormatString = "n2"
         Me.TextEdit8.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -253,9 +253,9 @@ Partial Class ArticleForm
         '
         'TextEdit1
         '
-        Me.TextEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Descrizione", True))
+        Me.TextEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "descrizione", True))
         Me.TextEdit1.Location = New System.Drawing.Point(173, 44)
-        Me.TextEdit1.MenuManager = Me.BarManager
+        Me.TextEdit1.MenuManager = Me.BarManager1
         Me.TextEdit1.Name = "txtDescrizione"
         Me.TextEdit1.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit1.Properties.Appearance.Options.UseFont = True
@@ -268,9 +268,9 @@ Partial Class ArticleForm
         '
         'TextEdit2
         '
-        Me.TextEdit2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Produttore", True))
+        Me.TextEdit2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "idArticolo", True))
         Me.TextEdit2.Location = New System.Drawing.Point(173, 12)
-        Me.TextEdit2.MenuManager = Me.BarManager
+        Me.TextEdit2.MenuManager = Me.BarManager1
         Me.TextEdit2.Name = "txtProduttore"
         Me.TextEdit2.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit2.Properties.Appearance.Options.UseFont = True
@@ -283,9 +283,9 @@ Partial Class ArticleForm
         '
         'TextEdit3
         '
-        Me.TextEdit3.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "RepartoCassa", True))
+        Me.TextEdit3.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "descrizioneCassa", True))
         Me.TextEdit3.Location = New System.Drawing.Point(173, 76)
-        Me.TextEdit3.MenuManager = Me.BarManager
+        Me.TextEdit3.MenuManager = Me.BarManager1
         Me.TextEdit3.Name = "luRepartoCassa"
         Me.TextEdit3.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit3.Properties.Appearance.Options.UseFont = True
@@ -298,19 +298,19 @@ Partial Class ArticleForm
         '
         'LookUpEdit1
         '
-        Me.LookUpEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Fornitori", True))
+        Me.LookUpEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "produttore", True))
         Me.LookUpEdit1.Location = New System.Drawing.Point(173, 108)
-        Me.LookUpEdit1.MenuManager = Me.BarManager
+        Me.LookUpEdit1.MenuManager = Me.BarManager1
         Me.LookUpEdit1.Name = "luProduttore"
         Me.LookUpEdit1.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.LookUpEdit1.Properties.Appearance.Options.UseFont = True
         Me.LookUpEdit1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LookUpEdit1.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codice", "codice", 73, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Indirizzo", "Indirizzo", 62, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.LookUpEdit1.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codiceAlfa", "Codice", 73, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idProduttore", "Numero", 62, DevExpress.Utils.FormatType.None, String.Empty, False, DevExpress.Utils.HorzAlignment.Near)})
         Me.LookUpEdit1.Properties.DataSource = Me.XpCollection2
-        Me.LookUpEdit1.Properties.DisplayMember = "Descrizione"
-        Me.LookUpEdit1.Properties.NullText = "Inserisci un Reparto"
+        Me.LookUpEdit1.Properties.DisplayMember = "descrizione"
+        Me.LookUpEdit1.Properties.NullText = "Inserisci un Produttore"
         Me.LookUpEdit1.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.LookUpEdit1.Properties.ValueMember = "id"
+        Me.LookUpEdit1.Properties.ValueMember = "gid"
         Me.LookUpEdit1.Size = New System.Drawing.Size(787, 28)
         Me.LookUpEdit1.StyleController = Me.DataLayoutControl1
         Me.LookUpEdit1.TabIndex = 7
@@ -318,23 +318,23 @@ Partial Class ArticleForm
         'XpCollection2
         '
         Me.XpCollection2.ObjectType = GetType(synoTro.dradeTor.Produttore)
-        Me.XpCollection2.Session = Me.Session
+        Me.XpCollection2.Session = Me.Session1
         '
         'LookUpEdit2
         '
-        Me.LookUpEdit2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "grMerceologico", True))
+        Me.LookUpEdit2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "fornitore", True))
         Me.LookUpEdit2.Location = New System.Drawing.Point(173, 204)
-        Me.LookUpEdit2.MenuManager = Me.BarManager
+        Me.LookUpEdit2.MenuManager = Me.BarManager1
         Me.LookUpEdit2.Name = "txtMerceologica"
         Me.LookUpEdit2.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.LookUpEdit2.Properties.Appearance.Options.UseFont = True
         Me.LookUpEdit2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LookUpEdit2.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(StringDecoder.GetString(1379137222), StringDecoder.GetString(1379099177), 65, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.LookUpEdit2.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(StringDecoder.GetString(1379137222), StringDecoder.GetString(1379099177), 65, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
         Me.LookUpEdit2.Properties.DataSource = Me.XpCollection6
-        Me.LookUpEdit2.Properties.DisplayMember = "Descrizione"
+        Me.LookUpEdit2.Properties.DisplayMember = "descrizione"
         Me.LookUpEdit2.Properties.NullText = StringDecoder.GetString(1379099194)
         Me.LookUpEdit2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.LookUpEdit2.Properties.ValueMember = "id"
+        Me.LookUpEdit2.Properties.ValueMember = "gid"
         Me.LookUpEdit2.Size = New System.Drawing.Size(386, 28)
         Me.LookUpEdit2.StyleController = Me.DataLayoutControl1
         Me.LookUpEdit2.TabIndex = 8
@@ -342,13 +342,13 @@ Partial Class ArticleForm
         'XpCollection6
         '
         Me.XpCollection6.ObjectType = GetType(synoTro.dradeTor.fornitore)
-        Me.XpCollection6.Session = Me.Session
+        Me.XpCollection6.Session = Me.Session1
         '
         'TextEdit4
         '
-        Me.TextEdit4.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "BarcodeProduttore", True))
+        Me.TextEdit4.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "codiceFornitore", True))
         Me.TextEdit4.Location = New System.Drawing.Point(724, 204)
-        Me.TextEdit4.MenuManager = Me.BarManager
+        Me.TextEdit4.MenuManager = Me.BarManager1
         Me.TextEdit4.Name = "txtcodicePersonale"
         Me.TextEdit4.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit4.Properties.Appearance.Options.UseFont = True
@@ -358,18 +358,18 @@ Partial Class ArticleForm
         '
         'LookUpEdit3
         '
-        Me.LookUpEdit3.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Fornitore", True))
+        Me.LookUpEdit3.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "codiceIVA", True))
         Me.LookUpEdit3.Location = New System.Drawing.Point(173, 236)
-        Me.LookUpEdit3.MenuManager = Me.BarManager
+        Me.LookUpEdit3.MenuManager = Me.BarManager1
         Me.LookUpEdit3.Name = "luMerceologica"
         Me.LookUpEdit3.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.LookUpEdit3.Properties.Appearance.Options.UseFont = True
         Me.LookUpEdit3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LookUpEdit3.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Codice", "Codice", 73, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("PartitaIva", "PartitaIva", 67, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.LookUpEdit3.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idCodiceIVA", "Codice", 73, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("percentuale", "Aliquota", 67, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far)})
         Me.LookUpEdit3.Properties.DataSource = Me.XpCollection3
-        Me.LookUpEdit3.Properties.DisplayMember = "Descrizione"
-        Me.LookUpEdit3.Properties.NullText = "Inserisci un Fornitore"
-        Me.LookUpEdit3.Properties.ValueMember = "id"
+        Me.LookUpEdit3.Properties.DisplayMember = "descrizione"
+        Me.LookUpEdit3.Properties.NullText = "Inserisci un Codice Iva"
+        Me.LookUpEdit3.Properties.ValueMember = "gid"
         Me.LookUpEdit3.Size = New System.Drawing.Size(233, 28)
         Me.LookUpEdit3.StyleController = Me.DataLayoutControl1
         Me.LookUpEdit3.TabIndex = 10
@@ -380,22 +380,22 @@ Partial Class ArticleForm
         'XpCollection3
         '
         Me.XpCollection3.ObjectType = GetType(synoTro.dradeTor.codiceIVA)
-        Me.XpCollection3.Session = Me.Session
+        Me.XpCollection3.Session = Me.Session1
         '
         'LookUpEdit4
         '
-        Me.LookUpEdit4.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "fkCodiceIva", True))
+        Me.LookUpEdit4.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "repartoCassa", True))
         Me.LookUpEdit4.Location = New System.Drawing.Point(571, 236)
-        Me.LookUpEdit4.MenuManager = Me.BarManager
+        Me.LookUpEdit4.MenuManager = Me.BarManager1
         Me.LookUpEdit4.Name = "luFornitore"
         Me.LookUpEdit4.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.LookUpEdit4.Properties.Appearance.Options.UseFont = True
         Me.LookUpEdit4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LookUpEdit4.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("kcodice", "kcodice", 92, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.LookUpEdit4.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idRepartoCassa", "Codice", 92, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
         Me.LookUpEdit4.Properties.DataSource = Me.XpCollection4
-        Me.LookUpEdit4.Properties.DisplayMember = "Descrizione"
-        Me.LookUpEdit4.Properties.NullText = "inserisci un Codice Iva"
-        Me.LookUpEdit4.Properties.ValueMember = "id"
+        Me.LookUpEdit4.Properties.DisplayMember = "descrizione"
+        Me.LookUpEdit4.Properties.NullText = "Inserisci un Reparto"
+        Me.LookUpEdit4.Properties.ValueMember = "gid"
         Me.LookUpEdit4.Size = New System.Drawing.Size(389, 28)
         Me.LookUpEdit4.StyleController = Me.DataLayoutControl1
         Me.LookUpEdit4.TabIndex = 11
@@ -406,23 +406,23 @@ Partial Class ArticleForm
         'XpCollection4
         '
         Me.XpCollection4.ObjectType = GetType(synoTro.dradeTor.repartoCassa)
-        Me.XpCollection4.Session = Me.Session
+        Me.XpCollection4.Session = Me.Session1
         '
         'LookUpEdit5
         '
         Me.LookUpEdit5.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, StringDecoder.GetString(1379100137), True))
         Me.LookUpEdit5.Location = New System.Drawing.Point(173, 140)
-        Me.LookUpEdit5.MenuManager = Me.BarManager
+        Me.LookUpEdit5.MenuManager = Me.BarManager1
         Me.LookUpEdit5.Name = StringDecoder.GetString(1379091157)
         Me.LookUpEdit5.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.LookUpEdit5.Properties.Appearance.Options.UseFont = True
         Me.LookUpEdit5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.LookUpEdit5.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(StringDecoder.GetString(1379107996), StringDecoder.GetString(1379136868), 83, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.LookUpEdit5.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(StringDecoder.GetString(1379107996), StringDecoder.GetString(1379136868), 83, DevExpress.Utils.FormatType.Numeric, String.Empty, True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, String.Empty, True, DevExpress.Utils.HorzAlignment.Near)})
         Me.LookUpEdit5.Properties.DataSource = Me.XpCollection5
-        Me.LookUpEdit5.Properties.DisplayMember = "Descrizione"
+        Me.LookUpEdit5.Properties.DisplayMember = "descrizione"
         Me.LookUpEdit5.Properties.NullText = StringDecoder.GetString(1379090987)
         Me.LookUpEdit5.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.LookUpEdit5.Properties.ValueMember = "id"
+        Me.LookUpEdit5.Properties.ValueMember = "gid"
         Me.LookUpEdit5.Size = New System.Drawing.Size(787, 28)
         Me.LookUpEdit5.StyleController = Me.DataLayoutControl1
         Me.LookUpEdit5.TabIndex = 13
@@ -430,19 +430,19 @@ Partial Class ArticleForm
         'XpCollection5
         '
         Me.XpCollection5.ObjectType = GetType(synoTro.dradeTor.merceologica)
-        Me.XpCollection5.Session = Me.Session
+        Me.XpCollection5.Session = Me.Session1
         '
         'TextEdit5
         '
-        Me.TextEdit5.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Tipo", True))
+        Me.TextEdit5.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "listinoNetto", True))
         Me.TextEdit5.Location = New System.Drawing.Point(173, 268)
-        Me.TextEdit5.MenuManager = Me.BarManager
+        Me.TextEdit5.MenuManager = Me.BarManager1
         Me.TextEdit5.Name = "TxtArticolo"
         Me.TextEdit5.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit5.Properties.Appearance.Options.UseFont = True
-        Me.TextEdit5.Properties.DisplayFormat.FormatString = "p2"
+        Me.TextEdit5.Properties.DisplayFormat.FormatString = "c2"
         Me.TextEdit5.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.TextEdit5.Properties.EditFormat.FormatString = "n0"
+        Me.TextEdit5.Properties.EditFormat.FormatString = "n2"
         Me.TextEdit5.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.TextEdit5.Size = New System.Drawing.Size(314, 28)
         Me.TextEdit5.StyleController = Me.DataLayoutControl1
@@ -453,15 +453,15 @@ Partial Class ArticleForm
         '
         'TextEdit6
         '
-        Me.TextEdit6.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Posizione", True))
+        Me.TextEdit6.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "listinoIvato", True))
         Me.TextEdit6.Location = New System.Drawing.Point(652, 268)
-        Me.TextEdit6.MenuManager = Me.BarManager
+        Me.TextEdit6.MenuManager = Me.BarManager1
         Me.TextEdit6.Name = "txtposizione"
         Me.TextEdit6.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit6.Properties.Appearance.Options.UseFont = True
-        Me.TextEdit6.Properties.DisplayFormat.FormatString = "p2"
+        Me.TextEdit6.Properties.DisplayFormat.FormatString = "c2"
         Me.TextEdit6.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.TextEdit6.Properties.EditFormat.FormatString = "n0"
+        Me.TextEdit6.Properties.EditFormat.FormatString = "n2"
         Me.TextEdit6.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.TextEdit6.Size = New System.Drawing.Size(308, 28)
         Me.TextEdit6.StyleController = Me.DataLayoutControl1
@@ -469,40 +469,40 @@ Partial Class ArticleForm
         '
         'ToggleSwitch1
         '
-        Me.ToggleSwitch1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "posizione", True))
+        Me.ToggleSwitch1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "movimentaMagazzino", True))
         Me.ToggleSwitch1.Location = New System.Drawing.Point(173, 332)
-        Me.ToggleSwitch1.MenuManager = Me.BarManager
+        Me.ToggleSwitch1.MenuManager = Me.BarManager1
         Me.ToggleSwitch1.Name = "txtCodicearticolo"
         Me.ToggleSwitch1.Properties.AllowHtmlDraw = DevExpress.Utils.DefaultBoolean.[True]
         Me.ToggleSwitch1.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.ToggleSwitch1.Properties.Appearance.Options.UseFont = True
-        Me.ToggleSwitch1.Properties.OffText = "Privato"
-        Me.ToggleSwitch1.Properties.OnText = "Pubblico"
+        Me.ToggleSwitch1.Properties.OffText = "No"
+        Me.ToggleSwitch1.Properties.OnText = "Sì"
         Me.ToggleSwitch1.Size = New System.Drawing.Size(314, 32)
         Me.ToggleSwitch1.StyleController = Me.DataLayoutControl1
         Me.ToggleSwitch1.TabIndex = 17
         '
         'ToggleSwitch2
         '
-        Me.ToggleSwitch2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Web", True))
+        Me.ToggleSwitch2.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "fuoriAssortimento", True))
         Me.ToggleSwitch2.Location = New System.Drawing.Point(652, 332)
-        Me.ToggleSwitch2.MenuManager = Me.BarManager
+        Me.ToggleSwitch2.MenuManager = Me.BarManager1
         Me.ToggleSwitch2.Name = "txtCodicePostale"
         Me.ToggleSwitch2.Properties.AllowHtmlDraw = DevExpress.Utils.DefaultBoolean.[True]
         Me.ToggleSwitch2.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.ToggleSwitch2.Properties.Appearance.Options.UseFont = True
-        Me.ToggleSwitch2.Properties.OffText = ""
-        Me.ToggleSwitch2.Properties.OnText = "Застосовується"
+        Me.ToggleSwitch2.Properties.OffText = "No"
+        Me.ToggleSwitch2.Properties.OnText = "Sì"
         Me.ToggleSwitch2.Size = New System.Drawing.Size(308, 32)
         Me.ToggleSwitch2.StyleController = Me.DataLayoutControl1
         Me.ToggleSwitch2.TabIndex = 18
         '
         'SpinEdit1
         '
-        Me.SpinEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "free3", True))
+        Me.SpinEdit1.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "minimoRiordino", True))
         Me.SpinEdit1.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.SpinEdit1.Location = New System.Drawing.Point(884, 368)
-        Me.SpinEdit1.MenuManager = Me.BarManager
+        Me.SpinEdit1.MenuManager = Me.BarManager1
         Me.SpinEdit1.Name = "NdfQty"
         Me.SpinEdit1.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.SpinEdit1.Properties.Appearance.Options.UseFont = True
@@ -513,9 +513,9 @@ Partial Class ArticleForm
         '
         'TextEdit7
         '
-        Me.TextEdit7.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "DescrizioneMerceBarCode", True))
+        Me.TextEdit7.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "scortaMinima", True))
         Me.TextEdit7.Location = New System.Drawing.Point(652, 368)
-        Me.TextEdit7.MenuManager = Me.BarManager
+        Me.TextEdit7.MenuManager = Me.BarManager1
         Me.TextEdit7.Name = "TxtNdf"
         Me.TextEdit7.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit7.Properties.Appearance.Options.UseFont = True
@@ -525,14 +525,15 @@ Partial Class ArticleForm
         '
         'TextEdit10
         '
-        Me.TextEdit10.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "free2", True))
+        Me.TextEdit10.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "esistenza", True))
         Me.TextEdit10.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.TextEdit10.Location = New System.Drawing.Point(407, 368)
-        Me.TextEdit10.MenuManager = Me.BarManager
+        Me.TextEdit10.MenuManager = Me.BarManager1
         Me.TextEdit10.Name = "txtcoPag"
         Me.TextEdit10.Properties.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!)
         Me.TextEdit10.Properties.Appearance.Options.UseFont = True
         Me.TextEdit10.Properties.EditValueChangedFiringMode = DevExpress.XtraEditors.Controls.EditValueChangedFiringMode.Buffered
+        Me.TextEdit10.ReadOnly = True
         Me.TextEdit10.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.TextEdit10.Size = New System.Drawing.Size(80, 28)
         Me.TextEdit10.StyleController = Me.DataLayoutControl1
@@ -592,7 +593,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 64)
         Me.LayoutControlItem2.Name = "Famiglia"
         Me.LayoutControlItem2.Size = New System.Drawing.Size(952, 32)
-        Me.LayoutControlItem2.Text = "Reparto Cassa"
+        Me.LayoutControlItem2.Text = "Descrizione cassa"
         Me.LayoutControlItem2.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem3
@@ -604,7 +605,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem3.Location = New System.Drawing.Point(0, 96)
         Me.LayoutControlItem3.Name = "luGruppoMerce"
         Me.LayoutControlItem3.Size = New System.Drawing.Size(952, 32)
-        Me.LayoutControlItem3.Text = "Fornitore"
+        Me.LayoutControlItem3.Text = "Produttore"
         Me.LayoutControlItem3.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem13
@@ -616,7 +617,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem13.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem13.Name = "LayoutControlItem8"
         Me.LayoutControlItem13.Size = New System.Drawing.Size(326, 32)
-        Me.LayoutControlItem13.Text = "Produttore"
+        Me.LayoutControlItem13.Text = "Codice"
         Me.LayoutControlItem13.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem14
@@ -628,7 +629,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem14.Location = New System.Drawing.Point(0, 224)
         Me.LayoutControlItem14.Name = "txtMerceologica"
         Me.LayoutControlItem14.Size = New System.Drawing.Size(398, 32)
-        Me.LayoutControlItem14.Text = "gr.Merceologico"
+        Me.LayoutControlItem14.Text = "Codice IVA"
         Me.LayoutControlItem14.TextSize = New System.Drawing.Size(158, 21)
         '
         'EmptySpaceItem1
@@ -652,7 +653,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem6.Location = New System.Drawing.Point(398, 224)
         Me.LayoutControlItem6.Name = "lufornitore"
         Me.LayoutControlItem6.Size = New System.Drawing.Size(554, 32)
-        Me.LayoutControlItem6.Text = "Codice Iva"
+        Me.LayoutControlItem6.Text = "Reparto cassa"
         Me.LayoutControlItem6.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem7
@@ -664,7 +665,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem7.Location = New System.Drawing.Point(0, 128)
         Me.LayoutControlItem7.Name = "lumerceologica"
         Me.LayoutControlItem7.Size = New System.Drawing.Size(952, 32)
-        Me.LayoutControlItem7.Text = "Fornitore"
+        Me.LayoutControlItem7.Text = "Merceologica"
         Me.LayoutControlItem7.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem10
@@ -676,7 +677,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem10.Location = New System.Drawing.Point(0, 320)
         Me.LayoutControlItem10.Name = "LayoutControlItem11"
         Me.LayoutControlItem10.Size = New System.Drawing.Size(479, 36)
-        Me.LayoutControlItem10.Text = "Sconto Applicabile"
+        Me.LayoutControlItem10.Text = "Movimenta magazzino"
         Me.LayoutControlItem10.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem8
@@ -688,7 +689,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem8.Location = New System.Drawing.Point(0, 256)
         Me.LayoutControlItem8.Name = "LayoutControlItem12"
         Me.LayoutControlItem8.Size = New System.Drawing.Size(479, 32)
-        Me.LayoutControlItem8.Text = "Aliquota IVA"
+        Me.LayoutControlItem8.Text = "Listino netto"
         Me.LayoutControlItem8.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem9
@@ -700,7 +701,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem9.Location = New System.Drawing.Point(479, 256)
         Me.LayoutControlItem9.Name = "LayoutControlItem15"
         Me.LayoutControlItem9.Size = New System.Drawing.Size(473, 32)
-        Me.LayoutControlItem9.Text = "txtScontoApplicata"
+        Me.LayoutControlItem9.Text = "Listino ivato"
         Me.LayoutControlItem9.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem17
@@ -712,7 +713,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem17.Location = New System.Drawing.Point(0, 288)
         Me.LayoutControlItem17.Name = "c3"
         Me.LayoutControlItem17.Size = New System.Drawing.Size(479, 32)
-        Me.LayoutControlItem17.Text = "Pubblicato"
+        Me.LayoutControlItem17.Text = "Prezzo acquisto"
         Me.LayoutControlItem17.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem18
@@ -724,7 +725,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem18.Location = New System.Drawing.Point(479, 288)
         Me.LayoutControlItem18.Name = "txtPosizione"
         Me.LayoutControlItem18.Size = New System.Drawing.Size(473, 32)
-        Me.LayoutControlItem18.Text = "Web"
+        Me.LayoutControlItem18.Text = "Prezzo acquisto ivato"
         Me.LayoutControlItem18.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem4
@@ -738,7 +739,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem4.Name = "luProduttore"
         Me.LayoutControlItem4.Size = New System.Drawing.Size(551, 32)
         Me.LayoutControlItem4.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.LayoutControlItem4.Text = "Fornitori"
+        Me.LayoutControlItem4.Text = "Fornitore"
         Me.LayoutControlItem4.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem5
@@ -750,7 +751,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem5.Location = New System.Drawing.Point(551, 192)
         Me.LayoutControlItem5.Name = "txtCodiceArticolo"
         Me.LayoutControlItem5.Size = New System.Drawing.Size(401, 32)
-        Me.LayoutControlItem5.Text = "Codice Personale"
+        Me.LayoutControlItem5.Text = "Codice fornitore"
         Me.LayoutControlItem5.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem16
@@ -763,7 +764,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem16.Location = New System.Drawing.Point(234, 356)
         Me.LayoutControlItem16.Name = "txtScontoApplicata"
         Me.LayoutControlItem16.Size = New System.Drawing.Size(245, 32)
-        Me.LayoutControlItem16.Text = "free2"
+        Me.LayoutControlItem16.Text = "Giacenza"
         Me.LayoutControlItem16.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem15
@@ -776,7 +777,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem15.Location = New System.Drawing.Point(479, 356)
         Me.LayoutControlItem15.Name = "txtCodiceCassa"
         Me.LayoutControlItem15.Size = New System.Drawing.Size(232, 32)
-        Me.LayoutControlItem15.Text = "DescrBarCode"
+        Me.LayoutControlItem15.Text = "Scorta minima"
         Me.LayoutControlItem15.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem11
@@ -791,7 +792,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem11.Name = "txtCodicePostale"
         Me.LayoutControlItem11.Size = New System.Drawing.Size(473, 36)
         Me.LayoutControlItem11.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-        Me.LayoutControlItem11.Text = "txtBarcodeLocale"
+        Me.LayoutControlItem11.Text = "Fuori assortimento"
         Me.LayoutControlItem11.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem12
@@ -804,7 +805,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem12.Location = New System.Drawing.Point(711, 356)
         Me.LayoutControlItem12.Name = "NdfQty"
         Me.LayoutControlItem12.Size = New System.Drawing.Size(241, 32)
-        Me.LayoutControlItem12.Text = "n°fatture"
+        Me.LayoutControlItem12.Text = "Minimo riordino"
         Me.LayoutControlItem12.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem19
@@ -817,7 +818,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem19.Location = New System.Drawing.Point(0, 356)
         Me.LayoutControlItem19.Name = "cpp"
         Me.LayoutControlItem19.Size = New System.Drawing.Size(234, 32)
-        Me.LayoutControlItem19.Text = "Condizioni Pagamento"
+        Me.LayoutControlItem19.Text = "Minuti"
         Me.LayoutControlItem19.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem20
@@ -829,7 +830,7 @@ Partial Class ArticleForm
         Me.LayoutControlItem20.Location = New System.Drawing.Point(0, 160)
         Me.LayoutControlItem20.Name = "LayoutControlItem6"
         Me.LayoutControlItem20.Size = New System.Drawing.Size(952, 32)
-        Me.LayoutControlItem20.Text = "Gruppo Merce"
+        Me.LayoutControlItem20.Text = "Categoria vendita"
         Me.LayoutControlItem20.TextSize = New System.Drawing.Size(158, 21)
         '
         'LayoutControlItem21
@@ -862,7 +863,7 @@ Partial Class ArticleForm
         Me.Controls.Add(Me.DataLayoutControl1)
         Me.Name = "frmArticoli"
         Me.Controls.SetChildIndex(Me.DataLayoutControl1, 0)
-        CType(Me.Session, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.XpCollection1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataLayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.DataLayoutControl1.ResumeLayout(False)

@@ -17,62 +17,17 @@ Partial Public NotInheritable Class ArticleForm
     'Richiesto da Progettazione Windows Form
     Private _components As System.ComponentModel.IContainer
 
-    Friend WithEvents _articoloCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _dataLayoutControl As DevExpress.XtraDataLayout.DataLayoutControl
-    Friend WithEvents _descriptionEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _articleIdEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _cashDescriptionEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _manufacturerLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _manufacturersCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _supplierLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _supplierCodeEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _vatCodesLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _cashDeptsLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _categoryLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _listPriceEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _listPriceVatEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _stockMovementToggle As DevExpress.XtraEditors.ToggleSwitch
-    Friend WithEvents _discontinuedToggle As DevExpress.XtraEditors.ToggleSwitch
-    Friend WithEvents _reorderMinimumSpin As DevExpress.XtraEditors.SpinEdit
-    Friend WithEvents _minimumStockEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _layoutGroup1 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _layoutGroup2 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _descriptionItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _cashDescriptionItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItem1 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItem2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _supplierCodeItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItem4 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItem6 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _netListPriceItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _vatListPriceItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _stockMovementItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _discontinuedItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _reorderMinimumItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _articleIdItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItem3 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _minimumStockItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _stockOnHandItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _vatCodesCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _cashDeptsCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _categoriesCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _suppliersCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _purchasePriceEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _purchasePriceItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _purchasePriceVatEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _layoutItem8 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _emptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents _validationProvider As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
-    Friend WithEvents _emptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents _minutesEdit As DevExpress.XtraEditors.SpinEdit
-    Friend WithEvents _layoutItem7 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _stockOnHandEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _layoutGroup3 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _vsCategoryLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _vsCategoriesCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _layoutItem9 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _autoCompleteCheck As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents _autoCompleteItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents XpCollection1, XpCollection2, XpCollection3, XpCollection4, XpCollection5, XpCollection6, XpCollection7 As DevExpress.Xpo.XPCollection
+    Friend WithEvents DataLayoutControl1 As DevExpress.XtraDataLayout.DataLayoutControl
+    Friend WithEvents TextEdit1, TextEdit2, TextEdit3, TextEdit4, TextEdit5, TextEdit6, TextEdit7, TextEdit8, TextEdit9, TextEdit10 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LookUpEdit1, LookUpEdit2, LookUpEdit3, LookUpEdit4, LookUpEdit5, LookUpEdit6 As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents SpinEdit1, SpinEdit2 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ToggleSwitch1, ToggleSwitch2 As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlGroup1, LayoutControlGroup2, LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1, LayoutControlItem2, LayoutControlItem3, LayoutControlItem4, LayoutControlItem5, LayoutControlItem6, LayoutControlItem7, LayoutControlItem8, LayoutControlItem9, LayoutControlItem10, LayoutControlItem11, LayoutControlItem12, LayoutControlItem13, LayoutControlItem14, LayoutControlItem15, LayoutControlItem16, LayoutControlItem17, LayoutControlItem18, LayoutControlItem19, LayoutControlItem20, LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem1, EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents DXValidationProvider1 As DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider
 
     Private _isLoading As Boolean
     Private _isArticleLocked As Boolean
@@ -130,18 +85,18 @@ Partial Public NotInheritable Class ArticleForm
 
         ' When unlicensed or forced, the supplier lookup loads at most one supplier.
         If _isLicensed = False Or _forceEdit = True Then
-            _suppliersCollection.TopReturnedObjects = 1
+            XpCollection6.TopReturnedObjects = 1
         End If
 
         ' Every lookup collection uses the article's own session, because XPO only lets a
         ' reference property take an object from the same session.
-        _articoloCollection.Session = article.Session
-        _manufacturersCollection.Session = article.Session
-        _vatCodesCollection.Session = article.Session
-        _cashDeptsCollection.Session = article.Session
-        _suppliersCollection.Session = article.Session
-        _categoriesCollection.Session = article.Session
-        _vsCategoriesCollection.Session = article.Session
+        XpCollection1.Session = article.Session
+        XpCollection2.Session = article.Session
+        XpCollection3.Session = article.Session
+        XpCollection4.Session = article.Session
+        XpCollection6.Session = article.Session
+        XpCollection5.Session = article.Session
+        XpCollection7.Session = article.Session
 
         _currentArticle = article
         CurrentSession = article.Session
@@ -149,7 +104,7 @@ Partial Public NotInheritable Class ArticleForm
 
         ' The article is put in the bound collection so the data layout edits this instance
         ' directly.
-        _articoloCollection.Add(article)
+        XpCollection1.Add(article)
 
         ' An empty gid marks an article not yet saved. Only a new one gets stock movement switched
         ' on and its ordered quantity set to zero here.
@@ -166,17 +121,17 @@ Partial Public NotInheritable Class ArticleForm
         ' pattern also accepts an empty code.
         If AppConfiguration.GetStartupFlag() = True Then
 
-            _articleIdEdit.Properties.MaxLength = 9
-            _articleIdEdit.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
-            _articleIdEdit.Properties.Mask.BeginUpdate()
-            _articleIdEdit.Properties.Mask.EditMask = "[0-9]*"
-            _articleIdEdit.Properties.Mask.EndUpdate()
+            TextEdit2.Properties.MaxLength = 9
+            TextEdit2.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+            TextEdit2.Properties.Mask.BeginUpdate()
+            TextEdit2.Properties.Mask.EditMask = "[0-9]*"
+            TextEdit2.Properties.Mask.EndUpdate()
 
         End If
 
         ' The cash description limit comes from the stored precision, so that value must stay a
         ' valid non-negative maximum length.
-        _cashDescriptionEdit.Properties.MaxLength = ArticleStock.GetStoredPrecision()
+        TextEdit3.Properties.MaxLength = ArticleStock.GetStoredPrecision()
 
         ' This block runs after the mask setup and sets the final title and date captions. Only an
         ' existing article gets its description in the title.

@@ -169,7 +169,7 @@ Partial Class ArticleLabelPrintForm
         '
         'colidArticolo
         '
-        Me.colidArticolo.FieldName = "rowType"
+        Me.colidArticolo.FieldName = "idArticolo"
         Me.colidArticolo.Name = "colidArticolo"
         Me.colidArticolo.Visible = True
         Me.colidArticolo.VisibleIndex = 0
@@ -177,7 +177,7 @@ Partial Class ArticleLabelPrintForm
         '
         'coldescrizione
         '
-        Me.coldescrizione.FieldName = "idRow"
+        Me.coldescrizione.FieldName = "descrizione"
         Me.coldescrizione.Name = "coldescrizione"
         Me.coldescrizione.Visible = True
         Me.coldescrizione.VisibleIndex = 1
@@ -185,12 +185,12 @@ Partial Class ArticleLabelPrintForm
         '
         'collistinoNetto
         '
-        Me.collistinoNetto.FieldName = "idLayout"
+        Me.collistinoNetto.FieldName = "listinoNetto"
         Me.collistinoNetto.Name = "collistinoNetto"
         '
         'collistinoIvato
         '
-        Me.collistinoIvato.FieldName = "prezzo"
+        Me.collistinoIvato.FieldName = "listinoIvato"
         Me.collistinoIvato.Name = "collistinoIvato"
         Me.collistinoIvato.Visible = True
         Me.collistinoIvato.VisibleIndex = 2
@@ -198,12 +198,12 @@ Partial Class ArticleLabelPrintForm
         '
         'colpromozione
         '
-        Me.colpromozione.FieldName = "nomeLayout"
+        Me.colpromozione.FieldName = "promozione"
         Me.colpromozione.Name = "colpromozione"
         '
         'colnEtichette
         '
-        Me.colnEtichette.FieldName = "campoLiberoMin"
+        Me.colnEtichette.FieldName = "nEtichette"
         Me.colnEtichette.Name = "colnEtichette"
         Me.colnEtichette.Visible = True
         Me.colnEtichette.VisibleIndex = 3

@@ -27,10 +27,9 @@ Public NotInheritable Class ArticleLabelPrintForm
         Me.xpcArticoli.Session = Session1
         GridControl1.DataSource = stamp
 
-        dsLayout = SettingsStore.CreateSettingsTable()
-        SettingsStore.FillSettingsTable(dsLayout)
-        ' Only layout rows of type Articoli are listed for selection.
-        dsLayout.Tables(0).DefaultView.RowFilter = "rowType = 'Articoli'"
+        dsLayout = ReportLayoutCatalog.CreateTable()
+        ' Only the article layouts (barcode labels and shelf labels) are listed for selection.
+        dsLayout.Tables(0).DefaultView.RowFilter = "rowType IN ('Articoli', 'Frontalini')"
         GridControl2.DataSource = dsLayout.Tables(0).DefaultView
         GridControl2.ForceInitialize()
         ' The id columns are hidden from the customization form too, so the user cannot show them
@@ -39,9 +38,9 @@ Public NotInheritable Class ArticleLabelPrintForm
         grvReports.Columns("idRowType").OptionsColumn.ShowInCustomizationForm = False
         grvReports.Columns("idLayout").Visible = False
         grvReports.Columns("idLayout").OptionsColumn.ShowInCustomizationForm = False
-        GridView1.Columns("prezzo").DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        GridView1.Columns("listinoIvato").DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         ' Two fixed decimals, for example 12.5 shows as 12.50€.
-        GridView1.Columns("prezzo").DisplayFormat.FormatString = "0.00€"
+        GridView1.Columns("listinoIvato").DisplayFormat.FormatString = "0.00€"
 
         Try
             ' A failed check counts as NotGenuine. bGenuine stays True unless the result is
@@ -125,8 +124,8 @@ Public NotInheritable Class ArticleLabelPrintForm
                 Else
                     ' The default layout is loaded only if its file exists. Otherwise the report
                     ' keeps its built-in layout.
-                    If File.Exists(SettingsStore.ResolvePath("Frontalini.repx", SettingsStore.DocumentKind.ARTICOLI)) Then
-                        rpt.LoadLayout(SettingsStore.ResolvePath("Frontalini.repx", SettingsStore.DocumentKind.ARTICOLI))
+                    If File.Exists(SettingsStore.ResolvePath("Articoli", SettingsStore.DocumentKind.ARTICOLI)) Then
+                        rpt.LoadLayout(SettingsStore.ResolvePath("Articoli", SettingsStore.DocumentKind.ARTICOLI))
                     End If
                 End If
             End If
@@ -152,8 +151,8 @@ Public NotInheritable Class ArticleLabelPrintForm
                 If Not String.IsNullOrWhiteSpace(nameLayout) AndAlso File.Exists(nameLayout) Then
                     rpt.LoadLayout(nameLayout)
                 Else
-                    If File.Exists(SettingsStore.ResolvePath("frontalini.repx", SettingsStore.DocumentKind.ARTICOLI)) Then
-                        rpt.LoadLayout(SettingsStore.ResolvePath("frontalini.repx", SettingsStore.DocumentKind.ARTICOLI))
+                    If File.Exists(SettingsStore.ResolvePath("Frontalini", SettingsStore.DocumentKind.ARTICOLI)) Then
+                        rpt.LoadLayout(SettingsStore.ResolvePath("Frontalini", SettingsStore.DocumentKind.ARTICOLI))
                     End If
                 End If
             End If

@@ -423,7 +423,7 @@ Public NotInheritable Class ArticleListForm
 
         Using f As New frmBASE_Filter
             f.SetGridControl(GridControl1)
-            f.FilterControl.FilterCriteria = GridView1.ActiveFilterCriteria
+            f.FilterControl1.FilterCriteria = GridView1.ActiveFilterCriteria
 
             If (f.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK) Then
 
@@ -446,7 +446,7 @@ Public NotInheritable Class ArticleListForm
                     Exit Sub
                 End If
 
-                GridView1.ActiveFilterCriteria = f.FilterControl.FilterCriteria
+                GridView1.ActiveFilterCriteria = f.FilterControl1.FilterCriteria
 
             End If
         End Using

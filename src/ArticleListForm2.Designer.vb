@@ -112,7 +112,7 @@ Partial Class ArticleListForm2
         '
         'collistinoXLS
         '
-        Me.collistinoXLS.FieldName = "noListino"
+        Me.collistinoXLS.FieldName = "listinoXLS"
         Me.collistinoXLS.Name = "collistinoXLS"
         Me.collistinoXLS.Visible = True
         Me.collistinoXLS.VisibleIndex = 3
@@ -120,7 +120,7 @@ Partial Class ArticleListForm2
         '
         'collistinoDB
         '
-        Me.collistinoDB.FieldName = "idListino"
+        Me.collistinoDB.FieldName = "listinoDB"
         Me.collistinoDB.Name = "collistinoDB"
         Me.collistinoDB.Visible = True
         Me.collistinoDB.VisibleIndex = 4

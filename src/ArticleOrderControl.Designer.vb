@@ -224,13 +224,13 @@ Partial Class ArticleOrderControl
         '
         'collistinoVendita
         '
-        Me.collistinoVendita.FieldName = "listinoVendita"
+        Me.collistinoVendita.FieldName = "listinoNetto"
         Me.collistinoVendita.Name = "collistinoVendita"
         Me.collistinoVendita.OptionsColumn.ReadOnly = True
         '
         'collistinoVenditaIvato
         '
-        Me.collistinoVenditaIvato.FieldName = "listinoVenditaIvato"
+        Me.collistinoVenditaIvato.FieldName = "listinoIvato"
         Me.collistinoVenditaIvato.Name = "collistinoVenditaIvato"
         Me.collistinoVenditaIvato.OptionsColumn.ReadOnly = True
         '
@@ -354,7 +354,7 @@ Partial Class ArticleOrderControl
     "ità a quella <b>consigliata</b>."
         SuperToolTip1.Items.Add(ToolTipTitleItem1)
         SuperToolTip1.Items.Add(ToolTipItem1)
-        Me.cmdOrdina.SuperTip = SuperToolTip1
+        Me.cmdOrdina.SuperTip = SuperToolTip3
         Me.cmdOrdina.TabIndex = 10
         Me.cmdOrdina.Text = "Ordina"
         '
@@ -374,7 +374,7 @@ Partial Class ArticleOrderControl
         SuperToolTip3.Items.Add(ToolTipTitleItem2)
         SuperToolTip3.Items.Add(ToolTipItem2)
         SuperToolTip3.Items.Add(ToolTipTitleItem3)
-        Me.cmdOrdinaQtaConsigliata.SuperTip = SuperToolTip3
+        Me.cmdOrdinaQtaConsigliata.SuperTip = SuperToolTip1
         Me.cmdOrdinaQtaConsigliata.TabIndex = 9
         '
         'cmdAnnulla

@@ -94,7 +94,7 @@ Public NotInheritable Class ArticleOrderControl
     ''' Adds the focused article with the quantity typed in the dialog. Cancelling adds nothing but
     ''' still moves focus to the next article. With no focused article nothing happens at all.
     ''' </summary>
-    Public Sub AddOrderLine(ByVal chTag As Char)
+    Public Sub AddOrderLine(ByVal chTag As String)
         ' Acquisizione articolo da aggiungere
         Dim ArtSel As synoTro.dradeTor.articolo = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.articolo)(grdArticoli)
 
@@ -229,7 +229,7 @@ Public NotInheritable Class ArticleOrderControl
         Startup.GetMainMenu().SetWaitCaption("Temporaneo copiato in ordine ...")
         ' Declared outside the Try so the Finally can dispose it. It stays Nothing if the failure
         ' happens before the counter is created.
-        Dim fnc As ConstantCounter = Nothing
+        Dim fnc As dradeTor.ConstantCounter = Nothing
 
         ' The temp list is cleared only after the nested unit of work and the counter have both
         ' committed. On any exception it is kept so the user can retry, and the success message is
@@ -239,7 +239,7 @@ Public NotInheritable Class ArticleOrderControl
             Using NewSession As DevExpress.Xpo.NestedUnitOfWork = Session1.BeginNestedUnitOfWork()
 
                 '' Creazione Numero documento e lock del progressivo
-                fnc = New ConstantCounter(Session1.DataLayer, StringResources.GetQuinaryLabel(), StringResources.GetSenaryLabel(), Guid.Empty)
+                fnc = New dradeTor.ConstantCounter(Session1.DataLayer, StringResources.GetQuinaryLabel(), StringResources.GetSenaryLabel(), Guid.Empty)
 
                 ' Creazione oggetto test importazione
                 Dim Ordine As synoTro.dradeTor.ordineTes = New synoTro.dradeTor.ordineTes(NewSession)
@@ -251,6 +251,7 @@ Public NotInheritable Class ArticleOrderControl
                 Ordine.numOrdine = fnc.Increment(False)
                 Ordine.dataCreazione = DateTime.Now
                 Ordine.dataUltimaModifica = DateTime.Now
+                Ordine.descrizione = String.Format("Ordine n. {0} del {1:d}", Ordine.numOrdine, Ordine.dataCreazione)
 
                 '' Acquisizione azienda di proprietà
                 Dim xpColAz As DevExpress.Xpo.XPCollection(Of synoTro.dradeTor.azienda) = New DevExpress.Xpo.XPCollection(Of synoTro.dradeTor.azienda)(NewSession)
@@ -406,8 +407,8 @@ Public NotInheritable Class ArticleOrderControl
 
     ''' <summary>
     ''' EditValue holds the supplier gid (ValueMember). Both branches keep isnull(esaurito),
-    ''' matching the designer filter, so sold-out articles never appear. With no supplier, only
-    ''' articles without a supplier code are listed.
+    ''' matching the designer filter, so sold-out articles never appear. With a supplier, only its
+    ''' articles are listed; with none, only articles without a supplier code.
     ''' </summary>
     Private Sub lueFornitore_EditValueChanged(sender As Object, e As EventArgs) Handles lueFornitore.EditValueChanged
         ' Creazione ambiente di acquisizione fornitore 
@@ -416,7 +417,7 @@ Public NotInheritable Class ArticleOrderControl
         ' Controllo se fornitore  è assegnato
         If frn IsNot Nothing Then
             ' C'è un fornitore selezionato.
-            XpServerCollectionSource1.FixedFilterCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("isnull(esaurito) and codiceFornitore = '?'", frn)
+            XpServerCollectionSource1.FixedFilterCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("isnull(esaurito) and fornitore = ?", frn)
         Else
             ' Non c'è un fornitore allora si applica il filtro senza fornitore
             XpServerCollectionSource1.FixedFilterCriteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("isnull(esaurito) and isnull(codiceFornitore)", StringDecoder.GetString(1379127727))

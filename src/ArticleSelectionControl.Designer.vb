@@ -168,7 +168,7 @@ Partial Class ArticleSelectionControl
         '
         Me.colMerceologica.Caption = "Merceologia"
         Me.colMerceologica.ColumnEdit = Me.lueMerceologica
-        Me.colMerceologica.FieldName = "_merceologica"
+        Me.colMerceologica.FieldName = "merceologica.descrizione"
         Me.colMerceologica.Name = "colMerceologica"
         Me.colMerceologica.Visible = True
         Me.colMerceologica.VisibleIndex = 3
@@ -193,7 +193,7 @@ Partial Class ArticleSelectionControl
         '
         Me.collistinoVendita.DisplayFormat.FormatString = "n2"
         Me.collistinoVendita.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-        Me.collistinoVendita.FieldName = "listino"
+        Me.collistinoVendita.FieldName = "listinoNetto"
         Me.collistinoVendita.Name = "collistinoVendita"
         Me.collistinoVendita.Width = 48
         '
@@ -216,7 +216,7 @@ Partial Class ArticleSelectionControl
         'colFornitore
         '
         Me.colFornitore.ColumnEdit = Me.lueFornitore
-        Me.colFornitore.FieldName = "_fornitore"
+        Me.colFornitore.FieldName = "fornitore.descrizione"
         Me.colFornitore.Name = "colFornitore"
         Me.colFornitore.Width = 48
         '
@@ -237,7 +237,7 @@ Partial Class ArticleSelectionControl
         '
         'colesistenza
         '
-        Me.colesistenza.FieldName = "qta"
+        Me.colesistenza.FieldName = "esistenza"
         Me.colesistenza.Name = "colesistenza"
         Me.colesistenza.OptionsColumn.ReadOnly = True
         Me.colesistenza.Visible = True
@@ -254,7 +254,7 @@ Partial Class ArticleSelectionControl
         '
         Me.colProduttore.Caption = "Produttore"
         Me.colProduttore.ColumnEdit = Me.lueProduttore
-        Me.colProduttore.FieldName = "_produttore"
+        Me.colProduttore.FieldName = "produttore.descrizione"
         Me.colProduttore.Name = "colProduttore"
         Me.colProduttore.Visible = True
         Me.colProduttore.VisibleIndex = 4

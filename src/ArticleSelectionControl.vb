@@ -22,9 +22,8 @@ Public NotInheritable Class ArticleSelectionControl
     Friend Sub New()
         ' La chiamata è richiesta da Progettazione Windows Form.
         InitializeComponent()
-        ' Set after InitializeComponent, so the grid only ever lists articles with paga False and
-        ' codice above 1000000.
-        CType(Me.XpCollection1, DevExpress.Xpo.XPBaseCollection).Criteria = CriteriaOperator.Parse("paga = False And codice > 1000000", New Object() {""})
+        ' Set after InitializeComponent, so the grid only ever lists articles not suppressed.
+        CType(Me.XpCollection1, DevExpress.Xpo.XPBaseCollection).Criteria = CriteriaOperator.Parse("IsNull(soppressa)")
 
     End Sub
     Private Sub CreateSampleData()

@@ -2,6 +2,10 @@ Imports System.Threading, System.Globalization
 
 Public NotInheritable Class ArticleStock
 
+    Friend Enum DescriptionSource
+        importi
+        libera
+    End Enum
 
     ''' <summary>
     ''' Builds a new ten-element array on every call, so callers may change the result freely.

@@ -95,7 +95,8 @@ Partial Class BarcodeForm
         '
         'colcodiceABarre
         '
-        Me.colcodiceABarre.FieldName = "gidArticolo"
+        Me.colcodiceABarre.Caption = "Articolo"
+        Me.colcodiceABarre.FieldName = "idArticolo.idArticolo"
         Me.colcodiceABarre.Name = "colIdArticolo"
         Me.colcodiceABarre.OptionsColumn.ReadOnly = True
         Me.colcodiceABarre.Visible = True
@@ -105,7 +106,7 @@ Partial Class BarcodeForm
         'GridColumn1
         '
         Me.GridColumn1.Caption = "Descrizione"
-        Me.GridColumn1.FieldName = "Articolo"
+        Me.GridColumn1.FieldName = "idArticolo.descrizione"
         Me.GridColumn1.Name = "GridColumn1"
         Me.GridColumn1.Visible = True
         Me.GridColumn1.VisibleIndex = 1

@@ -51,7 +51,7 @@ Partial Class CategoryEditForm
         'XpCollection1
         '
         Me.XpCollection1.LoadingEnabled = false
-        Me.XpCollection1.ObjectType = GetType(SalesCategory)
+        Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.SalesCategory)
         Me.XpCollection1.Session = Me.GetSession()
         '
         'DataLayoutControl1
@@ -72,7 +72,7 @@ Partial Class CategoryEditForm
         '
         'txtIdCategoriaVS
         '
-        Me.txtIdCategoriaVS.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Discriminante", true))
+        Me.txtIdCategoriaVS.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "idCategoria", true))
         Me.txtIdCategoriaVS.Location = New System.Drawing.Point(96, 12)
         Me.txtIdCategoriaVS.MenuManager = Me.GetBarManager()
         Me.txtIdCategoriaVS.Name = "txtIdCategoriaVS"
@@ -82,7 +82,7 @@ Partial Class CategoryEditForm
         '
         'descrizioneTextEdit
         '
-        Me.descrizioneTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "Codice", true))
+        Me.descrizioneTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "descrizione", true))
         Me.descrizioneTextEdit.Location = New System.Drawing.Point(96, 36)
         Me.descrizioneTextEdit.MenuManager = Me.GetBarManager()
         Me.descrizioneTextEdit.Name = "descrizioneTextEdit"
@@ -92,7 +92,7 @@ Partial Class CategoryEditForm
         '
         'colorPicker
         '
-        Me.colorPicker.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "colore", true))
+        Me.colorPicker.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "CColor", true))
         Me.colorPicker.EditValue = System.Drawing.Color.Empty
         Me.colorPicker.Location = New System.Drawing.Point(96, 60)
         Me.colorPicker.MenuManager = Me.GetBarManager()
@@ -132,7 +132,7 @@ Partial Class CategoryEditForm
         Me.ItemFordescrizione.Location = New System.Drawing.Point(0, 24)
         Me.ItemFordescrizione.Name = "ItemFordescrizione"
         Me.ItemFordescrizione.Size = New System.Drawing.Size(707, 24)
-        Me.ItemFordescrizione.Text = "Codice"
+        Me.ItemFordescrizione.Text = "Descrizione"
         Me.ItemFordescrizione.TextSize = New System.Drawing.Size(81, 13)
         '
         'ItemForCColor
@@ -152,7 +152,7 @@ Partial Class CategoryEditForm
         Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem1.Name = "LayoutControlItem1"
         Me.LayoutControlItem1.Size = New System.Drawing.Size(274, 24)
-        Me.LayoutControlItem1.Text = "Categoria"
+        Me.LayoutControlItem1.Text = "Codice"
         Me.LayoutControlItem1.TextSize = New System.Drawing.Size(81, 13)
         '
         'EmptySpaceItem2

@@ -10,48 +10,6 @@ Imports synoTro.dradeTor
 Partial Public NotInheritable Class ClientAccountForm
     Inherits SalonEditForm
 
-    Friend WithEvents addButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents printButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents deleteAllItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents addItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents accountsButtonsSpacer As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents deleteRowItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents printItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents subscriptionsGrid As DevExpress.XtraGrid.GridControl
-    Friend WithEvents subscriptionsCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents subscriptionsView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents subscriptionsGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents subscriptionsItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents subscriptionIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents subscriptionItemIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents subscriptionColumn1 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents subscriptionDateColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents customerTypeLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents customerTypesCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents customerTypeItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents customerTypeSpareItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents deletePointsButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents addPointsButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents pointsGrid As DevExpress.XtraGrid.GridControl
-    Friend WithEvents pointsView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents pointsCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents pointsIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsCreatedColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsDocTypeColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsGoldColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsExpiryColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsColumn2 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents pointsUsageLabel As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents pointsUsageItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents pointsGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents pointsActionItem1 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents pointsActionItem2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents pointsActionItem3 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents pointsSpacer As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents printPrivacyButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents printPrivacyItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents privacySpacer As DevExpress.XtraLayout.EmptySpaceItem
 
     '''<summary>
     ''' Imposta il tipo cliente predefinito per un nuovo cliente
@@ -63,7 +21,7 @@ Partial Public NotInheritable Class ClientAccountForm
         If _customer.gid = Guid.Empty Then
             ' Only a new customer (empty gid) gets the default type; the lookup and the entity are
             ' both set so that the display and the saved value match.
-            customerTypeLookup.EditValue = GuidCatalog.GetBaseGuid()
+            TypeLookup.EditValue = GuidCatalog.GetBaseGuid()
             Dim tc As tipoCliente = CurrentSession.GetObjectByKey(Of tipoCliente)(GuidCatalog.GetBaseGuid())
             _customer.tipoCliente = tc
         End If
@@ -76,18 +34,18 @@ Partial Public NotInheritable Class ClientAccountForm
         Dim totDovuto As Decimal = 0
         ' Balance is debits minus credits over all account rows: debito 50 and credito 20 give 30
         ' owed.
-        For Each cc As clienteConto In GetArchiveCollection
+        For Each cc As clienteConto In ArchiveCollection
             totDovuto += cc.debito
             totDovuto -= cc.credito
         Next
         ' The highlight is applied only when the customer owes money, that is when the total is
         ' above zero.
         If totDovuto > 0 Then
-            GetSearchEdit.ForeColor = Color.FromArgb(134, 4, 4)
-            GetSearchEdit.BackColor = Color.FromArgb(255, 255, 204)
-            GetSearchEdit.Font = New Font(GetSearchEdit.Font.FontFamily, GetSearchEdit.Font.Size, FontStyle.Bold)
+            SearchEdit.ForeColor = Color.FromArgb(134, 4, 4)
+            SearchEdit.BackColor = Color.FromArgb(255, 255, 204)
+            SearchEdit.Font = New Font(SearchEdit.Font.FontFamily, SearchEdit.Font.Size, FontStyle.Bold)
         End If
-        GetSearchEdit.EditValue = totDovuto
+        SearchEdit.EditValue = totDovuto
     End Sub
 
     Private Sub DeferredRefresh(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -178,7 +136,7 @@ Partial Public NotInheritable Class ClientAccountForm
     ''' Procedura invio messaggio per fidelizzazione cliente
     ''' </summary>
     '''<remarks>Raggruppo i messaggi sms</remarks>
-    Private Sub OnSmsButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSmsButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
 
         If String.IsNullOrWhiteSpace(_customer.cellulare) Then
             XtraMessageBox.Show("Non è stato specificato un numero di cellulare", "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -210,10 +168,10 @@ Partial Public NotInheritable Class ClientAccountForm
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub OnGenderChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnGenderChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusCombo.SelectedIndexChanged
         ' Index 0 is M and 1 is F; any other index, including -1 when nothing is selected, clears
         ' the value.
-        Select Case GetStatusCombo.SelectedIndex
+        Select Case StatusCombo.SelectedIndex
             Case 0
                 _customer.sesso = "M"
             Case 1
@@ -223,14 +181,14 @@ Partial Public NotInheritable Class ClientAccountForm
         End Select
     End Sub
 
-    Private Sub OnTabPageChanged(ByVal sender As Object, ByVal e As LayoutTabPageChangedEventArgs)
+    Private Sub OnTabPageChanged(ByVal sender As Object, ByVal e As LayoutTabPageChangedEventArgs) Handles MainTabGroup.SelectedPageChanged
         ' Appointments load only when tab 1 is selected, are reloaded on each visit and are capped
         ' at the page size.
-        If GetMainTabGroup.SelectedTabPageIndex = 1 Then
+        If MainTabGroup.SelectedTabPageIndex = 1 Then
             'carico Gli appuntamenti
-            GetLinesCollection.Criteria = CriteriaOperator.Parse("cliente=?", Me._customer)
-            GetLinesCollection.TopReturnedObjects = DataHelper.GetItemsPerPage()
-            GetLinesCollection.Load()
+            LinesCollection.Criteria = CriteriaOperator.Parse("cliente=?", Me._customer)
+            LinesCollection.TopReturnedObjects = DataHelper.GetItemsPerPage()
+            LinesCollection.Load()
         End If
     End Sub
 
@@ -239,7 +197,7 @@ Partial Public NotInheritable Class ClientAccountForm
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    Private Sub OnDetailsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDetailsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
         'Gestione Pagamenti
         If _customer.gid = System.Guid.Empty Then
@@ -279,7 +237,7 @@ Partial Public NotInheritable Class ClientAccountForm
         End Using
     End Sub
 
-    Private Sub OnAddAccountClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles addButton.Click
+    Private Sub OnAddAccountClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddAccountButton.Click
         'apro la form dell'estratto conto in modalita modifica
         Using frmRSM As New frmClienteConto()
             ' An account row is created only when the dialog returns OK.
@@ -290,7 +248,7 @@ Partial Public NotInheritable Class ClientAccountForm
                     .gid = System.Guid.NewGuid
                     ' The creation date comes from the dialog rather than from now, so movements
                     ' can be back-dated.
-                    .dataCreazione = CDate(frmRSM.GetDateEdit.EditValue)
+                    .dataCreazione = CDate(frmRSM.DateEdit1.EditValue)
                     .dataUltimaModifica = System.DateTime.Now
                     .credito = frmRSM.credito
                     .debito = frmRSM.debito
@@ -307,7 +265,7 @@ Partial Public NotInheritable Class ClientAccountForm
                         CType(CurrentSession, UnitOfWork).CommitChanges()
                     End If
                     ' The row is added before recalculating so that the new total includes it.
-                    Me.GetArchiveCollection.Add(rsm)
+                    Me.ArchiveCollection.Add(rsm)
                     RecalculateBalance()
                 End With
             End If

@@ -10,7 +10,7 @@ Partial Public NotInheritable Class ClientAccountForm
     ''' Two confirmations are needed: a general Yes/No first, then a second question that depends on
     ''' the search edit value. Answering No at either step leaves the session untouched.
     ''' </summary>
-    Private Sub OnClearPointsClick(ByVal a As Object, ByVal c As EventArgs)
+    Private Sub OnClearPointsClick(ByVal a As Object, ByVal c As EventArgs) Handles ExportButton.Click
         'CANCELLA RIGA
         If DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379076468), StringDecoder.GetString(1379076282), MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then
             Exit Sub
@@ -18,7 +18,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Try
             ' CDec throws if EditValue is null or not numeric. The Catch then asks the same
             ' question as the zero branch.
-            If CDec(GetSearchEdit().EditValue) <> 0 Then
+            If CDec(SearchEdit.EditValue) <> 0 Then
                 If DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379076321), StringDecoder.GetString(1379076282), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                     Exit Sub
                 End If
@@ -34,9 +34,9 @@ Partial Public NotInheritable Class ClientAccountForm
         End Try
 
         'COMMIT
-        CurrentSession.Delete(CType(GetArchiveCollection(), ICollection))
+        CurrentSession.Delete(CType(ArchiveCollection, ICollection))
         ' Delete only marks the objects. Nothing reaches the store until the commit below runs.
-        CurrentSession.Save(CType(GetArchiveCollection(), ICollection))
+        CurrentSession.Save(CType(ArchiveCollection, ICollection))
 
         ' This is an exact type match. A session of any other type, including a subclass, is not
         ' committed here.
@@ -47,8 +47,8 @@ Partial Public NotInheritable Class ClientAccountForm
         End If
     End Sub
 
-    Private Sub OnDeleteSelectedClick(ByVal a As Object, ByVal c As EventArgs)
-        If GetLinesView().SelectedRowsCount < 1 Then
+    Private Sub OnDeleteSelectedClick(ByVal a As Object, ByVal c As EventArgs) Handles SecondaryButton.Click
+        If ArchiveView.SelectedRowsCount < 1 Then
             DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379076119), StringDecoder.GetString(1379076219), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -56,8 +56,8 @@ Partial Public NotInheritable Class ClientAccountForm
         If DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379076187), StringDecoder.GetString(1379076219), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' Deleting from the last selected index down keeps the earlier entries of
             ' GetSelectedRows pointing at the rows they were read from.
-            For i As Integer = GetLinesView().SelectedRowsCount - 1 To 0 Step -1
-                Dim selectedRow As clienteConto = CType(GetLinesView().GetRow(GetLinesView().GetSelectedRows()(i)), clienteConto)
+            For i As Integer = ArchiveView.SelectedRowsCount - 1 To 0 Step -1
+                Dim selectedRow As clienteConto = CType(ArchiveView.GetRow(ArchiveView.GetSelectedRows()(i)), clienteConto)
                 selectedRow.Delete()
             Next
 
@@ -68,14 +68,14 @@ Partial Public NotInheritable Class ClientAccountForm
                 CType(CurrentSession, DevExpress.Xpo.UnitOfWork).CommitChanges()
             End If
             ' The reload drops deleted rows from the grid after the commit.
-            GetArchiveCollection().Reload()
+            ArchiveCollection.Reload()
         End If
 
     End Sub
 
-    Private Sub OnPrintPreviewClick(ByVal a As Object, ByVal c As EventArgs)
-        If GetPrintSource().IsPrintingAvailable Then
-            GetPrintSource().ShowRibbonPrintPreview()
+    Private Sub OnPrintPreviewClick(ByVal a As Object, ByVal c As EventArgs) Handles PrintButton.Click
+        If ArchiveGrid.IsPrintingAvailable Then
+            ArchiveGrid.ShowRibbonPrintPreview()
         End If
     End Sub
 
@@ -86,18 +86,18 @@ Partial Public NotInheritable Class ClientAccountForm
     Private Function RefreshBalance() As Object
         Dim negativo As Integer = 0
         Dim positivo As Integer = 0
-        For Each punto As fidelityPunto In GetAccountsCollection()
+        For Each punto As fidelityPunto In AccountsCollection
             If punto.punti < 0 Then
                 negativo = negativo + punto.punti
             Else
                 positivo = positivo + punto.punti
             End If
         Next
-        GetBalanceLabel().Text = String.Format(StringDecoder.GetString(1379076993), positivo, Math.Abs(negativo), positivo + negativo)
+        BalanceLabel.Text = String.Format(StringDecoder.GetString(1379076993), positivo, Math.Abs(negativo), positivo + negativo)
         Return Nothing
     End Function
 
-    Private Sub OnAddPointsClick(ByVal a As Object, ByVal c As EventArgs)
+    Private Sub OnAddPointsClick(ByVal a As Object, ByVal c As EventArgs) Handles AccountsButton.Click
         Using form As New frmFidelityPuntiAggiungi
             form.SetClientName(_customer.NomeCognome)
             If form.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -136,8 +136,8 @@ Partial Public NotInheritable Class ClientAccountForm
                     Dim loadedItem As fidelityPunto = CurrentSession.FindObject(Of fidelityPunto)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379119115), newItem.gid))
                     ' The object added here comes from CurrentSession, so the collection never
                     ' mixes objects from the temporary session.
-                    GetAccountsCollection().Add(loadedItem)
-                    GetAccountsCollection().Reload()
+                    AccountsCollection.Add(loadedItem)
+                    AccountsCollection.Reload()
 
                     RefreshBalance()
                 End Using
@@ -146,10 +146,10 @@ Partial Public NotInheritable Class ClientAccountForm
 
     End Sub
 
-    Private Sub OnRemovePointClick(ByVal a As Object, ByVal c As EventArgs)
-        Dim view As GridView = GetAccountsGridView()
+    Private Sub OnRemovePointClick(ByVal a As Object, ByVal c As EventArgs) Handles ConfirmButton.Click
+        Dim view As GridView = AccountsGridView
         Dim punto As fidelityPunto = AppUtilities.GetFocusedRowValue(Of fidelityPunto)(view)
-        SetAccountsGridView(view)
+        AccountsGridView = view
         If Not punto Is Nothing Then
             If DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379076987), StringDecoder.GetString(1379103411), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 Using pointSession As Session = New Session()
@@ -158,9 +158,9 @@ Partial Public NotInheritable Class ClientAccountForm
                     If Not loadedItem Is Nothing Then
                         ' The grid row is removed first. The delete goes through pointSession, so
                         ' it is written at once without a CurrentSession commit.
-                        GetAccountsCollection().Remove(punto)
+                        AccountsCollection.Remove(punto)
                         loadedItem.Delete()
-                        GetAccountsCollection().Reload()
+                        AccountsCollection.Reload()
                         RefreshBalance()
                     End If
                 End Using
@@ -172,7 +172,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Return _entries
     End Function
 
-    Private Sub OnEditCustomerClick(ByVal a As Object, ByVal c As EventArgs)
+    Private Sub OnEditCustomerClick(ByVal a As Object, ByVal c As EventArgs) Handles ActionButton.Click
         ' The privacy notice is printed only for a customer that already has a key.
         If _customer.gid = Guid.Empty Then
             DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379076958), StringDecoder.GetString(1379082019), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -182,6 +182,6 @@ Partial Public NotInheritable Class ClientAccountForm
     End Sub
 
     Private Sub FocusPointsGrid()
-        GetLayoutControl().FocusHelper.FocusElement(GetPointsGridControl(), True)
+        LayoutControl.FocusHelper.FocusElement(AccountsGrid, True)
     End Sub
 End Class

@@ -127,7 +127,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.BalanceItem = New DevExpress.XtraLayout.LayoutControlItem()
         Me.ArchiveCollection = New DevExpress.Xpo.XPCollection(Me._components)
         Me.SexItem = New DevExpress.XtraLayout.LayoutControlItem()
-        CType(Me.Session, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SecondaryLinesView, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LinesGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LinesCollection, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -283,7 +283,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.LinesGrid.LevelTree.Nodes.AddRange(New DevExpress.XtraGrid.GridLevelNode() {GridLevelNode1})
         Me.LinesGrid.Location = New System.Drawing.Point(17, 39)
         Me.LinesGrid.MainView = Me.LinesView
-        Me.LinesGrid.MenuManager = Me.BarManager
+        Me.LinesGrid.MenuManager = Me.BarManager1
         Me.LinesGrid.Name = StringDecoder.GetString(1379114515)
         Me.LinesGrid.ShowOnlyPredefinedDetails = True
         Me.LinesGrid.Size = New System.Drawing.Size(860, 418)
@@ -293,7 +293,7 @@ Partial Public NotInheritable Class ClientAccountForm
         'LinesCollection
         '
         Me.LinesCollection.ObjectType = GetType(synoTro.dradeTor.docTes)
-        Me.LinesCollection.Session = Me.Session
+        Me.LinesCollection.Session = Me.Session1
         Me.LinesCollection.Sorting.AddRange(New DevExpress.Xpo.SortProperty() {New DevExpress.Xpo.SortProperty(StringDecoder.GetString(1379082154), DevExpress.Xpo.DB.SortingDirection.Descending)})
         '
         'LinesView
@@ -348,7 +348,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.DataCollection.LoadingEnabled = False
         Me.DataCollection.ObjectType = GetType(synoTro.dradeTor.cliente)
-        Me.DataCollection.Session = Me.Session
+        Me.DataCollection.Session = Me.Session1
         '
         'LayoutControl
         '
@@ -441,7 +441,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.AccountsGrid.DataSource = Me.AccountsCollection
         Me.AccountsGrid.Location = New System.Drawing.Point(17, 81)
         Me.AccountsGrid.MainView = Me.AccountsGridView
-        Me.AccountsGrid.MenuManager = Me.BarManager
+        Me.AccountsGrid.MenuManager = Me.BarManager1
         Me.AccountsGrid.Name = StringDecoder.GetString(1379082071)
         Me.AccountsGrid.Size = New System.Drawing.Size(860, 376)
         Me.AccountsGrid.TabIndex = 33
@@ -450,7 +450,7 @@ Partial Public NotInheritable Class ClientAccountForm
         'AccountsCollection
         '
         Me.AccountsCollection.ObjectType = GetType(synoTro.dradeTor.fidelityPunto)
-        Me.AccountsCollection.Session = Me.Session
+        Me.AccountsCollection.Session = Me.Session1
         '
         'AccountsGridView
         '
@@ -517,7 +517,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.TypeLookup.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074493), True))
         Me.TypeLookup.Location = New System.Drawing.Point(93, 231)
-        Me.TypeLookup.MenuManager = Me.BarManager
+        Me.TypeLookup.MenuManager = Me.BarManager1
         Me.TypeLookup.Name = StringDecoder.GetString(1379074451)
         Me.TypeLookup.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.TypeLookup.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo(StringDecoder.GetString(1379137468), StringDecoder.GetString(1379074534), 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
@@ -532,7 +532,7 @@ Partial Public NotInheritable Class ClientAccountForm
         'TypesCollection
         '
         Me.TypesCollection.ObjectType = GetType(synoTro.dradeTor.tipoCliente)
-        Me.TypesCollection.Session = Me.Session
+        Me.TypesCollection.Session = Me.Session1
         '
         'MainGrid
         '
@@ -540,7 +540,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.MainGrid.DataSource = Me.MainCollection
         Me.MainGrid.Location = New System.Drawing.Point(17, 39)
         Me.MainGrid.MainView = Me.MainGridView
-        Me.MainGrid.MenuManager = Me.BarManager
+        Me.MainGrid.MenuManager = Me.BarManager1
         Me.MainGrid.Name = StringDecoder.GetString(1379074555)
         Me.MainGrid.Size = New System.Drawing.Size(860, 418)
         Me.MainGrid.TabIndex = 31
@@ -549,7 +549,7 @@ Partial Public NotInheritable Class ClientAccountForm
         'MainCollection
         '
         Me.MainCollection.ObjectType = GetType(synoTro.dradeTor.clienteServizi)
-        Me.MainCollection.Session = Me.Session
+        Me.MainCollection.Session = Me.Session1
         '
         'MainGridView
         '
@@ -634,7 +634,7 @@ Partial Public NotInheritable Class ClientAccountForm
         'SearchEdit
         '
         Me.SearchEdit.Location = New System.Drawing.Point(88, 466)
-        Me.SearchEdit.MenuManager = Me.BarManager
+        Me.SearchEdit.MenuManager = Me.BarManager1
         Me.SearchEdit.Name = StringDecoder.GetString(1379105503)
         Me.SearchEdit.Properties.DisplayFormat.FormatString = StringDecoder.GetString(1379119272)
         Me.SearchEdit.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -647,7 +647,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.ArchiveGrid.Cursor = System.Windows.Forms.Cursors.[Default]
         Me.ArchiveGrid.Location = New System.Drawing.Point(17, 81)
         Me.ArchiveGrid.MainView = Me.ArchiveView
-        Me.ArchiveGrid.MenuManager = Me.BarManager
+        Me.ArchiveGrid.MenuManager = Me.BarManager1
         Me.ArchiveGrid.Name = StringDecoder.GetString(1379074207)
         Me.ArchiveGrid.Size = New System.Drawing.Size(860, 376)
         Me.ArchiveGrid.TabIndex = 25
@@ -723,7 +723,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.ReferenceEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379134394), True))
         Me.ReferenceEdit.Location = New System.Drawing.Point(93, 183)
-        Me.ReferenceEdit.MenuManager = Me.BarManager
+        Me.ReferenceEdit.MenuManager = Me.BarManager1
         Me.ReferenceEdit.Name = StringDecoder.GetString(1379092870)
         Me.ReferenceEdit.Size = New System.Drawing.Size(784, 20)
         Me.ReferenceEdit.StyleController = Me.LayoutControl
@@ -733,7 +733,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.TitleEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379137468), True))
         Me.TitleEdit.Location = New System.Drawing.Point(93, 63)
-        Me.TitleEdit.MenuManager = Me.BarManager
+        Me.TitleEdit.MenuManager = Me.BarManager1
         Me.TitleEdit.Name = StringDecoder.GetString(1379091940)
         Me.TitleEdit.Size = New System.Drawing.Size(784, 20)
         Me.TitleEdit.StyleController = Me.LayoutControl
@@ -744,7 +744,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.QuantitySpin.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379116134), True))
         Me.QuantitySpin.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.QuantitySpin.Location = New System.Drawing.Point(93, 39)
-        Me.QuantitySpin.MenuManager = Me.BarManager
+        Me.QuantitySpin.MenuManager = Me.BarManager1
         Me.QuantitySpin.Name = StringDecoder.GetString(1379110261)
         Me.QuantitySpin.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.QuantitySpin.Size = New System.Drawing.Size(252, 20)
@@ -755,7 +755,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.CodeEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379116961), True))
         Me.CodeEdit.Location = New System.Drawing.Point(93, 87)
-        Me.CodeEdit.MenuManager = Me.BarManager
+        Me.CodeEdit.MenuManager = Me.BarManager1
         Me.CodeEdit.Name = StringDecoder.GetString(1379075019)
         Me.CodeEdit.Size = New System.Drawing.Size(784, 20)
         Me.CodeEdit.StyleController = Me.LayoutControl
@@ -765,7 +765,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.DescriptionEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074852), True))
         Me.DescriptionEdit.Location = New System.Drawing.Point(514, 39)
-        Me.DescriptionEdit.MenuManager = Me.BarManager
+        Me.DescriptionEdit.MenuManager = Me.BarManager1
         Me.DescriptionEdit.Name = StringDecoder.GetString(1379074866)
         Me.DescriptionEdit.Size = New System.Drawing.Size(363, 20)
         Me.DescriptionEdit.StyleController = Me.LayoutControl
@@ -775,7 +775,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.AddressEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074824), True))
         Me.AddressEdit.Location = New System.Drawing.Point(93, 111)
-        Me.AddressEdit.MenuManager = Me.BarManager
+        Me.AddressEdit.MenuManager = Me.BarManager1
         Me.AddressEdit.Name = StringDecoder.GetString(1379074834)
         Me.AddressEdit.Size = New System.Drawing.Size(643, 20)
         Me.AddressEdit.StyleController = Me.LayoutControl
@@ -785,7 +785,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.PhoneEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074916), True))
         Me.PhoneEdit.Location = New System.Drawing.Point(816, 111)
-        Me.PhoneEdit.MenuManager = Me.BarManager
+        Me.PhoneEdit.MenuManager = Me.BarManager1
         Me.PhoneEdit.Name = StringDecoder.GetString(1379074930)
         Me.PhoneEdit.Size = New System.Drawing.Size(61, 20)
         Me.PhoneEdit.StyleController = Me.LayoutControl
@@ -795,7 +795,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.EmailEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074888), True))
         Me.EmailEdit.Location = New System.Drawing.Point(93, 135)
-        Me.EmailEdit.MenuManager = Me.BarManager
+        Me.EmailEdit.MenuManager = Me.BarManager1
         Me.EmailEdit.Name = StringDecoder.GetString(1379074898)
         Me.EmailEdit.Size = New System.Drawing.Size(106, 20)
         Me.EmailEdit.StyleController = Me.LayoutControl
@@ -805,7 +805,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.CityEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074724), True))
         Me.CityEdit.Location = New System.Drawing.Point(279, 135)
-        Me.CityEdit.MenuManager = Me.BarManager
+        Me.CityEdit.MenuManager = Me.BarManager1
         Me.CityEdit.Name = StringDecoder.GetString(1379074737)
         Me.CityEdit.Size = New System.Drawing.Size(419, 20)
         Me.CityEdit.StyleController = Me.LayoutControl
@@ -815,7 +815,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.PostalCodeEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074690), True))
         Me.PostalCodeEdit.Location = New System.Drawing.Point(778, 135)
-        Me.PostalCodeEdit.MenuManager = Me.BarManager
+        Me.PostalCodeEdit.MenuManager = Me.BarManager1
         Me.PostalCodeEdit.Name = StringDecoder.GetString(1379074706)
         Me.PostalCodeEdit.Properties.MaxLength = 4
         Me.PostalCodeEdit.Size = New System.Drawing.Size(99, 20)
@@ -826,7 +826,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.CountryEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379105884), True))
         Me.CountryEdit.Location = New System.Drawing.Point(93, 159)
-        Me.CountryEdit.MenuManager = Me.BarManager
+        Me.CountryEdit.MenuManager = Me.BarManager1
         Me.CountryEdit.Name = StringDecoder.GetString(1379074794)
         Me.CountryEdit.Size = New System.Drawing.Size(318, 20)
         Me.CountryEdit.StyleController = Me.LayoutControl
@@ -836,7 +836,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.NotesEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379105868), True))
         Me.NotesEdit.Location = New System.Drawing.Point(491, 159)
-        Me.NotesEdit.MenuManager = Me.BarManager
+        Me.NotesEdit.MenuManager = Me.BarManager1
         Me.NotesEdit.Name = StringDecoder.GetString(1379074755)
         Me.NotesEdit.Size = New System.Drawing.Size(386, 20)
         Me.NotesEdit.StyleController = Me.LayoutControl
@@ -847,7 +847,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.StartDateEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074779), True))
         Me.StartDateEdit.EditValue = Nothing
         Me.StartDateEdit.Location = New System.Drawing.Point(93, 207)
-        Me.StartDateEdit.MenuManager = Me.BarManager
+        Me.StartDateEdit.MenuManager = Me.BarManager1
         Me.StartDateEdit.Name = StringDecoder.GetString(1379074605)
         Me.StartDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.StartDateEdit.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -860,7 +860,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.EndDateEdit.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074567), True))
         Me.EndDateEdit.EditValue = Nothing
         Me.EndDateEdit.Location = New System.Drawing.Point(734, 207)
-        Me.EndDateEdit.MenuManager = Me.BarManager
+        Me.EndDateEdit.MenuManager = Me.BarManager1
         Me.EndDateEdit.Name = StringDecoder.GetString(1379074584)
         Me.EndDateEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.EndDateEdit.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
@@ -874,7 +874,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.CommentsMemo.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074677), True))
         Me.CommentsMemo.Location = New System.Drawing.Point(17, 271)
-        Me.CommentsMemo.MenuManager = Me.BarManager
+        Me.CommentsMemo.MenuManager = Me.BarManager1
         Me.CommentsMemo.Name = StringDecoder.GetString(1379074686)
         Me.CommentsMemo.Size = New System.Drawing.Size(860, 186)
         Me.CommentsMemo.StyleController = Me.LayoutControl
@@ -884,7 +884,7 @@ Partial Public NotInheritable Class ClientAccountForm
         '
         Me.StatusCombo.DataBindings.Add(New System.Windows.Forms.Binding(StringDecoder.GetString(1379099588), Me.DataCollection, StringDecoder.GetString(1379074643), True))
         Me.StatusCombo.Location = New System.Drawing.Point(491, 207)
-        Me.StatusCombo.MenuManager = Me.BarManager
+        Me.StatusCombo.MenuManager = Me.BarManager1
         Me.StatusCombo.Name = StringDecoder.GetString(1379074655)
         Me.StatusCombo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.StatusCombo.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379075500), StringDecoder.GetString(1379075512)})
@@ -1399,7 +1399,7 @@ Partial Public NotInheritable Class ClientAccountForm
         'ArchiveCollection
         '
         Me.ArchiveCollection.ObjectType = GetType(synoTro.dradeTor.clienteConto)
-        Me.ArchiveCollection.Session = Me.Session
+        Me.ArchiveCollection.Session = Me.Session1
         '
         'SexItem
         '
@@ -1419,7 +1419,7 @@ Partial Public NotInheritable Class ClientAccountForm
         Me.Controls.Add(Me.LayoutControl)
         Me.Name = StringDecoder.GetString(1379075624)
         Me.Controls.SetChildIndex(Me.LayoutControl, 0)
-        CType(Me.Session, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SecondaryLinesView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LinesGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LinesCollection, System.ComponentModel.ISupportInitialize).EndInit()

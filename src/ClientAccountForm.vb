@@ -8,48 +8,6 @@ Partial Public NotInheritable Class ClientAccountForm
 
     Private _components As System.ComponentModel.IContainer
 
-    Friend WithEvents _addButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _printButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _deleteAllItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _addItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _accountsButtonsSpacer As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents _deleteRowItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _printItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _subscriptionsGrid As DevExpress.XtraGrid.GridControl
-    Friend WithEvents _subscriptionsCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _subscriptionsView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents _subscriptionsGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _subscriptionsItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _subscriptionIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _subscriptionItemIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _subscriptionColumn1 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _subscriptionDateColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _customerTypeLookup As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents _customerTypesCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _customerTypeItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _customerTypeSpareItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _deletePointsButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _addPointsButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _pointsGrid As DevExpress.XtraGrid.GridControl
-    Friend WithEvents _pointsView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents _pointsCollection As DevExpress.Xpo.XPCollection
-    Friend WithEvents _pointsIdColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsCreatedColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsDocTypeColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsGoldColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsExpiryColumn As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsColumn2 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents _pointsUsageLabel As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents _pointsUsageItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _pointsGroup As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _pointsActionItem1 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _pointsActionItem2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _pointsActionItem3 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _pointsSpacer As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents _printPrivacyButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _printPrivacyItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _privacySpacer As DevExpress.XtraLayout.EmptySpaceItem
 
     Private ReadOnly _customer As synoTro.dradeTor.cliente
     Private _isLoaded As Boolean = False
@@ -66,7 +24,7 @@ Partial Public NotInheritable Class ClientAccountForm
 
         ' Aggiungere il codice di inizializzazione dopo la chiamata a InitializeComponent
 
-        GetDataCollection().Session = cliente.Session
+        DataCollection.Session = cliente.Session
 
         ' _customer and CurrentSession must be set before the accounts collection below, which
         ' filters on Me._customer and binds to Me.CurrentSession. The counter further down also
@@ -77,51 +35,51 @@ Partial Public NotInheritable Class ClientAccountForm
 
         ' Every collection uses the customer's own session. That way the customer and its related
         ' records are read and changed in one unit of work.
-        GetLinesCollection().Session = cliente.Session
-        GetArchiveCollection().Session = cliente.Session
+        LinesCollection.Session = cliente.Session
+        ArchiveCollection.Session = cliente.Session
 
         ' The customer object is bound as the query parameter, so only rows that reference this
         ' customer are loaded.
-        GetArchiveCollection().Criteria = CriteriaOperator.Parse("cliente = ?", cliente)
-        GetArchiveCollection().Reload()
-        GetMainCollection().Session = cliente.Session
-        GetMainCollection().Criteria = CriteriaOperator.Parse("cliente = ?", cliente)
-        GetMainCollection().Reload()
+        ArchiveCollection.Criteria = CriteriaOperator.Parse("cliente = ?", cliente)
+        ArchiveCollection.Reload()
+        MainCollection.Session = cliente.Session
+        MainCollection.Criteria = CriteriaOperator.Parse("cliente = ?", cliente)
+        MainCollection.Reload()
 
-        GetTypesCollection().Session = cliente.Session
-        GetTypesCollection().Reload()
+        TypesCollection.Session = cliente.Session
+        TypesCollection.Reload()
 
         ' With the flag off, the buttons and search are hidden and the accounts grid is not bound
         ' here. With it on, the grid shows this customer's archive rows and the balance is
         ' computed from them straight away.
         If Not DataHelper.GetEnabledFlag() Then
-            GetButtonGroup().Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
-            GetSearchItem().Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            ButtonGroup.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            SearchItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
         Else
-            GetArchiveCollection().Session = cliente.Session
-            GetArchiveCollection().Criteria = CriteriaOperator.Parse("cliente = ?", cliente)
-            GetArchiveCollection().LoadingEnabled = True
-            GetArchiveCollection().Reload()
-            GetAccountsGrid().DataSource = GetArchiveCollection()
+            ArchiveCollection.Session = cliente.Session
+            ArchiveCollection.Criteria = CriteriaOperator.Parse("cliente = ?", cliente)
+            ArchiveCollection.LoadingEnabled = True
+            ArchiveCollection.Reload()
+            ArchiveGrid.DataSource = ArchiveCollection
             RecalculateBalance()
         End If
 
-        GetAccountsCollection().Session = Me.CurrentSession
-        GetAccountsCollection().Criteria = CriteriaOperator.Parse("cliente = ?", Me._customer)
+        AccountsCollection.Session = Me.CurrentSession
+        AccountsCollection.Criteria = CriteriaOperator.Parse("cliente = ?", Me._customer)
         ' The accounts load asynchronously so the form can open without waiting. RefreshBalance
         ' runs as the callback once the rows are in, so the balance shown always matches the
         ' loaded entries.
-        GetAccountsCollection().LoadAsync(AddressOf RefreshBalance)
+        AccountsCollection.LoadAsync(AddressOf RefreshBalance)
 
         ' The data layout binds to this collection, so adding the customer makes it the one record
         ' the editors show and edit.
-        GetDataCollection().Add(cliente)
+        DataCollection.Add(cliente)
 
         ' Editing starts disabled whenever the form opens.
-        GetDataLayout().Enabled = False
+        QuantitySpin.Enabled = False
 
         ' The form always opens on the first tab, whatever tab was selected in the designer.
-        GetMainTabGroup().SelectedTabPageIndex = 0
+        MainTabGroup.SelectedTabPageIndex = 0
 
         ' An empty gid marks a customer that has not been saved yet. It is the only test that
         ' decides between new-customer and edit mode.
@@ -131,7 +89,7 @@ Partial Public NotInheritable Class ClientAccountForm
             ' The next customer number comes from the shared counter named "CLIENTE" when the form
             ' opens, before anything is saved. It is written straight into idCliente so the number
             ' field shows it at once.
-            Dim contatore As New ConstantCounter(CurrentSession.DataLayer, StringDecoder.GetString(1379128403), "CLIENTE", Guid.Empty)
+            Dim contatore As New dradeTor.ConstantCounter(CurrentSession.DataLayer, StringDecoder.GetString(1379128403), "CLIENTE", Guid.Empty)
             Me._customer.idCliente = contatore.ReadNextValue(False)
 
             ' A new customer has no stored creation or modification dates, so both captions show
@@ -141,8 +99,8 @@ Partial Public NotInheritable Class ClientAccountForm
             ' The tabs are disabled by index, so reordering pages in the designer changes which
             ' ones are locked. A new customer has no stored record yet, so the pages at indexes 1
             ' and 2 are switched off.
-            Me.GetMainTabGroup().TabPages(1).PageEnabled = False
-            Me.GetMainTabGroup().TabPages(2).PageEnabled = False
+            Me.MainTabGroup.TabPages(1).PageEnabled = False
+            Me.MainTabGroup.TabPages(2).PageEnabled = False
         Else
             ' An existing customer shows its stored creation and last-change dates, and its
             ' description in the title.

@@ -156,6 +156,7 @@ Public NotInheritable Class ClientsForm
             successfulClosing = True
 
         Catch ex As ConstraintViolationException
+            If pippo Then pObject.gid = Guid.Empty
             XtraMessageBox.Show(StringDecoder.GetString(1379129271), StringDecoder.GetString(1379129238), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Catch ex As Exception
@@ -400,7 +401,8 @@ Public NotInheritable Class ClientsForm
     Private Sub customizeLayout() Handles UcGridCommands1.clickedFilters
 
         GridView1.ShowCustomization()
-        ' Runs giveMeCount when the customization form closes.
+        ' Runs giveMeCount when the customization form closes, attached once.
+        RemoveHandler Me.GridView1.HideCustomizationForm, AddressOf giveMeCount
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf giveMeCount
 
     End Sub

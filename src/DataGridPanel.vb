@@ -33,12 +33,12 @@ Partial Public Class DataGridPanel
             dxView.OptionsFilter.AllowFilterEditor = False
         End If
 
-        dxView.Columns(NameOf(cliente.id)).Visible = False
-        dxView.Columns(NameOf(cliente.id)).OptionsColumn.ShowInCustomizationForm = False
-        dxView.Columns(NameOf(cliente.id)).OptionsColumn.ShowInExpressionEditor = False
+        dxView.Columns(NameOf(cliente.gid)).Visible = False
+        dxView.Columns(NameOf(cliente.gid)).OptionsColumn.ShowInCustomizationForm = False
+        dxView.Columns(NameOf(cliente.gid)).OptionsColumn.ShowInExpressionEditor = False
 
-        dxView.Columns(NameOf(cliente.DataMod)).OptionsColumn.ReadOnly = True
-        dxView.Columns(NameOf(cliente.DataIns)).OptionsColumn.ReadOnly = True
+        dxView.Columns(NameOf(cliente.dataUltimaModifica)).OptionsColumn.ReadOnly = True
+        dxView.Columns(NameOf(cliente.dataCreazione)).OptionsColumn.ReadOnly = True
         dxView.OptionsDetail.EnableMasterViewMode = False
 
     End Sub

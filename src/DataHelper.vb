@@ -24,7 +24,7 @@ Public NotInheritable Class DataHelper
                 ent.gid = Guid.NewGuid
                 ent.dataCreazione = DateTime.Now
                 bIsNuovo = True
-                cl = New ConstantCounter(uow.DataLayer, "metodoInsClient", "metodoInsClient", Nothing)
+                cl = New ConstantCounter(uow.DataLayer, StringDecoder.GetString(1379128403), StringDecoder.GetString(1379128413), Guid.Empty)
                 'estraggo il prossimo numero cliente
                 CType(ent, cliente).idCliente = cl.Increment(False)
             End If

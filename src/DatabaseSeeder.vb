@@ -23,7 +23,7 @@ Public NotInheritable Class DatabaseSeeder
             deletedObjects = session.PurgeDeletedObjects()
         Catch e As DevExpress.Xpo.DB.Exceptions.SchemaCorrectionNeededException
         Catch ex As Exception
-            Dim msg As New Messaggio(StringDecoder.GetString(1379133586), ex, StringDecoder.GetString(1379128200))
+            Dim msg As New ErrorReporter(StringDecoder.GetString(1379133586), ex, StringDecoder.GetString(1379128200))
             msg.ShowErrorDialog(False)
             Return
         End Try
@@ -31,7 +31,7 @@ Public NotInheritable Class DatabaseSeeder
         Try
             DatabaseSeeder.SeedConstants(session)
         Catch ex As Exception
-            Dim msg As New Messaggio(StringDecoder.GetString(1379133636), ex, StringDecoder.GetString(1379128200))
+            Dim msg As New ErrorReporter(StringDecoder.GetString(1379133636), ex, StringDecoder.GetString(1379128200))
             msg.ShowErrorDialog(False)
         End Try
     End Sub
@@ -39,7 +39,7 @@ Public NotInheritable Class DatabaseSeeder
     Friend Shared Sub SeedConstants(session As DevExpress.Xpo.Session)
         'verifico se il fatturatoLimbo deve essere materializzato per il produttore
         Dim calcoloFatturatoLimbo As Object = session.Evaluate(Of Produttore)(CriteriaOperator.Parse("materializzaFatturatoLimbo"), Nothing)
-        Dim costanteProduttore As Costanti = session.FindObject(Of Costanti)(CriteriaOperator.Parse("Tipo=?", StringDecoder.GetString(1379130183)))
+        Dim costanteProduttore As Costanti = session.FindObject(Of Costanti)(CriteriaOperator.Parse("idCostante=?", StringDecoder.GetString(1379130183)))
 
         ' When the expression yields Nothing, no Costanti row is created or changed.
         If calcoloFatturatoLimbo IsNot Nothing Then
@@ -49,6 +49,7 @@ Public NotInheritable Class DatabaseSeeder
                 costanteProduttore = New Costanti(session)
                 costanteProduttore.gid = Guid.NewGuid
                 costanteProduttore.dataCreazione = Date.Now
+                costanteProduttore.idCostante = StringDecoder.GetString(1379130183)
             End If
 
             costanteProduttore.valore = CType(calcoloFatturatoLimbo, Integer)
@@ -64,14 +65,15 @@ Public NotInheritable Class DatabaseSeeder
 
     Private Shared Sub SeedCustomerDiscountConstant(session As DevExpress.Xpo.Session)
         'verifico se lo sconto extra da listino può essere applicato al cliente
-        Dim scontoExtraClienteNuovo As Object = session.Evaluate(Of Cliente)(CriteriaOperator.Parse("scontoExtraClienteNuovo"), Nothing)
-        Dim costanteCliente As Costanti = session.FindObject(Of Costanti)(CriteriaOperator.Parse("Tipo=?", StringDecoder.GetString(1379128403)))
+        Dim scontoExtraClienteNuovo As Object = session.Evaluate(Of cliente)(CriteriaOperator.Parse("scontoExtraClienteNuovo"), Nothing)
+        Dim costanteCliente As Costanti = session.FindObject(Of Costanti)(CriteriaOperator.Parse("idCostante=?", StringDecoder.GetString(1379128403)))
 
         If scontoExtraClienteNuovo IsNot Nothing Then
             If costanteCliente Is Nothing Then
                 costanteCliente = New Costanti(session)
                 costanteCliente.gid = Guid.NewGuid
                 costanteCliente.dataCreazione = Date.Now
+                costanteCliente.idCostante = StringDecoder.GetString(1379128403)
             End If
             Dim percentuale As Integer = CType(scontoExtraClienteNuovo, Integer)
             ' Only the upper bound is clamped, so 120 is stored as 99 and a negative value is
@@ -86,13 +88,14 @@ Public NotInheritable Class DatabaseSeeder
     Private Shared Sub SeedSupplierEnasarcoConstant(session As DevExpress.Xpo.Session)
         'verifico se il fornitore deve avere il bottone enasarco
         Dim visualizzaEnasarcoScadenzeExp As Object = session.Evaluate(Of fornitore)(CriteriaOperator.Parse("visualizzaEnasarcoScadenzeExp"), Nothing)
-        Dim costanteFornitore As Costanti = session.FindObject(Of Costanti)(CriteriaOperator.Parse("Tipo=?", StringResources.GetConstantCode()))
+        Dim costanteFornitore As Costanti = session.FindObject(Of Costanti)(CriteriaOperator.Parse("idCostante=?", StringResources.GetConstantCode()))
 
         If visualizzaEnasarcoScadenzeExp IsNot Nothing Then
             If costanteFornitore Is Nothing Then
                 costanteFornitore = New Costanti(session)
                 costanteFornitore.gid = Guid.NewGuid
                 costanteFornitore.dataCreazione = Date.Now
+                costanteFornitore.idCostante = StringResources.GetConstantCode()
             End If
 
             costanteFornitore.valore = CType(visualizzaEnasarcoScadenzeExp, Integer)

@@ -6,6 +6,7 @@ Imports synoTro.dradeTor
 Partial Public NotInheritable Class DiscountEditForm
     Inherits SalonEditForm
     ReadOnly _sconto As sconto
+    Private Const DEFAULT_CONTROL_NAME_PREFIX_VALORE As String = "txtSconto"
     Friend Sub New(item As sconto, handler As SalonEditForm.RecordStateHandler)
         InitializeComponent()
         XpCollection1.Session = item.Session

@@ -20,7 +20,7 @@ Public NotInheritable Class DocumentRowPicker
 	End Sub
 
 	Private Sub imListinoNonDefinito_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		Me.lblInfo.Text = String.Format("Documento n° {0}", Me._docID)
+		Me.lblInfo.Text = String.Format("Differenza da distribuire: {0:C2}", Me._docID)
 		' Every row starts selected, so the user only unticks what to leave out.
 		Me.GridView1.SelectAll()
 

@@ -184,7 +184,7 @@ Partial Class ExtraOrderLoadForm
         '
         'cmdStampaEtichette
         '
-        Me.cmdStampaEtichette.Image = Global.LocalizedResources.ResourceImage013
+        Me.cmdStampaEtichette.Image = LocalizedResources.ResourceImage013
         Me.cmdStampaEtichette.Location = New System.Drawing.Point(24, 125)
         Me.cmdStampaEtichette.Name = "cmdStampaEtichette"
         Me.cmdStampaEtichette.Size = New System.Drawing.Size(159, 38)
@@ -194,7 +194,7 @@ Partial Class ExtraOrderLoadForm
         '
         'cmdPulisci
         '
-        Me.cmdPulisci.Image = Global.LocalizedResources.ResourceImage121
+        Me.cmdPulisci.Image = LocalizedResources.ResourceImage121
         Me.cmdPulisci.Location = New System.Drawing.Point(187, 125)
         Me.cmdPulisci.Name = "cmdPulisci"
         Me.cmdPulisci.Size = New System.Drawing.Size(125, 38)
@@ -251,7 +251,7 @@ Partial Class ExtraOrderLoadForm
         '
         'colidArticolo
         '
-        Me.colidArticolo.FieldName = "gidArticolo.idArticolo"
+        Me.colidArticolo.FieldName = "idArticolo"
         Me.colidArticolo.Name = "colidArticolo"
         Me.colidArticolo.Visible = True
         Me.colidArticolo.VisibleIndex = 0
@@ -272,7 +272,7 @@ Partial Class ExtraOrderLoadForm
         Me.gleIdArticolo.Name = "gleIdArticolo"
         Me.gleIdArticolo.Properties.AutoSearchColumnIndex = 1
         Me.gleIdArticolo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.gleIdArticolo.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("gidArticolo.idArticolo", "gid", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 120, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("listinoIvato", "prezzo", 60, DevExpress.Utils.FormatType.Numeric, "c2", True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.gleIdArticolo.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idArticolo", "gid", 57, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 120, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("listinoIvato", "prezzo", 60, DevExpress.Utils.FormatType.Numeric, "c2", True, DevExpress.Utils.HorzAlignment.Far)})
         Me.gleIdArticolo.Properties.DataSource = Me.xpcArticoli
         Me.gleIdArticolo.Properties.DisplayMember = "descrizione"
         Me.gleIdArticolo.Properties.NullText = "Inserire l'id articolo"

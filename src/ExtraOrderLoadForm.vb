@@ -16,7 +16,7 @@ Public NotInheritable Class ExtraOrderLoadForm
     Private Shared DataLayer As IDataLayer
     Private id As Guid = Guid.Empty
     Private nestedUow As NestedUnitOfWork = Nothing
-    Private XPCollection2 As DevExpress.Xpo.XPCollection(Of testClass)
+    Private XPCollection2 As DevExpress.Xpo.XPCollection(Of dradeTor.articolo)
     Private genuine As IsGenuineResult = IsGenuineResult.NotGenuine
     Private scriptMode As Boolean = True
 
@@ -41,10 +41,10 @@ Public NotInheritable Class ExtraOrderLoadForm
             End If
         End If
 
-        XPCollection2 = New DevExpress.Xpo.XPCollection(Of testClass)(Me.Session1, False)
+        XPCollection2 = New DevExpress.Xpo.XPCollection(Of dradeTor.articolo)(Me.Session1)
         Try
             ' A grid load error is shown, but construction goes on.
-            LoadGrid()
+            xpcArticoli.Reload()
         Catch ex As System.Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Si  verificato un errore: " + ex.Message)
         End Try
@@ -137,9 +137,9 @@ Public NotInheritable Class ExtraOrderLoadForm
         End If
 
         ' When several articles match, only the first row is used.
-        XPCollection2.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] Like '%$1%'", e.DisplayValue.ToString)
+        XPCollection2.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] = ? Or [CodiciABarres][codiceABarre = ?]", e.DisplayValue.ToString, e.DisplayValue.ToString)
         If XPCollection2.Count > 0 Then
-            Me.gleIdArticolo.EditValue = New Guid(XPCollection2(0).id.ToString)
+            Me.gleIdArticolo.EditValue = XPCollection2(0).gid
         End If
     End Sub
 
@@ -247,9 +247,9 @@ Public NotInheritable Class ExtraOrderLoadForm
         End Try
 
         ' If nothing matches, the check below uses whatever article the lookup already held.
-        XPCollection2.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] Like '%$1%'", Me.txtBarCode.Text)
+        XPCollection2.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] = ? Or [CodiciABarres][codiceABarre = ?]", Me.txtBarCode.Text, Me.txtBarCode.Text)
         If XPCollection2.Count > 0 Then
-            Me.gleIdArticolo.EditValue = New Guid(XPCollection2(0).id.ToString)
+            Me.gleIdArticolo.EditValue = XPCollection2(0).gid
             Me.txtQta.Focus()
         End If
 

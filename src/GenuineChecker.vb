@@ -11,6 +11,15 @@ Partial Public NotInheritable Class GenuineChecker
 	Private Shared Function LoadLibrary(ByVal fileName As String) As IntPtr
 	End Function
 
+	' Licensed and OspiteLocale are the names other screens give a genuine, unexpired licence.
+	Friend Enum GenuineCheckResult
+		Genuine
+		Expired
+		NotGenuine
+		Licensed = Genuine
+		OspiteLocale = Genuine
+	End Enum
+
 	Friend Shared Function CheckGenuineStatus() As GenuineCheckResult
 		Dim result As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
 		Try

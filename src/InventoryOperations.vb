@@ -9,6 +9,11 @@ Imports synoTro.dradeTor
 ''' </summary>
 Partial Public NotInheritable Class InventoryOperations
 
+    Public Enum InventoryMode
+        All
+        Producer
+    End Enum
+
     ''' <summary>
     ''' Creates one inventario row per stock-tracked article. gid is used only in Producer mode, to
     ''' limit the articles to that producer.
@@ -101,9 +106,10 @@ Partial Public NotInheritable Class InventoryOperations
                     Dim affected As Integer = 0
 
                     For Each inv As inventario In collection
-                        ' Only counts that differ from the current esistenza are written to stock.
+                        ' Only counts that differ from the current esistenza are written to stock, as a
+                        ' load of the difference (negative when the count is lower).
                         If inv.gidArticolo.esistenza <> inv.correzione Then
-                            ArticleStock.AdjustStock(inv.gidArticolo, inv.correzione, True)
+                            ArticleStock.AdjustStock(inv.gidArticolo, inv.correzione - inv.gidArticolo.esistenza, True)
                             affected += 1
                         End If
                         pos += 1

@@ -249,8 +249,8 @@ Partial Class InventoryView
         '
         'colesi
         '
-        Me.colesi.Caption = "Diff"
-        Me.colesi.FieldName = "differenza"
+        Me.colesi.Caption = "Esistenza"
+        Me.colesi.FieldName = "esi"
         Me.colesi.Name = "colesi"
         Me.colesi.OptionsColumn.AllowEdit = False
         Me.colesi.OptionsColumn.ReadOnly = True
@@ -260,7 +260,7 @@ Partial Class InventoryView
         '
         'colcorrezione
         '
-        Me.colcorrezione.FieldName = "qty"
+        Me.colcorrezione.FieldName = "correzione"
         Me.colcorrezione.Name = "colcorrezione"
         Me.colcorrezione.Visible = True
         Me.colcorrezione.VisibleIndex = 5

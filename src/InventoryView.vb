@@ -83,14 +83,14 @@ Public NotInheritable Class InventoryView
         ' one barcode record equals that text, the grid is filtered to its article instead. No
         ' match or several matches leave the grid unchanged.
         If Not String.IsNullOrEmpty(Me.SearchControl1.EditValue) AndAlso GridView1.RowCount = 0 Then
-            Using Codici As XPCollection(Of synoTro.dradeTor.CodiciABarre) = New XPCollection(Of synoTro.dradeTor.CodiciABarre)(Session1, CriteriaOperator.Parse("idCodiceABarre = ?", SearchControl1.EditValue))
+            Using Codici As XPCollection(Of synoTro.dradeTor.CodiciABarre) = New XPCollection(Of synoTro.dradeTor.CodiciABarre)(Session1, CriteriaOperator.Parse("codiceABarre = ?", SearchControl1.EditValue))
                 If Codici.Count = 1 Then
                     ' The delay is zeroed while the search text is cleared, so the 1500 ms
                     ' FindDelay does not hold the clear back. It is restored afterwards.
                     Dim ix As Integer = Me.SearchControl1.Properties.FindDelay
                     Me.SearchControl1.Properties.FindDelay = 0
                     Me.SearchControl1.EditValue = Nothing
-                    GridView1.ActiveFilterCriteria = CriteriaOperator.Parse("[Article.idArticolo] = ?", Codici(0).idArticolo.idArticolo)
+                    GridView1.ActiveFilterCriteria = CriteriaOperator.Parse("[idArticolo] = ?", Codici(0).idArticolo.idArticolo)
                     Me.SearchControl1.Properties.FindDelay = ix
                 End If
             End Using
@@ -100,7 +100,14 @@ Public NotInheritable Class InventoryView
 
 #End Region
 
+    ''' <summary>
+    ''' An empty inventory is filled with every stock-tracked article when the view opens; an
+    ''' inventory in progress is kept until it is confirmed or cancelled.
+    ''' </summary>
     Public Sub Execute() Implements IRunnable.Execute
+        Using inv As New XPCollection(Of synoTro.dradeTor.inventario)(Me.Session1)
+            If inv.Count = 0 Then InventoryOperations.CreateInventoryRecords(InventoryOperations.InventoryMode.All, Nothing)
+        End Using
         Me.GridControl1.BeginUpdate()
         Try
             ' Dropping the identity map makes Reload read the objects from the database again, not

@@ -146,7 +146,7 @@ Partial NotInheritable Class ItemSelectionDialog
         '
         'GridColumn1
         '
-        Me.FirstGridColumn.Caption = "Azienda"
+        Me.FirstGridColumn.Caption = "Articolo"
         Me.FirstGridColumn.FieldName = "NomeAZaccess"
         Me.FirstGridColumn.Name = "GridColumn1"
         Me.FirstGridColumn.Visible = True
@@ -164,7 +164,7 @@ Partial NotInheritable Class ItemSelectionDialog
         '
         'GridColumn3
         '
-        Me.ThirdGridColumn.Caption = "Mese"
+        Me.ThirdGridColumn.Caption = "Esito"
         Me.ThirdGridColumn.FieldName = "Mese"
         Me.ThirdGridColumn.Name = "GridColumn3"
         Me.ThirdGridColumn.Visible = True

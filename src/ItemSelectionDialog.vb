@@ -6,8 +6,8 @@ Friend Class ItemSelectionDialog
 
     Public Sub New(ByVal ListaFatture As List(Of TextRecord))
         InitializeComponent()
-        ' Columns bind by FieldName, so TextRecord must expose NomeAZaccess, Note and Mese.
-        GridControl.DataSource = ListaFatture
+        ' Columns bind by FieldName (NomeAZaccess, Note, Mese); TextRecord only has Get methods, so the rows are projected.
+        GridControl.DataSource = ListaFatture.Select(Function(r) New With {.NomeAZaccess = r.GetCode(), .Note = r.GetNote(), .Mese = r.GetLabel()}).ToList()
         For Each F As TextRecord In ListaFatture
         Next
 

@@ -19,9 +19,9 @@ Public NotInheritable Class LicenseControl
             lblLicenseStatus.Text = "Trial non attivato."
 
         ElseIf _TrialExpired Then
-            lblLicenseStatus.Text = ""
-        Else
             lblLicenseStatus.Text = String.Format("La Trial Version è scaduta a partire dal {0}. Creata {1} giorni fa.", _TrialPeriodExpiresDate, _TrialPeriodCreation)
+        Else
+            lblLicenseStatus.Text = ""
         End If
 
     End Sub
@@ -52,23 +52,13 @@ Public NotInheritable Class LicenseControl
         If GenuineChecker.IsAcceptedResult(res) Then
 
             IsLicensed = True
-
-            If GenuineChecker.IsDateExpired() Then
-
-                _TrialExpired = True
-            Else
-
-                _TrialExpired = False
-                ' The expiry date comes from GenuineChecker.GetServerDate, not from the local
-                ' clock.
-                _TrialPeriodExpiresDate = GenuineChecker.GetServerDate()
-
-                ' DateDiff returns Today minus the expiry date in days, so the negation gives days
-                ' until expiry. For example, an expiry ten days after today gives 10, and one
-                ' three days before gives -3.
-                _TrialPeriodCreation = -DateDiff(DateInterval.Day, _TrialPeriodExpiresDate, Today)
-
-            End If
+            ' The expiry date comes from GenuineChecker.GetServerDate, not from the local clock.
+            _TrialPeriodExpiresDate = GenuineChecker.GetServerDate()
+            ' DateDiff returns Today minus the expiry date in days, so the negation gives days
+            ' until expiry. For example, an expiry ten days after today gives 10, and one three
+            ' days before gives -3.
+            _TrialPeriodCreation = -DateDiff(DateInterval.Day, _TrialPeriodExpiresDate, Today)
+            _TrialExpired = GenuineChecker.IsDateExpired()
 
         Else
 

@@ -2,6 +2,20 @@ Imports caltevex.com
 
 Partial Friend NotInheritable Class MailSettings
 
+    Friend Enum SmtpEncryption
+        None
+        StartTls
+        Ssl
+    End Enum
+
+    Friend Enum SmtpAuthType
+        Automatic
+        Cram_md5
+        None
+        Xoauth2
+        Xoauth2_Apop
+    End Enum
+
     ''' <summary>
     ''' Returns Nothing when the component unlock fails, so callers must check before sending. Every
     ''' setting is read fresh from the store.

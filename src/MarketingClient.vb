@@ -99,6 +99,8 @@ Partial Public NotInheritable Class MarketingClient
                 Return "BI"
             Case ActionKind.CS
                 Return "CS"
+            Case ActionKind.InviaMarketing, ActionKind.SMS_InviaMarketing, ActionKind.mail_InviaMarketing
+                Return m.ToString()
             Case Else
                 Throw New Exception("codice database marketing non previsto: " & m)
         End Select
@@ -188,10 +190,8 @@ Partial Public NotInheritable Class MarketingClient
         Dim i As Integer = 0
 
         For Each ie As ClientRecord In Me.ms_entry
-            If i > 0 Then
-                sb.Append("&"c)
-            End If
-            sb.AppendFormat("{0};insert {1}", i, ie.GetThirdValue())
+            sb.Append("&"c)
+            sb.AppendFormat("{0};insert {1}", i, System.Web.HttpUtility.UrlEncode(ie.GetThirdValue()))
             ' valori aggiuntivi secondo i nomi delle colonne
             For Each v As String In Me.cognomiColonnaSeparata
                 If Me.messageText.Contains(v) Then
@@ -233,18 +233,15 @@ Partial Public NotInheritable Class MarketingClient
         'for the data that will be sent in the request  
         webRequest.ContentLength = byteArray.Length
 
-        'get the data stream that is associated with the request  
-        Dim dataStream As System.IO.Stream = webRequest.GetRequestStream
-
-        'write the data to the request stream  
-        dataStream.Write(byteArray, 0, byteArray.Length)
-
-        'clean up the data stream  
-        dataStream.Close()
-
+        Dim dataStream As System.IO.Stream
         'get the response to the request
         Dim webResponse As System.Net.WebResponse
         Try
+            'get the data stream that is associated with the request, write the data and clean up
+            dataStream = webRequest.GetRequestStream
+            dataStream.Write(byteArray, 0, byteArray.Length)
+            dataStream.Close()
+
             webResponse = webRequest.GetResponse
         Catch ex As Net.WebException
             results.Add("esito", "Errore")
@@ -272,8 +269,8 @@ Partial Public NotInheritable Class MarketingClient
         If responseFromServer.Length > 0 Then
             For Each s In responseFromServer.Split(CChar("&"))
                 Dim elem As String = CStr(s)
-                Dim a1() As String = elem.Split(CChar("="))
-                results.Add(a1(0), a1(1))
+                Dim a1() As String = elem.Split(New Char() {"="c}, 2)
+                results(a1(0)) = If(a1.Length > 1, a1(1), String.Empty)
             Next
             Return results
         End If

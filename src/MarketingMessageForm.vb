@@ -181,7 +181,11 @@ Public NotInheritable Class MarketingMessageForm
         If e.KeyCode = System.Windows.Forms.Keys.Delete AndAlso DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379121418), StringDecoder.GetString(1379057351), System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
             Dim mView As DevExpress.XtraGrid.GridControl = CType(sender, DevExpress.XtraGrid.GridControl)
             Dim this_view As DevExpress.XtraGrid.Views.Grid.GridView = CType(mView.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
-            XpCollection1.Remove(DirectCast(this_view.GetFocusedRow(), clsMarketingEntry))
+            Dim entry As clsMarketingEntry = DirectCast(this_view.GetFocusedRow(), clsMarketingEntry)
+            If entry Is Nothing Then Exit Sub
+            ' Si toglie anche dall'elenco che viene inviato e contato.
+            navigationStack.RemoveEntry(entry)
+            XpCollection1.Remove(entry)
             mostraItemsConteggio()
         End If
     End Sub
@@ -243,7 +247,8 @@ Public NotInheritable Class MarketingMessageForm
         If Not String.IsNullOrWhiteSpace(UcSMSTextEdit1.GetMessage()) Then
             newMstTemplate.testo = UcSMSTextEdit1.GetMessage()
         End If
-        newMstTemplate.tipo = 0
+        ' 1 = SMS, il tipo che l'elenco dei modelli mostra (xpcTemplates: tipo=1).
+        newMstTemplate.tipo = 1
 
         Using xdial As New MessageTemplateForm(newMstTemplate, AddressOf SaveEntity)
 

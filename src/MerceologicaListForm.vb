@@ -210,7 +210,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
         Try
             frm.SetGridControl(Me.GridControl1)
-            frm.FilterControl.FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            frm.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
 
             If frm.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 ' In limited mode the filter dialog still opens, but the criteria it returns are
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class MerceologicaListForm
                     Dim msg As String = dradeTor.appMessages.InfoTrialVersion
                     XtraMessageBox.Show(msg, dradeTor.MyApplicationName.CAPTION, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Me.GridView1.ActiveFilterCriteria = frm.FilterControl.FilterCriteria
+                    Me.GridView1.ActiveFilterCriteria = frm.FilterControl1.FilterCriteria
                 End If
             End If
         Finally

@@ -26,7 +26,7 @@ Partial Class MessageTemplateForm
         Me.descrizioneTextEdit = New DevExpress.XtraEditors.TextEdit
         Me.ItemFordescrizione = New DevExpress.XtraLayout.LayoutControlItem
         Me.LayoutControlGroup2 = New DevExpress.XtraLayout.LayoutControlGroup
-        Me.tipoComboBoxEdit = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.tipoComboBoxEdit = New DevExpress.XtraEditors.ImageComboBoxEdit
         Me.ItemFortipo = New DevExpress.XtraLayout.LayoutControlItem
         Me.ItemFortesto = New DevExpress.XtraLayout.LayoutControlItem
         Me.testoTextEdit = New DevExpress.XtraEditors.MemoEdit
@@ -115,7 +115,7 @@ Partial Class MessageTemplateForm
         Me.tipoComboBoxEdit.MenuManager = Me.GetBarManager()
         Me.tipoComboBoxEdit.Name = "tipoComboBoxEdit"
         Me.tipoComboBoxEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.tipoComboBoxEdit.Properties.Items.AddRange(New Object() {"Email", "SMS"})
+        Me.tipoComboBoxEdit.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.ImageComboBoxItem() {New DevExpress.XtraEditors.Controls.ImageComboBoxItem("Email", 0, -1), New DevExpress.XtraEditors.Controls.ImageComboBoxItem("SMS", 1, -1)})
         Me.tipoComboBoxEdit.Size = New System.Drawing.Size(647, 20)
         Me.tipoComboBoxEdit.StyleController = Me.DataLayoutControl1
         Me.tipoComboBoxEdit.TabIndex = 5
@@ -181,7 +181,7 @@ Partial Class MessageTemplateForm
     Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents XpCollection1 As DevExpress.Xpo.XPCollection
     Friend WithEvents descrizioneTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents tipoComboBoxEdit As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tipoComboBoxEdit As DevExpress.XtraEditors.ImageComboBoxEdit
     Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents ItemFordescrizione As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents ItemFortipo As DevExpress.XtraLayout.LayoutControlItem

@@ -96,7 +96,7 @@ Public NotInheritable Class NumericKeypad
         ' past it instead.
         If valore = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
             If te.Text.Length = 0 Then
-                te.Text = "Invio" & System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+                te.Text = "0" & System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
                 te.SelectionStart = 2
                 Return
             End If

@@ -137,8 +137,8 @@ Partial Class OrderDeliveryControl
 		'
 		'colnRiga
 		'
-		Me.colnRiga.FieldName = "articolo.codice"
-		Me.colnRiga.FieldNameSortGroup = "articolo.codice"
+		Me.colnRiga.FieldName = "articolo.idArticolo"
+		Me.colnRiga.FieldNameSortGroup = "articolo.idArticolo"
 		Me.colnRiga.Name = "colnRiga"
 		Me.colnRiga.OptionsColumn.ReadOnly = True
 		'
@@ -226,7 +226,7 @@ Partial Class OrderDeliveryControl
 		'
 		Me.XpView1.CriteriaString = "Not [chiuso]"
 		Me.XpView1.ObjectType = GetType(synoTro.dradeTor.ordineTes)
-		Me.XpView1.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("numero", DevExpress.Xpo.SortDirection.None, "numero", False, True), New DevExpress.Xpo.ViewProperty("gid", DevExpress.Xpo.SortDirection.None, "gid", False, True), New DevExpress.Xpo.ViewProperty("datcRecord", DevExpress.Xpo.SortDirection.None, "datcRecord", False, True), New DevExpress.Xpo.ViewProperty("fornitore", DevExpress.Xpo.SortDirection.None, "fornitore.rag_soc", False, True), New DevExpress.Xpo.ViewProperty("gidFornitore", DevExpress.Xpo.SortDirection.None, "gidFornitore", False, True), New DevExpress.Xpo.ViewProperty("descrizione", DevExpress.Xpo.SortDirection.None, "descrizione", False, True)})
+		Me.XpView1.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("numero", DevExpress.Xpo.SortDirection.None, "numOrdine", False, True), New DevExpress.Xpo.ViewProperty("gid", DevExpress.Xpo.SortDirection.None, "gid", False, True), New DevExpress.Xpo.ViewProperty("datcRecord", DevExpress.Xpo.SortDirection.None, "dataCreazione", False, True), New DevExpress.Xpo.ViewProperty("fornitore", DevExpress.Xpo.SortDirection.None, "fornitore.descrizione", False, True), New DevExpress.Xpo.ViewProperty("gidFornitore", DevExpress.Xpo.SortDirection.None, "fornitore.gid", False, True), New DevExpress.Xpo.ViewProperty("descrizione", DevExpress.Xpo.SortDirection.None, "descrizione", False, True)})
 		Me.XpView1.Session = Me.Session1
 		'
 		'GridLookUpEdit1View
@@ -247,7 +247,7 @@ Partial Class OrderDeliveryControl
 		'
 		'coldesFornitore
 		'
-		Me.coldesFornitore.FieldName = "gidFornitore"
+		Me.coldesFornitore.FieldName = "fornitore"
 		Me.coldesFornitore.Name = "coldesFornitore"
 		Me.coldesFornitore.Visible = True
 		Me.coldesFornitore.VisibleIndex = 1

@@ -116,12 +116,12 @@ Public NotInheritable Class OrderDetailView
             End Using
         End If
         Using sndMail As New RichEditRibbonForm
-            sndMail.equ(nf)
+            sndMail.AddAttachment(nf)
             'testo mail
             If (Not m Is Nothing) Then
-                sndMail.eqr(m.Address.ToString)
+                sndMail.AddToAddress(m.Address.ToString)
             End If
-            sndMail.eqq(IO.Path.GetFileNameWithoutExtension(nf))
+            sndMail.SetEditorText(IO.Path.GetFileNameWithoutExtension(nf))
             If sndMail.ShowDialog(Startup.GetMainMenu()) = Windows.Forms.DialogResult.OK Then
                 'invio per email
                 Using _mailMan As Chilkat.MailMan = MailSettings.CreateMailer()
@@ -154,7 +154,7 @@ Public NotInheritable Class OrderDetailView
                         Try
                             If gen_hash_verified Then
                                 Dim _wordDoc As DevExpress.XtraRichEdit.API.Native.Document
-                                _wordDoc = sndMail.GetRichEditControl().Document
+                                _wordDoc = sndMail._richEditControl.Document
                                 _wordDoc.BeginUpdate()
                                 _wordDoc.AppendParagraph()
                                 ' A one-cell table with all borders removed keeps the footer apart
@@ -174,10 +174,10 @@ Public NotInheritable Class OrderDetailView
 
                         ' Must run after the footer is inserted, or the footer would be left out
                         ' of the sent body.
-                        Dim ug As New EmailHtmlExporter(sndMail.GetRichEditControl(), eml)
+                        Dim ug As New EmailHtmlExporter(sndMail._richEditControl, eml)
                         ug.BuildEmailBody()
 
-                        eml.Subject = sndMail.GetTextEditor().Text
+                        eml.Subject = sndMail._subjectEdit.Text
                         eml.FromName = t.azienda.descrizione
                         eml.FromAddress = t.azienda.email
                         'Each message may be addressed to multiple recipients.
@@ -185,19 +185,19 @@ Public NotInheritable Class OrderDetailView
                         'recipients in the desired TO, CC, or BCC lists.
                         'The first argument is the recipient email address, and the
                         'second argument is the display name.
-                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail.__nf320abcde051ec6791942461().GetTokenList()
+                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail._toTokenEdit.GetTokenList()
                             ' Each token is added with an empty display name, so only the address
                             ' is used.
                             eml.AddTo(String.Empty, tk.Value.ToString)
                         Next
-                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail.__n09a8c4b19c74c9022e20ef9e().GetTokenList()
+                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail._ccTokenEdit.GetTokenList()
                             eml.AddCC(String.Empty, tk.Value.ToString)
                         Next
-                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail.__n4060eb8d1d5ad83e4287cbc5().GetTokenList()
+                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail._bccTokenEdit.GetTokenList()
                             eml.AddBcc(String.Empty, tk.Value.ToString)
                         Next
                         'allegati
-                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail.__n61f5c96905d1752c7ef933ed().GetTokenList()
+                        For Each tk As DevExpress.XtraEditors.TokenEditToken In sndMail._attachmentsTokenEdit.GetTokenList()
                             ' A failed attachment is reported but the send still goes ahead
                             ' without it.
                             Dim _attachment As String = eml.AddFileAttachment(tk.Value.ToString)
@@ -206,8 +206,8 @@ Public NotInheritable Class OrderDetailView
                             End If
                         Next
 
-                        eml.ReturnReceipt = sndMail.ere()
-                        If sndMail.erf() Then
+                        eml.ReturnReceipt = sndMail.IsReadReceiptRequested()
+                        If sndMail.IsDeliveryReceiptRequested() Then
                             ' Asks the server for a delivery notification only on success.
                             _mailMan.DsnNotify = "success"
                         End If

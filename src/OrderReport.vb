@@ -10,7 +10,7 @@ Public Class OrderReport
         Call InitializeComponent()
 
         ' Set the filter first; the designer disables loading until this point.
-        xpcTo.Criteria = CriteriaOperator.Parse("[Main.Id] = ?", IdMain)
+        xpcTo.Criteria = CriteriaOperator.Parse("[gid] = ?", IdMain)
         xpcTo.LoadingEnabled = True
         xpcTo.Load()
 

@@ -159,6 +159,8 @@ Public NotInheritable Class PaymentChangeForm
         End If
 
 
+        ' The payment is taken, so the caller recalculates the customer's balance.
+        bPagatoConContanti = True
         ' bClose must be set before DialogResult, because setting DialogResult starts closing and
         ' FormClosing cancels it while bClose is False.
         bClose = True
@@ -176,7 +178,7 @@ Public NotInheritable Class PaymentChangeForm
         ' A customer with idCliente below 100 gets only a warning and no debt record.
         If oClie.idCliente < 100 Then
 
-            XtraMessageBox.Show("",
+            XtraMessageBox.Show("Il cliente predefinito non puo' avere un sospeso.",
                                 "AVVISO",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Exclamation)
@@ -191,19 +193,19 @@ Public NotInheritable Class PaymentChangeForm
                 oConto.cliente = oClie
                 oConto.dataCreazione = DateTime.Now
                 oConto.dataUltimaModifica = DateTime.Now
-                oConto.tipo = ""
+                oConto.tipo = "DAPAGARE"
                 oConto.debito = importo
                 oConto.credito = Decimal.Zero
                 oConto.Save()
 
-                Startup.GetMainMenu().ShowAlertWindow("",
-                                                      String.Format("", dc - ricevuto, oClie.NomeCognome),
+                Startup.GetMainMenu().ShowAlertWindow("Sospeso",
+                                                      String.Format("Sospeso di {0:C2} registrato a {1}", dc - ricevuto, oClie.NomeCognome),
                                                       False,
                                                       LocalizedResources.ResourceImage038)
 
             Catch ex As Exception
 
-                Dim oErr As New ErrorReporter("", ex, "")
+                Dim oErr As New ErrorReporter("Sospeso", ex, "clienteConto")
                 oErr.ShowErrorDialog(True)
 
             End Try

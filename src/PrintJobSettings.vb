@@ -1,6 +1,7 @@
 Imports System.Drawing.Printing
 Imports DevExpress.XtraPrinting
 Imports DevExpress.Xpo
+Imports synoTro.dradeTor
 
 Public NotInheritable Class PrintJobSettings
 
@@ -96,19 +97,21 @@ Public NotInheritable Class PrintJobSettings
 
             ' The two names and Guid.Empty select the counter, and SaveRecord must pass the same
             ' three to update it.
-            Dim counter As New ConstantCounter(session.DataLayer.DataLayer, StringDecoder.GetString(1379130902), StringDecoder.GetString(1379130976), Guid.Empty)
-            count = counter.ReadValue(False)
+            Using counter As New ConstantCounter(session.DataLayer, StringDecoder.GetString(1379130902), StringDecoder.GetString(1379130976), Guid.Empty)
+                count = counter.ReadValue(False)
+            End Using
         End Using
         Return count
     End Function
 
     Friend Shared Sub SaveRecord(ByVal count As Integer)
         Using session As New Session
-            Dim counter As New ConstantCounter(session.DataLayer, StringDecoder.GetString(1379130902), StringDecoder.GetString(1379130976), Guid.Empty)
             ' WriteValue and Commit both run inside the Using block, before the session is
             ' disposed.
-            counter.WriteValue(count)
-            counter.Commit()
+            Using counter As New ConstantCounter(session.DataLayer, StringDecoder.GetString(1379130902), StringDecoder.GetString(1379130976), Guid.Empty)
+                counter.WriteValue(count)
+                counter.Commit()
+            End Using
         End Using
     End Sub
 

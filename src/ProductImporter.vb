@@ -612,7 +612,7 @@ Public NotInheritable Class ProductImporter
             Dim codiceArticolo As String = String.Empty
             ' Cerca nuovo codice articolo produttore.
             If mappingCodArt Is Nothing OrElse mappingCodArt.da Is Nothing Then
-                If mappingCodArt.autoGenerate Then
+                If mappingCodArt IsNot Nothing AndAlso mappingCodArt.autoGenerate Then
                     Dim codiceCVArt As String = String.Format(StringDecoder.GetString(1379137068), objProduttore.codiceAlfa, objMerceologica.idMerceologica)
                     If codArtCounter.ContainsKey(codiceCVArt) Then
                         newArtId = codArtCounter(codiceCVArt)
@@ -1064,6 +1064,7 @@ Public NotInheritable Class ProductImporter
             Dim dr As DialogResult = frmN.ShowDialog(parent)
             ' The form's errorMessage replaces any earlier message.
             message = frmN.errorMessage
+            addedFornitori = frmN.added
             Return dr
 
         Finally

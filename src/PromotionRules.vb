@@ -104,4 +104,14 @@ Partial Public NotInheritable Class PromotionRules
         Sconto = 1
     End Enum
 
+    ' Esito di FindPromotionMatch: DA_DEFINIRE = nessun conflitto, l'articolo può entrare nella promozione.
+    Friend Enum PromotionMatch As Integer
+        DA_DEFINIRE = 0
+        PROGRAMMATA = 1
+        IN_ELABORAZIONE = 2
+        checkErrorDefault = DA_DEFINIRE
+        Record_Is_Ok = DA_DEFINIRE
+        NEW_Record = IN_ELABORAZIONE
+    End Enum
+
 End Class

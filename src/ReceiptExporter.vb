@@ -31,7 +31,7 @@ Friend NotInheritable Class ReceiptExporter
                         ' the item goes out at the higher price, followed by a discount line. For
                         ' example, net 20.00, list 15.00 and quantity 2 give an item at 2000
                         ' hundredths and a discount of 1000.
-                        If AppointmentEditor.dkc AndAlso r.listinoNettoIvato - r.listinoIvato > 0 Then
+                        If AppointmentEditor.onlyDifference() AndAlso r.listinoNettoIvato - r.listinoIvato > 0 Then
                             ' The quantity's comma becomes a dot, so the decimal mark is a dot
                             ' even under a culture that uses a comma. Apostrophes in the
                             ' description become spaces.
@@ -55,12 +55,12 @@ Friend NotInheritable Class ReceiptExporter
                 linee.Add(String.Format(StringDecoder.GetString(1379134547), cMsg))
             End If
             linee.Add(StringDecoder.GetString(1379135396))
-            ' Chiuso and any unlisted kind write the same closing line. NonRiscosso and Anomalo
+            ' Fattura and any unlisted kind write the same closing line. NotaDiCredito and NotaDiDebito
             ' also append the configured copy count.
             Select Case eStato
-                Case AppConfiguration.DocumentKind.Chiuso
+                Case AppConfiguration.DocumentKind.Fattura
                     linee.Add(StringDecoder.GetString(1379135407))
-                Case AppConfiguration.DocumentKind.NonRiscosso, AppConfiguration.DocumentKind.Anomalo
+                Case AppConfiguration.DocumentKind.NotaDiCredito, AppConfiguration.DocumentKind.NotaDiDebito
                     linee.Add(StringDecoder.GetString(1379135417) & GetCopyCount())
                 Case Else
                     linee.Add(StringDecoder.GetString(1379135407))
@@ -111,6 +111,7 @@ Friend NotInheritable Class ReceiptExporter
             linee.Add(StringDecoder.GetString(1379134603))
             linee.Add(StringDecoder.GetString(1379134610))
             linee.Add(StringDecoder.GetString(1379135472))
+            f.WriteLine(linee.Count)
             For Each s As String In linee
                 f.WriteLine(s)
             Next
@@ -144,6 +145,7 @@ Friend NotInheritable Class ReceiptExporter
                 End Try
             Next
             linee.Add(StringDecoder.GetString(1379135425))
+            f.WriteLine(linee.Count)
             For Each s As String In linee
                 f.WriteLine(s)
             Next
@@ -212,9 +214,9 @@ Friend NotInheritable Class ReceiptExporter
     End Function
 
     Private Shared Sub LaunchViewer()
-        ' The command is read from settings on every call and defaults to an empty string.
-        ' Process.Start throws when no command has been stored.
-        Process.Start(GetViewerCommand)
+        ' The command is read from settings on every call and defaults to an empty string, which
+        ' starts nothing.
+        If Not String.IsNullOrWhiteSpace(GetViewerCommand) Then Process.Start(GetViewerCommand)
     End Sub
 
     Friend Shared Function GetOutputPath(ByVal a As String) As String

@@ -19,6 +19,7 @@ Public NotInheritable Class ReceiptPrinter
                 Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
+                Return
             End Try
 
             ' Sent once before any item line. The closing command chosen by tipo is sent after all
@@ -38,7 +39,7 @@ Public NotInheritable Class ReceiptPrinter
                     ' Used only when quantity is positive and the net price exceeds the list
                     ' price. The line goes out at the net price, followed by an &SC discount of
                     ' (net - list) * qty. Example: net 30.00, list 25.00, qty 2 gives "&SC10.00".
-                    If AppointmentEditor.IsDiscountPrintEnabled() AndAlso (riga.qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
+                    If AppointmentEditor.onlyDifference() AndAlso (riga.qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
                         ' Amounts use two decimals with commas turned into dots. Apostrophes in
                         ' the description become spaces.
                         porta.Write(String.Format(";{0},{1},{2}*{3}", riga.repartoCassa.idRepartoCassa, riga.qta.ToString("N2").Replace(","c, "."c), riga.listinoNettoIvato.ToString("N2").Replace(","c, "."c).Replace("???", String.Empty), riga.desCassa.Replace("'"c, " "c)))
@@ -60,7 +61,7 @@ Public NotInheritable Class ReceiptPrinter
                     ' Reading riga.repartoCassa can fail again, for example when it is Nothing.
                     ' The inner handler keeps the report alive.
                     Try
-                        errore.SetUserNotes(String.Format("su.dkc()={0}, gre.qta={1}, gre.repartoCassa.idRepartoCassa={2}, gre.desCassa={3}, gre.listinoIvato={4}", AppointmentEditor.IsDiscountPrintEnabled(), riga.qta, riga.repartoCassa.idRepartoCassa, riga.desCassa, riga.listinoIvato))
+                        errore.SetUserNotes(String.Format("su.dkc()={0}, gre.qta={1}, gre.repartoCassa.idRepartoCassa={2}, gre.desCassa={3}, gre.listinoIvato={4}", AppointmentEditor.onlyDifference(), riga.qta, riga.repartoCassa.idRepartoCassa, riga.desCassa, riga.listinoIvato))
                     Catch ex2 As Exception
                         errore.SetUserNotes("Errore in log: " & ex2.Message)
                     End Try
@@ -96,9 +97,9 @@ Public NotInheritable Class ReceiptPrinter
             Rem aggiunto per stampanti fiscali
             Select Case tipo
                 ' Kinds not listed here get no closing command.
-                Case AppConfiguration.DocumentKind.SCONTRINO_FISCALE
+                Case AppConfiguration.DocumentKind.Fattura
                     porta.Write("STX0")
-                Case AppConfiguration.DocumentKind.SCONTRINO_FISCALE_NONFISCALE, AppConfiguration.DocumentKind.SCONTRINO_FISCALE_NONFISCALE_POS
+                Case AppConfiguration.DocumentKind.NotaDiCredito, AppConfiguration.DocumentKind.NotaDiDebito
                     porta.Write("@ETX0")
             End Select
 
@@ -116,6 +117,7 @@ Public NotInheritable Class ReceiptPrinter
                 Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
+                Return
             End Try
             ' Label printing opens with @ETX1095 and ends with "." after the last line.
             porta.Write("@ETX1095")
@@ -153,6 +155,7 @@ Public NotInheritable Class ReceiptPrinter
                 Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
+                Return
             End Try
 
             ' Paper feed is "." followed by character 1.
@@ -172,6 +175,7 @@ Public NotInheritable Class ReceiptPrinter
                 Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
+                Return
             End Try
 
             porta.Write("ETX1094")
@@ -191,6 +195,7 @@ Public NotInheritable Class ReceiptPrinter
                 Dim errore As New ErrorReporter("Errore apertura Porta COM su configurazione", ex, StringDecoder.GetString(1379114151))
                 errore.SetUserNotes(String.Format("Porta={0} Speed={1} Parity={2} Bits={3} StopBits={4}", portName, portSpeed, CInt(portParity), portDataBits, CInt(portStopBits)))
                 errore.ShowErrorDialog(True)
+                Return
             End Try
 
             porta.Write("@ETX0210001 1")

@@ -36,7 +36,7 @@ Public NotInheritable Class ReceiptWriter
                     ' becomes two lines: the item at list price, then the gap times the quantity.
                     ' For example, a list price of 50, a price of 40 and a quantity of 2 give the
                     ' item at 50 and a second line of 20.
-                    If AppointmentEditor.printListinoOnReceipt() AndAlso (r_.qta > 0 And (r_.listinoNettoIvato - r_.listinoIvato) > 0) Then
+                    If AppointmentEditor.onlyDifference() AndAlso (r_.qta > 0 And (r_.listinoNettoIvato - r_.listinoIvato) > 0) Then
 
                         tw_.WriteLine(String.Format(StringDecoder.GetString(1379123667), r_.desCassa, r_.qta.ToString(StringDecoder.GetString(1379123512)), r_.listinoNettoIvato.ToString(StringDecoder.GetString(1379123512)), r_.repartoCassa.idRepartoCassa))
 
@@ -116,9 +116,9 @@ Public NotInheritable Class ReceiptWriter
             ' Only these payment kinds write a payment line. Any other kind leaves the payment
             ' header with nothing under it.
             Select Case formaPagamento
-                Case AppConfiguration.DocumentKind.Contanti
+                Case AppConfiguration.DocumentKind.Fattura
                     tw_.WriteLine(String.Format(StringDecoder.GetString(1379124206), d.totDocIvato))
-                Case AppConfiguration.DocumentKind.CartaDiCredito, AppConfiguration.DocumentKind.FirmaElettronica
+                Case AppConfiguration.DocumentKind.NotaDiCredito, AppConfiguration.DocumentKind.NotaDiDebito
                     tw_.WriteLine(String.Format(StringDecoder.GetString(1379124185), d.totDocIvato))
             End Select
 

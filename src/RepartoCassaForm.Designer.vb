@@ -92,7 +92,7 @@ Partial Class RepartoCassaForm
         '
         'idRepartoCassaTextEdit
         '
-        Me.idRepartoCassaTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "id", True))
+        Me.idRepartoCassaTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "idRepartoCassa", True))
         Me.idRepartoCassaTextEdit.Location = New System.Drawing.Point(97, 12)
         Me.idRepartoCassaTextEdit.MenuManager = Me.GetBarManager()
         Me.idRepartoCassaTextEdit.Name = "idRepartoCassaTextEdit"
@@ -154,7 +154,7 @@ Partial Class RepartoCassaForm
         Me.ItemForisDefault.Location = New System.Drawing.Point(0, 48)
         Me.ItemForisDefault.Name = "ItemForisDefault"
         Me.ItemForisDefault.Size = New System.Drawing.Size(707, 23)
-        Me.ItemForisDefault.Text = "Note generiche"
+        Me.ItemForisDefault.Text = "Predefinito"
         Me.ItemForisDefault.TextSize = New System.Drawing.Size(82, 13)
         '
         'ItemForidRepartoCassa
@@ -164,7 +164,7 @@ Partial Class RepartoCassaForm
         Me.ItemForidRepartoCassa.Location = New System.Drawing.Point(0, 0)
         Me.ItemForidRepartoCassa.Name = "ItemForidRepartoCassa"
         Me.ItemForidRepartoCassa.Size = New System.Drawing.Size(211, 24)
-        Me.ItemForidRepartoCassa.Text = "Accettazione"
+        Me.ItemForidRepartoCassa.Text = "Codice"
         Me.ItemForidRepartoCassa.TextSize = New System.Drawing.Size(82, 13)
         '
         'EmptySpaceItem1

@@ -39,7 +39,7 @@ Partial Class ReportPanel
         Me.coltelefono = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colfax = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colcellulare = New DevExpress.XtraGrid.Columns.GridColumn()
-        CType(Me.db, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.XpCollection1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.LayoutControl1.SuspendLayout()
@@ -52,7 +52,7 @@ Partial Class ReportPanel
         'XpCollection1
         '
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.fornitore)
-        Me.XpCollection1.Session = Me.db
+        Me.XpCollection1.Session = Me.Session1
         '
         'LayoutControl1
         '
@@ -115,17 +115,17 @@ Partial Class ReportPanel
         '
         'coldataCreazione
         '
-        Me.coldataCreazione.FieldName = "_dataCreazione"
+        Me.coldataCreazione.FieldName = "dataCreazione"
         Me.coldataCreazione.Name = "coldataCreazione"
         '
         'coldataUltimaModifica
         '
-        Me.coldataUltimaModifica.FieldName = "_dataUltimaModifica"
+        Me.coldataUltimaModifica.FieldName = "dataUltimaModifica"
         Me.coldataUltimaModifica.Name = "coldataUltimaModifica"
         '
         'coldescrizione
         '
-        Me.coldescrizione.FieldName = "_descrizione"
+        Me.coldescrizione.FieldName = "descrizione"
         Me.coldescrizione.Name = "coldescrizione"
         Me.coldescrizione.Visible = True
         Me.coldescrizione.VisibleIndex = 1
@@ -198,7 +198,7 @@ Partial Class ReportPanel
         Me.Name = "frmfornitori"
         Me.Controls.SetChildIndex(Me.UcGridCommands1, 0)
         Me.Controls.SetChildIndex(Me.LayoutControl1, 0)
-        CType(Me.db, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Session1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.XpCollection1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.LayoutControl1.ResumeLayout(False)

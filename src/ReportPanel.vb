@@ -54,7 +54,7 @@ Public NotInheritable Class ReportPanel
 
         ' Dropping the identity map makes Reload read the rows again from the database instead of
         ' reusing cached objects.
-        db.DropIdentityMap()
+        Session1.DropIdentityMap()
         Me.XpCollection1.Reload()
 
     End Sub
@@ -97,7 +97,7 @@ Public NotInheritable Class ReportPanel
             End If
         End If
 
-        Dim primo As New fornitore(db)
+        Dim primo As New fornitore(Session1)
 
         ' An empty gid marks the record as new. saveRecord then gives it a gid, a creation date
         ' and an idFornitore.
@@ -118,7 +118,7 @@ Public NotInheritable Class ReportPanel
 
         ' The unit of work is kept in a field. After a failed save it is not disposed, so a retry
         ' commits through the same one.
-        If uow Is Nothing Then uow = db.BeginNestedUnitOfWork()
+        If uow Is Nothing Then uow = Session1.BeginNestedUnitOfWork()
 
         Dim tran As ConstantCounter = Nothing
 
@@ -275,14 +275,14 @@ Public NotInheritable Class ReportPanel
         Using dlg As New frmBASE_Filter
 
             dlg.SetGridControl(GridControl1)
-            dlg.FilterControl.FilterCriteria = Me.GridView1.ActiveFilterCriteria
+            dlg.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
 
             If dlg.ShowDialog(Startup.GetMainMenu()) = System.Windows.Forms.DialogResult.OK Then
                 ' In demo mode the filter dialog still opens, but its result is discarded.
                 If limitedMode = True Then
                     XtraMessageBox.Show("Database DEMO: Filtro sul layout NON ammessa...", "Limitazioni demo", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    Me.GridView1.ActiveFilterCriteria = dlg.FilterControl.FilterCriteria
+                    Me.GridView1.ActiveFilterCriteria = dlg.FilterControl1.FilterCriteria
                 End If
             End If
 

@@ -93,7 +93,7 @@ Public NotInheritable Class PurchaseValueReport
         '
         'valMagAcquisto
         '
-        Me.valMagAcquisto.Expression = "Sum([valMagazzino])"
+        Me.valMagAcquisto.Expression = "[esistenza] * [prezzoAcquisto]"
         Me.valMagAcquisto.Name = "valMagAcquisto"
         '
         'XrLabel5
@@ -115,7 +115,7 @@ Public NotInheritable Class PurchaseValueReport
         Me.XrLabel6.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
         Me.XrLabel6.SizeF = New System.Drawing.SizeF(129.1666!, 23.0!)
         XrSummary2.FormatString = "{0:c}"
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.XrLabel6.Summary = XrSummary2
         '
         'PurchaseValueReport

@@ -1,7 +1,6 @@
 Partial Class RichEditRibbonForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Friend WithEvents insertPictureItem As DevExpress.XtraRichEdit.UI.InsertPictureItem
     Friend WithEvents insertFloatingPictureItem As DevExpress.XtraRichEdit.UI.InsertFloatingPictureItem
     Friend WithEvents insertBookmarkItem As DevExpress.XtraRichEdit.UI.InsertBookmarkItem
     Friend WithEvents insertHyperlinkItem As DevExpress.XtraRichEdit.UI.InsertHyperlinkItem

@@ -64,7 +64,7 @@ Partial Friend NotInheritable Class RichEditRibbonForm
     End Sub
 
     Friend Sub SetEditorText(value As String)
-        GetTextEditor().Text = value
+        _subjectEdit.Text = value
     End Sub
 
     Friend Sub AddToAddress(address As String)
@@ -127,16 +127,16 @@ Partial Friend NotInheritable Class RichEditRibbonForm
         e.Cache.Paint.DrawImage(e.Graphics, glyphIcon.ToBitmap(), e.GlyphBounds, sourceRect, True)
     End Sub
 
-    Private Sub ConfirmButton_Click(sender As Object, e As EventArgs)
+    Private Sub ConfirmButton_Click(sender As Object, e As EventArgs) Handles _sendButton.Click
         ' At least one To token is required before the dialog can close with OK.
         If _toTokenEdit.GetTokenList().Count < 1 Then
             XtraMessageBox.Show(StringDecoder.GetString(1379064267), StringDecoder.GetString(1379064125), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
-        If GetTextEditor().Text.Length < 1 AndAlso XtraMessageBox.Show(StringDecoder.GetString(1379064084), StringDecoder.GetString(1379064156), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
+        If _subjectEdit.Text.Length < 1 AndAlso XtraMessageBox.Show(StringDecoder.GetString(1379064084), StringDecoder.GetString(1379064156), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then
             ' BeginInvoke queues the focus change so it runs after this handler returns and the
             ' message box has gone, leaving the dialog open on the subject item.
-            Me.BeginInvoke(New MethodInvoker(Sub() GetLayoutControl().FocusHelper.FocusElement(_subjectLayoutItem, True)))
+            Me.BeginInvoke(New MethodInvoker(Sub() _layoutControl.FocusHelper.FocusElement(_subjectLayoutItem, True)))
             Return
         End If
         ' Setting DialogResult closes the form when it was shown modally.

@@ -70,5 +70,4 @@ Partial Friend NotInheritable Class RichEditRibbonForm
     Friend WithEvents alignCellBottomLeftItem As DevExpress.XtraRichEdit.UI.ToggleTableCellsBottomLeftAlignmentItem
     Friend WithEvents alignCellTopCenterItem As DevExpress.XtraRichEdit.UI.ToggleTableCellsTopCenterAlignmentItem
     Friend WithEvents alignCellMiddleCenterItem As DevExpress.XtraRichEdit.UI.ToggleTableCellsMiddleCenterAlignmentItem
-    Friend WithEvents alignCellBottomCenterItem As DevExpress.XtraRichEdit.UI.ToggleTableCellsBottomCenterAlignmentItem
 End Class

@@ -76,4 +76,72 @@ Partial Friend NotInheritable Class RichEditRibbonForm
     Friend WithEvents _insertTableItem As DevExpress.XtraRichEdit.UI.InsertTableItem
     Friend WithEvents _insertPictureItem As DevExpress.XtraRichEdit.UI.InsertPictureItem
 
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me._ribbonControl = New DevExpress.XtraBars.Ribbon.RibbonControl()
+        Me._homePage = New DevExpress.XtraRichEdit.UI.HomeRibbonPage() With {.Text = "Messaggio"}
+        Me._ribbonPageGroup = New DevExpress.XtraBars.Ribbon.RibbonPageGroup("Allegati")
+        Me._ribbonPageGroup2 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup("Opzioni")
+        Me._attachFileButton = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Allega file"}
+        Me._readReceiptItem = New DevExpress.XtraBars.BarCheckItem() With {.Caption = "Conferma di lettura"}
+        Me._deliveryReceiptItem = New DevExpress.XtraBars.BarCheckItem() With {.Caption = "Conferma di recapito"}
+        Me._layoutControl = New DevExpress.XtraLayout.LayoutControl()
+        Me._rootLayoutGroup = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me._toTokenEdit = New DevExpress.XtraEditors.TokenEdit()
+        Me._ccTokenEdit = New DevExpress.XtraEditors.TokenEdit()
+        Me._bccTokenEdit = New DevExpress.XtraEditors.TokenEdit()
+        Me._attachmentsTokenEdit = New DevExpress.XtraEditors.TokenEdit()
+        Me._subjectEdit = New DevExpress.XtraEditors.TextEdit()
+        Me._addToButton = New DevExpress.XtraEditors.SimpleButton() With {.Text = "A..."}
+        Me._addCcButton = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Cc..."}
+        Me._addBccButton = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Ccn..."}
+        Me._sendButton = New DevExpress.XtraEditors.SimpleButton() With {.Text = "Invia"}
+        Me._richEditControl = New DevExpress.XtraRichEdit.RichEditControl()
+        Me._openFileDialog = New System.Windows.Forms.OpenFileDialog()
+        Me._toLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.Text = "A:"}
+        Me._ccLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.Text = "Cc:"}
+        Me._bccLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.Text = "Ccn:"}
+        Me._subjectLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.Text = "Oggetto:"}
+        Me._attachmentsLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.Text = "Allegati:"}
+        Me._layoutItem2 = New DevExpress.XtraLayout.LayoutControlItem() With {.TextVisible = False}
+        Me._layoutItem3 = New DevExpress.XtraLayout.LayoutControlItem() With {.TextVisible = False}
+        Me._addBccLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.TextVisible = False}
+        Me._richEditLayoutItem = New DevExpress.XtraLayout.LayoutControlItem() With {.TextVisible = False}
+        Me._layoutItem1 = New DevExpress.XtraLayout.LayoutControlItem() With {.TextVisible = False}
+        CType(Me._layoutControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        Me._ribbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me._attachFileButton, Me._readReceiptItem, Me._deliveryReceiptItem})
+        Me._ribbonPageGroup.ItemLinks.Add(Me._attachFileButton)
+        Me._ribbonPageGroup2.ItemLinks.Add(Me._readReceiptItem)
+        Me._ribbonPageGroup2.ItemLinks.Add(Me._deliveryReceiptItem)
+        Me._homePage.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me._ribbonPageGroup, Me._ribbonPageGroup2})
+        Me._ribbonControl.Pages.Add(Me._homePage)
+        Dim row As Integer = 10
+        For Each pair As Object() In {New Object() {Me._toLayoutItem, Me._toTokenEdit, Me._layoutItem2, Me._addToButton}, New Object() {Me._ccLayoutItem, Me._ccTokenEdit, Me._layoutItem3, Me._addCcButton}, New Object() {Me._bccLayoutItem, Me._bccTokenEdit, Me._addBccLayoutItem, Me._addBccButton}}
+            CType(pair(1), Control).SetBounds(90, row, 590, 40)
+            CType(pair(3), Control).SetBounds(690, row, 90, 40)
+            CType(pair(0), DevExpress.XtraLayout.LayoutControlItem).Control = CType(pair(1), Control)
+            CType(pair(2), DevExpress.XtraLayout.LayoutControlItem).Control = CType(pair(3), Control)
+            row += 45
+        Next
+        Me._subjectEdit.SetBounds(90, row, 690, 24)
+        Me._subjectLayoutItem.Control = Me._subjectEdit
+        Me._attachmentsTokenEdit.SetBounds(90, row + 30, 690, 40)
+        Me._attachmentsLayoutItem.Control = Me._attachmentsTokenEdit
+        Me._richEditControl.SetBounds(10, row + 80, 770, 300)
+        Me._richEditLayoutItem.Control = Me._richEditControl
+        Me._sendButton.SetBounds(680, row + 390, 100, 32)
+        Me._layoutItem1.Control = Me._sendButton
+        Me._rootLayoutGroup.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me._toLayoutItem, Me._layoutItem2, Me._ccLayoutItem, Me._layoutItem3, Me._bccLayoutItem, Me._addBccLayoutItem, Me._subjectLayoutItem, Me._attachmentsLayoutItem, Me._richEditLayoutItem, Me._layoutItem1})
+        Me._layoutControl.Root = Me._rootLayoutGroup
+        Me._layoutControl.Dock = System.Windows.Forms.DockStyle.Fill
+        CType(Me._layoutControl, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ClientSize = New System.Drawing.Size(800, 640)
+        Me.Controls.Add(Me._layoutControl)
+        Me.Controls.Add(Me._ribbonControl)
+        Me.Ribbon = Me._ribbonControl
+        Me.Text = "Invio e-mail"
+        Me.ResumeLayout(False)
+    End Sub
+
 End Class

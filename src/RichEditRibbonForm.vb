@@ -16,6 +16,7 @@ Partial Friend NotInheritable Class RichEditRibbonForm : Inherits RibbonForm
     Dim _attachmentPaths As List(Of String)
     Dim _fileIconsByExtension As Dictionary(Of String, Icon)
     Dim _isActive As Boolean
+    Dim _isBusy As Boolean
 
     Friend Sub New()
         MyBase.New()
@@ -26,10 +27,10 @@ Partial Friend NotInheritable Class RichEditRibbonForm : Inherits RibbonForm
         _attachmentPaths = New List(Of String)
         ' These assignments must come after InitializeComponent, which creates the bar items;
         ' before it they are still Nothing.
-        BarEditItem1.EditValue = String.Empty
-        BarEditItem2.EditValue = String.Empty
-        BarEditItem3.EditValue = String.Empty
-        BarEditItem4.EditValue = String.Empty
+        _toTokenEdit.EditValue = String.Empty
+        _ccTokenEdit.EditValue = String.Empty
+        _bccTokenEdit.EditValue = String.Empty
+        _attachmentsTokenEdit.EditValue = String.Empty
         _fileIconsByExtension = New Dictionary(Of String, System.Drawing.Icon)
     End Sub
 

@@ -67,8 +67,9 @@ Public NotInheritable Class SalesDocumentsControl
 
     Private Function GetLastInsertedObject(ByVal uow As NestedUnitOfWork) As docTes
         Dim tmp As docTes
-        ' Returns the focused document from GridView1, or Nothing when no row is focused.
-        tmp = CType(GridView1.GetRow(GridView1.FocusedRowHandle), docTes)
+        ' Returns the focused document from GridView1 as an object of uow, or Nothing when no row
+        ' is focused.
+        tmp = uow.GetNestedObject(CType(GridView1.GetRow(GridView1.FocusedRowHandle), docTes))
 
         Return tmp
     End Function
@@ -202,10 +203,11 @@ Public NotInheritable Class SalesDocumentsControl
                         ' with it.
                         art = uow.GetObjectByKey(Of articolo)(riga.idArticolo.gid)
                         If art IsNot Nothing Then
-                            ' Credit notes add qta to carico, while other documents take qta off
-                            ' scarico, for example scarico 10 and qta 2 give 8.
+                            ' A credit note loaded its qta into carico, so it comes off carico
+                            ' again; other documents take qta off scarico, for example scarico 10
+                            ' and qta 2 give 8.
                             If tmp.tipoDoc = "Nota Credito" Then
-                                art.carico = art.carico + riga.qta
+                                art.carico = art.carico - riga.qta
                             Else
                                 art.scarico = art.scarico - riga.qta
                             End If
@@ -229,9 +231,7 @@ Public NotInheritable Class SalesDocumentsControl
 
     End Sub
 
-    Private Sub tabCassa_HideCustomizationForm(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' The handler detaches itself, so it runs once per attach.
-        RemoveHandler GridView1.HideCustomizationForm, AddressOf tabCassa_HideCustomizationForm
+    Private Sub tabCassa_HideCustomizationForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView1.HideCustomizationForm
         Dim IsGenuineRes As IsGenuineResult = IsGenuineResult.NotGenuine
 
         Try

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Home page of the main menu: one button for each page and tile container under the home page.
+''' Home page of the main menu: one button for each page and tile container under the home page, and the calendar.
 ''' </summary>
 Public NotInheritable Class SalesPanel
     Inherits DevExpress.XtraEditors.XtraUserControl
@@ -15,6 +15,9 @@ Public NotInheritable Class SalesPanel
             AddHandler b.Click, Sub() menu.WindowsUIView1.ActivateContainer(target)
             flow.Controls.Add(b)
         Next
+        Dim cal As New DevExpress.XtraEditors.SimpleButton With {.Text = "Calendario", .Name = "btnCalendario", .Size = New Size(200, 120)}
+        AddHandler cal.Click, Sub() menu.ShowNotificationForm()
+        flow.Controls.Add(cal)
         Controls.Add(flow)
     End Sub
 

@@ -7,13 +7,12 @@ Imports synoTro.dradeTor
 Public NotInheritable Class SalesReportWriter
 
     ''' <summary>
-    ''' Writes DataPaths.GetStoredDataRoot() under the same registry path and key that
-    ''' GetStoragePath reads.
+    ''' Writes the given folder under the same registry path and key that GetStoragePath reads.
     ''' </summary>
     Friend Shared Sub StoreConfiguredValue(ByVal _path As String)
         With New caltevex.com.DNSettings(caltevex.com.DNSettings.eTipoStorage.registry)
             .percorso = StringDecoder.GetString(1379113802)
-            .scrivi(StringDecoder.GetString(1379113646), DataPaths.GetStoredDataRoot(), StringDecoder.GetString(1379113606))
+            .scrivi(StringDecoder.GetString(1379113646), _path, StringDecoder.GetString(1379113606))
         End With
     End Sub
     Friend Shared Function GetStoragePath() As String
@@ -44,12 +43,12 @@ Public NotInheritable Class SalesReportWriter
                     If docuriga.idArticolo Is Nothing Then
                         writer.WriteLine(String.Format(StringDecoder.GetString(1379113700), docuriga.desCassa.Replace(";"c, " "c).Replace(","c, " "c)))
                     Else
-                        ' When dkc() is true, the quantity is positive and the net price exceeds
+                        ' When onlyDifference() is true, the quantity is positive and the net price exceeds
                         ' the list price, the line goes out at the net price followed by a line
                         ' for the difference. Net 12.00, list 10.00 and quantity 3 give a
                         ' difference of 6.00, written as "600". Because this uses And, both
                         ' comparisons are evaluated.
-                        If (AppointmentEditor.dkc()) AndAlso (docuriga.qta > 0 And (docuriga.listinoNettoIvato - docuriga.listinoIvato) > 0) Then
+                        If (AppointmentEditor.onlyDifference()) AndAlso (docuriga.qta > 0 And (docuriga.listinoNettoIvato - docuriga.listinoIvato) > 0) Then
                             ' An amount becomes whole cents under any culture: "12,50" or "12.50"
                             ' both become "1250". Quantity is rounded to whole units.
                             writer.WriteLine(String.Format(StringDecoder.GetString(1379113719), docuriga.repartoCassa.idRepartoCassa, docuriga.qta.ToString("###0").Replace(","c, "."c), docuriga.listinoNettoIvato.ToString("####0.00").Replace(","c, "."c).Replace(".", String.Empty), docuriga.desCassa.Replace("'"c, " "c)))
@@ -99,9 +98,9 @@ Public NotInheritable Class SalesReportWriter
             End If
             ' Any other DocumentKind adds no closing line.
             Select Case predocupunti
-                Case AppConfiguration.DocumentKind.doppio
+                Case AppConfiguration.DocumentKind.Fattura
                     writer.WriteLine(StringDecoder.GetString(1379114483))
-                Case AppConfiguration.DocumentKind.singolo, AppConfiguration.DocumentKind.terzo
+                Case AppConfiguration.DocumentKind.NotaDiCredito, AppConfiguration.DocumentKind.NotaDiDebito
                     writer.WriteLine(StringDecoder.GetString(1379114492))
             End Select
             writer.Flush()

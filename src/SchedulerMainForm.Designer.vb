@@ -380,7 +380,7 @@ Partial Class SchedulerMainForm
         '
         'cmdPrintPreview
         '
-        Me.cmdPrintPreview.Caption = "Save Layout"
+        Me.cmdPrintPreview.Caption = "Anteprima di stampa"
         Me.cmdPrintPreview.Glyph = LocalizedResources.ResourceImage094
         Me.cmdPrintPreview.Id = 41
         Me.cmdPrintPreview.LargeGlyph = LocalizedResources.ResourceImage095
@@ -431,7 +431,7 @@ Partial Class SchedulerMainForm
         '
         'SchedulerStorage1
         '
-        Me.SchedulerStorage1.Appointments.CustomFieldMappings.Add(New DevExpress.XtraScheduler.AppointmentCustomFieldMapping("CognProg", "NextVisitDate"))
+        Me.SchedulerStorage1.Appointments.CustomFieldMappings.Add(New DevExpress.XtraScheduler.AppointmentCustomFieldMapping(synoTro.dradeTor.cliente.IDSTRCLIENTE, "cliente"))
         Me.SchedulerStorage1.Appointments.DataSource = Me.xpcAppuntamenti
         Me.SchedulerStorage1.Appointments.Mappings.AllDay = "inizioGiornataLavorativa"
         Me.SchedulerStorage1.Appointments.Mappings.AppointmentId = "id"

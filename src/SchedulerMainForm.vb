@@ -341,7 +341,7 @@ Partial Public NotInheritable Class SchedulerMainForm
                 app.inSalone = Nothing
                 app.outSalone = Nothing
 
-                saveArticoli(app)
+                If Not Me.xpoSession Is Nothing Then saveArticoli(app)
 
                 app.Save()
                 'rimozione dei tmp records
@@ -475,7 +475,7 @@ Partial Public NotInheritable Class SchedulerMainForm
             End If
         End If
 
-        Dim appForm As AppointmentForm = New AppointmentForm(scheduler, e.Appointment, e.OpenRecurrenceForm, Me.Session1, readOnlyForm)
+        Dim appForm As AppointmentForm = New AppointmentForm(scheduler, e.Appointment, app Is Nothing, Me.Session1, readOnlyForm)
         ' The services are copied into a fresh in-memory store, so edits made in the form touch
         ' the stored rows only when the storage events commit them.
         Me.createTmpAAs()
@@ -510,6 +510,7 @@ Partial Public NotInheritable Class SchedulerMainForm
         Finally
             ' The dialog is disposed even if ShowDialog throws.
             appForm.Dispose()
+            Me.disposeTmpAAS()
         End Try
 
     End Sub
@@ -601,12 +602,6 @@ Partial Public NotInheritable Class SchedulerMainForm
         printStyle.PrintTime = New TimeOfDayInterval(TimeSpan.Parse(GetWorkDayStart), TimeSpan.Parse(GetWorkDayEnd))
 
         SchedulerControl1.ShowPrintPreview(printStyle)
-
-        Dim link As DevExpress.XtraPrinting.PrintableComponentLink = New DevExpress.XtraPrinting.PrintableComponentLink(New DevExpress.XtraPrinting.PrintingSystem)
-        link.Component = SchedulerControl1
-        SchedulerControl1.PrintStyles.Add(printStyle)
-        SchedulerControl1.ActivePrintStyle = printStyle
-        link.ShowRibbonPreview(SchedulerControl1.LookAndFeel)
 
     End Sub
 

@@ -1,7 +1,7 @@
 Public NotInheritable Class SettingStorage
     Friend Shared Function LoadValue(ByVal key As String, ByRef defaultValue As Object) As Object
         Using session = New DevExpress.Xpo.Session
-            Dim record = session.FindObject(Of SettingRecord)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379138197), key))
+            Dim record = session.FindObject(Of dradeTor.SettingRecord)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379138197), key))
 
             ' Nothing means the name has no record, and the typed loaders then return their own
             ' default.
@@ -31,11 +31,11 @@ Public NotInheritable Class SettingStorage
     Friend Shared Sub SaveValue(ByVal key As String, ByVal value As Object)
         Try
             Using unitOfWork = New DevExpress.Xpo.UnitOfWork
-                Dim record = unitOfWork.FindObject(Of SettingRecord)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379138197), key))
+                Dim record = unitOfWork.FindObject(Of dradeTor.SettingRecord)(DevExpress.Data.Filtering.CriteriaOperator.Parse(StringDecoder.GetString(1379138197), key))
                 ' The creation time and gid are set only on a new record, while the change time is
                 ' restamped on every save.
                 If record Is Nothing Then
-                    record = New SettingRecord(unitOfWork)
+                    record = New dradeTor.SettingRecord(unitOfWork)
                     record.gid = System.Guid.NewGuid
                     record.nome = key
                     record.dataCreazione = Now

@@ -166,7 +166,7 @@ Public NotInheritable Class SettingsStore
 
 
     Private Shared Function KeyExists(ByVal tabella As DataTable, ByVal chiave As String) As Boolean
-        Return tabella.AsEnumerable().Any(Function(n As DataRow) chiave = n.Field(Of String)("SECTION"))
+        Return tabella.Rows.Cast(Of DataRow)().Any(Function(n As DataRow) chiave = TryCast(n("SECTION"), String))
     End Function
 
     Private ReadOnly documentType As DocumentKind

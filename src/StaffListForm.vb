@@ -28,6 +28,8 @@ Public NotInheritable Class StaffListForm
             p2 = GenuineChecker.IsDateExpired()
         End If
 
+        ' The layout is saved under this key (resetGridLayout), so it is restored from the same one.
+        Me.LayoutKey = "GridControl"
         Me.ConfigureGridView(Me.GridView1, p2)
         If p2 Then
             ' In limited mode only one profile is loaded, and NewProcess counts only loaded
@@ -181,14 +183,13 @@ Public NotInheritable Class StaffListForm
             XtraMessageBox.Show("Layout non modificabile", "Layout filiali", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Asterisk)
             Exit Sub
         End If
-        Me.GridView1.SaveLayoutToRegistry(AppConfiguration.FormatTitle("GridControl"))
-        ' customLayoutProcess attaches this handler every time the customization form opens; it is
-        ' detached only here, after the layout is saved.
+        Me.GridView1.SaveLayoutToRegistry(AppConfiguration.FormatTitle(Me.LayoutKey))
         RemoveHandler Me.GridView1.HideCustomizationForm, AddressOf resetGridLayout
     End Sub
     Private Sub customLayoutProcess()
 
         GridView1.ShowCustomization()
+        RemoveHandler Me.GridView1.HideCustomizationForm, AddressOf resetGridLayout
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf resetGridLayout
 
     End Sub

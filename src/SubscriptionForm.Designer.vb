@@ -343,7 +343,7 @@ Partial Class SubscriptionForm
         '
         'xpcVsCat
         '
-        Me.xpcVsCat.ObjectType = GetType(SalesCategory)
+        Me.xpcVsCat.ObjectType = GetType(synoTro.dradeTor.SalesCategory)
         Me.xpcVsCat.Session = Me.GetSession()
         '
         'CategoryLookup

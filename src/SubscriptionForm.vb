@@ -394,7 +394,7 @@ Public NotInheritable Class SubscriptionForm
                             'salvataggio eseguito a seconda del tipo di sessione utilizzata (nested o unitofwork)
                             _articolo.produttore = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.Produttore)(Me.ProducerLookup)
                             _articolo.merceologica = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.merceologica)(Me.CategoryLookup)
-                            _articolo.vsCat = AppUtilities.GetLookUpValue(Of SalesCategory)(Me.VsCatLookup)
+                            _articolo.vsCat = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.SalesCategory)(Me.VsCatLookup)
                             _articolo.codiceIVA = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.codiceIVA)(Me.VatCodeLookup)
                             _articolo.repartoCassa = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.repartoCassa)(Me.CashDepartmentLookup)
 
@@ -460,7 +460,7 @@ Public NotInheritable Class SubscriptionForm
                         'salvataggio eseguito a seconda del tipo di sessione utilizzata (nested o unitofwork)
                         _articolo.produttore = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.Produttore)(Me.ProducerLookup)
                         _articolo.merceologica = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.merceologica)(Me.CategoryLookup)
-                        _articolo.vsCat = AppUtilities.GetLookUpValue(Of SalesCategory)(Me.VsCatLookup)
+                        _articolo.vsCat = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.SalesCategory)(Me.VsCatLookup)
                         _articolo.codiceIVA = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.codiceIVA)(Me.VatCodeLookup)
                         _articolo.repartoCassa = AppUtilities.GetLookUpValue(Of synoTro.dradeTor.repartoCassa)(Me.CashDepartmentLookup)
 

@@ -128,7 +128,7 @@ Partial Public NotInheritable Class SupplierEditForm
         '
         'idFornitoreTextEdit
         '
-        Me.idFornitoreTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "gidFornitore", True))
+        Me.idFornitoreTextEdit.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "idFornitore", True))
         Me.idFornitoreTextEdit.Location = New System.Drawing.Point(70, 12)
         Me.idFornitoreTextEdit.MenuManager = Me.GetBarManager()
         Me.idFornitoreTextEdit.Name = "idFornitoreTextEdit"

@@ -1,3 +1,4 @@
+Imports synoTro.dradeTor
 Imports DevExpress.Xpo
 Imports DevExpress.XtraEditors
 

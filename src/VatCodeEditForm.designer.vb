@@ -178,7 +178,7 @@ Partial Class VatCodeEditForm
         Me.ItemForisDefault.Location = New System.Drawing.Point(0, 72)
         Me.ItemForisDefault.Name = "itemForMatricola"
         Me.ItemForisDefault.Size = New System.Drawing.Size(707, 157)
-        Me.ItemForisDefault.Text = "Matricola"
+        Me.ItemForisDefault.Text = "Predefinito"
         Me.ItemForisDefault.TextSize = New System.Drawing.Size(63, 13)
         '
         'ItemForidCodiceIVA
@@ -188,7 +188,7 @@ Partial Class VatCodeEditForm
         Me.ItemForidCodiceIVA.Location = New System.Drawing.Point(0, 0)
         Me.ItemForidCodiceIVA.Name = "itemForCodice"
         Me.ItemForidCodiceIVA.Size = New System.Drawing.Size(171, 24)
-        Me.ItemForidCodiceIVA.Text = "item0"
+        Me.ItemForidCodiceIVA.Text = "Codice"
         Me.ItemForidCodiceIVA.TextSize = New System.Drawing.Size(63, 13)
         '
         'EmptySpaceItem1

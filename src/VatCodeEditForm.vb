@@ -56,7 +56,7 @@ Public NotInheritable Class VatCodeEditForm
                 End With
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch ex As Exception
-                vatCode.gid = Guid.NewGuid()
+                vatCode.gid = Guid.Empty
                 DevExpress.XtraEditors.XtraMessageBox.Show("Errore durante il salvataggio")
             End Try
 

@@ -1,4 +1,7 @@
 Public NotInheritable Class XpoDefaults
+    Private Shared Function dradeTor_ConnectStringStd() As String
+        Return AppConfiguration.GetConnectionString()
+    End Function
     Public Shared Sub ApplyDataLayer(ByVal AutoCreate As DevExpress.Xpo.DB.AutoCreateOption)
         DevExpress.Xpo.XpoDefault.DataLayer = DevExpress.Xpo.XpoDefault.GetDataLayer(dradeTor_ConnectStringStd, AutoCreate)
         ' Clears the default session so none stays bound to the previous data layer.

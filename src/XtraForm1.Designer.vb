@@ -36,7 +36,7 @@ Partial Class XtraForm1
         '
         'SimpleButton1
         '
-        Me.SimpleButton1.Image = Global.LocalizedResources.ResourceImage012
+        Me.SimpleButton1.Image = LocalizedResources.ResourceImage012
         Me.SimpleButton1.Location = New System.Drawing.Point(86, 172)
         Me.SimpleButton1.Name = "SimpleButton1"
         Me.SimpleButton1.Size = New System.Drawing.Size(131, 62)

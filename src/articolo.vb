@@ -17,18 +17,18 @@ Partial Public NotInheritable Class ArticleForm
 
     Private Sub GenerateArticleCode()
         If Me.ReadStoredBoolSetting() Then
-            If Me.GetLookUpEdit5().EditValue Is DBNull.Value Then Exit Sub
-            If Not Me.GetLookUpEdit1().EditValue Is Nothing Then
-                If Me.GetLookUpEdit1().EditValue Is DBNull.Value Then Exit Sub
+            If Me.LookUpEdit5.EditValue Is DBNull.Value Then Exit Sub
+            If Not Me.LookUpEdit1.EditValue Is Nothing Then
+                If Me.LookUpEdit1.EditValue Is DBNull.Value Then Exit Sub
                 Dim lineaCodeAlpha As String = String.Empty
                 Try
                     ' A failed lookup or cast leaves the prefix empty, so the length check below
                     ' skips generation.
-                    lineaCodeAlpha = CType(Me.GetLookUpEdit1().Properties.GetDataSourceRowByKeyValue(Me.GetLookUpEdit1().EditValue), Produttore).codiceAlfa
+                    lineaCodeAlpha = CType(Me.LookUpEdit1.Properties.GetDataSourceRowByKeyValue(Me.LookUpEdit1.EditValue), Produttore).codiceAlfa
                 Catch ex As Exception
                 End Try
                 Try
-                    lineaCodeAlpha += CType(Me.GetLookUpEdit5().Properties.GetDataSourceRowByKeyValue(Me.GetLookUpEdit5().EditValue), merceologica).idMerceologica.ToString(StringDecoder.GetString(1379111550))
+                    lineaCodeAlpha += CType(Me.LookUpEdit5.Properties.GetDataSourceRowByKeyValue(Me.LookUpEdit5.EditValue), merceologica).idMerceologica.ToString(StringDecoder.GetString(1379111550))
                 Catch ex As Exception
                 End Try
                 Dim IDArticolo As String
@@ -40,12 +40,12 @@ Partial Public NotInheritable Class ArticleForm
                     ' The "00" format pads to at least two digits, so 7 becomes "07" and 123 stays
                     ' "123".
                     IDArticolo = lineaCodeAlpha + ArticleStock.NextArticleNumber(lineaCodeAlpha, CurrentSession).ToString("00")
-                    Me.GetTextEdit2().Text = IDArticolo
-                    Me.GetTextEdit2().EditValue = IDArticolo
+                    Me.TextEdit2.Text = IDArticolo
+                    Me.TextEdit2.EditValue = IDArticolo
                     Me._currentArticle.idArticolo = IDArticolo
 
-                    If Me.GetTextEdit1().Text = String.Empty Then
-                        Me.GetTextEdit1().Focus()
+                    If Me.TextEdit1.Text = String.Empty Then
+                        Me.TextEdit1.Focus()
                         ' BeginInvoke runs FocusSecondItem only after this handler returns, once
                         ' the focus change started above has finished.
                         Me.BeginInvoke(New MethodInvoker(AddressOf Me.FocusSecondItem))
@@ -54,34 +54,34 @@ Partial Public NotInheritable Class ArticleForm
             End If
         End If
     End Sub
-    Private Sub OnCodeBoxLeave(sender As Object, e As EventArgs)
+    Private Sub OnCodeBoxLeave(sender As Object, e As EventArgs) Handles TextEdit2.Leave
         ' Generates only when the code box is empty, so a code typed by hand is never overwritten.
-        If AppConfiguration.GetStartupFlag() AndAlso String.IsNullOrEmpty(Me.GetTextEdit2().Text) Then Me.GenerateArticleCode()
+        If AppConfiguration.GetStartupFlag() AndAlso String.IsNullOrEmpty(Me.TextEdit2.Text) Then Me.GenerateArticleCode()
     End Sub
-    Private Sub OnInvalidCodeValue(sender As Object, e As InvalidValueExceptionEventArgs)
+    Private Sub OnInvalidCodeValue(sender As Object, e As InvalidValueExceptionEventArgs) Handles TextEdit2.InvalidValue
         ' When the setting is on, a 4-character entry is taken as a prefix and completed with the
         ' next number instead of being rejected.
-        If Me.ReadStoredBoolSetting() AndAlso Me.GetTextEdit2().EditValue.ToString.Length = 4 Then
-            Me.GetTextEdit2().Text = Me.GetTextEdit2().EditValue.ToString & ArticleStock.NextArticleNumber(Me.GetTextEdit2().EditValue.ToString, CurrentSession).ToString("00")
+        If Me.ReadStoredBoolSetting() AndAlso Me.TextEdit2.EditValue.ToString.Length = 4 Then
+            Me.TextEdit2.Text = Me.TextEdit2.EditValue.ToString & ArticleStock.NextArticleNumber(Me.TextEdit2.EditValue.ToString, CurrentSession).ToString("00")
             e.ErrorText = String.Empty
             ' With the error text cleared and NoAction, the editor accepts the value without
             ' showing an error.
             e.ExceptionMode = DevExpress.XtraEditors.Controls.ExceptionMode.NoAction
-            Me.GetTextEdit1().Focus()
+            Me.TextEdit1.Focus()
         End If
 
     End Sub
 
-    Private Sub OnAutoCodeCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        Me.WriteStoredBoolSetting(Me.GetCheckEdit1().Checked)
+    Private Sub OnAutoCodeCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckEdit1.CheckedChanged
+        Me.WriteStoredBoolSetting(Me.CheckEdit1.Checked)
     End Sub
 
     Private Sub FocusFirstItem()
-        Me.GetDataLayoutControl1().FocusHelper.FocusElement(Me.GetLayoutControlItem13(), True)
+        Me.DataLayoutControl1.FocusHelper.FocusElement(Me.LayoutControlItem13, True)
     End Sub
 
     Private Sub FocusSecondItem()
-        Me.GetDataLayoutControl1().FocusHelper.FocusElement(Me.GetLayoutControlItem1(), True)
+        Me.DataLayoutControl1.FocusHelper.FocusElement(Me.LayoutControlItem1, True)
     End Sub
 
 End Class

@@ -64,14 +64,14 @@ Public NotInheritable Class SalesDocumentBuilder
             _staff = _xpoSession.GetObjectByKey(Of staff)(gidStaff)
         End If
 
-        Dim id As ConstantCounter = New ConstantCounter(_xpoSession.DataLayer, logPrefix, logPostfix, _gidPostazione)
-        Using _uow As NestedUnitOfWork = _xpoSession.BeginNestedUnitOfWork
+        ' The document is built in the nested unit, so nothing is written before CommitChanges.
+        Using id As ConstantCounter = New ConstantCounter(_xpoSession.DataLayer, logPrefix, logPostfix, _gidPostazione), _uow As NestedUnitOfWork = _xpoSession.BeginNestedUnitOfWork
             Dim tot, totIvato As Decimal
 
             tot = imponibile
             totIvato = ivato
 
-            Dim _doc As New docTes(_xpoSession)
+            Dim _doc As New docTes(_uow)
             _doc.gid = Guid.NewGuid
             _doc.dataCreazione = DateTime.Now
             _doc.dataUltimaModifica = DateTime.Now
@@ -84,7 +84,7 @@ Public NotInheritable Class SalesDocumentBuilder
                 _doc.numDoc = id.Increment(isNegativo)
             End If
 
-            _doc.staff = _staff
+            _doc.staff = _uow.GetNestedObject(_staff)
             _doc.totDoc = tot
             _doc.totDocIvato = totIvato
 
@@ -99,15 +99,15 @@ Public NotInheritable Class SalesDocumentBuilder
             End If
 
             _doc.tipoDoc = docType
-            _doc.cliente = _cli
-            _doc.postazione = _xpoSession.GetObjectByKey(Of postazioni)(_gidPostazione)
+            _doc.cliente = _uow.GetNestedObject(_cli)
+            _doc.postazione = _uow.GetObjectByKey(Of postazioni)(_gidPostazione)
             _doc.Save()
 
             ' Lines are numbered from 1 in collection order. Int16 limits a document to 32767
             ' lines.
             Dim nRiga As Int16 = 1
             For Each ddt As tmpDoc In mColl
-                Dim mRiga As docRig = New docRig(_xpoSession)
+                Dim mRiga As docRig = New docRig(_uow)
                 mRiga.gid = Guid.NewGuid
                 mRiga.dataCreazione = DateTime.Now
                 mRiga.dataUltimaModifica = DateTime.Now
@@ -115,15 +115,15 @@ Public NotInheritable Class SalesDocumentBuilder
                 mRiga.nRiga = nRiga
                 nRiga += 1S
 
-                mRiga.idArticolo = getArticolo(ddt.idArticolo)
+                mRiga.idArticolo = _uow.GetNestedObject(getArticolo(ddt.idArticolo))
                 mRiga.idArt = ddt.idArticolo
                 mRiga.descrizione = ddt.descrizione
                 mRiga.desCassa = ddt.desCassa
-                mRiga.repartoCassa = getRepartoCassa(ddt.idDipartimento)
+                mRiga.repartoCassa = _uow.GetNestedObject(getRepartoCassa(ddt.idDipartimento))
                 mRiga.listino = ddt.listino
                 mRiga.listinoIvato = ddt.listinoIvato
                 mRiga.qta = ddt.qta
-                mRiga.idIva = getCodiceIva(ddt.idIva)
+                mRiga.idIva = _uow.GetNestedObject(getCodiceIva(ddt.idIva))
                 mRiga.percIva = ddt.percIva
                 mRiga.Save()
 
@@ -139,9 +139,8 @@ Public NotInheritable Class SalesDocumentBuilder
             ' not consume a number.
             _uow.CommitChanges()
             id.Commit()
-            id.Dispose()
 
-            Return _doc
+            Return _uow.GetParentObject(_doc)
         End Using
     End Function
 

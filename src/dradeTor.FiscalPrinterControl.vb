@@ -18,38 +18,38 @@ Public NotInheritable Class FiscalPrinterControl
 
     Private Sub cmdApriCassetto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApriCassetto.Click
         ' An export mode not listed here falls through the Select and the button does nothing.
-        Select Case AppointmentEditor.GetExportMode()
-            Case AppointmentEditor.ExportMode.penLucc : penLucc_Cassetto()
-            Case AppointmentEditor.ExportMode.FiscRS4 : SalesReportWriter.WriteNoDataNotice()
-            Case AppointmentEditor.ExportMode.FiscPB
+        Select Case AppointmentEditor.selStampa()
+            Case AppointmentEditor.ExportMode.CommandFile : penLucc_Cassetto()
+            Case AppointmentEditor.ExportMode.SalonReport : SalesReportWriter.WriteNoDataNotice()
+            Case AppointmentEditor.ExportMode.ReceiptExport
                 Dim exporter As New ReceiptExporter()
                 exporter.Refresh()
-            Case AppointmentEditor.ExportMode.FiscFPIT100
+            Case AppointmentEditor.ExportMode.ReceiptWriter
                 Dim writer As New ReceiptWriter()
                 writer.Refresh()
-            Case AppointmentEditor.ExportMode.FiscSamSung
+            Case AppointmentEditor.ExportMode.ReceiptPrinter
                 Dim printer As New ReceiptPrinter()
                 printer.SendPaperFeed()
-            Case AppointmentEditor.ExportMode.FiscTicket
+            Case AppointmentEditor.ExportMode.SaleTicket
                 Dim ticket As New SaleTicketWriter()
                 ticket.Refresh()
         End Select
     End Sub
 
     Private Sub cmdLetturaGiornalieraBreve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLetturaGiornalieraBreve.Click
-        Select Case AppointmentEditor.GetExportMode()
-            Case AppointmentEditor.ExportMode.penLucc : penLucc_LetturaBreve()
-            Case AppointmentEditor.ExportMode.FiscRS4 : SalesReportWriter.WriteStopEntry()
-            Case AppointmentEditor.ExportMode.FiscPB
+        Select Case AppointmentEditor.selStampa()
+            Case AppointmentEditor.ExportMode.CommandFile : penLucc_LetturaBreve()
+            Case AppointmentEditor.ExportMode.SalonReport : SalesReportWriter.WriteStopEntry()
+            Case AppointmentEditor.ExportMode.ReceiptExport
                 Dim exporter As New ReceiptExporter()
                 exporter.Reset()
-            Case AppointmentEditor.ExportMode.FiscFPIT100
+            Case AppointmentEditor.ExportMode.ReceiptWriter
                 Dim writer As New ReceiptWriter()
                 writer.Reset()
-            Case AppointmentEditor.ExportMode.FiscSamSung
+            Case AppointmentEditor.ExportMode.ReceiptPrinter
                 Dim printer As New ReceiptPrinter()
                 printer.SendReset()
-            Case AppointmentEditor.ExportMode.FiscTicket
+            Case AppointmentEditor.ExportMode.SaleTicket
                 Dim ticket As New SaleTicketWriter()
                 ticket.Reset()
         End Select
@@ -60,19 +60,19 @@ Public NotInheritable Class FiscalPrinterControl
         ' export mode is consulted.
         If DevExpress.XtraEditors.XtraMessageBox.Show(StringDecoder.GetString(1379010467), StringDecoder.GetString(1379010450), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
 
-        Select Case AppointmentEditor.GetExportMode()
-            Case AppointmentEditor.ExportMode.penLucc : penLucc_AzzeramentoBreve()
-            Case AppointmentEditor.ExportMode.FiscRS4 : SalesReportWriter.WriteStartEntry()
-            Case AppointmentEditor.ExportMode.FiscPB
+        Select Case AppointmentEditor.selStampa()
+            Case AppointmentEditor.ExportMode.CommandFile : penLucc_AzzeramentoBreve()
+            Case AppointmentEditor.ExportMode.SalonReport : SalesReportWriter.WriteStartEntry()
+            Case AppointmentEditor.ExportMode.ReceiptExport
                 Dim exporter As New ReceiptExporter()
                 exporter.Save()
-            Case AppointmentEditor.ExportMode.FiscFPIT100
+            Case AppointmentEditor.ExportMode.ReceiptWriter
                 Dim writer As New ReceiptWriter()
                 writer.Save()
-            Case AppointmentEditor.ExportMode.FiscSamSung
+            Case AppointmentEditor.ExportMode.ReceiptPrinter
                 Dim printer As New ReceiptPrinter()
                 printer.SendCutCommand()
-            Case AppointmentEditor.ExportMode.FiscTicket
+            Case AppointmentEditor.ExportMode.SaleTicket
                 Dim ticket As New SaleTicketWriter()
                 ticket.Save()
         End Select

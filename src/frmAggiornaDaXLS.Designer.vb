@@ -187,7 +187,7 @@ Partial Class frmAggiornaDaXLS
         Me.RepositoryItemLookUpEdit1.DataSource = Me.xpDestCols
         Me.RepositoryItemLookUpEdit1.DisplayMember = "descrizione"
         Me.RepositoryItemLookUpEdit1.Name = "RepositoryItemLookUpEdit1"
-        Me.RepositoryItemLookUpEdit1.ValueMember = "indice"
+        Me.RepositoryItemLookUpEdit1.ValueMember = "Oid"
         '
         'xpDestCols
         '

@@ -209,7 +209,7 @@ Partial Public Class frmAggiornaDaXLS
             ' A field mapped to the -9 pseudo-column must carry a fixed value, otherwise nothing
             ' is imported.
             If mapHdr.da IsNot Nothing AndAlso mapHdr.da.indice = -9 AndAlso String.IsNullOrWhiteSpace(mapHdr.valoreFisso) Then
-                XtraMessageBox.Show("Il campo {0} non ha nessuna mappatura ne valore fisso impostato." & mapHdr.importaIn, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                XtraMessageBox.Show(String.Format("Il campo {0} non ha nessuna mappatura ne valore fisso impostato.", mapHdr.importaIn), "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
 
@@ -317,7 +317,7 @@ Partial Public Class frmAggiornaDaXLS
                 ' More than one article with the same supplier code only raises a warning;
                 ' FindObject below still takes one of them. The wait form is closed first so it
                 ' does not cover the message.
-                countPerProduttore = newSession.Evaluate(Of dradeTor.articolo)(CriteriaOperator.Parse("Count"), CriteriaOperator.Parse("codiceFornitore=? And produttore.gid=?", campoCodiceFornitore, produtore))
+                countPerProduttore = newSession.Evaluate(Of dradeTor.articolo)(CriteriaOperator.Parse("Count()"), CriteriaOperator.Parse("codiceFornitore=? And produttore.gid=?", campoCodiceFornitore, produtore))
                 If countPerProduttore IsNot Nothing AndAlso CInt(countPerProduttore) > 1 Then
                     Startup.GetMainMenu().CloseWaitForm()
                     XtraMessageBox.Show(String.Format(StringDecoder.GetString(1379105709), campoCodiceFornitore, StringDecoder.GetString(1379127300)), "Controlla UUID", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -423,7 +423,8 @@ Partial Public Class frmAggiornaDaXLS
 
                     If chkImp.GetSelectedIds().Count > 0 Then
                         For Each colgid As String In chkImp.GetSelectedIds()
-                            Me.colonneDynamic.Filter = CriteriaOperator.Parse("gid=?", colgid)
+                            Me.colonneDynamic.Filter = CriteriaOperator.Parse("idArticolo=? And origine=?", colgid, "XLS")
+                            ' GetSelectedIds gives article codes; only the XLS proposal is dropped.
                             ' Walks backwards because each Delete drops the object from the
                             ' filtered collection and shifts later indexes.
                             For iArt As Integer = Me.colonneDynamic.Count - 1 To 0 Step -1

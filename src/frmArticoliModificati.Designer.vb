@@ -79,7 +79,7 @@ Partial Class frmArticoliModificati
         '
         'SimpleButton1
         '
-        Me.SimpleButton1.Image = Global.LocalizedResources.ResourceImage095
+        Me.SimpleButton1.Image = LocalizedResources.ResourceImage095
         Me.SimpleButton1.Location = New System.Drawing.Point(856, 12)
         Me.SimpleButton1.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.SimpleButton1.Name = "SimpleButton1"
@@ -101,7 +101,7 @@ Partial Class frmArticoliModificati
         'cmdCancel
         '
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.cmdCancel.Image = Global.LocalizedResources.ResourceImage020
+        Me.cmdCancel.Image = LocalizedResources.ResourceImage020
         Me.cmdCancel.Location = New System.Drawing.Point(12, 426)
         Me.cmdCancel.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.cmdCancel.Name = "cmdCancel"
@@ -113,7 +113,7 @@ Partial Class frmArticoliModificati
         '
         'cmdImporta
         '
-        Me.cmdImporta.Image = Global.LocalizedResources.ResourceImage008
+        Me.cmdImporta.Image = LocalizedResources.ResourceImage008
         Me.cmdImporta.Location = New System.Drawing.Point(496, 426)
         Me.cmdImporta.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.cmdImporta.Name = "cmdImporta"

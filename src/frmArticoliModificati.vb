@@ -19,7 +19,7 @@ Public Class frmArticoliModificati
 
         Me.GridControl1.ForceInitialize()
 
-        Me.GridView1.Columns("RowHash").Visible = False
+        Me.GridView1.Columns("gid").Visible = False
 
     End Sub
 
@@ -54,9 +54,7 @@ Public Class frmArticoliModificati
             ' them by name earlier fails.
             Me.GridControl1.ForceInitialize()
 
-            Me.GridView1.Columns("RowHash").Visible = False
-            Me.GridView1.Columns("Articolo").Visible = False
-            Me.GridView1.Columns("RegistrazEff").Visible = False
+            Me.GridView1.Columns("gid").Visible = False
             Me.GridView1.Columns("descrizione").GroupIndex = 0
             Me.GridView1.ExpandAllGroups()
 
@@ -88,9 +86,6 @@ Public Class frmArticoliModificati
         Startup.GetMainMenu().SetWaitCaption("Aggiornamento articoli in corso...")
 
         Using S1 As New UnitOfWork
-            ' Only rows with no RegistrazEff are applied; the filter is cleared again at the end
-            ' so the grid shows every row.
-            Me.ArtMods.Filter = CriteriaOperator.Parse("RegistrazEff is null")
             Dim mod_ As Boolean = False
             Dim count As Integer = 0, cMax As Integer = Me.ArtMods.Count
             For Each art In Me.ArtMods
@@ -143,16 +138,16 @@ Public Class frmArticoliModificati
     ''' Rounds to multiples of 0.05. Cinque_Decimi rounds up (12.31 → 12.35), Centesimi to the
     ''' nearest (12.32 → 12.30), Euro down (12.37 → 12.35). Any other value returns 0.
     ''' </summary>
-    Private Function gry(ByVal prezzo As Decimal, ByVal rou As PriceRounding) As Decimal
+    Private Function gry(ByVal prezzo As Decimal, ByVal rou As MoneyMath.RoundingMode) As Decimal
         Select Case rou
-            Case PriceRounding.NoRound
+            Case MoneyMath.RoundingMode.None
                 Return prezzo
-            Case PriceRounding.Cinque_Decimi
+            Case MoneyMath.RoundingMode.UpToFiveCents
                 'get 0,05 euro
                 Return Math.Ceiling(prezzo * 20) / 20
-            Case PriceRounding.Centesimi
+            Case MoneyMath.RoundingMode.NearestFiveCents
                 Return Math.Round(Convert.ToDouble(prezzo) / 0.05, MidpointRounding.AwayFromZero) * 0.05
-            Case PriceRounding.Euro
+            Case MoneyMath.RoundingMode.DownToFiveCents
                 Return Convert.ToInt64(prezzo * 100) \ 5 / 20
         End Select
     End Function

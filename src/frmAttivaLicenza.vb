@@ -14,6 +14,7 @@ Public Class frmAttivaLicenza
                 ' without throwing.
                 LicenseChecker.VerifyLicense()
                 XtraMessageBox.Show("Applicazione correttamente attivata! Ora potrai utilizzare dradeTorGest in totale libertà!", "Attivazione Licenza dradeTor", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Me.DialogResult = DialogResult.OK
             Catch ex As ArchiveStore
                 XtraMessageBox.Show("La chiave che hai inserito non è corretta. Contatta il Supporto Tecnico.", "Attivazione Licenza dradeTor", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Catch ex As FixedCodeProvider

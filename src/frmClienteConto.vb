@@ -49,7 +49,7 @@ Public Class frmClienteConto
             Try
                 Me.mCreditoCliente = CDec(txtImportoRIcevuto.EditValue)
             Catch ex As Exception
-                Dim l As New ErrorReporter("Campo numerico non valido: [" & "DEBITO" & "]", Nothing, "DAN01.1")
+                Dim l As New ErrorReporter("Campo numerico non valido: [" & "CREDITO" & "]", Nothing, "DAN01.1")
                 l.SetUserNotes("Valore inserito: " & txtImportoRIcevuto.Text)
                 l.ShowErrorDialog(True)
                 txtImportoRIcevuto.Focus()

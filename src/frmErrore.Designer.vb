@@ -101,7 +101,7 @@ Partial Class frmErrore
         '
         'cmdSalvaInUnFile
         '
-        Me.cmdSalvaInUnFile.Image = CType(Global.LocalizedResources.ResourceImage108, System.Drawing.Image)
+        Me.cmdSalvaInUnFile.Image = CType(LocalizedResources.ResourceImage108, System.Drawing.Image)
         Me.cmdSalvaInUnFile.Location = New System.Drawing.Point(276, 390)
         Me.cmdSalvaInUnFile.Name = "cmdSalvaInUnFile"
         Me.cmdSalvaInUnFile.Size = New System.Drawing.Size(234, 38)
@@ -122,7 +122,7 @@ Partial Class frmErrore
         '
         'PictureEdit1
         '
-        Me.PictureEdit1.EditValue = Global.LocalizedResources.ResourceImage124
+        Me.PictureEdit1.EditValue = LocalizedResources.ResourceImage124
         Me.PictureEdit1.Location = New System.Drawing.Point(12, 12)
         Me.PictureEdit1.Name = "PictureEdit1"
         Me.PictureEdit1.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
@@ -135,7 +135,7 @@ Partial Class frmErrore
         '
         'cmdApply
         '
-        Me.cmdApply.Image = CType(Global.LocalizedResources.ResourceImage008, System.Drawing.Image)
+        Me.cmdApply.Image = CType(LocalizedResources.ResourceImage008, System.Drawing.Image)
         Me.cmdApply.Location = New System.Drawing.Point(514, 390)
         Me.cmdApply.Name = "cmdApply"
         Me.cmdApply.Size = New System.Drawing.Size(304, 38)
@@ -145,7 +145,7 @@ Partial Class frmErrore
         '
         'cmdCancel
         '
-        Me.cmdCancel.Image = CType(Global.LocalizedResources.ResourceImage020, System.Drawing.Image)
+        Me.cmdCancel.Image = CType(LocalizedResources.ResourceImage020, System.Drawing.Image)
         Me.cmdCancel.Location = New System.Drawing.Point(12, 390)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(260, 38)

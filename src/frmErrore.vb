@@ -1,7 +1,4 @@
-Imports dnINILib.INIFile
-Imports DevExpress.XtraReports.UI
-
-Imports dje_qUU5W6CY95PH3QV3H8RAFGJBP98J28VSAKKA8J4W2Y5TSTZRE6KMA_ejd
+Imports synoTro.ErrorReporter
 ''' <summary>
 ''' Gestione avanzata degli errori
 ''' </summary>

@@ -47,9 +47,8 @@ Public Class frmImpNuoveMerceologiche
         GridControl1.ForceInitialize()
         ' If one column lookup fails, the columns after it stay visible.
         Try
-            GridView1.Columns("LayoutControlItem1idMerceologica").Visible = False
-            GridView1.Columns("GidC").Visible = False
-            GridView1.Columns("importabile").Visible = False
+            GridView1.Columns("gid").Visible = False
+            GridView1.Columns("importato").Visible = False
 
         Catch ex As Exception
             MsgBox(ex.Message)

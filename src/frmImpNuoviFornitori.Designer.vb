@@ -54,7 +54,7 @@ Partial Class frmImpNuoviFornitori
         'SimpleButton2
         '
         Me.SimpleButton2.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.SimpleButton2.Image = Global.LocalizedResources.ResourceImage020
+        Me.SimpleButton2.Image = LocalizedResources.ResourceImage020
         Me.SimpleButton2.Location = New System.Drawing.Point(12, 352)
         Me.SimpleButton2.Name = "SimpleButton2"
         Me.SimpleButton2.Size = New System.Drawing.Size(382, 38)
@@ -64,7 +64,7 @@ Partial Class frmImpNuoviFornitori
         '
         'cmdImportaFornitori
         '
-        Me.cmdImportaFornitori.Image = Global.LocalizedResources.ResourceImage069
+        Me.cmdImportaFornitori.Image = LocalizedResources.ResourceImage069
         Me.cmdImportaFornitori.Location = New System.Drawing.Point(398, 352)
         Me.cmdImportaFornitori.Name = "cmdImportaFornitori"
         Me.cmdImportaFornitori.Size = New System.Drawing.Size(385, 38)

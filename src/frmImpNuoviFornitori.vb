@@ -33,12 +33,9 @@ Public Class frmImpNuoviFornitori
         GridControl1.DataSource = lista
         GridControl1.ForceInitialize()
 
-        ' Attenzione! Disabilito la revisione della data di ultima modifica perchè altrimenti sovrascriverei le informazioni
-        ' del DB con quelle attuali del computer locale
         Me.Text = "Import Article Suppliers"
 
-        GridView1.Columns.Item("dataUltimaModifica").Visible = False
-        GridView1.Columns.Item("created").Visible = False
+        GridView1.Columns.Item("gid").Visible = False
 
         ' Se presenta uno startId valido, lo assegna ai fornitori presenti in elenco
         If (_startId >= 0) Then

@@ -173,7 +173,7 @@ Partial Public Class frmMenu
         ElseIf (x = StringDecoder.GetString(1379047486)) Then
             e.Control = New FidelityPrizeForm
         ElseIf (x = StringDecoder.GetString(1379048368)) Then
-            e.Control = New FidelityPointsControl
+            e.Control = New dradeTor.FidelityPointsControl
         ElseIf (x = StringDecoder.GetString(1379046879)) Then
             e.Control = New DiscountsForm
         Else
@@ -298,7 +298,7 @@ Partial Public Class frmMenu
 
                 ' The file name is read here, before End Using disposes the wizard. The import
                 ' form is kept in a field, so it outlives this handler.
-                _appState = New MemMapImportForm(frmWizard.GetFileNameEdit.EditValue.ToString())
+                _appState = New MemMapImportForm(frmWizard.txtNomeFile.EditValue.ToString())
                 _appState.Show(Me)
 
             End If

@@ -73,9 +73,9 @@ Partial Public Class frmMenu
 
             If IsNumeric(e.KeyChar) Then
                 ' With no focused control, the digit still becomes an order line.
-                If Not documento.GetLayoutControl().ActiveControl Is Nothing Then
+                If Not documento.LayoutControl1.ActiveControl Is Nothing Then
 
-                    Dim controlName As String = documento.GetLayoutControl().ActiveControl.Name
+                    Dim controlName As String = documento.LayoutControl1.ActiveControl.Name
 
                     ' Two named controls and unnamed controls keep their digits.
                     If controlName = StringDecoder.GetString(1379048074) _
@@ -83,7 +83,7 @@ Partial Public Class frmMenu
                         Or String.IsNullOrWhiteSpace(controlName) Then Exit Sub
                     If String.IsNullOrEmpty(controlName) Then
                         Try
-                            If documento.GetLayoutControl().ActiveControl.Parent.Name = StringDecoder.GetString(1379048074) Then Exit Sub
+                            If documento.LayoutControl1.ActiveControl.Parent.Name = StringDecoder.GetString(1379048074) Then Exit Sub
                         Catch ex As Exception
 
                         End Try
@@ -106,7 +106,7 @@ Partial Public Class frmMenu
             If Me.WindowsUIView1.ActiveDocument.ControlName = StringDecoder.GetString(1379046030) Then
                 Dim documento As ArticleOrderControl = Me.WindowsUIView1.ActiveDocument.Control
 
-                documento.GetOrderQtyButton().PerformClick()
+                documento.cmdOrdinaQtaConsigliata.PerformClick()
                 e.Handled = True
             End If
         End If
@@ -123,7 +123,7 @@ Partial Public Class frmMenu
                     Using frm As New frmRicercaArticoli
                         ' The lookup changes only when the dialog is confirmed with OK.
                         If frm.ShowDialog(Me) = DialogResult.OK Then
-                            ctrl.GetArticleLookup().EditValue = frm.gid
+                            ctrl.gleIdArticolo.EditValue = frm.gid
                         End If
                     End Using
                 End If

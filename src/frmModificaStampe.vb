@@ -47,8 +47,7 @@ Public Class frmModificaStampe
         End If
 
 
-        data2 = SettingsStore.CreateSettingsTable()
-        SettingsStore.FillSettingsTable(data2)
+        data2 = ReportLayoutCatalog.CreateTable()
 
     End Sub
 
@@ -61,20 +60,18 @@ Public Class frmModificaStampe
             Dim dr As DataRow = Me.GridView.GetDataRow(Me.GridView.GetSelectedRows(0))
             Dim rpt As String = String.Empty
 
-            ' rpt stays empty when rptname is DBNull. The Apri* methods then fall back to
-            ' SettingsStore.ResolvePath with stampa and modello.
+            ' rpt stays empty, so the Apri* methods open the layout at SettingsStore.ResolvePath
+            ' with stampa and modello, the path the save writes to.
             If dr("rptname") IsNot DBNull.Value Then
-                rpt = dr("rptname")
-
+                stampa = dr("rptname")
             End If
-            stampa = dr("rptname")
 
             ' Matching ignores case because file and xReport are upper-cased and compared with
-            ' upper-case literals. Under CLIENTI, an xReport other than ARTICOLARE or FRONTALINO
+            ' upper-case literals. Under ARTICOLI, an xReport other than ARTICOLARE or FRONTALINO
             ' opens nothing.
             Dim s As String = dr("file").ToString.ToUpper
 
-            If s = "CLIENTI" Then
+            If s = "ARTICOLI" Then
                 modello = SettingsStore.DocumentKind.ARTICOLI
 
                 Dim s1 As String = dr("xReport").ToString.ToUpper
@@ -141,7 +138,7 @@ Public Class frmModificaStampe
                     ApriFinestraBlank(xrDesignRibbonFormEx1)
                     Me.xrDesigner = xrDesignRibbonFormEx1.DesignMdiController
 
-                    AddHandler xrDesignRibbonFormEx1.Shown, SplashHandler()
+                    AddHandler xrDesignRibbonFormEx1.Shown, AddressOf SplashHandler
                     AddHandler Me.xrDesigner.DesignPanelLoaded, AddressOf Designer_Loaded
 
                     Me.xrDesigner.OpenReport(printableComponent)
@@ -173,7 +170,7 @@ Public Class frmModificaStampe
                     If System.IO.File.Exists(percorso) Then printableComponent.LoadLayout(percorso)
                     Using xrDesignRibbonFormEx1 As XRDesignRibbonForm = New XRDesignRibbonForm
 
-                        AddHandler xrDesignRibbonFormEx1.Shown, SplashHandler()
+                        AddHandler xrDesignRibbonFormEx1.Shown, AddressOf SplashHandler
                         ApriFinestraBlank(xrDesignRibbonFormEx1)
                         ' This uses xrDesigner as set by ApriFinestraBlank on the line above, so
                         ' those two calls must stay in this order.
@@ -206,7 +203,7 @@ Public Class frmModificaStampe
                     If System.IO.File.Exists(percorso) Then printableComponent.LoadLayout(percorso)
                     Using xrDesignRibbonFormEx1 As XRDesignRibbonForm = New XRDesignRibbonForm
 
-                        AddHandler xrDesignRibbonFormEx1.Shown, SplashHandler()
+                        AddHandler xrDesignRibbonFormEx1.Shown, AddressOf SplashHandler
                         ApriFinestraBlank(xrDesignRibbonFormEx1)
                         AddHandler Me.xrDesigner.DesignPanelLoaded, AddressOf Designer_Loaded
                         Me.xrDesigner.OpenReport(printableComponent)
@@ -247,7 +244,7 @@ Public Class frmModificaStampe
                     If System.IO.File.Exists(percorso) Then printableComponent.LoadLayout(percorso)
                     Using xrDesignRibbonFormEx1 As XRDesignRibbonForm = New XRDesignRibbonForm
 
-                        AddHandler xrDesignRibbonFormEx1.Shown, SplashHandler()
+                        AddHandler xrDesignRibbonFormEx1.Shown, AddressOf SplashHandler
                         ApriFinestraBlank(xrDesignRibbonFormEx1)
                         AddHandler Me.xrDesigner.DesignPanelLoaded, AddressOf Designer_Loaded
                         Me.xrDesigner.OpenReport(printableComponent)
@@ -267,9 +264,9 @@ Public Class frmModificaStampe
         stampa = String.Empty
         tipo = String.Empty
     End Sub
-    Private Function SplashHandler() As Object
+    Private Sub SplashHandler(ByVal sender As Object, ByVal e As EventArgs)
 
         Startup.GetMainMenu().CloseWaitForm()
 
-    End Function
+    End Sub
 End Class

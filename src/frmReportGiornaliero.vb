@@ -5,7 +5,8 @@ Public Class frmReportGiornaliero
     Private Sub cmdPrint_Click(sender As Object, e As EventArgs) Handles cmdPrint.Click
         Using Session As New DevExpress.Xpo.Session
             Using ds As New DevExpress.Xpo.XPCollection(Of docTes)(Session)
-                ds.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("[Data] >= ? AND [Data] <= ? ", dteDaData.EditValue, dteAData.EditValue)
+                ' The end date counts in full: the range stops before the next day.
+                ds.Criteria = DevExpress.Data.Filtering.CriteriaOperator.Parse("[data] >= ? AND [data] < ? ", dteDaData.EditValue, CDate(dteAData.EditValue).AddDays(1))
 
                 ds.Load()
 

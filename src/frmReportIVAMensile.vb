@@ -23,7 +23,8 @@ Public Class frmReportIVAMensile
         Using xSession As New Session
             Using xDocs As New XPCollection(Of dradeTor.docTes)(xSession)
 
-                xDocs.Criteria = CriteriaOperator.Parse("TDATA >= ? AND TDATA <= ?", dteDaData.EditValue, dteAData.EditValue)
+                ' The end date counts in full: the range stops before the next day.
+                xDocs.Criteria = CriteriaOperator.Parse("[data] >= ? AND [data] < ?", dteDaData.EditValue, CDate(dteAData.EditValue).AddDays(1))
                 xDocs.Load()
 
                 If xDocs.Count = 0 Then

@@ -69,7 +69,7 @@ Partial Class frmRicercaClienti
         '
         'cmdOK
         '
-        Me.cmdOK.Image = Global.LocalizedResources.ResourceImage008
+        Me.cmdOK.Image = LocalizedResources.ResourceImage008
         Me.cmdOK.Location = New System.Drawing.Point(394, 433)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(377, 38)
@@ -80,7 +80,7 @@ Partial Class frmRicercaClienti
         'cmdCancel
         '
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.cmdCancel.Image = Global.LocalizedResources.ResourceImage020
+        Me.cmdCancel.Image = LocalizedResources.ResourceImage020
         Me.cmdCancel.Location = New System.Drawing.Point(12, 433)
         Me.cmdCancel.Name = "cmdCancel"
         Me.cmdCancel.Size = New System.Drawing.Size(378, 38)
@@ -131,8 +131,8 @@ Partial Class frmRicercaClienti
         '
         'colRagioneSociale
         '
-        Me.colRagioneSociale.Caption = "E-Mail"
-        Me.colRagioneSociale.FieldName = "email"
+        Me.colRagioneSociale.Caption = "Ragione sociale"
+        Me.colRagioneSociale.FieldName = "ragioneSociale"
         Me.colRagioneSociale.Name = "colRagioneSociale"
         Me.colRagioneSociale.Visible = True
         Me.colRagioneSociale.VisibleIndex = 1
@@ -140,7 +140,8 @@ Partial Class frmRicercaClienti
         '
         'colemail
         '
-        Me.colemail.FieldName = "Citta"
+        Me.colemail.Caption = "E-Mail"
+        Me.colemail.FieldName = "email"
         Me.colemail.Name = "colemail"
         Me.colemail.Visible = True
         Me.colemail.VisibleIndex = 2

@@ -55,7 +55,6 @@ Partial Class frmScontrinoParlante
         '
         'cmdOK
         '
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Image = LocalizedResources.ResourceImage008
         Me.cmdOK.Location = New System.Drawing.Point(357, 94)
         Me.cmdOK.Name = "cmdOK"

@@ -11,7 +11,8 @@ Public Class frmScontrinoParlante
         End Get
     End Property
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
-        DialogResult = Windows.Forms.DialogResult.OK
+        ' With the length check on, txtDatiCliente_Validated alone closes the dialog as OK.
+        If AppointmentEditor._funzionePagoPA() = False Then DialogResult = Windows.Forms.DialogResult.OK
     End Sub
     Private Sub txtDatiCliente_Validated(sender As Object, e As EventArgs) Handles txtDatiCliente.Validated
         ' When this returns False, nothing is checked and DialogResult is left unchanged.

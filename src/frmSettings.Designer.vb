@@ -8,9 +8,9 @@ Partial Class frmSettings
     Private Sub InitializeComponent()
         Dim SerializableAppearanceObject1 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
         Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
-        Me.ResetButton = New DevExpress.XtraEditors.SimpleButton()
+        Me.DeleteLogButton = New DevExpress.XtraEditors.SimpleButton()
         Me.PathEdit = New DevExpress.XtraEditors.ButtonEdit()
-        Me.TestButton = New DevExpress.XtraEditors.SimpleButton()
+        Me.UnlockButton = New DevExpress.XtraEditors.SimpleButton()
         Me.ProxyAddressEdit = New DevExpress.XtraEditors.ButtonEdit()
         Me.ProxyCheckEdit = New DevExpress.XtraEditors.CheckEdit()
         Me.FolderPathEdit = New DevExpress.XtraEditors.TextEdit()
@@ -28,35 +28,35 @@ Partial Class frmSettings
         Me.WeekDaysEdit = New DevExpress.XtraScheduler.UI.WeekDaysCheckEdit()
         Me.ModeRadioGroup = New DevExpress.XtraEditors.RadioGroup()
         Me.ProfileNameEdit = New DevExpress.XtraEditors.TextEdit()
-        Me.ceeUserLogin = New DevExpress.XtraEditors.TextEdit()
-        Me.cceBackupString = New DevExpress.XtraEditors.ComboBoxEdit()
-        Me.cceCounter = New DevExpress.XtraEditors.ComboBoxEdit()
-        Me.teeFYStartDate = New DevExpress.XtraEditors.SpinEdit()
-        Me.cceCalendarFiscalYear = New DevExpress.XtraEditors.ComboBoxEdit()
-        Me.cceStartingMonth = New DevExpress.XtraEditors.ComboBoxEdit()
-        Me.sbtneAddFiscalYear = New DevExpress.XtraEditors.SimpleButton()
-        Me.txteCostCategoryQty = New DevExpress.XtraEditors.TextEdit()
-        Me.txteCostCenterQty = New DevExpress.XtraEditors.TextEdit()
-        Me.txteMileageRate = New DevExpress.XtraEditors.TextEdit()
-        Me.sbtneAddServerLogo = New DevExpress.XtraEditors.SimpleButton()
-        Me.btneServerPath = New DevExpress.XtraEditors.ButtonEdit()
-        Me.ceeServerID = New DevExpress.XtraEditors.SpinEdit()
-        Me.ceeServerLoginID = New DevExpress.XtraEditors.SpinEdit()
-        Me.chkeMicrosoftOutlook = New System.Windows.Forms.CheckBox()
-        Me.chkeNotesODBC = New System.Windows.Forms.CheckBox()
-        Me.teeGE = New DevExpress.XtraEditors.TextEdit()
+        Me.StatusEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.PortComboBox = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.ExportModeComboBox = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.PrecisionEdit = New DevExpress.XtraEditors.SpinEdit()
+        Me.ExportTargetComboBox = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.ExportFormatComboBox = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.ActivateButton = New DevExpress.XtraEditors.SimpleButton()
+        Me.NumericCodeEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.AccountKeyEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.AccountIdEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.CheckDatabaseButton = New DevExpress.XtraEditors.SimpleButton()
+        Me.PrinterNameEdit = New DevExpress.XtraEditors.ButtonEdit()
+        Me.RecordCountSpinEdit = New DevExpress.XtraEditors.SpinEdit()
+        Me.CopiesSpinEdit = New DevExpress.XtraEditors.SpinEdit()
+        Me.ExportEnabledCheckEdit = New System.Windows.Forms.CheckBox()
+        Me.AutoLaunchCheckEdit = New System.Windows.Forms.CheckBox()
+        Me.ServerNameEdit = New DevExpress.XtraEditors.TextEdit()
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
-        Me.sbtnServerEditorLogo = New DevExpress.XtraEditors.SimpleButton()
-        Me.sbtneAddServerPath = New DevExpress.XtraEditors.SimpleButton()
-        Me.teeMicrosoftOfficeSuiteVersion = New DevExpress.XtraEditors.TextEdit()
-        Me.teeMicrosoftOfficeSuite = New DevExpress.XtraEditors.TextEdit()
-        Me.cceFYTimeFrame = New DevExpress.XtraEditors.ComboBoxEdit()
-        Me.teeFYEndDate = New DevExpress.XtraEditors.ComboBoxEdit()
-        Me.ceeBudgetCategoryView = New DevExpress.XtraEditors.TextEdit()
-        Me.TextEdit1 = New DevExpress.XtraEditors.TextEdit()
-        Me.ButtonEdit1 = New DevExpress.XtraEditors.ButtonEdit()
+        Me.cmdCancel = New DevExpress.XtraEditors.SimpleButton()
+        Me.cmdOK = New DevExpress.XtraEditors.SimpleButton()
+        Me.PasswordEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.UsernameEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.AuthTypeComboBox = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.SecurityComboBox = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.SmtpPortEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.SmtpHostEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.DataRootEdit = New DevExpress.XtraEditors.ButtonEdit()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
-        Me.TabbedControlGroup1 = New DevExpress.XtraLayout.TabbedControlGroup()
+        Me.SettingsTabs = New DevExpress.XtraLayout.TabbedControlGroup()
         Me.LayoutControlGroup2 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem72 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem64 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -149,28 +149,28 @@ Partial Class frmSettings
         CType(Me.WeekDaysEdit, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ModeRadioGroup.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ProfileNameEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ceeUserLogin.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cceBackupString.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cceCounter.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teeFYStartDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cceCalendarFiscalYear.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cceStartingMonth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.txteCostCategoryQty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.txteCostCenterQty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.txteMileageRate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.btneServerPath.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ceeServerID.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ceeServerLoginID.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teeGE.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teeMicrosoftOfficeSuiteVersion.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teeMicrosoftOfficeSuite.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cceFYTimeFrame.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teeFYEndDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ceeBudgetCategoryView.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TextEdit1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ButtonEdit1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.StatusEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PortComboBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ExportModeComboBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PrecisionEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ExportTargetComboBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ExportFormatComboBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericCodeEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AccountKeyEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AccountIdEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PrinterNameEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RecordCountSpinEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CopiesSpinEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ServerNameEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PasswordEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UsernameEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AuthTypeComboBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SecurityComboBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SmtpPortEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SmtpHostEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataRootEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TabbedControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SettingsTabs, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControlGroup2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControlItem72, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LayoutControlItem64, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -248,9 +248,9 @@ Partial Class frmSettings
         '
         'LayoutControl1
         '
-        Me.LayoutControl1.Controls.Add(Me.ResetButton)
+        Me.LayoutControl1.Controls.Add(Me.DeleteLogButton)
         Me.LayoutControl1.Controls.Add(Me.PathEdit)
-        Me.LayoutControl1.Controls.Add(Me.TestButton)
+        Me.LayoutControl1.Controls.Add(Me.UnlockButton)
         Me.LayoutControl1.Controls.Add(Me.ProxyAddressEdit)
         Me.LayoutControl1.Controls.Add(Me.ProxyCheckEdit)
         Me.LayoutControl1.Controls.Add(Me.FolderPathEdit)
@@ -268,33 +268,33 @@ Partial Class frmSettings
         Me.LayoutControl1.Controls.Add(Me.WeekDaysEdit)
         Me.LayoutControl1.Controls.Add(Me.ModeRadioGroup)
         Me.LayoutControl1.Controls.Add(Me.ProfileNameEdit)
-        Me.LayoutControl1.Controls.Add(Me.ceeUserLogin)
-        Me.LayoutControl1.Controls.Add(Me.cceBackupString)
-        Me.LayoutControl1.Controls.Add(Me.cceCounter)
-        Me.LayoutControl1.Controls.Add(Me.teeFYStartDate)
-        Me.LayoutControl1.Controls.Add(Me.cceCalendarFiscalYear)
-        Me.LayoutControl1.Controls.Add(Me.cceStartingMonth)
-        Me.LayoutControl1.Controls.Add(Me.sbtneAddFiscalYear)
-        Me.LayoutControl1.Controls.Add(Me.txteCostCategoryQty)
-        Me.LayoutControl1.Controls.Add(Me.txteCostCenterQty)
-        Me.LayoutControl1.Controls.Add(Me.txteMileageRate)
-        Me.LayoutControl1.Controls.Add(Me.sbtneAddServerLogo)
-        Me.LayoutControl1.Controls.Add(Me.btneServerPath)
-        Me.LayoutControl1.Controls.Add(Me.ceeServerID)
-        Me.LayoutControl1.Controls.Add(Me.ceeServerLoginID)
-        Me.LayoutControl1.Controls.Add(Me.chkeMicrosoftOutlook)
-        Me.LayoutControl1.Controls.Add(Me.chkeNotesODBC)
-        Me.LayoutControl1.Controls.Add(Me.teeGE)
+        Me.LayoutControl1.Controls.Add(Me.StatusEdit)
+        Me.LayoutControl1.Controls.Add(Me.PortComboBox)
+        Me.LayoutControl1.Controls.Add(Me.ExportModeComboBox)
+        Me.LayoutControl1.Controls.Add(Me.PrecisionEdit)
+        Me.LayoutControl1.Controls.Add(Me.ExportTargetComboBox)
+        Me.LayoutControl1.Controls.Add(Me.ExportFormatComboBox)
+        Me.LayoutControl1.Controls.Add(Me.ActivateButton)
+        Me.LayoutControl1.Controls.Add(Me.NumericCodeEdit)
+        Me.LayoutControl1.Controls.Add(Me.AccountKeyEdit)
+        Me.LayoutControl1.Controls.Add(Me.AccountIdEdit)
+        Me.LayoutControl1.Controls.Add(Me.CheckDatabaseButton)
+        Me.LayoutControl1.Controls.Add(Me.PrinterNameEdit)
+        Me.LayoutControl1.Controls.Add(Me.RecordCountSpinEdit)
+        Me.LayoutControl1.Controls.Add(Me.CopiesSpinEdit)
+        Me.LayoutControl1.Controls.Add(Me.ExportEnabledCheckEdit)
+        Me.LayoutControl1.Controls.Add(Me.AutoLaunchCheckEdit)
+        Me.LayoutControl1.Controls.Add(Me.ServerNameEdit)
         Me.LayoutControl1.Controls.Add(Me.LabelControl3)
-        Me.LayoutControl1.Controls.Add(Me.sbtnServerEditorLogo)
-        Me.LayoutControl1.Controls.Add(Me.sbtneAddServerPath)
-        Me.LayoutControl1.Controls.Add(Me.teeMicrosoftOfficeSuiteVersion)
-        Me.LayoutControl1.Controls.Add(Me.teeMicrosoftOfficeSuite)
-        Me.LayoutControl1.Controls.Add(Me.cceFYTimeFrame)
-        Me.LayoutControl1.Controls.Add(Me.teeFYEndDate)
-        Me.LayoutControl1.Controls.Add(Me.ceeBudgetCategoryView)
-        Me.LayoutControl1.Controls.Add(Me.TextEdit1)
-        Me.LayoutControl1.Controls.Add(Me.ButtonEdit1)
+        Me.LayoutControl1.Controls.Add(Me.cmdCancel)
+        Me.LayoutControl1.Controls.Add(Me.cmdOK)
+        Me.LayoutControl1.Controls.Add(Me.PasswordEdit)
+        Me.LayoutControl1.Controls.Add(Me.UsernameEdit)
+        Me.LayoutControl1.Controls.Add(Me.AuthTypeComboBox)
+        Me.LayoutControl1.Controls.Add(Me.SecurityComboBox)
+        Me.LayoutControl1.Controls.Add(Me.SmtpPortEdit)
+        Me.LayoutControl1.Controls.Add(Me.SmtpHostEdit)
+        Me.LayoutControl1.Controls.Add(Me.DataRootEdit)
         Me.LayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.LayoutControl1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControl1.Name = StringDecoder.GetString(1379106990)
@@ -304,15 +304,15 @@ Partial Class frmSettings
         Me.LayoutControl1.TabIndex = 0
         Me.LayoutControl1.Text = StringDecoder.GetString(1379106990)
         '
-        'ResetButton
+        'DeleteLogButton
         '
-        Me.ResetButton.Image = LocalizedResources.ResourceImage047
-        Me.ResetButton.Location = New System.Drawing.Point(572, 152)
-        Me.ResetButton.Name = StringDecoder.GetString(1379101960)
-        Me.ResetButton.Size = New System.Drawing.Size(398, 38)
-        Me.ResetButton.StyleController = Me.LayoutControl1
-        Me.ResetButton.TabIndex = 52
-        Me.ResetButton.Text = StringDecoder.GetString(1379049610)
+        Me.DeleteLogButton.Image = LocalizedResources.ResourceImage047
+        Me.DeleteLogButton.Location = New System.Drawing.Point(572, 152)
+        Me.DeleteLogButton.Name = StringDecoder.GetString(1379101960)
+        Me.DeleteLogButton.Size = New System.Drawing.Size(398, 38)
+        Me.DeleteLogButton.StyleController = Me.LayoutControl1
+        Me.DeleteLogButton.TabIndex = 52
+        Me.DeleteLogButton.Text = StringDecoder.GetString(1379049610)
         '
         'PathEdit
         '
@@ -323,15 +323,15 @@ Partial Class frmSettings
         Me.PathEdit.StyleController = Me.LayoutControl1
         Me.PathEdit.TabIndex = 51
         '
-        'TestButton
+        'UnlockButton
         '
-        Me.TestButton.Image = LocalizedResources.ResourceImage126
-        Me.TestButton.Location = New System.Drawing.Point(572, 110)
-        Me.TestButton.Name = StringDecoder.GetString(1379049723)
-        Me.TestButton.Size = New System.Drawing.Size(398, 38)
-        Me.TestButton.StyleController = Me.LayoutControl1
-        Me.TestButton.TabIndex = 50
-        Me.TestButton.Text = StringDecoder.GetString(1379049689)
+        Me.UnlockButton.Image = LocalizedResources.ResourceImage126
+        Me.UnlockButton.Location = New System.Drawing.Point(572, 110)
+        Me.UnlockButton.Name = StringDecoder.GetString(1379049723)
+        Me.UnlockButton.Size = New System.Drawing.Size(398, 38)
+        Me.UnlockButton.StyleController = Me.LayoutControl1
+        Me.UnlockButton.TabIndex = 50
+        Me.UnlockButton.Text = StringDecoder.GetString(1379049689)
         '
         'ProxyAddressEdit
         '
@@ -496,166 +496,166 @@ Partial Class frmSettings
         Me.ProfileNameEdit.StyleController = Me.LayoutControl1
         Me.ProfileNameEdit.TabIndex = 31
         '
-        'ceeUserLogin
+        'StatusEdit
         '
-        Me.ceeUserLogin.Location = New System.Drawing.Point(727, 265)
-        Me.ceeUserLogin.Name = StringDecoder.GetString(1379051005)
-        Me.ceeUserLogin.Size = New System.Drawing.Size(243, 20)
-        Me.ceeUserLogin.StyleController = Me.LayoutControl1
-        Me.ceeUserLogin.TabIndex = 30
+        Me.StatusEdit.Location = New System.Drawing.Point(727, 265)
+        Me.StatusEdit.Name = StringDecoder.GetString(1379051005)
+        Me.StatusEdit.Size = New System.Drawing.Size(243, 20)
+        Me.StatusEdit.StyleController = Me.LayoutControl1
+        Me.StatusEdit.TabIndex = 30
         '
-        'cceBackupString
+        'PortComboBox
         '
-        Me.cceBackupString.Location = New System.Drawing.Point(340, 265)
-        Me.cceBackupString.Name = StringDecoder.GetString(1379050961)
-        Me.cceBackupString.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.cceBackupString.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379114663), StringDecoder.GetString(1379050784), StringDecoder.GetString(1379050797), StringDecoder.GetString(1379050806), StringDecoder.GetString(1379050755), StringDecoder.GetString(1379050764), StringDecoder.GetString(1379050777), StringDecoder.GetString(1379050850), StringDecoder.GetString(1379050863)})
-        Me.cceBackupString.Size = New System.Drawing.Size(270, 20)
-        Me.cceBackupString.StyleController = Me.LayoutControl1
-        Me.cceBackupString.TabIndex = 29
+        Me.PortComboBox.Location = New System.Drawing.Point(340, 265)
+        Me.PortComboBox.Name = StringDecoder.GetString(1379050961)
+        Me.PortComboBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.PortComboBox.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379114663), StringDecoder.GetString(1379050784), StringDecoder.GetString(1379050797), StringDecoder.GetString(1379050806), StringDecoder.GetString(1379050755), StringDecoder.GetString(1379050764), StringDecoder.GetString(1379050777), StringDecoder.GetString(1379050850), StringDecoder.GetString(1379050863)})
+        Me.PortComboBox.Size = New System.Drawing.Size(270, 20)
+        Me.PortComboBox.StyleController = Me.LayoutControl1
+        Me.PortComboBox.TabIndex = 29
         '
-        'cceCounter
+        'ExportModeComboBox
         '
-        Me.cceCounter.Location = New System.Drawing.Point(340, 217)
-        Me.cceCounter.Name = StringDecoder.GetString(1379050872)
-        Me.cceCounter.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.cceCounter.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379050829), StringDecoder.GetString(1379050660), StringDecoder.GetString(1379050678), StringDecoder.GetString(1379050641), StringDecoder.GetString(1379050731), StringDecoder.GetString(1379050688)})
-        Me.cceCounter.Size = New System.Drawing.Size(630, 20)
-        Me.cceCounter.StyleController = Me.LayoutControl1
-        Me.cceCounter.TabIndex = 28
+        Me.ExportModeComboBox.Location = New System.Drawing.Point(340, 217)
+        Me.ExportModeComboBox.Name = StringDecoder.GetString(1379050872)
+        Me.ExportModeComboBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.ExportModeComboBox.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379050829), StringDecoder.GetString(1379050660), StringDecoder.GetString(1379050678), StringDecoder.GetString(1379050641), StringDecoder.GetString(1379050731), StringDecoder.GetString(1379050688)})
+        Me.ExportModeComboBox.Size = New System.Drawing.Size(630, 20)
+        Me.ExportModeComboBox.StyleController = Me.LayoutControl1
+        Me.ExportModeComboBox.TabIndex = 28
         '
-        'teeFYStartDate
+        'PrecisionEdit
         '
-        Me.teeFYStartDate.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.teeFYStartDate.Location = New System.Drawing.Point(340, 116)
-        Me.teeFYStartDate.Name = StringDecoder.GetString(1379050534)
-        Me.teeFYStartDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.teeFYStartDate.Size = New System.Drawing.Size(630, 20)
-        Me.teeFYStartDate.StyleController = Me.LayoutControl1
-        Me.teeFYStartDate.TabIndex = 27
+        Me.PrecisionEdit.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.PrecisionEdit.Location = New System.Drawing.Point(340, 116)
+        Me.PrecisionEdit.Name = StringDecoder.GetString(1379050534)
+        Me.PrecisionEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.PrecisionEdit.Size = New System.Drawing.Size(630, 20)
+        Me.PrecisionEdit.StyleController = Me.LayoutControl1
+        Me.PrecisionEdit.TabIndex = 27
         '
-        'cceCalendarFiscalYear
+        'ExportTargetComboBox
         '
-        Me.cceCalendarFiscalYear.Location = New System.Drawing.Point(340, 164)
-        Me.cceCalendarFiscalYear.Name = StringDecoder.GetString(1379050557)
-        Me.cceCalendarFiscalYear.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.cceCalendarFiscalYear.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379050518), StringDecoder.GetString(1379050592), StringDecoder.GetString(1379050616), StringDecoder.GetString(1379051445)})
-        Me.cceCalendarFiscalYear.Size = New System.Drawing.Size(630, 20)
-        Me.cceCalendarFiscalYear.StyleController = Me.LayoutControl1
-        Me.cceCalendarFiscalYear.TabIndex = 26
+        Me.ExportTargetComboBox.Location = New System.Drawing.Point(340, 164)
+        Me.ExportTargetComboBox.Name = StringDecoder.GetString(1379050557)
+        Me.ExportTargetComboBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.ExportTargetComboBox.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379050518), StringDecoder.GetString(1379050592), StringDecoder.GetString(1379050616), StringDecoder.GetString(1379051445)})
+        Me.ExportTargetComboBox.Size = New System.Drawing.Size(630, 20)
+        Me.ExportTargetComboBox.StyleController = Me.LayoutControl1
+        Me.ExportTargetComboBox.TabIndex = 26
         '
-        'cceStartingMonth
+        'ExportFormatComboBox
         '
-        Me.cceStartingMonth.Location = New System.Drawing.Point(340, 92)
-        Me.cceStartingMonth.Name = StringDecoder.GetString(1379051392)
-        Me.cceStartingMonth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.cceStartingMonth.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379051412), StringDecoder.GetString(1379049142)})
-        Me.cceStartingMonth.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
-        Me.cceStartingMonth.Size = New System.Drawing.Size(630, 20)
-        Me.cceStartingMonth.StyleController = Me.LayoutControl1
-        Me.cceStartingMonth.TabIndex = 25
+        Me.ExportFormatComboBox.Location = New System.Drawing.Point(340, 92)
+        Me.ExportFormatComboBox.Name = StringDecoder.GetString(1379051392)
+        Me.ExportFormatComboBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.ExportFormatComboBox.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379051412), StringDecoder.GetString(1379049142)})
+        Me.ExportFormatComboBox.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.ExportFormatComboBox.Size = New System.Drawing.Size(630, 20)
+        Me.ExportFormatComboBox.StyleController = Me.LayoutControl1
+        Me.ExportFormatComboBox.TabIndex = 25
         '
-        'sbtneAddFiscalYear
+        'ActivateButton
         '
-        Me.sbtneAddFiscalYear.Image = LocalizedResources.ResourceImage102
-        Me.sbtneAddFiscalYear.Location = New System.Drawing.Point(572, 140)
-        Me.sbtneAddFiscalYear.Name = StringDecoder.GetString(1379051499)
-        Me.sbtneAddFiscalYear.Size = New System.Drawing.Size(398, 38)
-        Me.sbtneAddFiscalYear.StyleController = Me.LayoutControl1
-        Me.sbtneAddFiscalYear.TabIndex = 24
-        Me.sbtneAddFiscalYear.Text = StringDecoder.GetString(1379051467)
+        Me.ActivateButton.Image = LocalizedResources.ResourceImage102
+        Me.ActivateButton.Location = New System.Drawing.Point(572, 140)
+        Me.ActivateButton.Name = StringDecoder.GetString(1379051499)
+        Me.ActivateButton.Size = New System.Drawing.Size(398, 38)
+        Me.ActivateButton.StyleController = Me.LayoutControl1
+        Me.ActivateButton.TabIndex = 24
+        Me.ActivateButton.Text = StringDecoder.GetString(1379051467)
         '
-        'txteCostCategoryQty
+        'NumericCodeEdit
         '
-        Me.txteCostCategoryQty.Location = New System.Drawing.Point(340, 116)
-        Me.txteCostCategoryQty.Name = StringDecoder.GetString(1379051309)
-        Me.txteCostCategoryQty.Properties.MaxLength = 15
-        Me.txteCostCategoryQty.Size = New System.Drawing.Size(630, 20)
-        Me.txteCostCategoryQty.StyleController = Me.LayoutControl1
-        Me.txteCostCategoryQty.TabIndex = 23
+        Me.NumericCodeEdit.Location = New System.Drawing.Point(340, 116)
+        Me.NumericCodeEdit.Name = StringDecoder.GetString(1379051309)
+        Me.NumericCodeEdit.Properties.MaxLength = 15
+        Me.NumericCodeEdit.Size = New System.Drawing.Size(630, 20)
+        Me.NumericCodeEdit.StyleController = Me.LayoutControl1
+        Me.NumericCodeEdit.TabIndex = 23
         '
-        'txteCostCenterQty
+        'AccountKeyEdit
         '
-        Me.txteCostCenterQty.Location = New System.Drawing.Point(340, 92)
-        Me.txteCostCenterQty.Name = StringDecoder.GetString(1379051264)
-        Me.txteCostCenterQty.Properties.UseSystemPasswordChar = True
-        Me.txteCostCenterQty.Size = New System.Drawing.Size(630, 20)
-        Me.txteCostCenterQty.StyleController = Me.LayoutControl1
-        Me.txteCostCenterQty.TabIndex = 22
+        Me.AccountKeyEdit.Location = New System.Drawing.Point(340, 92)
+        Me.AccountKeyEdit.Name = StringDecoder.GetString(1379051264)
+        Me.AccountKeyEdit.Properties.UseSystemPasswordChar = True
+        Me.AccountKeyEdit.Size = New System.Drawing.Size(630, 20)
+        Me.AccountKeyEdit.StyleController = Me.LayoutControl1
+        Me.AccountKeyEdit.TabIndex = 22
         '
-        'txteMileageRate
+        'AccountIdEdit
         '
-        Me.txteMileageRate.Location = New System.Drawing.Point(340, 68)
-        Me.txteMileageRate.Name = StringDecoder.GetString(1379051283)
-        Me.txteMileageRate.Size = New System.Drawing.Size(630, 20)
-        Me.txteMileageRate.StyleController = Me.LayoutControl1
-        Me.txteMileageRate.TabIndex = 21
+        Me.AccountIdEdit.Location = New System.Drawing.Point(340, 68)
+        Me.AccountIdEdit.Name = StringDecoder.GetString(1379051283)
+        Me.AccountIdEdit.Size = New System.Drawing.Size(630, 20)
+        Me.AccountIdEdit.StyleController = Me.LayoutControl1
+        Me.AccountIdEdit.TabIndex = 21
         '
-        'sbtneAddServerLogo
+        'CheckDatabaseButton
         '
-        Me.sbtneAddServerLogo.Image = LocalizedResources.ResourceImage045
-        Me.sbtneAddServerLogo.Location = New System.Drawing.Point(572, 68)
-        Me.sbtneAddServerLogo.Name = StringDecoder.GetString(1379051362)
-        Me.sbtneAddServerLogo.Size = New System.Drawing.Size(398, 38)
-        Me.sbtneAddServerLogo.StyleController = Me.LayoutControl1
-        Me.sbtneAddServerLogo.TabIndex = 20
-        Me.sbtneAddServerLogo.Text = StringDecoder.GetString(1379051386)
+        Me.CheckDatabaseButton.Image = LocalizedResources.ResourceImage045
+        Me.CheckDatabaseButton.Location = New System.Drawing.Point(572, 68)
+        Me.CheckDatabaseButton.Name = StringDecoder.GetString(1379051362)
+        Me.CheckDatabaseButton.Size = New System.Drawing.Size(398, 38)
+        Me.CheckDatabaseButton.StyleController = Me.LayoutControl1
+        Me.CheckDatabaseButton.TabIndex = 20
+        Me.CheckDatabaseButton.Text = StringDecoder.GetString(1379051386)
         '
-        'btneServerPath
+        'PrinterNameEdit
         '
-        Me.btneServerPath.Location = New System.Drawing.Point(340, 116)
-        Me.btneServerPath.Name = StringDecoder.GetString(1379051344)
-        Me.btneServerPath.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
-        Me.btneServerPath.Size = New System.Drawing.Size(630, 20)
-        Me.btneServerPath.StyleController = Me.LayoutControl1
-        Me.btneServerPath.TabIndex = 19
+        Me.PrinterNameEdit.Location = New System.Drawing.Point(340, 116)
+        Me.PrinterNameEdit.Name = StringDecoder.GetString(1379051344)
+        Me.PrinterNameEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.PrinterNameEdit.Size = New System.Drawing.Size(630, 20)
+        Me.PrinterNameEdit.StyleController = Me.LayoutControl1
+        Me.PrinterNameEdit.TabIndex = 19
         '
-        'ceeServerID
+        'RecordCountSpinEdit
         '
-        Me.ceeServerID.EditValue = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.ceeServerID.Location = New System.Drawing.Point(340, 92)
-        Me.ceeServerID.Name = StringDecoder.GetString(1379051177)
-        Me.ceeServerID.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.ceeServerID.Size = New System.Drawing.Size(630, 20)
-        Me.ceeServerID.StyleController = Me.LayoutControl1
-        Me.ceeServerID.TabIndex = 18
+        Me.RecordCountSpinEdit.EditValue = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.RecordCountSpinEdit.Location = New System.Drawing.Point(340, 92)
+        Me.RecordCountSpinEdit.Name = StringDecoder.GetString(1379051177)
+        Me.RecordCountSpinEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.RecordCountSpinEdit.Size = New System.Drawing.Size(630, 20)
+        Me.RecordCountSpinEdit.StyleController = Me.LayoutControl1
+        Me.RecordCountSpinEdit.TabIndex = 18
         '
-        'ceeServerLoginID
+        'CopiesSpinEdit
         '
-        Me.ceeServerLoginID.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.ceeServerLoginID.Location = New System.Drawing.Point(340, 68)
-        Me.ceeServerLoginID.Name = StringDecoder.GetString(1379051139)
-        Me.ceeServerLoginID.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.ceeServerLoginID.Size = New System.Drawing.Size(630, 20)
-        Me.ceeServerLoginID.StyleController = Me.LayoutControl1
-        Me.ceeServerLoginID.TabIndex = 17
+        Me.CopiesSpinEdit.EditValue = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.CopiesSpinEdit.Location = New System.Drawing.Point(340, 68)
+        Me.CopiesSpinEdit.Name = StringDecoder.GetString(1379051139)
+        Me.CopiesSpinEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.CopiesSpinEdit.Size = New System.Drawing.Size(630, 20)
+        Me.CopiesSpinEdit.StyleController = Me.LayoutControl1
+        Me.CopiesSpinEdit.TabIndex = 17
         '
-        'chkeMicrosoftOutlook
+        'ExportEnabledCheckEdit
         '
-        Me.chkeMicrosoftOutlook.Location = New System.Drawing.Point(635, 68)
-        Me.chkeMicrosoftOutlook.MaximumSize = New System.Drawing.Size(40, 25)
-        Me.chkeMicrosoftOutlook.Name = StringDecoder.GetString(1379051166)
-        Me.chkeMicrosoftOutlook.Size = New System.Drawing.Size(40, 20)
-        Me.chkeMicrosoftOutlook.TabIndex = 16
-        Me.chkeMicrosoftOutlook.UseVisualStyleBackColor = True
+        Me.ExportEnabledCheckEdit.Location = New System.Drawing.Point(635, 68)
+        Me.ExportEnabledCheckEdit.MaximumSize = New System.Drawing.Size(40, 25)
+        Me.ExportEnabledCheckEdit.Name = StringDecoder.GetString(1379051166)
+        Me.ExportEnabledCheckEdit.Size = New System.Drawing.Size(40, 20)
+        Me.ExportEnabledCheckEdit.TabIndex = 16
+        Me.ExportEnabledCheckEdit.UseVisualStyleBackColor = True
         '
-        'chkeNotesODBC
+        'AutoLaunchCheckEdit
         '
-        Me.chkeNotesODBC.Location = New System.Drawing.Point(292, 123)
-        Me.chkeNotesODBC.MaximumSize = New System.Drawing.Size(40, 25)
-        Me.chkeNotesODBC.Name = StringDecoder.GetString(1379051247)
-        Me.chkeNotesODBC.Size = New System.Drawing.Size(40, 21)
-        Me.chkeNotesODBC.TabIndex = 15
-        Me.chkeNotesODBC.UseVisualStyleBackColor = True
+        Me.AutoLaunchCheckEdit.Location = New System.Drawing.Point(292, 123)
+        Me.AutoLaunchCheckEdit.MaximumSize = New System.Drawing.Size(40, 25)
+        Me.AutoLaunchCheckEdit.Name = StringDecoder.GetString(1379051247)
+        Me.AutoLaunchCheckEdit.Size = New System.Drawing.Size(40, 21)
+        Me.AutoLaunchCheckEdit.TabIndex = 15
+        Me.AutoLaunchCheckEdit.UseVisualStyleBackColor = True
         '
-        'teeGE
+        'ServerNameEdit
         '
-        Me.teeGE.Location = New System.Drawing.Point(292, 99)
-        Me.teeGE.Name = StringDecoder.GetString(1379051258)
-        Me.teeGE.Properties.ReadOnly = True
-        Me.teeGE.Size = New System.Drawing.Size(666, 20)
-        Me.teeGE.StyleController = Me.LayoutControl1
-        Me.teeGE.TabIndex = 14
+        Me.ServerNameEdit.Location = New System.Drawing.Point(292, 99)
+        Me.ServerNameEdit.Name = StringDecoder.GetString(1379051258)
+        Me.ServerNameEdit.Properties.ReadOnly = True
+        Me.ServerNameEdit.Size = New System.Drawing.Size(666, 20)
+        Me.ServerNameEdit.StyleController = Me.LayoutControl1
+        Me.ServerNameEdit.TabIndex = 14
         '
         'LabelControl3
         '
@@ -678,112 +678,112 @@ Partial Class frmSettings
         Me.LabelControl3.TabIndex = 13
         Me.LabelControl3.Text = StringDecoder.GetString(1379046722)
         '
-        'sbtnServerEditorLogo
+        'cmdCancel
         '
-        Me.sbtnServerEditorLogo.Image = LocalizedResources.ResourceImage020
-        Me.sbtnServerEditorLogo.Location = New System.Drawing.Point(12, 544)
-        Me.sbtnServerEditorLogo.Name = StringDecoder.GetString(1379110150)
-        Me.sbtnServerEditorLogo.Size = New System.Drawing.Size(487, 38)
-        Me.sbtnServerEditorLogo.StyleController = Me.LayoutControl1
-        Me.sbtnServerEditorLogo.TabIndex = 12
-        Me.sbtnServerEditorLogo.Text = StringDecoder.GetString(1379095172)
+        Me.cmdCancel.Image = LocalizedResources.ResourceImage020
+        Me.cmdCancel.Location = New System.Drawing.Point(12, 544)
+        Me.cmdCancel.Name = StringDecoder.GetString(1379110150)
+        Me.cmdCancel.Size = New System.Drawing.Size(487, 38)
+        Me.cmdCancel.StyleController = Me.LayoutControl1
+        Me.cmdCancel.TabIndex = 12
+        Me.cmdCancel.Text = StringDecoder.GetString(1379095172)
         '
-        'sbtneAddServerPath
+        'cmdOK
         '
-        Me.sbtneAddServerPath.Image = LocalizedResources.ResourceImage008
-        Me.sbtneAddServerPath.Location = New System.Drawing.Point(503, 544)
-        Me.sbtneAddServerPath.Name = StringDecoder.GetString(1379092919)
-        Me.sbtneAddServerPath.Size = New System.Drawing.Size(479, 38)
-        Me.sbtneAddServerPath.StyleController = Me.LayoutControl1
-        Me.sbtneAddServerPath.TabIndex = 11
-        Me.sbtneAddServerPath.Text = StringDecoder.GetString(1379080212)
+        Me.cmdOK.Image = LocalizedResources.ResourceImage008
+        Me.cmdOK.Location = New System.Drawing.Point(503, 544)
+        Me.cmdOK.Name = StringDecoder.GetString(1379092919)
+        Me.cmdOK.Size = New System.Drawing.Size(479, 38)
+        Me.cmdOK.StyleController = Me.LayoutControl1
+        Me.cmdOK.TabIndex = 11
+        Me.cmdOK.Text = StringDecoder.GetString(1379080212)
         '
-        'teeMicrosoftOfficeSuiteVersion
+        'PasswordEdit
         '
-        Me.teeMicrosoftOfficeSuiteVersion.Location = New System.Drawing.Point(352, 262)
-        Me.teeMicrosoftOfficeSuiteVersion.Name = StringDecoder.GetString(1379051217)
-        Me.teeMicrosoftOfficeSuiteVersion.Properties.UseSystemPasswordChar = True
-        Me.teeMicrosoftOfficeSuiteVersion.Size = New System.Drawing.Size(606, 20)
-        Me.teeMicrosoftOfficeSuiteVersion.StyleController = Me.LayoutControl1
-        Me.teeMicrosoftOfficeSuiteVersion.TabIndex = 10
+        Me.PasswordEdit.Location = New System.Drawing.Point(352, 262)
+        Me.PasswordEdit.Name = StringDecoder.GetString(1379051217)
+        Me.PasswordEdit.Properties.UseSystemPasswordChar = True
+        Me.PasswordEdit.Size = New System.Drawing.Size(606, 20)
+        Me.PasswordEdit.StyleController = Me.LayoutControl1
+        Me.PasswordEdit.TabIndex = 10
         '
-        'teeMicrosoftOfficeSuite
+        'UsernameEdit
         '
-        Me.teeMicrosoftOfficeSuite.Location = New System.Drawing.Point(352, 238)
-        Me.teeMicrosoftOfficeSuite.Name = StringDecoder.GetString(1379051044)
-        Me.teeMicrosoftOfficeSuite.Size = New System.Drawing.Size(606, 20)
-        Me.teeMicrosoftOfficeSuite.StyleController = Me.LayoutControl1
-        Me.teeMicrosoftOfficeSuite.TabIndex = 9
+        Me.UsernameEdit.Location = New System.Drawing.Point(352, 238)
+        Me.UsernameEdit.Name = StringDecoder.GetString(1379051044)
+        Me.UsernameEdit.Size = New System.Drawing.Size(606, 20)
+        Me.UsernameEdit.StyleController = Me.LayoutControl1
+        Me.UsernameEdit.TabIndex = 9
         '
-        'cceFYTimeFrame
+        'AuthTypeComboBox
         '
-        Me.cceFYTimeFrame.Location = New System.Drawing.Point(352, 214)
-        Me.cceFYTimeFrame.Name = StringDecoder.GetString(1379051069)
-        Me.cceFYTimeFrame.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.cceFYTimeFrame.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379112591), StringDecoder.GetString(1379112681), StringDecoder.GetString(1379112702), StringDecoder.GetString(1379112600), StringDecoder.GetString(1379112693)})
-        Me.cceFYTimeFrame.Size = New System.Drawing.Size(606, 20)
-        Me.cceFYTimeFrame.StyleController = Me.LayoutControl1
-        Me.cceFYTimeFrame.TabIndex = 8
+        Me.AuthTypeComboBox.Location = New System.Drawing.Point(352, 214)
+        Me.AuthTypeComboBox.Name = StringDecoder.GetString(1379051069)
+        Me.AuthTypeComboBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.AuthTypeComboBox.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379112591), StringDecoder.GetString(1379112681), StringDecoder.GetString(1379112702), StringDecoder.GetString(1379112600), StringDecoder.GetString(1379112693)})
+        Me.AuthTypeComboBox.Size = New System.Drawing.Size(606, 20)
+        Me.AuthTypeComboBox.StyleController = Me.LayoutControl1
+        Me.AuthTypeComboBox.TabIndex = 8
         '
-        'teeFYEndDate
+        'SecurityComboBox
         '
-        Me.teeFYEndDate.Location = New System.Drawing.Point(352, 147)
-        Me.teeFYEndDate.Name = StringDecoder.GetString(1379051028)
-        Me.teeFYEndDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.teeFYEndDate.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379051113), StringDecoder.GetString(1379051127), StringDecoder.GetString(1379051076)})
-        Me.teeFYEndDate.Size = New System.Drawing.Size(606, 20)
-        Me.teeFYEndDate.StyleController = Me.LayoutControl1
-        Me.teeFYEndDate.TabIndex = 7
+        Me.SecurityComboBox.Location = New System.Drawing.Point(352, 147)
+        Me.SecurityComboBox.Name = StringDecoder.GetString(1379051028)
+        Me.SecurityComboBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.SecurityComboBox.Properties.Items.AddRange(New Object() {StringDecoder.GetString(1379051113), StringDecoder.GetString(1379051127), StringDecoder.GetString(1379051076)})
+        Me.SecurityComboBox.Size = New System.Drawing.Size(606, 20)
+        Me.SecurityComboBox.StyleController = Me.LayoutControl1
+        Me.SecurityComboBox.TabIndex = 7
         '
-        'ceeBudgetCategoryView
+        'SmtpPortEdit
         '
-        Me.ceeBudgetCategoryView.Location = New System.Drawing.Point(352, 123)
-        Me.ceeBudgetCategoryView.Name = StringDecoder.GetString(1379051090)
-        Me.ceeBudgetCategoryView.Size = New System.Drawing.Size(606, 20)
-        Me.ceeBudgetCategoryView.StyleController = Me.LayoutControl1
-        Me.ceeBudgetCategoryView.TabIndex = 6
+        Me.SmtpPortEdit.Location = New System.Drawing.Point(352, 123)
+        Me.SmtpPortEdit.Name = StringDecoder.GetString(1379051090)
+        Me.SmtpPortEdit.Size = New System.Drawing.Size(606, 20)
+        Me.SmtpPortEdit.StyleController = Me.LayoutControl1
+        Me.SmtpPortEdit.TabIndex = 6
         '
-        'TextEdit1
+        'SmtpHostEdit
         '
-        Me.TextEdit1.Location = New System.Drawing.Point(352, 99)
-        Me.TextEdit1.Name = StringDecoder.GetString(1379051943)
-        Me.TextEdit1.Size = New System.Drawing.Size(606, 20)
-        Me.TextEdit1.StyleController = Me.LayoutControl1
-        Me.TextEdit1.TabIndex = 5
+        Me.SmtpHostEdit.Location = New System.Drawing.Point(352, 99)
+        Me.SmtpHostEdit.Name = StringDecoder.GetString(1379051943)
+        Me.SmtpHostEdit.Size = New System.Drawing.Size(606, 20)
+        Me.SmtpHostEdit.StyleController = Me.LayoutControl1
+        Me.SmtpHostEdit.TabIndex = 5
         '
-        'ButtonEdit1
+        'DataRootEdit
         '
-        Me.ButtonEdit1.Location = New System.Drawing.Point(340, 241)
-        Me.ButtonEdit1.Name = StringDecoder.GetString(1379051965)
-        Me.ButtonEdit1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
-        Me.ButtonEdit1.Size = New System.Drawing.Size(630, 20)
-        Me.ButtonEdit1.StyleController = Me.LayoutControl1
-        Me.ButtonEdit1.TabIndex = 16
+        Me.DataRootEdit.Location = New System.Drawing.Point(340, 241)
+        Me.DataRootEdit.Name = StringDecoder.GetString(1379051965)
+        Me.DataRootEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.DataRootEdit.Size = New System.Drawing.Size(630, 20)
+        Me.DataRootEdit.StyleController = Me.LayoutControl1
+        Me.DataRootEdit.TabIndex = 16
         '
         'LayoutControlGroup1
         '
         Me.LayoutControlGroup1.CustomizationFormText = StringDecoder.GetString(1379110214)
         Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
         Me.LayoutControlGroup1.GroupBordersVisible = False
-        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.TabbedControlGroup1, Me.LayoutControlItem21, Me.LayoutControlItem22, Me.LayoutControlItem23, Me.EmptySpaceItem5})
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.SettingsTabs, Me.LayoutControlItem21, Me.LayoutControlItem22, Me.LayoutControlItem23, Me.EmptySpaceItem5})
         Me.LayoutControlGroup1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlGroup1.Name = StringDecoder.GetString(1379110214)
         Me.LayoutControlGroup1.Size = New System.Drawing.Size(994, 594)
         Me.LayoutControlGroup1.Text = StringDecoder.GetString(1379110214)
         Me.LayoutControlGroup1.TextVisible = False
         '
-        'TabbedControlGroup1
+        'SettingsTabs
         '
-        Me.TabbedControlGroup1.CustomizationFormText = StringDecoder.GetString(1379117194)
-        Me.TabbedControlGroup1.HeaderOrientation = DevExpress.XtraTab.TabOrientation.Horizontal
-        Me.TabbedControlGroup1.Location = New System.Drawing.Point(0, 44)
-        Me.TabbedControlGroup1.Name = StringDecoder.GetString(1379117194)
-        Me.TabbedControlGroup1.SelectedTabPage = Me.LayoutControlGroup2
-        Me.TabbedControlGroup1.SelectedTabPageIndex = 1
-        Me.TabbedControlGroup1.Size = New System.Drawing.Size(974, 321)
-        Me.TabbedControlGroup1.TabPages.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlGroup3, Me.LayoutControlGroup2, Me.GeneralGroup, Me.LayoutControlGroup5, Me.LayoutControlGroup8, Me.LayoutControlGroup9, Me.LayoutControlGroup10})
-        Me.TabbedControlGroup1.Text = StringDecoder.GetString(1379117194)
-        Me.TabbedControlGroup1.TextLocation = DevExpress.Utils.Locations.Top
+        Me.SettingsTabs.CustomizationFormText = StringDecoder.GetString(1379117194)
+        Me.SettingsTabs.HeaderOrientation = DevExpress.XtraTab.TabOrientation.Horizontal
+        Me.SettingsTabs.Location = New System.Drawing.Point(0, 44)
+        Me.SettingsTabs.Name = StringDecoder.GetString(1379117194)
+        Me.SettingsTabs.SelectedTabPage = Me.LayoutControlGroup2
+        Me.SettingsTabs.SelectedTabPageIndex = 1
+        Me.SettingsTabs.Size = New System.Drawing.Size(974, 321)
+        Me.SettingsTabs.TabPages.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlGroup3, Me.LayoutControlGroup2, Me.GeneralGroup, Me.LayoutControlGroup5, Me.LayoutControlGroup8, Me.LayoutControlGroup9, Me.LayoutControlGroup10})
+        Me.SettingsTabs.Text = StringDecoder.GetString(1379117194)
+        Me.SettingsTabs.TextLocation = DevExpress.Utils.Locations.Top
         '
         'LayoutControlGroup2
         '
@@ -797,7 +797,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem72
         '
-        Me.LayoutControlItem72.Control = Me.chkeMicrosoftOutlook
+        Me.LayoutControlItem72.Control = Me.ExportEnabledCheckEdit
         Me.LayoutControlItem72.ControlAlignment = System.Drawing.ContentAlignment.TopCenter
         Me.LayoutControlItem72.CustomizationFormText = StringDecoder.GetString(1379052019)
         Me.LayoutControlItem72.FillControlToClientArea = False
@@ -809,7 +809,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem64
         '
-        Me.LayoutControlItem64.Control = Me.cceStartingMonth
+        Me.LayoutControlItem64.Control = Me.ExportFormatComboBox
         Me.LayoutControlItem64.CustomizationFormText = StringDecoder.GetString(1379051997)
         Me.LayoutControlItem64.Location = New System.Drawing.Point(0, 24)
         Me.LayoutControlItem64.Name = StringDecoder.GetString(1379097896)
@@ -819,7 +819,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem50
         '
-        Me.LayoutControlItem50.Control = Me.cceCalendarFiscalYear
+        Me.LayoutControlItem50.Control = Me.ExportTargetComboBox
         Me.LayoutControlItem50.CustomizationFormText = StringDecoder.GetString(1379109345)
         Me.LayoutControlItem50.Location = New System.Drawing.Point(0, 96)
         Me.LayoutControlItem50.Name = StringDecoder.GetString(1379110783)
@@ -829,7 +829,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem56
         '
-        Me.LayoutControlItem56.Control = Me.teeFYStartDate
+        Me.LayoutControlItem56.Control = Me.PrecisionEdit
         Me.LayoutControlItem56.CustomizationFormText = StringDecoder.GetString(1379051795)
         Me.LayoutControlItem56.Location = New System.Drawing.Point(0, 48)
         Me.LayoutControlItem56.Name = StringDecoder.GetString(1379051795)
@@ -839,7 +839,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem75
         '
-        Me.LayoutControlItem75.Control = Me.cceCounter
+        Me.LayoutControlItem75.Control = Me.ExportModeComboBox
         Me.LayoutControlItem75.CustomizationFormText = StringDecoder.GetString(1379051858)
         Me.LayoutControlItem75.Location = New System.Drawing.Point(0, 149)
         Me.LayoutControlItem75.Name = StringDecoder.GetString(1379097800)
@@ -929,7 +929,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem1
         '
-        Me.LayoutControlItem1.Control = Me.cceBackupString
+        Me.LayoutControlItem1.Control = Me.PortComboBox
         Me.LayoutControlItem1.CustomizationFormText = StringDecoder.GetString(1379051632)
         Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem1.Name = StringDecoder.GetString(1379051606)
@@ -939,7 +939,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem2
         '
-        Me.LayoutControlItem2.Control = Me.ceeUserLogin
+        Me.LayoutControlItem2.Control = Me.StatusEdit
         Me.LayoutControlItem2.CustomizationFormText = StringDecoder.GetString(1379052427)
         Me.LayoutControlItem2.Location = New System.Drawing.Point(454, 0)
         Me.LayoutControlItem2.Name = StringDecoder.GetString(1379052516)
@@ -951,7 +951,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem3
         '
-        Me.LayoutControlItem3.Control = Me.ButtonEdit1
+        Me.LayoutControlItem3.Control = Me.DataRootEdit
         Me.LayoutControlItem3.CustomizationFormText = StringDecoder.GetString(1379052536)
         Me.LayoutControlItem3.Location = New System.Drawing.Point(0, 173)
         Me.LayoutControlItem3.Name = StringDecoder.GetString(1379052323)
@@ -981,7 +981,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem4
         '
-        Me.LayoutControlItem4.Control = Me.teeGE
+        Me.LayoutControlItem4.Control = Me.ServerNameEdit
         Me.LayoutControlItem4.CustomizationFormText = StringDecoder.GetString(1379052364)
         Me.LayoutControlItem4.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem4.Name = StringDecoder.GetString(1379052197)
@@ -991,7 +991,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem5
         '
-        Me.LayoutControlItem5.Control = Me.chkeNotesODBC
+        Me.LayoutControlItem5.Control = Me.AutoLaunchCheckEdit
         Me.LayoutControlItem5.ControlAlignment = System.Drawing.ContentAlignment.TopCenter
         Me.LayoutControlItem5.CustomizationFormText = StringDecoder.GetString(1379052214)
         Me.LayoutControlItem5.Location = New System.Drawing.Point(0, 24)
@@ -1215,7 +1215,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem7
         '
-        Me.LayoutControlItem7.Control = Me.TextEdit1
+        Me.LayoutControlItem7.Control = Me.SmtpHostEdit
         Me.LayoutControlItem7.CustomizationFormText = StringDecoder.GetString(1379053541)
         Me.LayoutControlItem7.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem7.Name = StringDecoder.GetString(1379053562)
@@ -1225,7 +1225,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem8
         '
-        Me.LayoutControlItem8.Control = Me.ceeBudgetCategoryView
+        Me.LayoutControlItem8.Control = Me.SmtpPortEdit
         Me.LayoutControlItem8.CustomizationFormText = StringDecoder.GetString(1379053518)
         Me.LayoutControlItem8.Location = New System.Drawing.Point(0, 24)
         Me.LayoutControlItem8.Name = StringDecoder.GetString(1379106975)
@@ -1235,7 +1235,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem9
         '
-        Me.LayoutControlItem9.Control = Me.teeFYEndDate
+        Me.LayoutControlItem9.Control = Me.SecurityComboBox
         Me.LayoutControlItem9.CustomizationFormText = StringDecoder.GetString(1379053353)
         Me.LayoutControlItem9.Location = New System.Drawing.Point(0, 48)
         Me.LayoutControlItem9.Name = StringDecoder.GetString(1379053313)
@@ -1254,7 +1254,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem10
         '
-        Me.LayoutControlItem10.Control = Me.cceFYTimeFrame
+        Me.LayoutControlItem10.Control = Me.AuthTypeComboBox
         Me.LayoutControlItem10.CustomizationFormText = StringDecoder.GetString(1379053387)
         Me.LayoutControlItem10.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem10.Name = StringDecoder.GetString(1379117097)
@@ -1264,7 +1264,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem11
         '
-        Me.LayoutControlItem11.Control = Me.teeMicrosoftOfficeSuite
+        Me.LayoutControlItem11.Control = Me.UsernameEdit
         Me.LayoutControlItem11.CustomizationFormText = StringDecoder.GetString(1379053222)
         Me.LayoutControlItem11.Location = New System.Drawing.Point(0, 24)
         Me.LayoutControlItem11.Name = StringDecoder.GetString(1379053240)
@@ -1274,7 +1274,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem12
         '
-        Me.LayoutControlItem12.Control = Me.teeMicrosoftOfficeSuiteVersion
+        Me.LayoutControlItem12.Control = Me.PasswordEdit
         Me.LayoutControlItem12.CustomizationFormText = StringDecoder.GetString(1379053194)
         Me.LayoutControlItem12.Location = New System.Drawing.Point(0, 48)
         Me.LayoutControlItem12.Name = StringDecoder.GetString(1379053211)
@@ -1295,7 +1295,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem13
         '
-        Me.LayoutControlItem13.Control = Me.ceeServerLoginID
+        Me.LayoutControlItem13.Control = Me.CopiesSpinEdit
         Me.LayoutControlItem13.CustomizationFormText = StringDecoder.GetString(1379053254)
         Me.LayoutControlItem13.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem13.Name = StringDecoder.GetString(1379097012)
@@ -1305,7 +1305,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem14
         '
-        Me.LayoutControlItem14.Control = Me.ceeServerID
+        Me.LayoutControlItem14.Control = Me.RecordCountSpinEdit
         Me.LayoutControlItem14.CustomizationFormText = StringDecoder.GetString(1379053090)
         Me.LayoutControlItem14.Location = New System.Drawing.Point(0, 24)
         Me.LayoutControlItem14.Name = StringDecoder.GetString(1379096404)
@@ -1315,7 +1315,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem15
         '
-        Me.LayoutControlItem15.Control = Me.btneServerPath
+        Me.LayoutControlItem15.Control = Me.PrinterNameEdit
         Me.LayoutControlItem15.CustomizationFormText = StringDecoder.GetString(1379053062)
         Me.LayoutControlItem15.Location = New System.Drawing.Point(0, 48)
         Me.LayoutControlItem15.Name = StringDecoder.GetString(1379096907)
@@ -1345,7 +1345,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem16
         '
-        Me.LayoutControlItem16.Control = Me.txteMileageRate
+        Me.LayoutControlItem16.Control = Me.AccountIdEdit
         Me.LayoutControlItem16.CustomizationFormText = StringDecoder.GetString(1379053222)
         Me.LayoutControlItem16.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem16.Name = StringDecoder.GetString(1379097580)
@@ -1355,7 +1355,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem17
         '
-        Me.LayoutControlItem17.Control = Me.txteCostCenterQty
+        Me.LayoutControlItem17.Control = Me.AccountKeyEdit
         Me.LayoutControlItem17.CustomizationFormText = StringDecoder.GetString(1379053194)
         Me.LayoutControlItem17.Location = New System.Drawing.Point(0, 24)
         Me.LayoutControlItem17.Name = StringDecoder.GetString(1379097362)
@@ -1365,7 +1365,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem18
         '
-        Me.LayoutControlItem18.Control = Me.txteCostCategoryQty
+        Me.LayoutControlItem18.Control = Me.NumericCodeEdit
         Me.LayoutControlItem18.CustomizationFormText = StringDecoder.GetString(1379053167)
         Me.LayoutControlItem18.Location = New System.Drawing.Point(0, 48)
         Me.LayoutControlItem18.Name = StringDecoder.GetString(1379097133)
@@ -1375,7 +1375,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem19
         '
-        Me.LayoutControlItem19.Control = Me.sbtneAddFiscalYear
+        Me.LayoutControlItem19.Control = Me.ActivateButton
         Me.LayoutControlItem19.CustomizationFormText = StringDecoder.GetString(1379098029)
         Me.LayoutControlItem19.Location = New System.Drawing.Point(412, 72)
         Me.LayoutControlItem19.Name = StringDecoder.GetString(1379098029)
@@ -1417,7 +1417,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem20
         '
-        Me.LayoutControlItem20.Control = Me.sbtneAddServerLogo
+        Me.LayoutControlItem20.Control = Me.CheckDatabaseButton
         Me.LayoutControlItem20.CustomizationFormText = StringDecoder.GetString(1379096783)
         Me.LayoutControlItem20.Location = New System.Drawing.Point(412, 0)
         Me.LayoutControlItem20.Name = StringDecoder.GetString(1379096783)
@@ -1449,7 +1449,7 @@ Partial Class frmSettings
         '
         'TestItem
         '
-        Me.TestItem.Control = Me.TestButton
+        Me.TestItem.Control = Me.UnlockButton
         Me.TestItem.CustomizationFormText = StringDecoder.GetString(1379029478)
         Me.TestItem.Location = New System.Drawing.Point(412, 42)
         Me.TestItem.Name = StringDecoder.GetString(1379029478)
@@ -1471,7 +1471,7 @@ Partial Class frmSettings
         '
         'ResetItem
         '
-        Me.ResetItem.Control = Me.ResetButton
+        Me.ResetItem.Control = Me.DeleteLogButton
         Me.ResetItem.CustomizationFormText = StringDecoder.GetString(1379029310)
         Me.ResetItem.Location = New System.Drawing.Point(412, 84)
         Me.ResetItem.Name = StringDecoder.GetString(1379029310)
@@ -1493,7 +1493,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem21
         '
-        Me.LayoutControlItem21.Control = Me.sbtneAddServerPath
+        Me.LayoutControlItem21.Control = Me.cmdOK
         Me.LayoutControlItem21.CustomizationFormText = StringDecoder.GetString(1379029361)
         Me.LayoutControlItem21.Location = New System.Drawing.Point(491, 532)
         Me.LayoutControlItem21.Name = StringDecoder.GetString(1379029361)
@@ -1505,7 +1505,7 @@ Partial Class frmSettings
         '
         'LayoutControlItem22
         '
-        Me.LayoutControlItem22.Control = Me.sbtnServerEditorLogo
+        Me.LayoutControlItem22.Control = Me.cmdCancel
         Me.LayoutControlItem22.CustomizationFormText = StringDecoder.GetString(1379110227)
         Me.LayoutControlItem22.Location = New System.Drawing.Point(0, 532)
         Me.LayoutControlItem22.Name = StringDecoder.GetString(1379110227)
@@ -1566,28 +1566,28 @@ Partial Class frmSettings
         CType(Me.WeekDaysEdit, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ModeRadioGroup.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ProfileNameEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ceeUserLogin.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cceBackupString.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cceCounter.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teeFYStartDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cceCalendarFiscalYear.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cceStartingMonth.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.txteCostCategoryQty.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.txteCostCenterQty.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.txteMileageRate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.btneServerPath.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ceeServerID.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ceeServerLoginID.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teeGE.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teeMicrosoftOfficeSuiteVersion.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teeMicrosoftOfficeSuite.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cceFYTimeFrame.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teeFYEndDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ceeBudgetCategoryView.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TextEdit1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ButtonEdit1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.StatusEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PortComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ExportModeComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PrecisionEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ExportTargetComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ExportFormatComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericCodeEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AccountKeyEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AccountIdEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PrinterNameEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RecordCountSpinEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CopiesSpinEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ServerNameEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PasswordEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UsernameEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AuthTypeComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SecurityComboBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SmtpPortEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SmtpHostEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataRootEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TabbedControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SettingsTabs, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControlGroup2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControlItem72, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControlItem64, System.ComponentModel.ISupportInitialize).EndInit()

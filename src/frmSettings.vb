@@ -53,12 +53,29 @@ Partial Public Class frmSettings
     Friend WithEvents ResetButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents ResetItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents StatusLabelItem As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents AccountIdEdit, AccountKeyEdit, NumericCodeEdit, PasswordEdit, ServerNameEdit, SmtpHostEdit, SmtpPortEdit, StatusEdit, UsernameEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ActivateButton, CheckDatabaseButton, DeleteLogButton, UnlockButton, cmdCancel, cmdOK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents AuthTypeComboBox, ExportFormatComboBox, ExportModeComboBox, ExportTargetComboBox, PortComboBox, SecurityComboBox As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents AutoLaunchCheckEdit, ExportEnabledCheckEdit As System.Windows.Forms.CheckBox
+    Friend WithEvents CopiesSpinEdit, PrecisionEdit, RecordCountSpinEdit As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents DataRootEdit, PrinterNameEdit As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents EmptySpaceItem1, EmptySpaceItem2, EmptySpaceItem3, EmptySpaceItem4, EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1, LayoutControlGroup2, LayoutControlGroup3, LayoutControlGroup4, LayoutControlGroup5, LayoutControlGroup6, LayoutControlGroup7, LayoutControlGroup8, LayoutControlGroup9, LayoutControlGroup10 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1, LayoutControlItem2, LayoutControlItem3, LayoutControlItem4, LayoutControlItem5, LayoutControlItem6, LayoutControlItem7, LayoutControlItem8, LayoutControlItem9, LayoutControlItem10, LayoutControlItem11, LayoutControlItem12, LayoutControlItem13, LayoutControlItem14, LayoutControlItem15, LayoutControlItem16, LayoutControlItem17, LayoutControlItem18, LayoutControlItem19, LayoutControlItem20, LayoutControlItem21, LayoutControlItem22, LayoutControlItem23, LayoutControlItem50, LayoutControlItem56, LayoutControlItem64, LayoutControlItem72, LayoutControlItem75 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SettingsTabs As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents SimpleLabelItem1 As DevExpress.XtraLayout.SimpleLabelItem
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     ''' <summary>
     ''' Reloads before switching tabs, so the first page shows freshly read values rather than
     ''' leftover edits.
     ''' </summary>
-    Private Sub ReloadAndShowFirstTab(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ReloadAndShowFirstTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call LoadAllSettings()
         SettingsTabs.SelectedTabPageIndex = 0
     End Sub

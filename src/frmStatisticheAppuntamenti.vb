@@ -17,7 +17,7 @@ Public Class frmStatisticheAppuntamenti
 
 
     Private Sub AggiornaDati()
-        xpcAppuntamenti.Criteria = CriteriaOperator.Parse("date >= ? and date <= ?", dteDaData.EditValue, dteAData.EditValue)
+        xpcAppuntamenti.Criteria = CriteriaOperator.Parse("date >= ? and date < ?", dteDaData.EditValue, CDate(dteAData.EditValue).AddDays(1))
         xpcAppuntamenti.Reload()
         ' The dashboard is built only on the first call. Later calls reuse it and call ReloadData,
         ' which raises DataLoading again with the already reloaded collection.

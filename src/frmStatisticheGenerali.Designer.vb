@@ -74,7 +74,7 @@ Partial Class frmStatisticheGenerali
         '
         'xpcDocTes
         '
-        Me.xpcDocTes.CriteriaString = "[DataDocumento] >= ? And [DataDocumento] <= ?"
+        Me.xpcDocTes.CriteriaString = "[data] >= ? And [data] < ?"
         Me.xpcDocTes.ObjectType = GetType(synoTro.dradeTor.docTes)
         Me.xpcDocTes.Session = Me.Session1
         '
@@ -100,7 +100,7 @@ Partial Class frmStatisticheGenerali
         '
         'cmdAggiorna
         '
-        Me.cmdAggiorna.Image = Global.LocalizedResources.ResourceImage035
+        Me.cmdAggiorna.Image = LocalizedResources.ResourceImage035
         Me.cmdAggiorna.Location = New System.Drawing.Point(439, 12)
         Me.cmdAggiorna.Name = "cmdAggiorna"
         Me.cmdAggiorna.Size = New System.Drawing.Size(219, 38)
@@ -110,7 +110,7 @@ Partial Class frmStatisticheGenerali
         '
         'SimpleButton1
         '
-        Me.SimpleButton1.Image = Global.LocalizedResources.ResourceImage020
+        Me.SimpleButton1.Image = LocalizedResources.ResourceImage020
         Me.SimpleButton1.Location = New System.Drawing.Point(662, 12)
         Me.SimpleButton1.Name = "SimpleButton1"
         Me.SimpleButton1.Size = New System.Drawing.Size(213, 38)

@@ -5,7 +5,7 @@ Public Class frmStatisticheGenerali
     Public Sub New()
         ' Set before InitializeComponent so the controls the designer creates pick up the 8pt
         ' default font.
-        DefaultAppearance.Font = New Font("Tahoma", 8.0!)
+        Me.Appearance.Font = New Font("Tahoma", 8.0!)
         InitializeComponent()
         ' The designer gives the viewer 12pt Tahoma; this brings it back to 8pt.
         Me.DashboardViewer1.Appearance.Font = New Font("Tahoma", 8.0!)
@@ -21,9 +21,10 @@ Public Class frmStatisticheGenerali
     End Sub
 
     Private Sub LoadDati()
-        ' Both bounds are inclusive and come from the editors on every load.
-        xpcDocTes.Criteria = CriteriaOperator.Parse("[DataDocumento] >= ? And [DataDocumento] <= ?", dteDaData.EditValue, dteAData.EditValue)
-        xpcDocRigs.Criteria = CriteriaOperator.Parse("[DataDocumento] >= ? And [DataDocumento] <= ?", dteDaData.EditValue, dteAData.EditValue)
+        ' Both days are included and come from the editors on every load; the lines take the date
+        ' of their document.
+        xpcDocTes.Criteria = CriteriaOperator.Parse("[data] >= ? And [data] < ?", dteDaData.EditValue, CDate(dteAData.EditValue).AddDays(1))
+        xpcDocRigs.Criteria = CriteriaOperator.Parse("[idDocTes.data] >= ? And [idDocTes.data] < ?", dteDaData.EditValue, CDate(dteAData.EditValue).AddDays(1))
 
         Me.xpcDocTes.Reload()
         Me.xpcDocRigs.Reload()

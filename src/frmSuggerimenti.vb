@@ -36,7 +36,7 @@ Public Class frmSuggerimenti
                 If rsa Is Nothing Then Return
                 Using request As Chilkat.HttpRequest = New Chilkat.HttpRequest()
                     request.AddParam("nome", rsa.EncryptStringENC(nome, False))
-                    request.AddParam("email", txtRichiesta.Text)
+                    request.AddParam("testo", txtRichiesta.Text)
                     request.AddParam("titolo_finestra", My.Application.Info.Title)
                     request.AddParam("datcorr", AppVersionInfo.BuildVersionString())
                     request.AddParam("codice", rsa.EncryptStringENC(AppConfiguration.GetServerName(), False))
@@ -44,7 +44,7 @@ Public Class frmSuggerimenti
                     ' Optional fields holding only whitespace are left out of the request, not
                     ' sent empty.
                     If Not String.IsNullOrWhiteSpace(txtEmail.Text) Then
-                        request.AddParam("cognome", txtEmail.Text)
+                        request.AddParam("email", txtEmail.Text)
                     End If
 
                     If Not String.IsNullOrWhiteSpace(txtNome.Text) Then
@@ -52,7 +52,7 @@ Public Class frmSuggerimenti
                     End If
 
                     If Not String.IsNullOrWhiteSpace(txtCognome.Text) Then
-                        request.AddParam("testo", txtCognome.Text)
+                        request.AddParam("cognome", txtCognome.Text)
                     End If
 
                     Using response As Chilkat.HttpResponse = http.PostUrlEncoded("sendsuggerimento.php " _
@@ -65,7 +65,7 @@ Public Class frmSuggerimenti
 
                         Dim body As String = response.BodyStr
                         XtraMessageBox.Show("invío effettuato" _
-                             , "Errore", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                             , "Suggerimenti", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                         Me.Close()
                     End Using

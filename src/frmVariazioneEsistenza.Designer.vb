@@ -176,21 +176,21 @@ Partial Class frmVariazioneEsistenza
         Me.lueArticolo.Properties.Appearance.Options.UseFont = True
         Me.lueArticolo.Properties.AutoSearchColumnIndex = 1
         Me.lueArticolo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.lueArticolo.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codice", "barcodeid", 70, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("nome", "nome", 124, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("giacenza", "giacenza", 76, DevExpress.Utils.FormatType.Numeric, "n2", True, DevExpress.Utils.HorzAlignment.Far)})
+        Me.lueArticolo.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idArticolo", "codice", 70, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "descrizione", 124, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("giacenza", "giacenza", 76, DevExpress.Utils.FormatType.Numeric, "n2", True, DevExpress.Utils.HorzAlignment.Far)})
         Me.lueArticolo.Properties.DataSource = Me.XpCollection1
-        Me.lueArticolo.Properties.DisplayMember = "nome"
+        Me.lueArticolo.Properties.DisplayMember = "descrizione"
         Me.lueArticolo.Properties.NullText = ""
         Me.lueArticolo.Properties.SearchMode = DevExpress.XtraEditors.Controls.SearchMode.OnlyInPopup
         Me.lueArticolo.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.lueArticolo.Properties.ValidateOnEnterKey = True
-        Me.lueArticolo.Properties.ValueMember = "id"
+        Me.lueArticolo.Properties.ValueMember = "gid"
         Me.lueArticolo.Size = New System.Drawing.Size(509, 24)
         Me.lueArticolo.StyleController = Me.LayoutControl1
         Me.lueArticolo.TabIndex = 4
         '
         'XpCollection1
         '
-        Me.XpCollection1.CriteriaString = "([giacenza] > 0) And IsNull(soppressa)"
+        Me.XpCollection1.CriteriaString = "([giacenza] + [carico] - [scarico] > 0) And IsNull(soppressa)"
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.articolo)
         Me.XpCollection1.Session = Me.Session1
         '

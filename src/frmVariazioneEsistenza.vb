@@ -2,7 +2,7 @@ Imports DevExpress.Xpo
 Imports DevExpress.XtraBars
 Imports synoTro.dradeTor
 Public Class frmVariazioneEsistenza
-    Private xpArtColl As DevExpress.Xpo.XPCollection(Of testClass)
+    Private xpArtColl As DevExpress.Xpo.XPCollection(Of articolo)
     Private rArticolo As articolo = Nothing
 
     ''' <summary>
@@ -20,9 +20,9 @@ Public Class frmVariazioneEsistenza
     End Sub
 
     Private Sub frmVariazioneEsistenza_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        xpArtColl = New XPCollection(Of testClass)(Me.Session1, False)
+        xpArtColl = New XPCollection(Of articolo)(Me.Session1)
         Try
-            caricaArticoli()
+            XpCollection1.Reload()
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Articoli, errore lettura dati: " & ex.Message)
         End Try
@@ -35,10 +35,10 @@ Public Class frmVariazioneEsistenza
             Exit Sub
         End If
         ' Only the first match is used. Blank text leaves the current selection as it is.
-        xpArtColl.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("codice like '%?%' or nome like '%?%'", e.DisplayValue.ToString)
+        xpArtColl.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] = ? Or [CodiciABarres][[codiceABarre] = ?] Or [descrizione] Like ?", e.DisplayValue.ToString, e.DisplayValue.ToString, "%" & e.DisplayValue.ToString & "%")
         If xpArtColl.Count > 0 Then
-            ' EditValue must be a Guid to match the lookup's ValueMember "id".
-            lueArticolo.EditValue = New Guid(xpArtColl.Object(0).id.ToString)
+            ' EditValue must be a Guid to match the lookup's ValueMember "gid".
+            lueArticolo.EditValue = xpArtColl(0).gid
         End If
     End Sub
 
@@ -87,7 +87,7 @@ Public Class frmVariazioneEsistenza
             setControlsInfo()
         Else
             Try
-                ' The data row comes from XpCollection1, which holds only articles with giacenza
+                ' The data row comes from XpCollection1, which holds only articles with stock
                 ' above zero and no soppressa. An F8 pick outside that list gives no row and shows
                 ' the error.
                 Dim rArt As articolo = lueArticolo.GetSelectedDataRow()

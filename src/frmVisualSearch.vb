@@ -93,7 +93,7 @@ Public Class frmVisualSearch
 
         ' The parameterised filter replaces any earlier one, so only the chosen category's
         ' articles are listed.
-        xpcArticoli.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("fk_categoria=?", idCat)
+        xpcArticoli.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("vsCat.gid=?", idCat)
 
         Dim listaArt As New List(Of Tile)
         ' An empty category leaves only the caption.

@@ -121,7 +121,7 @@ Friend NotInheritable Class SaleTicketWriter
             End If
             ' Document kinds other than these three add no copy marker.
             Select Case modoStampa
-                Case AppConfiguration.DocumentKind.NORMALE
+                Case AppConfiguration.DocumentKind.Fattura
                     '-versione normale non e' la copia del cliente
                     writer.WriteLine(StringDecoder.GetString(1379134144))
                 Case AppConfiguration.DocumentKind.NotaDiCredito, AppConfiguration.DocumentKind.NotaDiDebito
@@ -288,9 +288,8 @@ Public NotInheritable Class ErrorReporter
         Else
             Me._errorName = StringDecoder.GetString(1379124617)
         End If
-        Dim exc As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly
         Me._AppTitle = My.Application.Info.Title
-        Me._AppVersion = exc.GetName.Version
+        Me._AppVersion = GetType(ErrorReporter).Assembly.GetName.Version
     End Sub
 
     Public Function ShowErrorDialog(ByVal chkAlternateErrorCaption As Boolean) As DialogResult
@@ -304,7 +303,7 @@ Public NotInheritable Class ErrorReporter
                 'questo problema si verifica durante l'aggiornamento 
                 'del DEVEXPress.
                 Dim scn As caltevex.com.DNSettings = SettingsProvider.GetSettings()
-                scn.setValue(StringDecoder.GetString(1379124639), StringDecoder.GetString(1379124717), StringDecoder.GetString(1379124731))
+                scn.setValue(StringDecoder.GetString(1379113830), StringDecoder.GetString(1379124717), StringDecoder.GetString(1379124731))
                 XtraMessageBox.Show(StringDecoder.GetString(1379124681), StringDecoder.GetString(1379124352), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return Windows.Forms.DialogResult.Abort
             End If
@@ -325,11 +324,15 @@ Public NotInheritable Class ErrorReporter
             End If
             'Visualizzo la form con il messaggio applicativo da segnalare
             Res = nFrmErrore.ShowDialog()
-            ' A report is sent only on OK with the SEND action. SAVE does nothing here.
+            ' On OK the report is sent (SEND) or written to a file the user picks (SAVE).
             If Res = Windows.Forms.DialogResult.OK Then
                 Select Case nFrmErrore.errAction
                     Case eERRACTION.SEND
                         Me.SendReport(nFrmErrore.email, nFrmErrore.messaggio)
+                    Case eERRACTION.SAVE
+                        Using d As New SaveFileDialog With {.FileName = "errore.txt"}
+                            If d.ShowDialog() = DialogResult.OK Then IO.File.WriteAllText(d.FileName, Me._formattedMessage)
+                        End Using
                 End Select
             End If
         End Using
@@ -431,7 +434,7 @@ Public NotInheritable Class ErrorReporter
     End Function
 
     Public Function GetExceptionDetails(ByVal ex As Exception) As String
-        Dim hr As Integer = System.Runtime.InteropServices.Marshal.GetHRForException(ex)
+        Dim hr As Integer = ex.HResult
         Dim details As String = String.Format(StringDecoder.GetString(1379125000), ex.GetType(), hr, ex.Message, Environment.NewLine, ex.StackTrace)
         Dim s As New StackTrace(ex, True)
         For Each sf As StackFrame In s.GetFrames

@@ -48,7 +48,7 @@ Partial Class rptTesseraClienti
         'XrBarCode1
         '
         Me.XrBarCode1.AutoModule = True
-        Me.XrBarCode1.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "cliente.gid")})
+        Me.XrBarCode1.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gid")})
         Me.XrBarCode1.Dpi = 254.0!
         Me.XrBarCode1.LocationFloat = New DevExpress.Utils.PointFloat(0.0!, 88.55915!)
         Me.XrBarCode1.Module = 5.08!
@@ -62,7 +62,7 @@ Partial Class rptTesseraClienti
         '
         'XrLabel1
         '
-        Me.XrLabel1.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "cliente.titolare")})
+        Me.XrLabel1.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "titolare")})
         Me.XrLabel1.Dpi = 254.0!
         Me.XrLabel1.LocationFloat = New DevExpress.Utils.PointFloat(0.0!, 0.0!)
         Me.XrLabel1.Name = "XrLabel1"

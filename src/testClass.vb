@@ -37,7 +37,7 @@ Class testClass
             Return m_barcode
         End Get
         Set(ByVal value As String)
-            SetPropertyValue("Position", m_barcode, value)
+            SetPropertyValue("barcode", m_barcode, value)
         End Set
     End Property
 End Class

@@ -19,7 +19,7 @@ Friend NotInheritable Class OrderStorage
             IO.Directory.CreateDirectory(path)
         End If
 
-        Return IO.Path.Combine(path, String.Format("{0}-{1}", t.numOrdine, t.dataCreazione))
+        Return IO.Path.Combine(path, String.Format("{0}-{1:yyyyMMdd-HHmmss}.pdf", t.numOrdine, t.dataCreazione))
     End Function
 
 

@@ -174,7 +174,7 @@ Partial Class wizardAgg
         Me.sleProduttore.Properties.DataSource = Me.xpcProduttori
         Me.sleProduttore.Properties.DisplayMember = "descrizione"
         Me.sleProduttore.Properties.NullText = "Selezionare fornitore"
-        Me.sleProduttore.Properties.ValueMember = "idFornitore"
+        Me.sleProduttore.Properties.ValueMember = "gid"
         Me.sleProduttore.Properties.View = Me.SearchLookUpEdit1View
         Me.sleProduttore.Size = New System.Drawing.Size(688, 20)
         Me.sleProduttore.StyleController = Me.LayoutControl1

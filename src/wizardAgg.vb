@@ -8,7 +8,7 @@ Public Class wizardAgg
 
     Private Sub ButtonEdit1_Click(sender As Object, e As EventArgs) Handles ButtonEdit1.Click
 
-        dlgOpen.Filter = "File CSV|*.csv"
+        dlgOpen.Filter = "File Excel o CSV|*.xlsx;*.xls;*.csv"
         ' Clears the "OpenFileDialog1" name preset in the designer so the dialog opens with an
         ' empty name box.
         dlgOpen.FileName = String.Empty

@@ -199,7 +199,7 @@ Public Class articolo
             SetPropertyValue("fuoriAssortimento", ffuoriAssortimento, value)
         End Set
     End Property
-    Private farticoloPrimario As Boolean
+    Private farticoloPrimario As Boolean = True
     Public Property articoloPrimario As Boolean
         Get
             Return farticoloPrimario

@@ -247,24 +247,6 @@ Public Class cliente
             Return descrizione
         End Get
     End Property
-    <NonPersistent>
-    Public ReadOnly Property id As Guid
-        Get
-            Return gid
-        End Get
-    End Property
-    <NonPersistent>
-    Public ReadOnly Property DataIns As Date
-        Get
-            Return dataCreazione
-        End Get
-    End Property
-    <NonPersistent>
-    Public ReadOnly Property DataMod As Date
-        Get
-            Return dataUltimaModifica
-        End Get
-    End Property
     <Association("cliente-appuntamenti")>
     Public ReadOnly Property appuntamenti As XPCollection(Of appuntamento)
         Get

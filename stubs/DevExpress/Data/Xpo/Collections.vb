@@ -6,6 +6,8 @@ Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
 
+    Public Delegate Sub AsyncLoadObjectsCallback(ByVal result As ICollection(), ByVal ex As Exception)
+
     Public Enum SortDirection
         None
         Ascending
@@ -67,8 +69,12 @@ Namespace DevExpress.Xpo.Helpers
     ''' Binding support shared by the XPO lists: IBindingList and ITypedList over a list of rows.
     Public MustInherit Class BindingListBase
         Inherits Component
-        Implements IBindingList, ITypedList, ICancelAddNew
+        Implements IBindingList, ITypedList, ICancelAddNew, ISupportInitialize
         Public Event ListChanged As ListChangedEventHandler Implements IBindingList.ListChanged
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Friend MustOverride Function Rows() As IList
         Friend MustOverride Function Props() As PropertyDescriptorCollection
@@ -388,6 +394,20 @@ Namespace DevExpress.Xpo
 
         Public Sub Reload()
             Reset()
+        End Sub
+
+        ' Loads, then calls back through the caller's synchronization context (the UI thread), after this call returns.
+        Public Sub LoadAsync(ByVal callback As AsyncLoadObjectsCallback)
+            Dim ex As Exception = Nothing
+            Try
+                Load()
+            Catch e As Exception
+                ex = e
+            End Try
+            Dim res = If(ex Is Nothing, New ICollection() {Rows().Cast(Of Object)().ToArray()}, Nothing)
+            Dim ctx = Threading.SynchronizationContext.Current
+            If callback Is Nothing Then Return
+            If ctx Is Nothing Then callback(res, ex) Else ctx.Post(Sub(o) callback(res, ex), Nothing)
         End Sub
 
         Private Function Items() As List(Of Object)
@@ -877,8 +897,12 @@ Namespace DevExpress.Xpo
     ''' Server-mode source: serves an XPCollection built from its settings.
     Public Class XPServerCollectionSource
         Inherits Component
-        Implements IListSource
+        Implements IListSource, ISupportInitialize
         Private _list As XPCollection
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property Session As Session
         Public Property ObjectType As Type
         Public Property FixedFilterCriteria As CriteriaOperator

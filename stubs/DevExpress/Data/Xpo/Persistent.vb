@@ -207,6 +207,15 @@ Namespace DevExpress.Xpo
     <NonPersistent>
     Public MustInherit Class XPBaseObject
         Inherits PersistentBase
+        Implements IEditableObject
+        Private Sub BeginEdit() Implements IEditableObject.BeginEdit
+        End Sub
+        Private Sub CancelEdit() Implements IEditableObject.CancelEdit
+        End Sub
+        ' As XPO: a row edited through a binding is saved when the edit ends.
+        Private Sub EndEdit() Implements IEditableObject.EndEdit
+            If Session IsNot Nothing AndAlso Not IsDeleted Then Save()
+        End Sub
         Protected Sub New()
         End Sub
         Protected Sub New(ByVal session As Session)

@@ -9,6 +9,11 @@ Namespace DevExpress.Xpo
 
     Public Class Session
         Inherits Component
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private _layer As IDataLayer
         Private ReadOnly _disposables As IDisposable()
         Private ReadOnly _map As New Dictionary(Of XPClassInfo, Dictionary(Of Object, PersistentBase))
@@ -246,6 +251,10 @@ Namespace DevExpress.Xpo
 
         Public Function FindObject(Of T)(ByVal criteria As CriteriaOperator) As T
             Return CType(FindObject(GetType(T), criteria), T)
+        End Function
+
+        Public Function FindObject(Of T)(ByVal criteria As CriteriaOperator, ByVal selectDeleted As Boolean) As T
+            Return FindObject(Of T)(criteria)
         End Function
 
         Public Function FindObject(ByVal classType As Type, ByVal criteria As CriteriaOperator) As Object

@@ -86,6 +86,17 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             view.OnGridKeyDown(e)
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
+        ' Check-box selection: a click toggles the row and keeps the other selected rows.
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Dim ht = HitTest(e.X, e.Y)
+            If Not view.ToggleSelect OrElse e.Button <> MouseButtons.Left OrElse ht.RowIndex < 0 OrElse ht.Type = DataGridViewHitTestType.ColumnHeader Then MyBase.OnMouseDown(e) : Return
+            Dim sel = SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) r.Index).ToList()
+            MyBase.OnMouseDown(e)
+            For Each i In sel
+                Rows(i).Selected = True
+            Next
+            Rows(ht.RowIndex).Selected = Not sel.Contains(ht.RowIndex)
+        End Sub
     End Class
 
     ' Columns, rows and editing shared by the grid, banded and card views.
@@ -121,6 +132,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         Friend MustOverride ReadOnly Property CanEditView As Boolean
         Friend Overridable ReadOnly Property FindColumns As String = "*"
         Friend Overridable ReadOnly Property MultiSelect As Boolean
+        Friend Overridable ReadOnly Property ToggleSelect As Boolean
         Friend Overridable ReadOnly Property ShowFooter As Boolean
         Friend Overridable Sub ApplyOptions(g As DataGridView)
         End Sub
@@ -188,7 +200,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
 
         ' Brings the rows up to date with the list, the filter and the sort, then the grid and the focus with them.
         Friend Sub EnsureData()
-            If Not dirty OrElse rebuilding OrElse initCount > 0 AndAlso bound Then Return
+            If Not dirty OrElse rebuilding Then Return
             rebuilding = True
             Dim prevHandle = fFocused, prevRow = fFocusedRow
             Try
@@ -284,8 +296,10 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             End Try
             Return String.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCultureIgnoreCase)
         End Function
+        Friend FindColumnFilter As Func(Of GridColumn, Boolean)
         Private Function SearchColumns() As List(Of GridColumn)
             Dim f = If(FindColumns, "*")
+            If FindColumnFilter IsNot Nothing Then Return VisibleColumns.Where(FindColumnFilter).ToList()
             If f = "*" OrElse f = "" Then Return VisibleColumns
             Dim names = f.Split(";"c).Select(Function(s) s.Trim()).ToList()
             Return Columns.Where(Function(c) names.Contains(c.FieldName) OrElse names.Contains(c.Name)).ToList()
@@ -352,7 +366,14 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         End Function
 
         ' Text shown for a value: the column's format, else its editor's.
+        ' A lookup column (ValueMember set) over a reference property: the editor and the text use the row's key, the row holds the object.
+        Private Shared Function ToKey(c As GridColumn, v As Object) As Object
+            Dim lk = TryCast(c?.ColumnEdit, RepositoryItemLookUpEditBase)
+            If lk Is Nothing OrElse lk.ValueMember = "" OrElse v Is Nothing OrElse TypeOf v Is DBNull OrElse TypeOf v Is String OrElse v.GetType().IsValueType Then Return v
+            Return lk.GetRowValue(v)
+        End Function
         Friend Function DisplayText(c As GridColumn, value As Object) As String
+            value = ToKey(c, value)
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return If(c.ColumnEdit Is Nothing, "", c.ColumnEdit.GetDisplayText(value))
             If c.DisplayFormat.FormatType <> FormatType.None Then Return c.DisplayFormat.GetDisplayText(value)
             If c.ColumnEdit IsNot Nothing Then Return c.ColumnEdit.GetDisplayText(value)
@@ -423,6 +444,9 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             If column Is Nothing OrElse Not IsDataRow(rowHandle) OrElse column.UnboundType <> UnboundColumnType.Bound Then Return
             Dim row = GetRow(rowHandle)
             If TypeOf row Is DataRowView Then CType(row, IEditableObject).BeginEdit()
+            Dim lk = TryCast(column.ColumnEdit, RepositoryItemLookUpEditBase), pd = FindProp(column.FieldName)
+            If lk IsNot Nothing AndAlso pd IsNot Nothing AndAlso value IsNot Nothing AndAlso Not TypeOf value Is DBNull AndAlso Not pd.PropertyType.IsValueType AndAlso
+               pd.PropertyType IsNot GetType(String) AndAlso pd.PropertyType IsNot GetType(Object) AndAlso Not pd.PropertyType.IsInstanceOfType(value) Then value = lk.GetDataSourceRowByKeyValue(value)
             WriteField(row, column.FieldName, value)
             If rowHandle = fFocused Then rowModified = True
             fGrid?.Invalidate()
@@ -588,7 +612,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             Dim gi = GridColumnIndex(c), v = entries.IndexOf(h)
             If ce.Cancel OrElse gi < 0 OrElse v < 0 Then Return
             Dim ed = If(c.ColumnEdit, New RepositoryItemTextEdit).CreateEditor()
-            ed.EditValue = If(typed, GetRowCellValue(h, c))
+            ed.EditValue = If(typed, ToKey(c, GetRowCellValue(h, c)))
             ed.IsModified = typed IsNot Nothing
             fEditor = ed : editColumn = c : editHandle = h
             Dim r = fGrid.GetCellDisplayRectangle(gi, v, False)
@@ -860,7 +884,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             Return t
         End Function
 
-        Public Sub BestFitColumns()
+        Public Sub BestFitColumns(Optional applyAutoWidth As Boolean = False)
             Ready()
             If fGrid Is Nothing Then Return
             For Each c In VisibleColumns

@@ -97,6 +97,9 @@ Namespace Global.DevExpress.XtraGrid.Columns
                 Return sb.ToString()
             End Get
         End Property
+        Public Function GetTextCaption() As String
+            Return HeaderText
+        End Function
         Public Property Visible As Boolean
             Get
                 Return fVisible

@@ -1,4 +1,4 @@
-' Stand-in for DevExpress.XtraGrid.GridControl: shows its main view (a DataGridView with find panel and footer) and,
+' Stand-in for DevExpress.XtraGrid.GridControl: shows its main view (a DataGridView with a summary footer) and,
 ' for master-detail levels, the focused row's detail view under it.
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid.Views.Base
@@ -8,7 +8,6 @@ Namespace Global.DevExpress.XtraGrid
     Public Class GridLevelNode
         Public Property RelationName As String
         Public Property LevelTemplate As BaseView
-        Public ReadOnly Property Nodes As New GridLevelNodeCollection
     End Class
     Public Class GridLevelNodeCollection
         Inherits List(Of GridLevelNode)
@@ -26,11 +25,10 @@ Namespace Global.DevExpress.XtraGrid
         Public Property Margin As Padding
     End Class
 
-    <Designer("System.Windows.Forms.Design.ControlDesigner, System.Design")>
     Public Class GridControl
         Inherits Panel
-        Implements ISupportInitialize
-        Private fMain As BaseView, fSource As Object, fMember As String = "", initCount As Integer
+        Implements ISupportInitialize, DevExpress.XtraEditors.ISearchControlClient
+        Private fMain As BaseView, fSource As Object, fMember As String = ""
         Private detailHost As Panel, detailSplitter As Splitter, detailCaption As Label, detailView As ColumnView
         Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
         Public ReadOnly Property LevelTree As New GridLevelTree
@@ -38,7 +36,6 @@ Namespace Global.DevExpress.XtraGrid
         Public ReadOnly Property EmbeddedNavigator As New ControlNavigator
         Public Property MenuManager As Object
         Public Property ShowOnlyPredefinedDetails As Boolean
-        Public Property UseEmbeddedNavigator As Boolean
 
         Public Property MainView As BaseView
             Get
@@ -56,11 +53,6 @@ Namespace Global.DevExpress.XtraGrid
                 cv.Host.BringToFront()
                 cv.SetDataSource(fSource, fMember)
             End Set
-        End Property
-        Public ReadOnly Property FocusedView As BaseView
-            Get
-                Return fMain
-            End Get
         End Property
         Public Property DataSource As Object
             Get
@@ -81,31 +73,32 @@ Namespace Global.DevExpress.XtraGrid
             End Set
         End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            initCount += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            initCount = Math.Max(0, initCount - 1)
+        End Sub
+        Public Sub BeginUpdate()
+            fMain?.BeginUpdate()
+        End Sub
+        Public Sub EndUpdate()
+            fMain?.EndUpdate()
         End Sub
         Public Sub ForceInitialize()
             CType(fMain, ColumnView)?.ForceInitialize()
-        End Sub
-        Public Sub RefreshDataSource()
-            fMain?.RefreshData()
         End Sub
         Public ReadOnly Property IsPrintingAvailable As Boolean
             Get
                 Return True
             End Get
         End Property
-        Public Sub ShowPrintPreview()
+        Public Sub ShowRibbonPrintPreview()
             GridPrinter.Preview(CType(fMain, ColumnView), FindForm())
         End Sub
-        Public Sub ShowRibbonPrintPreview()
-            ShowPrintPreview()
-        End Sub
-        ' For a search box bound to this grid (late-bound callers).
-        Public Sub ApplyFindFilter(text As String)
-            CType(fMain, ColumnView)?.ApplyFindFilter(text)
+        ' A SearchControl bound to this grid: its text filters the main view over the columns it accepts.
+        Public Sub ApplyFindFilter(searchControl As DevExpress.XtraEditors.SearchControl, text As String) Implements DevExpress.XtraEditors.ISearchControlClient.ApplyFindFilter
+            Dim v = TryCast(fMain, ColumnView)
+            If v Is Nothing Then Return
+            v.FindColumnFilter = Function(c) searchControl.IsSearchColumn(c.FieldName, c.HeaderText, c.ColumnType)
+            v.ApplyFindFilter(text)
         End Sub
 
         ' The detail of a master row: the level's template view bound to the row's relation (a child list).

@@ -34,7 +34,6 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsView
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowColumnHeaders As Boolean = True
-        Public Property ShowIndicator As Boolean = True
         Public Property ShowFooter As Boolean
         Public Property ShowAutoFilterRow As Boolean
         Public Property ShowDetailButtons As Boolean = True
@@ -66,7 +65,6 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
     End Class
     Public Class GridOptionsFind
         Public Property FindFilterColumns As String = "*"
-        Public Property AllowFindPanel As Boolean = True
     End Class
     Public Class GridOptionsNavigation
         Public Property AutoFocusNewRow As Boolean
@@ -78,11 +76,6 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
 
     Public Class GridView
         Inherits ColumnView
-        Public Sub New()
-        End Sub
-        Public Sub New(grid As GridControl)
-            GridControl = grid
-        End Sub
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
@@ -93,6 +86,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public Property FocusRectStyle As DrawFocusRectStyle
         Public Property DefaultRelationIndex As Integer
+        Public Property ChildGridLevelName As String
         Public Property PreviewFieldName As String = ""
         Public Property PreviewLineCount As Integer = -1
 
@@ -109,6 +103,11 @@ Namespace Global.DevExpress.XtraGrid.Views.Grid
         Friend Overrides ReadOnly Property MultiSelect As Boolean
             Get
                 Return OptionsSelection.MultiSelect
+            End Get
+        End Property
+        Friend Overrides ReadOnly Property ToggleSelect As Boolean
+            Get
+                Return OptionsSelection.MultiSelect AndAlso OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect
             End Get
         End Property
         Friend Overrides ReadOnly Property ShowFooter As Boolean

@@ -1,4 +1,4 @@
-' Stand-in for the grid's printing (a PrintPreviewDialog of the rows as a table) and layout persistence
+' Stand-in for the grid's printing (a preview of the rows as table pages, printable) and layout persistence
 ' (columns' order, visibility, width and sort as XML, in a file, a stream or the registry).
 Imports System.Drawing.Printing
 Imports System.Xml.Linq
@@ -8,41 +8,55 @@ Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
 
 Namespace Global.DevExpress.XtraGrid
+    ' Pages of the view's rows as a table; previewed as page images (so no printer is needed), printed through a PrintDocument.
     Friend NotInheritable Class GridPrinter
-        Public Shared Function CreateDocument(view As ColumnView) As PrintDocument
-            Dim doc As New PrintDocument With {.DocumentName = If(view?.Name, "Grid")}
-            Dim rows = If(view Is Nothing, New List(Of String()), view.TextTable())
-            Dim widths = If(view Is Nothing, New Integer() {}, view.VisibleColumns.Select(Function(c) c.Width).ToArray())
-            Dim index = 1
-            AddHandler doc.BeginPrint, Sub() index = 1
-            AddHandler doc.PrintPage, Sub(s, e)
-                                          Dim b = e.MarginBounds
-                                          Using f As New Font("Arial", 8), hf As New Font("Arial", 8, FontStyle.Bold)
-                                              Dim total = Math.Max(1, widths.Sum())
-                                              Dim xs = widths.Select(Function(w) CInt(w * b.Width / total)).ToArray()
-                                              Dim y = b.Top, lh = hf.Height + 4
-                                              Dim drawRow = Sub(cells As String(), font As Font)
-                                                                Dim x = b.Left
-                                                                For i = 0 To cells.Length - 1
-                                                                    Dim w = If(cells.Length = 1, b.Width, If(i < xs.Length, xs(i), 0))
-                                                                    e.Graphics.DrawString(cells(i), font, Brushes.Black, New RectangleF(x, y, w - 2, lh), New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap})
-                                                                    x += w
-                                                                Next
-                                                                y += lh
-                                                            End Sub
-                                              If rows.Count > 0 Then drawRow(rows(0), hf) : e.Graphics.DrawLine(Pens.Black, b.Left, y - 1, b.Right, y - 1)
-                                              Do While index < rows.Count AndAlso y + lh <= b.Bottom
-                                                  drawRow(rows(index), If(rows(index).Length = 1 AndAlso widths.Length > 1, hf, f))
-                                                  index += 1
-                                              Loop
-                                          End Using
-                                          e.HasMorePages = index < rows.Count
-                                      End Sub
-            Return doc
+        Private Shared Function DrawPage(g As Graphics, b As Rectangle, rows As List(Of String()), widths As Integer(), ByRef index As Integer) As Boolean
+            Using f As New Font("Arial", 8), hf As New Font("Arial", 8, FontStyle.Bold), sf As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
+                Dim total = Math.Max(1, widths.Sum())
+                Dim y = b.Top, lh = hf.Height + 4
+                For r = 0 To rows.Count - 1
+                    If r > 0 AndAlso r < index Then Continue For
+                    If r > 0 AndAlso y + lh > b.Bottom Then Exit For
+                    Dim cells = rows(r), x = b.Left
+                    For i = 0 To cells.Length - 1
+                        Dim w = If(cells.Length = 1, b.Width, If(i < widths.Length, CInt(widths(i) * b.Width / total), 0))
+                        g.DrawString(cells(i), If(r = 0 OrElse cells.Length = 1, hf, f), Brushes.Black, New RectangleF(x, y, w - 2, lh), sf)
+                        x += w
+                    Next
+                    y += lh
+                    If r = 0 Then g.DrawLine(Pens.Black, b.Left, y - 1, b.Right, y - 1) Else index = r + 1
+                Next
+            End Using
+            Return index < rows.Count
         End Function
         Public Shared Sub Preview(view As ColumnView, owner As IWin32Window)
-            Using doc = CreateDocument(view), dlg As New PrintPreviewDialog With {.Document = doc, .Width = 900, .Height = 700}
-                dlg.ShowDialog(owner)
+            Dim rows = view.TextTable(), widths = view.VisibleColumns.Select(Function(c) c.Width).ToArray()
+            Dim doc As New PrintDocument With {.DocumentName = view.Name}
+            Dim index = 1
+            AddHandler doc.BeginPrint, Sub() index = 1
+            AddHandler doc.PrintPage, Sub(s, e) e.HasMorePages = DrawPage(e.Graphics, e.MarginBounds, rows, widths, index)
+            Using f As New Form With {.Text = "Print Preview", .Width = 900, .Height = 700, .StartPosition = FormStartPosition.CenterParent}
+                Dim pagesPanel As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
+                Dim more = True, pi = 1
+                Do While more
+                    Dim bmp As New Bitmap(827, 1169)
+                    Using g = Graphics.FromImage(bmp)
+                        g.Clear(Color.White)
+                        more = DrawPage(g, New Rectangle(60, 60, 707, 1049), rows, widths, pi)
+                    End Using
+                    pagesPanel.Controls.Add(New PictureBox With {.Image = bmp, .Size = bmp.Size, .Margin = New Padding(10)})
+                Loop
+                Dim bar As New ToolStrip
+                bar.Items.Add("Print", Nothing, Sub()
+                                                    Try
+                                                        doc.Print()
+                                                    Catch ex As Exception
+                                                        MessageBox.Show(ex.Message, f.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                                    End Try
+                                                End Sub)
+                bar.Items.Add("Close", Nothing, Sub() f.Close())
+                f.Controls.Add(pagesPanel) : f.Controls.Add(bar)
+                f.ShowDialog(owner)
             End Using
         End Sub
     End Class

@@ -6,21 +6,17 @@ Imports DevExpress.XtraLayout.Utils
 Namespace DevExpress.XtraLayout
     Public Class OptionsItemText
         Public Property TextAlignMode As TextAlignMode
-        Public Property TextToControlDistance As Integer = 5
     End Class
     Public Class OptionsCustomizationForm
         Public Property DesignTimeCustomizationFormPositionAndSize As Rectangle
-        Public Property ShowPropertyGrid As Boolean
     End Class
     Public Class OptionsFocus
         Public Property AllowFocusControlOnLabelClick As Boolean
         Public Property AllowFocusReadonlyEditors As Boolean = True
-        Public Property EnableAutoTabOrder As Boolean = True
     End Class
     Public Class LayoutOptionsView
         Public Property HighlightFocusedItem As Boolean
         Public Property UseParentAutoScaleFactor As Boolean
-        Public Property AlwaysScrollActiveControlIntoView As Boolean = True
     End Class
 
     Public Class FocusHelper
@@ -46,9 +42,8 @@ Namespace DevExpress.XtraLayout
         End Sub
     End Class
 
-    <Designer("System.Windows.Forms.Design.ParentControlDesigner, System.Design")>
     Public Class LayoutControl
-        Inherits Panel
+        Inherits ContainerControl
         Implements ISupportInitialize
         Private fRoot As LayoutControlGroup, initCount As Integer, anchored As Boolean, applying As Boolean
         Public ReadOnly Property OptionsItemText As New OptionsItemText
@@ -56,12 +51,19 @@ Namespace DevExpress.XtraLayout
         Public ReadOnly Property OptionsFocus As New OptionsFocus
         Public ReadOnly Property OptionsView As New LayoutOptionsView
         Public ReadOnly Property FocusHelper As FocusHelper
-        Public Property AllowCustomization As Boolean = True
 
+        Private ReadOnly hidden As New LayoutControlGroup
         Public Sub New()
             FocusHelper = New FocusHelper(Me)
             AutoScroll = True
+            hidden.RootOwner = Me
         End Sub
+        ' Items left out of the layout: their controls stay hidden.
+        Public ReadOnly Property HiddenItems As LayoutItemCollection
+            Get
+                Return hidden.Items
+            End Get
+        End Property
 
         Public Property Root As LayoutControlGroup
             Get
@@ -98,10 +100,12 @@ Namespace DevExpress.XtraLayout
             ApplyLayout()
         End Sub
 
-        Public Iterator Function Items() As IEnumerable(Of BaseLayoutItem)
-            If fRoot Is Nothing Then Return
+        ' The items under a group (the root by default), the group included.
+        Friend Iterator Function Items(Optional from As LayoutControlGroup = Nothing) As IEnumerable(Of BaseLayoutItem)
+            from = If(from, fRoot)
+            If from Is Nothing Then Return
             Dim stack As New Stack(Of BaseLayoutItem)
-            stack.Push(fRoot)
+            stack.Push(from)
             Do While stack.Count > 0
                 Dim i = stack.Pop()
                 Yield i
@@ -114,7 +118,19 @@ Namespace DevExpress.XtraLayout
             Loop
         End Function
 
-        Public Function GetItemByControl(c As Control) As LayoutControlItem
+        ' Reads a saved layout (XtraSerializer XML: one "property" element per item with Name, Visibility, Text, TextVisible).
+        Public Sub RestoreLayoutFromStream(stream As Stream)
+            Dim x = Xml.Linq.XElement.Load(stream)
+            For Each e In x.Descendants("property").Where(Function(p) p.Elements("property").Any(Function(c) CStr(c.Attribute("name")) = "Name"))
+                Dim props = e.Elements("property").GroupBy(Function(c) CStr(c.Attribute("name"))).ToDictionary(Function(g) g.Key, Function(g) g.First().Value)
+                Dim item = Items().FirstOrDefault(Function(it) it.Name = props("Name"))
+                If item Is Nothing Then Continue For
+                If props.ContainsKey("Visibility") Then item.Visibility = CType([Enum].Parse(GetType(LayoutVisibility), props("Visibility")), LayoutVisibility)
+                If props.ContainsKey("Text") Then item.Text = props("Text")
+                If props.ContainsKey("TextVisible") Then item.TextVisible = CBool(props("TextVisible"))
+            Next
+        End Sub
+        Friend Function GetItemByControl(c As Control) As LayoutControlItem
             Return Items().OfType(Of LayoutControlItem).FirstOrDefault(Function(i) i.Control Is c)
         End Function
 
@@ -125,6 +141,7 @@ Namespace DevExpress.XtraLayout
             Try
                 SuspendLayout()
                 ApplyGroup(fRoot, Not fRoot.IsHidden)
+                ApplyGroup(hidden, False)
                 If Not anchored Then anchored = True : SetAnchors()
             Finally
                 ResumeLayout()
@@ -244,7 +261,9 @@ Namespace DevExpress.XtraLayout
                 Dim o = GroupOrigin(tabs.Parent)
                 tabs.Strip = New TabControl With {.Bounds = New Rectangle(o.X + tabs.Location.X, o.Y + tabs.Location.Y, tabs.Size.Width, 24)}
                 AddHandler tabs.Strip.SelectedIndexChanged, Sub()
-                                                               If Not applying Then tabs.SelectedTabPageIndex = tabs.Strip.SelectedIndex
+                                                               If applying Then Return
+                                                               Dim pg = TryCast(tabs.Items(tabs.Strip.SelectedIndex), LayoutControlGroup)
+                                                               If pg IsNot Nothing AndAlso Not pg.PageEnabled Then tabs.Strip.SelectedIndex = tabs.SelectedTabPageIndex Else tabs.SelectedTabPageIndex = tabs.Strip.SelectedIndex
                                                            End Sub
                 Controls.Add(tabs.Strip)
                 tabs.Strip.BringToFront()
@@ -296,7 +315,5 @@ Namespace DevExpress.XtraDataLayout
     Public Class DataLayoutControl
         Inherits DevExpress.XtraLayout.LayoutControl
         Public Property DataSource As Object
-        Public Property DataMember As String
-        Public Property AutoRetrieveFields As Boolean
     End Class
 End Namespace

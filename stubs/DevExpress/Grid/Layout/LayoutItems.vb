@@ -78,9 +78,8 @@ Namespace DevExpress.XtraLayout
         Public Property AllowHtmlStringInCaption As Boolean
         Public Property Image As Image
         Public Property BestFitWeight As Integer = 100
-        Public Property Tag As Object
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject
-        Public Property Parent As LayoutControlGroup
+        Friend Property Parent As LayoutControlGroup
         Public Property Text As String
             Get
                 Return fText
@@ -105,22 +104,12 @@ Namespace DevExpress.XtraLayout
                 fVis = value : Changed()
             End Set
         End Property
-        Public ReadOnly Property Width As Integer
-            Get
-                Return Size.Width
-            End Get
-        End Property
-        Public ReadOnly Property Height As Integer
-            Get
-                Return Size.Height
-            End Get
-        End Property
-        Public ReadOnly Property IsHidden As Boolean
+        Friend ReadOnly Property IsHidden As Boolean
             Get
                 Return Not (fVis = LayoutVisibility.Always OrElse fVis = LayoutVisibility.OnlyInRuntime)
             End Get
         End Property
-        Public Overridable ReadOnly Property Owner As LayoutControl
+        Friend Overridable ReadOnly Property Owner As LayoutControl
             Get
                 Return Parent?.Owner
             End Get
@@ -142,11 +131,7 @@ Namespace DevExpress.XtraLayout
         Private fControl As Control
         Friend Caption As Label
         Public Property ControlAlignment As ContentAlignment
-        Public Sub New()
-        End Sub
-        Public Sub New(owner As LayoutControl, control As Control)
-            owner.Root.Items.Add(Me) : Me.Control = control
-        End Sub
+        Public Property FillControlToClientArea As Boolean = True
         Public Property Control As Control
             Get
                 Return fControl
@@ -211,23 +196,47 @@ Namespace DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DefaultBoolean
         Public Property AllowDrawBackground As Boolean = True
-        Public Property Expanded As Boolean = True
         Public ReadOnly Property OptionsItemText As New OptionsItemTextGroup
-        Public Overrides ReadOnly Property Owner As LayoutControl
+        Public Property CaptionImage As Image
+        ' A tab page that is not enabled cannot be selected.
+        Public Property PageEnabled As Boolean = True
+        ' Enables or disables the controls of all the group's items.
+        Public Property Enabled As Boolean
+            Get
+                Return Owner Is Nothing OrElse Owner.Items(Me).OfType(Of LayoutControlItem).All(Function(i) i.Control Is Nothing OrElse i.Control.Enabled)
+            End Get
+            Set(value As Boolean)
+                If Owner Is Nothing Then Return
+                For Each i In Owner.Items(Me).OfType(Of LayoutControlItem)
+                    If i.Control IsNot Nothing Then i.Control.Enabled = value
+                Next
+            End Set
+        End Property
+        Friend Overrides ReadOnly Property Owner As LayoutControl
             Get
                 Return If(RootOwner, Parent?.Owner)
             End Get
         End Property
-        Public Function AddItem() As LayoutControlItem
-            Dim i As New LayoutControlItem
-            Items.Add(i)
-            Return i
-        End Function
-        Public Function AddItem(text As String, control As Control) As LayoutControlItem
-            Dim i As New LayoutControlItem With {.Text = text}
-            Items.Add(i) : i.Control = control
-            Return i
-        End Function
+    End Class
+
+    Public Class TabPageCollection
+        Private ReadOnly items As LayoutItemCollection
+        Friend Sub New(items As LayoutItemCollection)
+            Me.items = items
+        End Sub
+        Public Sub AddRange(pages As BaseLayoutItem())
+            items.AddRange(pages)
+        End Sub
+        Default Public ReadOnly Property Item(index As Integer) As LayoutControlGroup
+            Get
+                Return CType(items(index), LayoutControlGroup)
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return items.Count
+            End Get
+        End Property
     End Class
 
     Public Class LayoutTabPageChangedEventArgs
@@ -245,9 +254,9 @@ Namespace DevExpress.XtraLayout
         Inherits LayoutControlGroup
         Private fIndex As Integer
         Friend Strip As TabControl
-        Public ReadOnly Property TabPages As LayoutItemCollection
+        Public ReadOnly Property TabPages As TabPageCollection
             Get
-                Return Items
+                Return New TabPageCollection(Items)
             End Get
         End Property
         Public Event SelectedPageChanged As LayoutTabPageChangedEventHandler
@@ -262,6 +271,12 @@ Namespace DevExpress.XtraLayout
                 Changed()
                 If SelectedTabPage IsNot Nothing AndAlso Owner IsNot Nothing AndAlso Not Owner.Initializing Then RaiseEvent SelectedPageChanged(Me, New LayoutTabPageChangedEventArgs(SelectedTabPage, prev))
             End Set
+        End Property
+        Public Property HeaderOrientation As DevExpress.XtraTab.TabOrientation
+        Public ReadOnly Property SelectedTabPageName As String
+            Get
+                Return SelectedTabPage?.Name
+            End Get
         End Property
         Public Property SelectedTabPage As LayoutControlGroup
             Get

@@ -1,5 +1,4 @@
-' Stand-in for DevExpress.XtraScheduler.SchedulerControl: a list of the visible period's appointments, grouped per resource or day,
-' with New, Edit, Delete and Move buttons raising the events of the real control.
+' Stand-in for DevExpress.XtraScheduler.SchedulerControl and DateNavigator: a list of the visible period's appointments per resource or day, with New, Edit, Delete and Move buttons raising the real control's events.
 Imports DevExpress.XtraScheduler.Printing
 
 Namespace Global.DevExpress.XtraScheduler

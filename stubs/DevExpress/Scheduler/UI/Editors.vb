@@ -114,7 +114,8 @@ Namespace Global.DevExpress.XtraScheduler.UI
         Protected Overrides Sub OnItemCheck(e As ItemCheckEventArgs)
             MyBase.OnItemCheck(e)
             CType(Items(e.Index), Resource).Visible = e.NewValue = CheckState.Checked
-            If ctl IsNot Nothing Then ctl.BeginInvoke(New Action(AddressOf ctl.RefreshView))
+            If ctl Is Nothing Then Return
+            If ctl.IsHandleCreated Then ctl.BeginInvoke(New Action(AddressOf ctl.RefreshView)) Else ctl.RefreshView()
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -71,6 +71,10 @@ Namespace Global.DevExpress.XtraEditors
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
             Return MessageBox.Show(text, caption, buttons, icon, defaultButton)
         End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, allowHtmlText As DefaultBoolean) As DialogResult
+            If allowHtmlText = DefaultBoolean.True AndAlso text IsNot Nothing Then text = System.Text.RegularExpressions.Regex.Replace(text, "<[^>]+>", "")
+            Return MessageBox.Show(text, caption, buttons, icon)
+        End Function
         Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
             Return MessageBox.Show(owner, text)
         End Function
@@ -225,6 +229,11 @@ Namespace Global.DevExpress.XtraEditors
 
     Public Class PanelControl
         Inherits Panel
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Sub New()
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub

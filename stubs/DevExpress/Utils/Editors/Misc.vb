@@ -335,6 +335,10 @@ Namespace Global.DevExpress.XtraEditors.Repository
             MyBase.New(ButtonPredefines.Clear)
             Me.Width = width : Me.Image = image : Me.Enabled = enabled : Me.Visible = visible
         End Sub
+        Public Sub New(caption As String, width As Integer, enabled As Boolean, visible As Boolean, imageLocation As ImageLocation, image As Image, isLeft As Boolean,
+                       shortcut As DevExpress.Utils.KeyShortcut, appearance As DevExpress.Utils.AppearanceObject, toolTip As String, tag As Object, superTip As DevExpress.Utils.SuperToolTip, enableImageTransparency As Boolean)
+            MyBase.New(ButtonPredefines.Clear, caption, width, enabled, visible, isLeft, imageLocation, image, shortcut, appearance, toolTip, tag, superTip, enableImageTransparency)
+        End Sub
     End Class
     Public Class SearchButton
         Inherits EditorButton

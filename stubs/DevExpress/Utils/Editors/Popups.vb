@@ -83,11 +83,31 @@ Namespace Global.DevExpress.XtraEditors
             Combo.AutoCompleteSource = AutoCompleteSource.ListItems
             AddHandler Combo.DrawItem, AddressOf DrawRow
             AddHandler Combo.Leave, Sub() CommitText()
+            AddHandler DataBindings.CollectionChanged, AddressOf BindingAdded
             AddHandler Combo.KeyDown, Sub(s, e)
                                           If e.KeyCode = Keys.Enter AndAlso Not Properties.ReadOnly Then CommitText()
                                           If (e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back) AndAlso Combo.DropDownStyle = ComboBoxStyle.DropDownList AndAlso Not Properties.ReadOnly Then SetValueFromUser(Nothing)
                                       End Sub
         End Sub
+        ' EditValue bound to a reference property (the row object) while ValueMember names its key: the binding
+        ' shows the row's key and writes back the row that has the picked key.
+        Private Sub BindingAdded(sender As Object, e As CollectionChangeEventArgs)
+            Dim b = TryCast(e.Element, Binding)
+            If e.Action <> CollectionChangeAction.Add OrElse b Is Nothing OrElse b.PropertyName <> "EditValue" Then Return
+            AddHandler b.Format, Sub(s, c)
+                                     If IsRowObject(c.Value) AndAlso Properties.ValueMember <> "" Then c.Value = Properties.GetRowValue(c.Value)
+                                 End Sub
+            AddHandler b.Parse, Sub(s, c)
+                                    If c.Value Is Nothing OrElse TypeOf c.Value Is DBNull Then
+                                        If Not c.DesiredType.IsValueType Then c.Value = Nothing
+                                    ElseIf Not c.DesiredType.IsInstanceOfType(c.Value) AndAlso Not IsRowObject(c.Value) AndAlso Not c.DesiredType.IsValueType AndAlso c.DesiredType IsNot GetType(String) Then
+                                        c.Value = Properties.GetDataSourceRowByKeyValue(c.Value)
+                                    End If
+                                End Sub
+        End Sub
+        Private Shared Function IsRowObject(v As Object) As Boolean
+            Return v IsNot Nothing AndAlso Not TypeOf v Is DBNull AndAlso Not TypeOf v Is String AndAlso Not v.GetType().IsValueType
+        End Function
         Protected Overrides Function CreateInnerControl() As Control
             Return New ComboBox With {.IntegralHeight = False, .MaxDropDownItems = 12}
         End Function

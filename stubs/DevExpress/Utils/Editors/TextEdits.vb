@@ -91,6 +91,12 @@ Namespace Global.DevExpress.XtraEditors
         Public Sub DeselectAll()
             TryCast(Inner, TextBox)?.DeselectAll()
         End Sub
+        Public Overloads Sub [Select](start As Integer, length As Integer)
+            TryCast(Inner, TextBox)?.Select(start, length)
+        End Sub
+        Public Sub ScrollToCaret()
+            TryCast(Inner, TextBox)?.ScrollToCaret()
+        End Sub
         Public Property SelectionStart As Integer
             Get
                 Return If(TryCast(Inner, TextBox)?.SelectionStart, 0)

@@ -75,6 +75,11 @@ Namespace Global.DevExpress.Utils
     ' A panel that pops up in a borderless window next to its owner control.
     Public Class FlyoutPanel
         Inherits Panel
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private popup As Form
         Public Property OwnerControl As Control
         Public ReadOnly Property Options As New FlyoutPanelOptions
@@ -112,6 +117,11 @@ Namespace Global.DevExpress.Utils
     End Class
     Public Class FlyoutPanelControl
         Inherits Panel
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property FlyoutPanel As FlyoutPanel
     End Class
 

@@ -156,9 +156,10 @@ Namespace Global.DevExpress.XtraWizard
         Friend Sub New(owner As WizardControl)
             Me.owner = owner
         End Sub
+        ' The given order wins over the order the pages were added to Controls.
         Public Sub AddRange(pages As BaseWizardPage())
             For Each p In pages
-                If Not Contains(p) Then Add(p)
+                Remove(p) : Add(p)
             Next
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As BaseWizardPage)
@@ -171,6 +172,7 @@ Namespace Global.DevExpress.XtraWizard
     ' Shows one page at a time with a title header and Back / Next (Finish on the last page) / Cancel buttons.
     Public Class WizardControl
         Inherits ContainerControl
+        Implements ISupportInitialize
         Private ReadOnly header As New Panel With {.Dock = DockStyle.Top, .Height = 56, .BackColor = SystemColors.Window}
         Private ReadOnly title As New Label With {.Dock = DockStyle.Top, .Height = 24, .Font = New Font(SystemFonts.DefaultFont, FontStyle.Bold), .Padding = New Padding(8, 4, 0, 0)}
         Private ReadOnly description As New Label With {.Dock = DockStyle.Fill, .Padding = New Padding(16, 0, 0, 0)}
@@ -189,6 +191,11 @@ Namespace Global.DevExpress.XtraWizard
             AddHandler btnNext.Click, Sub() If IsLastPage() Then FinishWizard() Else SelectNext()
             AddHandler btnBack.Click, Sub() SelectPrev()
             AddHandler btnCancel.Click, Sub() CancelWizard()
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If Pages.Count > 0 AndAlso SelectedPageIndex <> 0 Then GoTo_(Pages(0), Direction.Forward)
         End Sub
         Public ReadOnly Property Pages As WizardPageCollection
         Public Property WizardStyle As WizardStyle

@@ -1,0 +1,2 @@
+Friend NotInheritable Class MailAttachment
+End Class

@@ -1,0 +1,5 @@
+Namespace dradeTor
+    Friend Module dradeTorText
+        Friend Const myEndLine As String = vbCrLf
+    End Module
+End Namespace
