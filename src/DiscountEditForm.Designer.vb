@@ -121,12 +121,12 @@ Partial Class DiscountEditForm
         Me.lueproduttore.MenuManager = Me.GetBarManager
         Me.lueproduttore.Name = "lueproduttore"
         Me.lueproduttore.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.lueproduttore.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("oid", "Codice", 40, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("displayName", "displayName", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 50, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.lueproduttore.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codiceAlfa", "Codice", 40, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.lueproduttore.Properties.DataSource = Me.xpcProduttori
-        Me.lueproduttore.Properties.DisplayMember = "displayName"
+        Me.lueproduttore.Properties.DisplayMember = "descrizione"
         Me.lueproduttore.Properties.NullText = "Seleziona Produttore"
         Me.lueproduttore.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.lueproduttore.Properties.ValueMember = "oid"
+        Me.lueproduttore.Properties.ValueMember = "gid"
         Me.lueproduttore.Size = New System.Drawing.Size(739, 20)
         Me.lueproduttore.StyleController = Me.DataLayoutControl1
         Me.lueproduttore.TabIndex = 4
@@ -143,12 +143,12 @@ Partial Class DiscountEditForm
         Me.lueMerceologica.MenuManager = Me.GetBarManager
         Me.lueMerceologica.Name = "lueMerceologica"
         Me.lueMerceologica.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.lueMerceologica.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("codice", "Codice", 40, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("displayName", "displayName", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.lueMerceologica.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("idMerceologica", "Codice", 40, DevExpress.Utils.FormatType.Numeric, "", True, DevExpress.Utils.HorzAlignment.Far), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 100, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.lueMerceologica.Properties.DataSource = Me.xpcMerceologiche
-        Me.lueMerceologica.Properties.DisplayMember = "displayName"
+        Me.lueMerceologica.Properties.DisplayMember = "descrizione"
         Me.lueMerceologica.Properties.NullText = "Seleziona Merceologica"
         Me.lueMerceologica.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
-        Me.lueMerceologica.Properties.ValueMember = "oid"
+        Me.lueMerceologica.Properties.ValueMember = "gid"
         Me.lueMerceologica.Size = New System.Drawing.Size(739, 20)
         Me.lueMerceologica.StyleController = Me.DataLayoutControl1
         Me.lueMerceologica.TabIndex = 5
@@ -304,21 +304,21 @@ Partial Class DiscountEditForm
         'LayoutControlItem1
         '
         Me.LayoutControlItem1.Control = Me.lueproduttore
-        Me.LayoutControlItem1.CustomizationFormText = "Merceologica:"
+        Me.LayoutControlItem1.CustomizationFormText = "Produttore:"
         Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem1.Name = "produttoreItem"
         Me.LayoutControlItem1.Size = New System.Drawing.Size(808, 24)
-        Me.LayoutControlItem1.Text = "Merceologica:"
+        Me.LayoutControlItem1.Text = "Produttore:"
         Me.LayoutControlItem1.TextSize = New System.Drawing.Size(62, 13)
         '
         'LayoutControlItem2
         '
         Me.LayoutControlItem2.Control = Me.lueMerceologica
-        Me.LayoutControlItem2.CustomizationFormText = "Produttore:"
+        Me.LayoutControlItem2.CustomizationFormText = "Merceologica:"
         Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 24)
         Me.LayoutControlItem2.Name = "merceologicaItem"
         Me.LayoutControlItem2.Size = New System.Drawing.Size(808, 24)
-        Me.LayoutControlItem2.Text = "Produttore:"
+        Me.LayoutControlItem2.Text = "Merceologica:"
         Me.LayoutControlItem2.TextSize = New System.Drawing.Size(62, 13)
         '
         'LayoutControlGroup3

@@ -25,7 +25,7 @@ Partial Public NotInheritable Class DiscountEditForm
             Me.Text = "Create nuovo Sconto"
             Me.ShowDateCaptions(Date.Now, Date.Now)
             lueMerceologica.Enabled = True
-            lueMerceologica.Properties.NullText = "Seleziona Produttore"
+            lueMerceologica.Properties.NullText = "Seleziona Merceologica"
         Else
             ShowDateCaptions(item.dataCreazione, item.dataUltimaModifica)
             Me.Text = "Dettaglio Sconto"
@@ -56,7 +56,7 @@ Partial Public NotInheritable Class DiscountEditForm
             Catch ex As Exception
                 ' Clearing gid again lets a retry pass the check above.
                 _sconto.gid = Guid.Empty
-                DevExpress.XtraEditors.XtraMessageBox.Show("Errore durante la creazione dell'omaggio.")
+                DevExpress.XtraEditors.XtraMessageBox.Show("Errore durante la creazione dello sconto.")
             End Try
         End If
     End Sub
@@ -64,9 +64,9 @@ Partial Public NotInheritable Class DiscountEditForm
 #Region "Convalida controlli pannello"
 
     Private Function convalida() As Boolean
-        If _sconto.gid = Guid.Empty AndAlso lueMerceologica Is Nothing Then
+        If _sconto.gid = Guid.Empty AndAlso _sconto.merceologica Is Nothing Then
             'se stiamo creando un nuovo record
-            DevExpress.XtraEditors.XtraMessageBox.Show("Specificare il produttore.", "Salvataggio Impedito", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            DevExpress.XtraEditors.XtraMessageBox.Show("Specificare la merceologica.", "Salvataggio Impedito", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
 

@@ -155,6 +155,7 @@ Public NotInheritable Class DiscountsForm
     Private Sub handleBtnEdit() Handles UcGridCommands1.ClickbtnEdit
 
         Dim selObj As sconto = AppUtilities.GetFocusedRowValue(Of sconto)(Me.GridView1)
+        If selObj Is Nothing Then Exit Sub
         ' Edits go to a copy loaded into its own UnitOfWork by gid. SaveRecord then commits this
         ' unit instead of opening a nested one, and cancelling throws the copy away without
         ' touching the grid's objects.
@@ -180,6 +181,7 @@ Public NotInheritable Class DiscountsForm
 
     Private Sub handleBtnDelete() Handles UcGridCommands1.ClickbtnDelete
         Dim obj As sconto = AppUtilities.GetFocusedRowValue(Of sconto)(Me.GridView1)
+        If obj Is Nothing Then Exit Sub
         If obj.merceologica Is Nothing Then
             XtraMessageBox.Show("Non è possibile cancellare l'oggetto", "Selezionare un record", MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
         End If
@@ -250,6 +252,7 @@ Public NotInheritable Class DiscountsForm
 
     Private Sub gridCustomization_menuClick() Handles UcGridCommands1.clickedFilters
         Me.GridView1.ShowCustomization()
+        RemoveHandler Me.GridView1.HideCustomizationForm, AddressOf gr_HideCustomizationForm
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf gr_HideCustomizationForm
 
     End Sub

@@ -53,8 +53,6 @@ Public NotInheritable Class FidelityPremiumForm
             elementContributo.TextAlignment = DevExpress.XtraEditors.TileItemContentAlignment.BottomRight
             tile.Elements.Add(elementContributo)
 
-
-            tile.Elements.Add(element)
             AddHandler tile.Click, AddressOf premioClick
             tiles.Add(tile)
         Next

@@ -128,7 +128,7 @@ Partial Class FidelityPrizeForm
         'SecondaryColumn
         '
         Me.SecondaryColumn.Caption = "Descrizione Articolo"
-        Me.SecondaryColumn.FieldName = "xArticolo.descrizione"
+        Me.SecondaryColumn.FieldName = "articolo.descrizione"
         Me.SecondaryColumn.Name = "GridColumn2"
         Me.SecondaryColumn.OptionsColumn.ReadOnly = True
         Me.SecondaryColumn.Visible = True

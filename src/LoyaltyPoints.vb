@@ -26,11 +26,11 @@ Public NotInheritable Class LoyaltyPoints
         _pwd = p
 
         Using ss = New Session
-            ' The customer's own rate is tried first. The row with no customer is the default for
-            ' everyone else.
-            Dim punti As fidelityPuntiTipoCliente = ss.FindObject(Of fidelityPuntiTipoCliente)(CriteriaOperator.Parse("cliente.gid = ?", _conCod))
+            ' The rate of the customer's type is tried first. The row with no type is the default for
+            ' every other type.
+            Dim punti As fidelityPuntiTipoCliente = ss.FindObject(Of fidelityPuntiTipoCliente)(CriteriaOperator.Parse("tipoCliente.gid = ?", _conCod))
             If punti Is Nothing Then
-                punti = ss.FindObject(Of fidelityPuntiTipoCliente)(CriteriaOperator.Parse("cliente is null"))
+                punti = ss.FindObject(Of fidelityPuntiTipoCliente)(CriteriaOperator.Parse("tipoCliente is null"))
             End If
 
             ' With no rate at all, IsEligibleForPoints returns False and ComputePoints returns 0.
@@ -225,6 +225,9 @@ Public NotInheritable Class LoyaltyPoints
 
                         ' The record is written even when the article does not move stock.
                         Dim artFidelity = New fidelityArticoloScaricato(ss)
+                        artFidelity.gid = Guid.NewGuid
+                        artFidelity.dataCreazione = Date.Now
+                        artFidelity.dataUltimaModifica = Date.Now
                         artFidelity.articolo = articolo
                         artFidelity.docTes = docTes
                         artFidelity.qta = rr.GetAmount()
@@ -259,10 +262,11 @@ Public NotInheritable Class LoyaltyPoints
         Dim vals As New HashSet(Of Integer)
         vals.Add(GetSettingSecondary().Length)
         vals.Add(GetSettingTertiary().Length)
+        vals.Add(GetSettingQuaternary().Length)
         vals.Add(GetSettingSenary().Length)
         vals.Add(GetSettingQuinary().Length)
 
-        ' The set always holds four lengths, so the result is 0 or more and never -1. Equal
+        ' The set always holds five lengths, so the result is 0 or more and never -1. Equal
         ' lengths collapse into one entry, which does not change the maximum.
         Dim maxVal As Integer = -1
         For Each v In vals

@@ -121,19 +121,18 @@ Friend NotInheritable Class PromotionEditDialog
             Try
                 ' AllowDecimalPoint without AllowLeadingSign makes a negative entry throw. Parsing
                 ' follows the current culture.
-                decPrendi = Decimal.Parse(txtPaghi.Text, Globalization.NumberStyles.AllowDecimalPoint)   ' es. IT: 12,69
-                decPaghi = Decimal.Parse(txtPrendi.Text, Globalization.NumberStyles.AllowDecimalPoint)  ' es. IT: 123,69
+                decPrendi = Decimal.Parse(txtPrendi.Text, Globalization.NumberStyles.AllowDecimalPoint)   ' es. IT: 12,69
+                decPaghi = Decimal.Parse(txtPaghi.Text, Globalization.NumberStyles.AllowDecimalPoint)  ' es. IT: 123,69
             Catch ex As Exception
                 With New ErrorReporter("Errore di conversione sui parametri per le promo 'NxM'", ex, "ValidateData")
-                    .SetUserNotes(String.Format("Prendi='{0}' Paghi='{1}'", txtPaghi.Text, txtPrendi.Text))
+                    .SetUserNotes(String.Format("Prendi='{0}' Paghi='{1}'", txtPrendi.Text, txtPaghi.Text))
                     .ShowErrorDialog(True)
                 End With
             End Try
 
-            ' With the two parses crossed, decPrendi holds Paghi and decPaghi holds Prendi, so
-            ' this refuses a pay count equal to or above the take count. Take 3 pay 2 passes; take
+            ' This refuses a pay count equal to or above the take count. Take 3 pay 2 passes; take
             ' 3 pay 3 is refused.
-            decResult = (decPrendi >= decPaghi)
+            decResult = (decPaghi >= decPrendi)
 
             If decResult Then
                 XtraMessageBox.Show("Non è possibile iniziare una promozione 'NxM' quando si devono pagare più articoli di quelli che si prendono!", "Inserire Valori", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -166,7 +165,7 @@ Friend NotInheritable Class PromotionEditDialog
         ' Only the end date is compared. An end date of today passes and yesterday is refused. A
         ' blank end date reads as the default Date and is refused too.
         If GetEndDate() < Date.Now.Date Then
-            XtraMessageBox.Show("La Data di Inizio non può essere antecedente a 'Ieri' ed essere quindi nel passato.", "Modificare Valori", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            XtraMessageBox.Show("La Data di Fine non può essere antecedente a 'Ieri' ed essere quindi nel passato.", "Modificare Valori", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         Else
             Return True

@@ -144,7 +144,7 @@ Public NotInheritable Class PromotionEditForm
                 ' a parse above fails, the value not yet parsed stays 0, so a non-negative pay
                 ' count is rejected here.
                 If numPaghi >= numPrendi Then
-                    XtraMessageBox.Show("Non hai inserito correttamente il campo in evidenza. Il numero (paghi) da pagare deve essere sempre superiore ň rispetto a (prendi) il numero di articoli da acquistare.", "Errore!", MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+                    XtraMessageBox.Show("Non hai inserito correttamente il campo in evidenza. Il numero (paghi) da pagare deve essere sempre inferiore rispetto a (prendi) il numero di articoli da acquistare.", "Errore!", MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                     Return False
                 End If
             End If

@@ -118,7 +118,7 @@ Partial Class PromotionsForm
         'DetailPointsColumn
         '
         Me.DetailPointsColumn.Caption = "Punti"
-        Me.DetailPointsColumn.FieldName = "punti"
+        Me.DetailPointsColumn.FieldName = "puntiFidelity"
         Me.DetailPointsColumn.Name = "colPunti"
         Me.DetailPointsColumn.Visible = True
         Me.DetailPointsColumn.VisibleIndex = 4
@@ -128,7 +128,7 @@ Partial Class PromotionsForm
         Me.GridControl.Cursor = System.Windows.Forms.Cursors.Default
         Me.GridControl.DataSource = Me.Promotions
         GridLevelNode1.LevelTemplate = Me.DetailView
-        GridLevelNode1.RelationName = "idPromozione"
+        GridLevelNode1.RelationName = "articoli"
         Me.GridControl.LevelTree.Nodes.AddRange(New DevExpress.XtraGrid.GridLevelNode() {GridLevelNode1})
         Me.GridControl.Location = New System.Drawing.Point(12, 12)
         Me.GridControl.MainView = Me.MainView
@@ -215,7 +215,7 @@ Partial Class PromotionsForm
         Me.PromotionTypeEdit.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.PromotionTypeEdit.DisplayMember = "descrizione"
         Me.PromotionTypeEdit.Name = "ritTipoPromozione"
-        Me.PromotionTypeEdit.ValueMember = "idTipo"
+        Me.PromotionTypeEdit.ValueMember = "Id"
         '
         'BuyColumn
         '
@@ -240,7 +240,7 @@ Partial Class PromotionsForm
         '
         'CardOnlyColumn
         '
-        Me.CardOnlyColumn.FieldName = "soloPerClienteConTessera"
+        Me.CardOnlyColumn.FieldName = "soloConTessera"
         Me.CardOnlyColumn.Name = "colsoloConTessera"
         Me.CardOnlyColumn.Visible = True
         Me.CardOnlyColumn.VisibleIndex = 7
@@ -249,7 +249,7 @@ Partial Class PromotionsForm
         '
         Me.CustomerTypeColumn.Caption = "Soglia di spesa"
         Me.CustomerTypeColumn.ColumnEdit = Me.CustomerTypeEdit
-        Me.CustomerTypeColumn.FieldName = "soloClienteTipo"
+        Me.CustomerTypeColumn.FieldName = "idTipoCliente"
         Me.CustomerTypeColumn.Name = "GridColumn2"
         Me.CustomerTypeColumn.Visible = True
         Me.CustomerTypeColumn.VisibleIndex = 8
@@ -272,7 +272,7 @@ Partial Class PromotionsForm
         '
         'LoyaltyPointsColumn
         '
-        Me.LoyaltyPointsColumn.FieldName = "punti"
+        Me.LoyaltyPointsColumn.FieldName = "puntiFidelity"
         Me.LoyaltyPointsColumn.Name = "colpuntiFidelity"
         Me.LoyaltyPointsColumn.Visible = True
         Me.LoyaltyPointsColumn.VisibleIndex = 9

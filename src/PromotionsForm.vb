@@ -38,7 +38,7 @@ Public NotInheritable Class PromotionsForm
         ' setup del datasource per il controllo
         '
         Me.PromotionTypeEdit.DataSource = PromotionRules.GetDiscountKinds()
-        Me.PromotionTypeEdit.ValueMember = "idTipo"
+        Me.PromotionTypeEdit.ValueMember = "Id"
         Me.PromotionTypeEdit.DisplayMember = "descrizione"
 
         ' Must be set before ConfigureGridView below, which restores the saved layout under this
@@ -232,7 +232,9 @@ Public NotInheritable Class PromotionsForm
                 If oform.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                     Try
-                        ' A failed reload is reported but does not undo the saved change.
+                        ' A failed reload is reported but does not undo the saved change. The
+                        ' change was saved in another unit of work, so cached objects are dropped.
+                        Me.Session1.DropIdentityMap()
                         Me.Promotions.Reload()
                     Catch ex As Exception
                         Dim myError As New ErrorReporter("Errore nel refresh successivo al salvataggio.", ex, "Configuratore/gestionale/Promozione/DG.vb")
@@ -244,6 +246,13 @@ Public NotInheritable Class PromotionsForm
                 oform.Dispose()
             End Try
 
+            ' SaveWithErrorHandling disposes the editing unit after its commit, so the follow-up
+            ' changes below go through a fresh one that reads what was saved. A cancelled edit
+            ' leaves its unit behind: it is dropped so a later save does not commit it.
+            If unitWorkSConti IsNot Nothing Then unitWorkSConti.Dispose() : unitWorkSConti = Nothing
+            Dim uowDopo As New UnitOfWork
+            cpromo = uowDopo.GetObjectByKey(Of promozione)(cpromo.gid)
+
             '
             ' se è stata modificata anche una sola delle due date
             ' verifico che nessun articolo vada in conflitto con il nuovo periodo
@@ -254,7 +263,7 @@ Public NotInheritable Class PromotionsForm
 
                 Dim item As promozioneArticolo
                 For Each item In cpromo.articoli
-                    If PromotionRules.HasPromotionForArticle(item.idArticolo, promo) = True Then
+                    If PromotionRules.HasPromotionForArticle(item.idArticolo, cpromo) = True Then
                         Dim record As New TextRecord()
                         record.SetCode(item.idArticolo.idArticolo)
                         record.SetNote(item.idArticolo.descrizione)
@@ -275,6 +284,8 @@ Public NotInheritable Class PromotionsForm
 
                     ' Saves the restored dates and reloads the grid so it shows them.
                     cpromo.Save()
+                    uowDopo.CommitChanges()
+                    Me.Session1.DropIdentityMap()
                     Me.Promotions.Reload()
 
                     Dim result As DialogResult = XtraMessageBox.Show("Alcuni articoli della promozione sono in conflitto con il nuovo periodo: le date originali sono state ripristinate." & vbCrLf & "Visualizzare l'elenco degli articoli?", "synoTro : errore di validazione priodo promozionali", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
@@ -317,9 +328,11 @@ Public NotInheritable Class PromotionsForm
                                 'persistenza
                                 item.Save()
                             Next
+                            uowDopo.CommitChanges()
                             '
                             ' refresh della promozione
                             '
+                            Me.Session1.DropIdentityMap()
                             Me.Promotions.Reload()
                         End If
                     End If
@@ -329,6 +342,7 @@ Public NotInheritable Class PromotionsForm
             '
             'Aggiorno gli articoli
             cpromo.articoli.Reload()
+            uowDopo.Dispose()
 
         End If
 
@@ -550,7 +564,7 @@ Public NotInheritable Class PromotionsForm
         Else
             detail.Columns("sconto").Visible = True
             detail.Columns("prezzoIvato").Visible = True
-            Me.DetailPointsColumn.VisibleIndex = detail.Columns("prezzoIvato").VisibleIndex + 1
+            detail.Columns(Me.DetailPointsColumn.FieldName).VisibleIndex = detail.Columns("prezzoIvato").VisibleIndex + 1
         End If
     End Sub
 #End Region
@@ -584,13 +598,21 @@ Public NotInheritable Class PromotionsForm
                 nPromo.prendi = mx.GetTake()
                 nPromo.paghi = mx.GetPay()
                 nPromo.sconto = mx.GetDiscount()
+                nPromo.idTipoCliente = cpromo.idTipoCliente
+                nPromo.puntiFidelity = cpromo.puntiFidelity
+                nPromo.soloConTessera = cpromo.soloConTessera
+                nPromo.gid = System.Guid.NewGuid
+                nPromo.dataCreazione = Date.Now
+                nPromo.dataUltimaModifica = Date.Now
+                nPromo.Save()
+                Me.Promotions.Add(nPromo)
 
                 Dim RETELENCO As New List(Of TextRecord)
                 '
                 'Verifico le discrepanze
                 '
                 Dim item As promozioneArticolo
-                For Each item In cpromo.articoli
+                For Each item In If(mx.GetCopyArticles(), cpromo.articoli.ToList(), New List(Of promozioneArticolo))
                     ' Articles whose match is not Record_Is_Ok are skipped and listed afterwards
                     ' with their reason label.
                     Dim riSTATO As PromotionRules.PromotionMatch = PromotionRules.FindPromotionMatch(item.idArticolo, nPromo)
@@ -608,11 +630,12 @@ Public NotInheritable Class PromotionsForm
 
                         member.idArticolo = item.idArticolo
                         member.idPromozione = nPromo
+                        member.puntiFidelity = nPromo.puntiFidelity
                         ' Discount and prices are set only for kind 1, with the same 2-decimal
                         ' rounding away from zero as in promozioneEdit.
                         If nPromo.tipo = 1 Then
                             member.sconto = mx.GetDiscount()
-                            member.prezzoIvato = System.Math.Round(MoneyMath.DiscountPercent(member.idArticolo.listinoIvato, member.sconto), 2, MidpointRounding.AwayFromZero)
+                            member.prezzoIvato = System.Math.Round(MoneyMath.SubtractPercent(member.idArticolo.listinoIvato, member.sconto), 2, MidpointRounding.AwayFromZero)
                             member.prezzo = System.Math.Round(MoneyMath.GrossFromNetRounded(member.prezzoIvato, member.idArticolo.codiceIVA.percentuale), 2, MidpointRounding.AwayFromZero)
                         End If
                         '

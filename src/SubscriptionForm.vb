@@ -167,6 +167,11 @@ Public NotInheritable Class SubscriptionForm
     ''' swallowed and the lookup stays blank for validation to catch.
     ''' </summary>
     Private Sub SubscriptionForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' ShowDialog resets the Abort set by the constructor: without its article the form closes here.
+        If _abb.gid <> Guid.Empty AndAlso _articolo Is Nothing Then
+            Me.DialogResult = DialogResult.Abort
+            Exit Sub
+        End If
         AutoCompleteCheck.Checked = ArticleForm.ReadStoredBoolSetting()
 
         If _abb.gid = Guid.Empty Then
@@ -513,6 +518,9 @@ Public NotInheritable Class SubscriptionForm
                     Dim articolo As synoTro.dradeTor.articolo = CurrentSession.GetObjectByKey(Of synoTro.dradeTor.articolo)(gid)
                     If articolo IsNot Nothing Then
                         Dim abbArticolo As New synoTro.dradeTor.abbonamentoArticoli(CurrentSession)
+                        abbArticolo.gid = Guid.NewGuid
+                        abbArticolo.dataCreazione = Date.Now
+                        abbArticolo.dataUltimaModifica = Date.Now
                         abbArticolo.abbonamento = _abb
                         abbArticolo.articolo = articolo
 

@@ -62,7 +62,7 @@ Partial Class SubscriptionListForm
         'DetailColumnFirst
         '
         Me.DetailColumnFirst.Caption = "Codice"
-        Me.DetailColumnFirst.FieldName = "oid"
+        Me.DetailColumnFirst.FieldName = "idArticolo"
         Me.DetailColumnFirst.Name = "GridColumn1"
         Me.DetailColumnFirst.Visible = True
         Me.DetailColumnFirst.VisibleIndex = 0
@@ -91,7 +91,7 @@ Partial Class SubscriptionListForm
         Me.MainGrid.Cursor = System.Windows.Forms.Cursors.Default
         Me.MainGrid.DataSource = Me.SubscriptionSource
         GridLevelNode1.LevelTemplate = Me.DetailView
-        GridLevelNode1.RelationName = "modelloServiziHF"
+        GridLevelNode1.RelationName = "articoli"
         Me.MainGrid.LevelTree.Nodes.AddRange(New DevExpress.XtraGrid.GridLevelNode() {GridLevelNode1})
         Me.MainGrid.Location = New System.Drawing.Point(12, 12)
         Me.MainGrid.MainView = Me.MainView

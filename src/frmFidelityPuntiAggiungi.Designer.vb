@@ -109,11 +109,11 @@ Partial Class frmFidelityPuntiAggiungi
         Me.lueTipoMovimento.Location = New System.Drawing.Point(109, 84)
         Me.lueTipoMovimento.Name = "lueTipoMovimento"
         Me.lueTipoMovimento.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.lueTipoMovimento.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Default)})
+        Me.lueTipoMovimento.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Descrizione", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Default)})
         Me.lueTipoMovimento.Properties.DataSource = Me.xpcTipoMovimento
-        Me.lueTipoMovimento.Properties.DisplayMember = "Descrizione"
+        Me.lueTipoMovimento.Properties.DisplayMember = "descrizione"
         Me.lueTipoMovimento.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
-        Me.lueTipoMovimento.Properties.ValueMember = "ID"
+        Me.lueTipoMovimento.Properties.ValueMember = "gid"
         Me.lueTipoMovimento.Size = New System.Drawing.Size(588, 20)
         Me.lueTipoMovimento.StyleController = Me.LayoutControl1
         Me.lueTipoMovimento.TabIndex = 7

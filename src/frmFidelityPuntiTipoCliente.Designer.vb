@@ -152,11 +152,11 @@ Partial Class frmFidelityPuntiTipoCliente
         Me.lueTipoCliente.Name = "lueTipoCliente"
         Me.lueTipoCliente.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
         Me.lueTipoCliente.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.lueTipoCliente.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Descrizione", "Tipo Cliente", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
+        Me.lueTipoCliente.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("descrizione", "Tipo Cliente", 63, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Near)})
         Me.lueTipoCliente.Properties.DataSource = Me.XpCollection1
-        Me.lueTipoCliente.Properties.DisplayMember = "Descrizione"
+        Me.lueTipoCliente.Properties.DisplayMember = "descrizione"
         Me.lueTipoCliente.Properties.NullText = "(Seleziona)"
-        Me.lueTipoCliente.Properties.ValueMember = "Codice"
+        Me.lueTipoCliente.Properties.ValueMember = "gid"
         Me.lueTipoCliente.Size = New System.Drawing.Size(431, 20)
         Me.lueTipoCliente.StyleController = Me.LayoutControl1
         Me.lueTipoCliente.TabIndex = 4

@@ -14,6 +14,8 @@ Public Class frmFidelityPuntiTipoCliente
     End Function
 
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
+        ' Designer rules: points and euro spent above zero (euro is the divisor of LoyaltyPoints.ComputePoints).
+        If Not DxValidationProvider1.Validate Then Exit Sub
         Try
             ' The conversion is only a check. If it fails, the dialog stays open with focus on
             ' this field.

@@ -101,7 +101,6 @@ Partial Class frmRicercaClienti
         '
         'XpCollection1
         '
-        Me.XpCollection1.CriteriaString = "(IsInsertionCriteria is NULL) And OID is not NULL"
         Me.XpCollection1.ObjectType = GetType(synoTro.dradeTor.cliente)
         Me.XpCollection1.Session = Me.Session1
         '

@@ -11,8 +11,13 @@ Public Class frmScontrinoParlante
         End Get
     End Property
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
-        ' With the length check on, txtDatiCliente_Validated alone closes the dialog as OK.
-        If AppointmentEditor._funzionePagoPA() = False Then DialogResult = Windows.Forms.DialogResult.OK
+        ' With the length check on, txtDatiCliente_Validated closes the dialog as OK; it runs here
+        ' when the click did not take the focus from the field (keyboard, PerformClick).
+        If AppointmentEditor._funzionePagoPA() = False Then
+            DialogResult = Windows.Forms.DialogResult.OK
+        ElseIf txtDatiCliente.ContainsFocus Then
+            txtDatiCliente_Validated(sender, e)
+        End If
     End Sub
     Private Sub txtDatiCliente_Validated(sender As Object, e As EventArgs) Handles txtDatiCliente.Validated
         ' When this returns False, nothing is checked and DialogResult is left unchanged.

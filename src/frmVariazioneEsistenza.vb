@@ -35,7 +35,7 @@ Public Class frmVariazioneEsistenza
             Exit Sub
         End If
         ' Only the first match is used. Blank text leaves the current selection as it is.
-        xpArtColl.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] = ? Or [CodiciABarres][[codiceABarre] = ?] Or [descrizione] Like ?", e.DisplayValue.ToString, e.DisplayValue.ToString, "%" & e.DisplayValue.ToString & "%")
+        xpArtColl.Filter = DevExpress.Data.Filtering.CriteriaOperator.Parse("[idArticolo] = ? Or [CodiciABarres][codiceABarre = ?] Or [descrizione] Like ?", e.DisplayValue.ToString, e.DisplayValue.ToString, "%" & e.DisplayValue.ToString & "%")
         If xpArtColl.Count > 0 Then
             ' EditValue must be a Guid to match the lookup's ValueMember "gid".
             lueArticolo.EditValue = xpArtColl(0).gid

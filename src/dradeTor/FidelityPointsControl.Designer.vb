@@ -96,7 +96,7 @@ Partial Class FidelityPointsControl
         'XpView1
         '
         Me.XpView1.ObjectType = GetType(synoTro.dradeTor.fidelityPunto)
-        Me.XpView1.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("punti", DevExpress.Xpo.SortDirection.None, "[punti]", True, True), New DevExpress.Xpo.ViewProperty("Cliente", DevExpress.Xpo.SortDirection.None, StringDecoder.GetString(1379011321), True, True), New DevExpress.Xpo.ViewProperty("_id_eCliente", DevExpress.Xpo.SortDirection.None, "[_id_eCliente]", False, True)})
+        Me.XpView1.Properties.AddRange(New DevExpress.Xpo.ViewProperty() {New DevExpress.Xpo.ViewProperty("punti", DevExpress.Xpo.SortDirection.None, "Sum([punti])", False, True), New DevExpress.Xpo.ViewProperty("Cliente", DevExpress.Xpo.SortDirection.None, StringDecoder.GetString(1379011321), True, True), New DevExpress.Xpo.ViewProperty("_id_eCliente", DevExpress.Xpo.SortDirection.None, "[cliente.idCliente]", True, True)})
         Me.XpView1.Session = Me.Session1
         Me.Session1.IsObjectModifiedOnNonPersistentPropertyChange = Nothing
         Me.Session1.TrackPropertiesModifications = False
@@ -110,7 +110,7 @@ Partial Class FidelityPointsControl
         '
         'colpunti
         '
-        Me.colpunti.FieldName = "_id_eCliente"
+        Me.colpunti.FieldName = "punti"
         Me.colpunti.Name = "colpunti"
         Me.colpunti.Visible = True
         Me.colpunti.VisibleIndex = 2
@@ -119,7 +119,7 @@ Partial Class FidelityPointsControl
         'colcli
         '
         Me.colcli.Caption = "id."
-        Me.colcli.FieldName = "punti"
+        Me.colcli.FieldName = "_id_eCliente"
         Me.colcli.Name = "colcli"
         Me.colcli.Visible = True
         Me.colcli.VisibleIndex = 0

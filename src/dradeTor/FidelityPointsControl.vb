@@ -55,6 +55,7 @@ Public NotInheritable Class FidelityPointsControl
                     Session1.Delete(xpc)
                     Session1.Save(xpc)
                 End Using
+                Execute()
             End If
         End If
 
