@@ -16,17 +16,17 @@ Public NotInheritable Class ArticleEditDialog
         FormBorderStyle = FormBorderStyle.FixedDialog
         MaximizeBox = False
         MinimizeBox = False
-        ClientSize = New Size(340, 470)
+        ClientSize = New Size(495, 420)
         Dim articolo As New LabelControl With {.Text = String.Format("{0} - {1}", idArticolo, descrizione), .Location = New Point(10, 10)}
-        txtValore.SetBounds(10, 34, 320, 26)
+        txtValore.SetBounds(10, 34, 475, 26)
         txtValore.Text = If(valore.HasValue, valore.Value.ToString(), "0")
         ' Shown only for the price, where it keeps the new final price instead of a new discount.
         PrezzoFinaleIvatoFisso.Properties.Caption = "Prezzo finale ivato fisso"
-        PrezzoFinaleIvatoFisso.SetBounds(10, 66, 320, 20)
+        PrezzoFinaleIvatoFisso.SetBounds(10, 66, 475, 20)
         PrezzoFinaleIvatoFisso.Visible = prezzoFisso
-        tastierino.SetBounds(10, 92, 320, 320)
-        Dim conferma As New SimpleButton With {.Text = "Conferma", .DialogResult = DialogResult.OK, .Bounds = New Rectangle(170, 422, 160, 40)}
-        Dim annulla As New SimpleButton With {.Text = "Annulla", .DialogResult = DialogResult.Cancel, .Bounds = New Rectangle(10, 422, 150, 40)}
+        tastierino.SetBounds(10, 92, 475, 271)
+        Dim conferma As New SimpleButton With {.Text = "Conferma", .DialogResult = DialogResult.OK, .Bounds = New Rectangle(250, 372, 235, 40)}
+        Dim annulla As New SimpleButton With {.Text = "Annulla", .DialogResult = DialogResult.Cancel, .Bounds = New Rectangle(10, 372, 235, 40)}
         AcceptButton = conferma
         CancelButton = annulla
         Controls.AddRange(New Control() {articolo, txtValore, PrezzoFinaleIvatoFisso, tastierino, annulla, conferma})

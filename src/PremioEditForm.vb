@@ -16,7 +16,6 @@ Public NotInheritable Class PremioEditForm
         XpCollection1.Session = item.Session
         ' Le voci scelte devono stare nella sessione del premio.
         xpcArticoli.Session = item.Session
-        xpcArticoli.Criteria = ArticleStock.BuildKnownCodeCriteria()
         xpcCodiciIVA.Session = item.Session
         xpcRepartiCassa.Session = item.Session
         XpCollection1.Add(item)

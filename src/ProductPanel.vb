@@ -40,13 +40,14 @@ Public NotInheritable Class ProductPanel
         Next
         Using apps As New XPCollection(Of appuntamento)(_session, CriteriaOperator.Parse("dataInizio >= ? And dataInizio < ?", Today, Today.AddDays(1)), New SortProperty("dataInizio", DevExpress.Xpo.DB.SortingDirection.Ascending))
             For Each app As appuntamento In apps
-                Dim card As New AppointmentPanel With {.Dock = DockStyle.Fill}
+                Dim card As New AppointmentPanel()
                 card.SetAppointment(app)
                 card.SetNoteText(If(app.cliente Is Nothing, String.Empty, app.cliente.note))
                 AddHandler card.ApriAppuntamento, AddressOf TakeToTill
                 AddHandler card.InAttesa, AddressOf SetWaiting
                 AddHandler card.NoShow, AddressOf SetNoShow
-                Dim box As New GroupBox With {.Width = 420, .Height = 170, .Text = String.Format("{0:t}  {1}  ({2})", app.dataInizio, If(app.cliente Is Nothing, app.ragsoc, app.cliente.NomeCognome), If(app.resource Is Nothing, String.Empty, app.resource.nomeVisualizzato))}
+                Dim box As New GroupBox With {.Width = card.Width + 12, .Height = card.Height + 24, .Text = String.Format("{0:t}  {1}  ({2})", app.dataInizio, If(app.cliente Is Nothing, app.ragsoc, app.cliente.NomeCognome), If(app.resource Is Nothing, String.Empty, app.resource.nomeVisualizzato))}
+                card.Dock = DockStyle.Fill
                 box.Controls.Add(card)
                 _cards.Controls.Add(box)
             Next

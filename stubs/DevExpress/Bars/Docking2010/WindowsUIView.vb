@@ -394,10 +394,21 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             ActiveDocument = doc
             If doc IsNot Nothing Then EnsureControl(doc)
             RefreshView()
+            FocusContent()
             If oldDoc IsNot Nothing AndAlso oldDoc IsNot doc Then ReleaseControl(oldDoc)
             RaiseEvent ContentContainerActivated(Me, New ContentContainerEventArgs(container))
             If doc IsNot oldDoc Then OnDocumentActivated(doc, oldDoc)
             RaiseEvent NavigatedTo(Me, New NavigationEventArgs(old, container, doc, mode))
+        End Sub
+
+        ' As in DevExpress, the shown content takes the focus (its first tab stop), so the form's key shortcuts work at once.
+        Private Sub FocusContent()
+            Dim c = shown
+            If c Is Nothing OrElse root Is Nothing OrElse Not root.IsHandleCreated Then Return
+            root.BeginInvoke(New MethodInvoker(Sub()
+                                                   If c IsNot shown OrElse c.IsDisposed OrElse Not c.Visible OrElse c.ContainsFocus Then Return
+                                                   If Not c.SelectNextControl(Nothing, True, True, True, True) Then c.Focus()
+                                               End Sub))
         End Sub
 
         ' Shows a document: in the page that holds it, else in a page of its own whose parent is the current container.

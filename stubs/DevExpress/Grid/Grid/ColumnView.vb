@@ -86,8 +86,9 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             view.OnGridKeyDown(e)
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
-        ' Check-box selection: a click toggles the row and keeps the other selected rows.
+        ' A click focuses the grid (as DevExpress does). Check-box selection: a click toggles the row and keeps the other selected rows.
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If Not Focused AndAlso CanFocus Then Focus()
             Dim ht = HitTest(e.X, e.Y)
             If Not view.ToggleSelect OrElse e.Button <> MouseButtons.Left OrElse ht.RowIndex < 0 OrElse ht.Type = DataGridViewHitTestType.ColumnHeader Then MyBase.OnMouseDown(e) : Return
             Dim sel = SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) r.Index).ToList()
@@ -175,6 +176,9 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             End If
             If e.ListChangedType >= ListChangedType.PropertyDescriptorAdded Then bound = False
             dirty = True
+            QueueRefresh()
+        End Sub
+        Private Sub QueueRefresh()
             If fGrid IsNot Nothing AndAlso fGrid.IsHandleCreated AndAlso Not refreshQueued AndAlso initCount = 0 Then
                 refreshQueued = True
                 fGrid.BeginInvoke(New MethodInvoker(Sub()
@@ -772,7 +776,9 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             End Try
         End Sub
 
+        ' While painting the rows are never rebuilt (Mono's grid fails when a row it paints goes away): stale rows wait for the queued refresh.
         Private Sub OnCellValueNeeded(sender As Object, e As DataGridViewCellValueEventArgs)
+            If dirty Then QueueRefresh() : Return
             If rebuilding OrElse e.RowIndex >= entries.Count OrElse e.ColumnIndex >= fGrid.ColumnCount Then Return
             Dim h = entries(e.RowIndex), tag = fGrid.Columns(e.ColumnIndex).Tag
             Try
@@ -792,7 +798,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             End Try
         End Sub
         Private Sub OnCellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
-            If rebuilding OrElse e.RowIndex < 0 OrElse e.RowIndex >= entries.Count OrElse entries(e.RowIndex) >= 0 Then Return
+            If dirty OrElse rebuilding OrElse e.RowIndex < 0 OrElse e.RowIndex >= entries.Count OrElse entries(e.RowIndex) >= 0 Then Return
             e.CellStyle.Font = New Font(fGrid.Font, FontStyle.Bold)
             e.CellStyle.BackColor = SystemColors.ControlLight
         End Sub

@@ -406,11 +406,12 @@ Namespace Global.DevExpress.XtraEditors.Repository
         Public Event Click As EventHandler
         Public Event DoubleClick As EventHandler
         Public Event Validating As CancelEventHandler
+        ' Nothing is raised while the item is being initialized (between BeginInit and EndInit).
         Public Sub RaiseEditValueChanged(sender As Object, e As EventArgs)
-            RaiseEvent EditValueChanged(sender, e)
+            If initCount = 0 Then RaiseEvent EditValueChanged(sender, e)
         End Sub
         Public Sub RaiseEditValueChanging(sender As Object, e As ChangingEventArgs)
-            RaiseEvent EditValueChanging(sender, e)
+            If initCount = 0 Then RaiseEvent EditValueChanging(sender, e)
         End Sub
         Public Function RaiseParseEditValue(sender As Object, e As ConvertEditValueEventArgs) As Boolean
             RaiseEvent ParseEditValue(sender, e)

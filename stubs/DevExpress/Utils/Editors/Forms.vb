@@ -104,6 +104,10 @@ Namespace Global.DevExpress.XtraEditors
         Public Property ToolTip As String
         Public Property ButtonStyle As BorderStyles
         Public Property AllowHtmlDraw As DefaultBoolean
+        ' Clicks also when the button cannot take the focus (AllowFocus = False), as DevExpress does.
+        Public Shadows Sub PerformClick()
+            If Enabled Then OnClick(EventArgs.Empty)
+        End Sub
         Public Property AllowFocus As Boolean
             Get
                 Return GetStyle(ControlStyles.Selectable)
