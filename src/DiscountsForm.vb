@@ -165,6 +165,8 @@ Public NotInheritable Class DiscountsForm
         Using myFm As New DiscountEditForm(myObj, AddressOf SaveRecord)
             If myFm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Try
+                    ' Saved in another unit of work: cached objects are dropped so the grid shows it.
+                    Me.Session1.DropIdentityMap()
                     Me.XpCollection1.Reload()
                 Catch exc2 As System.Exception
                     Dim errorDialog As New ErrorReporter("Errore durante la fase di salvataggio dei dati:", exc2, "Errore di salvataggio")

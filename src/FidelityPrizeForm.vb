@@ -177,6 +177,8 @@ Public NotInheritable Class FidelityPrizeForm
             If oFrm.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 Try
+                    ' Saved in another unit of work: cached objects are dropped so the grid shows it.
+                    Session1.DropIdentityMap()
                     PrizeCollection.Reload()
 
                 Catch ex As Exception

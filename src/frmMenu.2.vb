@@ -218,9 +218,6 @@ Partial Public Class frmMenu
             _hiddenPanel = Nothing
         End Try
     End Sub
-    ''' <summary>
-    ''' Returns Nothing while the scheduler window is not open.
-    ''' </summary>
     Friend Function GetWindowsUIView() As WindowsUIView
         Return WindowsUIView1
     End Function
@@ -229,6 +226,9 @@ Partial Public Class frmMenu
         Return pgeEmissioneDocumento
     End Function
 
+    ''' <summary>
+    ''' Returns Nothing while the scheduler window is not open.
+    ''' </summary>
     Friend Function GetNotificationForm() As SchedulerMainForm
         Return _hiddenPanel
     End Function

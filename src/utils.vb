@@ -96,11 +96,11 @@ Public NotInheritable Class CryptoHelper
         Dim rnd As New Random
         Randomize()
         posizione = rnd.Next(1, 10)
-        transformer.key = Convert.FromBase64String(GetKeyPart(posizione))
+        transformer.key = Text.Encoding.UTF8.GetBytes(GetKeyPart(posizione))
         transformer.iv = Iv
         ' codifica
         tCifrato = transformer.Codifica(s)
-        Return String.Format("{0}|{1}|{2}", posizione, Convert.ToBase64String(Iv), tCifrato)
+        Return String.Format("{0:00}{1}|{2}", posizione, Convert.ToBase64String(Iv), tCifrato)
     End Function
 
     ''' <summary>
@@ -122,7 +122,7 @@ Public NotInheritable Class CryptoHelper
         Try
             ' posizione
             Dim position As Integer = Integer.Parse(Mid([aS](0), 1, 2))
-            Dim transformer As New Caltevex.com.Sicurezza.dnCrypt(Convert.FromBase64String(Mid([aS](0), 3)), Convert.FromBase64String(GetKeyPart(position)))
+            Dim transformer As New Caltevex.com.Sicurezza.dnCrypt(Convert.FromBase64String(Mid([aS](0), 3)), Text.Encoding.UTF8.GetBytes(GetKeyPart(position)))
             testo = transformer.decodifica([aS](1))
         Catch ex As Exception
             MessageBox.Show("chiave non riconosciuta", "errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -147,7 +147,7 @@ Public NotInheritable Class CryptoHelper
                                   "KEY_PLACEHOLDER_04", "KEY_PLACEHOLDER_05", "KEY_PLACEHOLDER_06", _
                                   "KEY_PLACEHOLDER_07", "KEY_PLACEHOLDER_08", "KEY_PLACEHOLDER_09", _
                                   "KEY_PLACEHOLDER_10"}
-        Return chiave(position)
+        Return chiave(position - 1)
     End Function
 
 #End Region

@@ -224,9 +224,9 @@ Namespace DevExpress.Data.Filtering
                     Return New OperandValue(v)
                 Case "p"c
                     [Next]()
-                    If _param >= _params.Length Then Throw New CriteriaParserException("Too few parameters for criteria: " & _s)
+                    ' A ? without a given value stays a parameter with no value (as a designer's CriteriaString).
                     _param += 1
-                    Return New OperandParameter(_params(_param - 1))
+                    Return New OperandParameter(If(_param <= _params.Length, _params(_param - 1), Nothing))
                 Case "b"c
                     Dim name = _tok
                     [Next]()

@@ -53,42 +53,35 @@ Namespace Global.DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
     End Class
 
+    ' A MessageBox; when it closes, the control that had the focus gets it back (Mono leaves no control focused).
     Public NotInheritable Class XtraMessageBox
         Public Shared Property AllowCustomLookAndFeel As Boolean
         Public Shared Property AllowHtmlText As Boolean
-        Public Shared Function Show(text As String) As DialogResult
-            Return MessageBox.Show(text)
-        End Function
-        Public Shared Function Show(text As String, caption As String) As DialogResult
-            Return MessageBox.Show(text, caption)
-        End Function
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return MessageBox.Show(text, caption, buttons)
-        End Function
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(text, caption, buttons, icon)
-        End Function
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return MessageBox.Show(text, caption, buttons, icon, defaultButton)
+        Public Shared Function Show(text As String, Optional caption As String = "", Optional buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional icon As MessageBoxIcon = MessageBoxIcon.None, Optional defaultButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1) As DialogResult
+            Return Show(CType(Nothing, IWin32Window), text, caption, buttons, icon, defaultButton)
         End Function
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, allowHtmlText As DefaultBoolean) As DialogResult
             If allowHtmlText = DefaultBoolean.True AndAlso text IsNot Nothing Then text = System.Text.RegularExpressions.Regex.Replace(text, "<[^>]+>", "")
-            Return MessageBox.Show(text, caption, buttons, icon)
+            Return Show(CType(Nothing, IWin32Window), text, caption, buttons, icon)
         End Function
-        Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
-            Return MessageBox.Show(owner, text)
+        Public Shared Function Show(owner As IWin32Window, text As String, Optional caption As String = "", Optional buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional icon As MessageBoxIcon = MessageBoxIcon.None, Optional defaultButton As MessageBoxDefaultButton = MessageBoxDefaultButton.Button1) As DialogResult
+            Dim had = Application.OpenForms.Cast(Of Form)().Select(Function(f) FocusedIn(f)).FirstOrDefault(Function(c) c IsNot Nothing)
+            Dim af = If(had?.FindForm(), Form.ActiveForm)
+            Dim r = MessageBox.Show(owner, text, caption, buttons, icon, defaultButton)
+            If had IsNot Nothing AndAlso Not had.IsDisposed AndAlso had.CanFocus AndAlso Not had.Focused Then
+                had.Focus()
+            ElseIf af IsNot Nothing AndAlso Not af.IsDisposed AndAlso af.Visible Then
+                af.Activate()
+            End If
+            Return r
         End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String) As DialogResult
-            Return MessageBox.Show(owner, text, caption)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon)
-        End Function
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon, defaultButton)
+        Private Shared Function FocusedIn(c As Control) As Control
+            If c.Focused Then Return c
+            For Each k As Control In c.Controls
+                Dim f = FocusedIn(k)
+                If f IsNot Nothing Then Return f
+            Next
+            Return Nothing
         End Function
     End Class
 

@@ -243,16 +243,20 @@ Namespace Global.DevExpress.XtraEditors
                 Return CType(MyBase.Properties, RepositoryItemComboBox)
             End Get
         End Property
+        ' The inner list is refilled before the value is shown again (the value may have been set before the items).
         Protected Overrides Sub OnPropertiesChanged()
+            If Combo IsNot Nothing Then
+                Updating += 1
+                Combo.Items.Clear()
+                Combo.Items.AddRange(Properties.Items.Select(Function(i) CObj(If(Properties.ItemText(i), ""))).ToArray())
+                Updating -= 1
+            End If
             MyBase.OnPropertiesChanged()
-            If Combo Is Nothing Then Return
-            Combo.Items.Clear()
-            Combo.Items.AddRange(Properties.Items.Select(Function(i) CObj(Properties.ItemText(i))).ToArray())
-            UpdateInner()
         End Sub
         Protected Overrides Sub ShowValue(value As Object)
             If Combo Is Nothing Then Return
             Dim i = Properties.IndexOfValue(value)
+            If i >= Combo.Items.Count Then i = -1
             If Combo.SelectedIndex <> i Then Combo.SelectedIndex = i
             If i < 0 Then Combo.Text = If(value Is Nothing OrElse TypeOf value Is DBNull, Properties.NullText, Properties.GetDisplayText(Me, value))
         End Sub
