@@ -144,7 +144,7 @@ Partial Class NumericKeypad
         Me.cmd0.Size = New System.Drawing.Size(113, 63)
         Me.cmd0.StyleController = Me.LayoutControl1
         Me.cmd0.TabIndex = 15
-        Me.cmd0.Text = "Invio"
+        Me.cmd0.Text = "0"
         '
         'cmdEnter
         '

@@ -289,4 +289,23 @@ Public Class ClientsAndAppointmentsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ClientListInDemoShowsThreeClientsAndSwitchesAddOff()
+        For Each stored In {2, 4}
+            Using db As New TestDatabase()
+                Using s = db.NewSession()
+                    For i = 1 To stored
+                        NewClient(s, "Cliente" & i)
+                    Next
+                End Using
+                Using f As New ClientsForm()
+                    Invoke(f, "OnLoad", EventArgs.Empty)
+                    f.Execute()
+                    Assert.Equal(Math.Min(stored, 3), f.XpCollection1.Count)
+                    Assert.Equal(stored < 3, f.UcGridCommands1.cmdAddNew.Enabled)
+                End Using
+            End Using
+        Next
+    End Sub
+
 End Class
