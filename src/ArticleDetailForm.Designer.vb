@@ -162,7 +162,7 @@ Partial Class ArticleDetailForm
         '
         'txtPrezzoIvato
         '
-        Me.txtPrezzoIvato.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "UnitPrice", True))
+        Me.txtPrezzoIvato.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "listinoIvato", True))
         Me.txtPrezzoIvato.EnterMoveNextControl = True
         Me.txtPrezzoIvato.Location = New System.Drawing.Point(401, 76)
         Me.txtPrezzoIvato.Name = "txtPrezzoIvato"
@@ -179,7 +179,7 @@ Partial Class ArticleDetailForm
         '
         'txtPrezzoNetto
         '
-        Me.txtPrezzoNetto.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "UnitPrice", True))
+        Me.txtPrezzoNetto.DataBindings.Add(New System.Windows.Forms.Binding("EditValue", Me.XpCollection1, "listinoNetto", True))
         Me.txtPrezzoNetto.EnterMoveNextControl = True
         Me.txtPrezzoNetto.Location = New System.Drawing.Point(108, 76)
         Me.txtPrezzoNetto.Name = "txtPrezzoNetto"

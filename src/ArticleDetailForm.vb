@@ -30,8 +30,8 @@ Partial Public NotInheritable Class ArticleDetailForm
         ' This clears the description on the caller's own article object.
         Me.articolo.descrizione = String.Empty
         Me.sessGlobale = sess
-        ' XpCollection1 has loading disabled, so this article is its only row. Both price editors
-        ' bind to its UnitPrice.
+        ' XpCollection1 has loading disabled, so this article is its only row. The price editors
+        ' bind to its gross and net list prices.
         Me.XpCollection1.Add(a)
         With Me.LayoutControl1
             .BeginUpdate()

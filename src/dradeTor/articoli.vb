@@ -9,7 +9,7 @@ Public Class articolo
         MyBase.New(session)
     End Sub
     Private fidArticolo As String
-    <Indexed>
+    <Indexed(Unique:=True)>
     Public Property idArticolo As String
         Get
             Return fidArticolo

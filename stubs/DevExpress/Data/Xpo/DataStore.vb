@@ -310,8 +310,13 @@ Namespace DevExpress.Xpo.DB
                     For Each m In ci.PersistentProperties
                         Dim ia = m.Indexed
                         If ia Is Nothing Then Continue For
-                        Dim cols = Q(m.MappingField) & If(ia.Unique AndAlso ci.DeferredDeletion, ", " & Q("GCRecord"), "")
-                        ExecuteNonQuery("CREATE " & If(ia.Unique, "UNIQUE ", "") & "INDEX IF NOT EXISTS " & Q(If(ia.Name, "i" & m.MappingField & "_" & ci.TableName)) & " ON " & Q(ci.TableName) & " (" & cols & ")")
+                        ' Unique among live rows only: deleted rows carry a GCRecord, live ones count as 0 (SQLite NULLs never collide).
+                        Dim live = ia.Unique AndAlso ci.DeferredDeletion
+                        Dim cols = Q(m.MappingField) & If(live, ", IFNULL(""GCRecord"", 0)", "")
+                        Try
+                            ExecuteNonQuery("CREATE " & If(ia.Unique, "UNIQUE ", "") & "INDEX IF NOT EXISTS " & Q(If(ia.Name, "i" & m.MappingField & "_" & ci.TableName) & If(live, "_live", "")) & " ON " & Q(ci.TableName) & " (" & cols & ")")
+                        Catch ex As ConstraintViolationException
+                        End Try
                     Next
                 End If
                 _checked.Add(ci.TableName)

@@ -473,7 +473,8 @@ Namespace DevExpress.Xpo
             If o.IsNew Then
                 Dim autoInc = key.AutoGenerate AndAlso SQLiteConnectionProvider.SqlType(key.MemberType) = "INT"
                 If Not autoInc Then
-                    If key.MemberType Is GetType(Guid) AndAlso DirectCast(If(o.KeyValue, Guid.Empty), Guid) = Guid.Empty Then o.SetKey(Guid.NewGuid())
+                    ' As XPO: only a <Key(True)> Guid is generated; a plain <Key> keeps the value set (Guid.Empty included).
+                    If key.AutoGenerate AndAlso key.MemberType Is GetType(Guid) AndAlso DirectCast(If(o.KeyValue, Guid.Empty), Guid) = Guid.Empty Then o.SetKey(Guid.NewGuid())
                     names.Add(key.MappingField) : values.Add(SQLiteConnectionProvider.ToDb(o.KeyValue)) : ps.Add("@k") : pn.Add("k")
                 End If
                 If ci.OptimisticLocking Then names.Add("OptimisticLockField") : values.Add(0) : ps.Add("@lk") : pn.Add("lk")
