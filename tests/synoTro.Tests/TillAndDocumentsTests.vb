@@ -505,6 +505,22 @@ Public Class TillAndDocumentsTests
     End Sub
 
     <Fact>
+    Public Sub GeneralStatisticsLoadTheDocumentsOfTheMonth()
+        Using db As New TestDatabase(), box As New Sandbox()
+            Using s = db.NewSession()
+                For Each d In {Today, Today.AddMonths(-2)}
+                    Call New docTes(s) With {.gid = Guid.NewGuid(), .dataDoc = d, .totDocIvato = 10D}.Save()
+                Next
+            End Using
+            Using f As New frmStatisticheGenerali()
+                f.Show()
+                Assert.Equal(1, f.xpcDocTes.Count)
+                Assert.Contains(f.DashboardViewer1.Dashboard.DataSources, Function(d) d.Data Is f.xpcDocTes)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TemplateEditorOpensATemplateAndRefusesSaveAndSaveAsInDemoMode()
         Using db As New TestDatabase(), box As New Sandbox(), menu As New frmMenu(), f As New frmModificaStampe()
             f.Show()
