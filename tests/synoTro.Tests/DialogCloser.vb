@@ -1,8 +1,7 @@
 Imports System.Windows.Forms
 
 ' While it lives, closes every modal window that opens (message boxes, dialogs) with the chosen result,
-' after handing it to an optional action; Seen counts the windows it closed. An exception in a window message (Mono's grid
-' painting) is only logged: unhandled, Mono would end the application and dispose every open form.
+' after handing it to an optional action; Seen counts the windows it closed.
 Public NotInheritable Class DialogCloser
     Implements IDisposable
 
@@ -20,17 +19,11 @@ Public NotInheritable Class DialogCloser
                     If f.Visible Then f.DialogResult = result
                 Next
             End Sub
-        AddHandler Application.ThreadException, AddressOf LogException
         _timer.Start()
-    End Sub
-
-    Private Sub LogException(sender As Object, e As Threading.ThreadExceptionEventArgs)
-        Console.WriteLine(e.Exception.Message)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Stop()
         _timer.Dispose()
-        RemoveHandler Application.ThreadException, AddressOf LogException
     End Sub
 End Class
