@@ -310,4 +310,45 @@ Public Class ArticlesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EditedVatCodeShowsInTheListAtOnce()
+        Using db As New TestDatabase(), host As New Form()
+            SeedMasterData(db)
+            Dim list = Shown(host, New VatCodesForm())
+            list.GridView1.FocusedRowHandle = 0
+            Using New DialogCloser(DialogResult.OK,
+                    Sub(f)
+                        Dim ed = TryCast(f, VatCodeEditForm)
+                        If ed Is Nothing Then Return
+                        ed.descrizioneTextEdit.EditValue = "ordinaria" : ed.descrizioneTextEdit.DoValidate()
+                        ed.salvaDati()
+                    End Sub)
+                list.UcGridCommands1.cmdEdit.PerformClick()
+            End Using
+            Assert.Equal("ordinaria", CType(list.GridView1.GetRow(0), codiceIVA).descrizione)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BarcodeIsCreatedForAPrimaryArticlePickedInTheEditor()
+        Using db As New TestDatabase(), host As New Form()
+            Dim gid = Guid.NewGuid()
+            Using s = db.NewSession()
+                Call New articolo(s) With {.gid = gid, .idArticolo = "1", .descrizione = "shampoo"}.Save()
+            End Using
+            Dim list = Shown(host, New BarcodeForm())
+            Using New DialogCloser(DialogResult.OK,
+                    Sub(f)
+                        Dim ed = TryCast(f, BarcodeEditForm)
+                        If ed Is Nothing Then Return
+                        ed.LookUpEdit1.Text = "shampoo" : ed.LookUpEdit1.DoValidate()
+                        ed.codiceABarreTextEdit.EditValue = "8001234567890" : ed.codiceABarreTextEdit.DoValidate()
+                        ed.salvaDati()
+                    End Sub)
+                list.UcGridCommands1.cmdAddNew.PerformClick()
+            End Using
+            Assert.Equal(gid, Find(Of CodiciABarre)(db, "codiceABarre = '8001234567890'").idArticolo.gid)
+        End Using
+    End Sub
+
 End Class

@@ -248,4 +248,29 @@ Public Class StockAndOrdersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OrderPickedInTheDeliveryLookupIsDeliveredInFullAndClosed()
+        Using db As New TestDatabase(), host As New Form()
+            Dim orderGid = Guid.NewGuid()
+            Using s = db.NewSession()
+                Dim o As New ordineTes(s) With {.gid = orderGid, .numOrdine = 1, .descrizione = "o1"}
+                o.Save()
+                Call New ordineRig(s) With {.gid = Guid.NewGuid(), .ordine = o, .articolo = NewArticle(s, "A1", 0D), .qtaOrdinata = 4D}.Save()
+            End Using
+            Dim ctl As New OrderDeliveryControl()
+            host.Controls.Add(ctl)
+            host.Show()
+            ctl.Execute()
+            ctl.lueOrdini.Text = "o1"
+            ctl.cmdOrdinatoConsegnato.PerformClick()
+            Using New DialogCloser(DialogResult.Yes)
+                ctl.cmdChiudiOrdine.PerformClick()
+            End Using
+            Assert.Equal(4D, Stored(db, "A1").carico)
+            Using s = db.NewSession()
+                Assert.True(s.GetObjectByKey(Of ordineTes)(orderGid).chiuso)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -473,6 +473,10 @@ Namespace DevExpress.Data.Filtering
         End Function
 
         Friend Function Compare(ByVal a As Object, ByVal b As Object) As Integer
+            ' As the real evaluator: a text operand is first converted to the other operand's type, when it converts.
+            If TypeOf a Is String Xor TypeOf b Is String Then
+                If TypeOf a Is String Then a = ToTypeOf(a, b) Else b = ToTypeOf(b, a)
+            End If
             a = Norm(a) : b = Norm(b)
             If IsNum(a) AndAlso IsNum(b) Then
                 If TypeOf a Is Double OrElse TypeOf a Is Single OrElse TypeOf b Is Double OrElse TypeOf b Is Single Then Return CDbl(a).CompareTo(CDbl(b))
@@ -492,6 +496,15 @@ Namespace DevExpress.Data.Filtering
                 If ToDec(a, x) AndAlso ToDec(b, y) Then Return x.CompareTo(y)
             End If
             Return String.Compare(Str(a), Str(b), StringComparison.OrdinalIgnoreCase)
+        End Function
+
+        Private Function ToTypeOf(ByVal v As Object, ByVal other As Object) As Object
+            If TypeOf other IsNot IConvertible Then Return v
+            Try
+                Return Convert.ChangeType(v, other.GetType(), CultureInfo.CurrentCulture)
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                Return v
+            End Try
         End Function
 
         Private Function ToDec(ByVal v As Object, ByRef d As Decimal) As Boolean

@@ -724,6 +724,7 @@ Namespace DevExpress.Xpo
     End Class
 
     Public Class ViewRecord
+        Inherits CustomTypeDescriptor
         Private ReadOnly _names As IList(Of String)
         Private ReadOnly _values() As Object
         Private ReadOnly _obj As Object
@@ -745,6 +746,13 @@ Namespace DevExpress.Xpo
         End Property
         Public Function GetObject() As Object
             Return _obj
+        End Function
+        ' Its columns as properties, as the real record shows them through its type descriptor.
+        Public Overrides Function GetProperties() As PropertyDescriptorCollection
+            Return New PropertyDescriptorCollection(_names.Select(Function(n, i) New Helpers.PathDescriptor(n, If(_values(i) Is Nothing, Nothing, _values(i).GetType()), GetType(ViewRecord), i)).ToArray())
+        End Function
+        Public Overrides Function GetProperties(ByVal attributes() As Attribute) As PropertyDescriptorCollection
+            Return GetProperties()
         End Function
     End Class
 

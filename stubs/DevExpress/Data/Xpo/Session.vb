@@ -144,7 +144,16 @@ Namespace DevExpress.Xpo
 
         Private Function Materialize(ByVal ci As XPClassInfo, ByVal idx As Dictionary(Of String, Integer), ByVal row() As Object) As PersistentBase
             Dim key = NormKey(ci, row(idx(ci.Key.MappingField)))
-            Dim o = FromMap(ci, key)
+            Dim o = FromMap(ci, key), i As Integer
+            ' As XPO: an unmodified cached object whose row has a new optimistic-lock value is refreshed from the row.
+            If o IsNot Nothing AndAlso Not _toSaveSet.Contains(o) AndAlso ci.OptimisticLocking AndAlso idx.TryGetValue("OptimisticLockField", i) AndAlso row(i) IsNot Nothing AndAlso Not Equals(o.LockValue, CInt(row(i))) Then
+                o.Loading += 1
+                Try
+                    Fill(o, idx, row)
+                Finally
+                    o.Loading -= 1
+                End Try
+            End If
             If o IsNot Nothing Then Return o
             o = NewForLoad(ci, Me)
             o.Loading += 1
