@@ -393,4 +393,24 @@ Public Class StartupAndMenuTests
         Assert.DoesNotContain(AppUtilities.GetStatusLabel(CType(99, AppConfiguration.DocumentKind)), labels)
     End Sub
 
+    <Fact>
+    Public Sub CompanyPageGoesBackOnItsFirstVisit()
+        Using db As New TestDatabase(), box As New Sandbox(laterRun:=True), menu As New frmMenu()
+            menu.Show()
+            menu.WindowsUIView1.ActivateContainer(menu.tlcTabelleDati)
+            Find(Of Button)(menu, menu.tleDatiAzienda.Name).PerformClick()
+            For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Dim back = AllControls(menu).OfType(Of Button)().First(Function(b) b.Text = "<")
+            For Each msg In {&H201, &H202}
+                Run(back, "WndProc", Message.Create(back.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr(10 + 10 * 65536)))
+            Next
+            Assert.Same(menu.tlcTabelleDati, menu.WindowsUIView1.ActiveContentContainer)
+            menu.Hide()
+        End Using
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
 End Class

@@ -325,7 +325,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
                 body = New Panel With {.Dock = DockStyle.Fill}
                 header = New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 44, .WrapContents = False}
                 buttonsBar = New FlowLayoutPanel With {.Dock = DockStyle.Right, .AutoSize = True, .WrapContents = False}
-                backButton = New Button With {.Text = "<", .Width = 36, .Height = 36}
+                backButton = New HeaderButton With {.Text = "<", .Width = 36, .Height = 36}
                 captionLabel = New Label With {.AutoSize = True, .Font = New Font(Control.DefaultFont.FontFamily, 16, FontStyle.Bold), .Margin = New Padding(6, 6, 6, 0)}
                 subtitleLabel = New Label With {.AutoSize = True, .Margin = New Padding(6, 14, 6, 0)}
                 AddHandler backButton.Click, Sub() GoBack()
@@ -425,6 +425,13 @@ Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
             ActivateContainer(page)
         End Sub
 
+        ' The view draws its header: Back takes no focus, so a click leaves the page's editor unvalidated.
+        Private Class HeaderButton
+            Inherits Button
+            Public Sub New()
+                SetStyle(ControlStyles.Selectable, False)
+            End Sub
+        End Class
         Friend Function GoBack() As Boolean
             If fActive Is Nothing Then Return False
             Dim target = fActive.Parent

@@ -363,7 +363,10 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             If c.UnboundType = UnboundColumnType.Bound Then Return ReadField(row, c.FieldName)
             If String.IsNullOrEmpty(c.UnboundExpression) Then Return Nothing
             Try
-                Return ConvertTo(New ExpressionEvaluator(fProps, c.UnboundExpression).Evaluate(row), c.ColumnType)
+                ' Count([list]) over a collection property aggregates that collection's rows, as the real grid does.
+                Dim op = CriteriaOperator.Parse(c.UnboundExpression), ag = TryCast(op, AggregateOperand)
+                If ag IsNot Nothing AndAlso ag.CollectionProperty Is Nothing AndAlso TypeOf ag.AggregatedExpression Is OperandProperty Then op = New AggregateOperand(CType(ag.AggregatedExpression, OperandProperty), Nothing, ag.AggregateType, Nothing)
+                Return ConvertTo(New ExpressionEvaluator(fProps, op).Evaluate(row), c.ColumnType)
             Catch ex As Exception
                 Return Nothing
             End Try
@@ -597,6 +600,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         Public Sub ApplyFindFilter(text As String)
             fFind = If(text, "").Trim()
             RefreshData()
+            RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
         End Sub
         Public Sub ExpandAllGroups()
             RefreshData()

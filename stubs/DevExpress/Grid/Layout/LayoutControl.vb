@@ -46,6 +46,7 @@ Namespace DevExpress.XtraLayout
         Inherits ContainerControl
         Implements ISupportInitialize
         Private fRoot As LayoutControlGroup, initCount As Integer, anchored As Boolean, applying As Boolean
+        Private fScale As New SizeF(1, 1), inLayout As Boolean
         Public ReadOnly Property OptionsItemText As New OptionsItemText
         Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
         Public ReadOnly Property OptionsFocus As New OptionsFocus
@@ -142,7 +143,7 @@ Namespace DevExpress.XtraLayout
                 SuspendLayout()
                 ApplyGroup(fRoot, Not fRoot.IsHidden)
                 ApplyGroup(hidden, False)
-                If Not anchored Then anchored = True : SetAnchors()
+                If Not anchored AndAlso ContentFits() Then anchored = True : SetAnchors()
             Finally
                 ResumeLayout()
                 applying = False
@@ -159,6 +160,10 @@ Namespace DevExpress.XtraLayout
                 Dim ci = TryCast(item, LayoutControlItem)
                 If ci IsNot Nothing AndAlso ci.Control IsNot Nothing Then
                     If ci.Control.Parent Is Nothing Then Controls.Add(ci.Control)
+                    If Not item.Shown.HasValue Then
+                        AddHandler ci.Control.SizeChanged, Sub() KeepInItem(ci)
+                        KeepInItem(ci)
+                    End If
                     If item.Shown.HasValue OrElse Not vis Then
                         If item.Shown.GetValueOrDefault(True) <> vis Then ci.Control.Visible = vis
                     End If
@@ -279,6 +284,38 @@ Namespace DevExpress.XtraLayout
             If tabs.SelectedTabPageIndex < s.TabPages.Count AndAlso s.SelectedIndex <> tabs.SelectedTabPageIndex Then s.SelectedIndex = tabs.SelectedTabPageIndex
             s.Visible = shown
         End Sub
+
+        ' The panel's own scaling (autoscale) applies to the items' sizes too.
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            If (specified And BoundsSpecified.Size) <> 0 Then fScale = New SizeF(fScale.Width * factor.Width, fScale.Height * factor.Height)
+            MyBase.ScaleControl(factor, specified)
+            For Each ci In Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing)
+                KeepInItem(ci)
+            Next
+        End Sub
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            inLayout = True
+            Try
+                MyBase.OnLayout(e)
+            Finally
+                inLayout = False
+            End Try
+        End Sub
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            If Not anchored Then ApplyLayout()
+        End Sub
+        ' A user control that scales itself (its own AutoScaleMode) takes the size its item gives it, scaled with the panel.
+        Private Sub KeepInItem(ci As LayoutControlItem)
+            Dim c = TryCast(ci.Control, ContainerControl)
+            If inLayout OrElse c Is Nothing OrElse c.AutoScaleMode = AutoScaleMode.Inherit OrElse ci.Size.IsEmpty OrElse c.Parent IsNot Me OrElse c.Dock <> DockStyle.None OrElse (ci.TextVisible AndAlso ci.Text <> "") Then Return
+            Dim sz As New Size(CInt((ci.Size.Width - ci.Padding.Left - ci.Padding.Right) * fScale.Width), CInt((ci.Size.Height - ci.Padding.Top - ci.Padding.Bottom) * fScale.Height))
+            If c.Size <> sz Then c.Size = sz
+        End Sub
+        ' Anchors are set once the panel holds its controls (a panel docked after EndInit still has its default size then).
+        Private Function ContentFits() As Boolean
+            Return Items().OfType(Of LayoutControlItem).All(Function(i) i.Control Is Nothing OrElse i.Control.Parent IsNot Me OrElse i.Control.Dock <> DockStyle.None OrElse (i.Control.Right <= Width AndAlso i.Control.Bottom <= Height))
+        End Function
 
         ' Controls on the right/bottom edge follow the panel when it grows: the rightmost widen; tall ones (grids, memos)
         ' grow downwards and whatever lies under a tall one moves down with the bottom edge.
