@@ -310,4 +310,16 @@ Public Class ArticlesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MiscSaleLineKeypadLeavesConfermaUncovered()
+        Using db As New TestDatabase()
+            SeedMasterData(db)
+            Using s = db.NewSession(), f As New ArticleDetailForm(New articolo(s), s)
+                f.Show()
+                Assert.False(f.UcTastierinoNumerico1.Bounds.IntersectsWith(f.cmdConferma.Bounds))
+                Assert.True(f.LayoutControl1.ClientRectangle.Contains(f.cmdConferma.Bounds))
+            End Using
+        End Using
+    End Sub
+
 End Class

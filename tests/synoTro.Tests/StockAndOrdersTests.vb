@@ -248,4 +248,56 @@ Public Class StockAndOrdersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OrderManagementShowsEachOrdersLineCount()
+        WithTempAppData(
+            Sub()
+                Using db As New TestDatabase(), host As New Form()
+                    Using s = db.NewSession()
+                        Dim o As New ordineTes(s) With {.gid = Guid.NewGuid(), .numOrdine = 1, .descrizione = "o1"}
+                        o.Save()
+                        For Each code In {"A1", "B1"}
+                            Call New ordineRig(s) With {.gid = Guid.NewGuid(), .ordine = o, .articolo = NewArticle(s, code, 0D), .qtaOrdinata = 1D}.Save()
+                        Next
+                    End Using
+                    Dim orders As New OrderDetailView()
+                    host.Controls.Add(orders)
+                    host.Show()
+                    orders.Execute()
+                    orders.GridView1.FocusedRowHandle = 0
+                    Assert.Equal("2", orders.GridView1.GetFocusedRowCellValue(orders.colFornitore))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OrderMailFormKeepsInviaClearOfTheText()
+        Using db As New TestDatabase(), menu As New frmMenu(), f As New RichEditRibbonForm()
+            f.Show()
+            Dim send = f._sendButton, text = f._richEditControl
+            Assert.False(send.Bounds.IntersectsWith(text.Bounds))
+            Assert.True(send.Parent.ClientRectangle.Contains(send.Bounds))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InventorySearchBoxFindsAnArticleByItsBarcode()
+        WithTempAppData(
+            Sub()
+                Using db As New TestDatabase(), menu As New frmMenu(), host As New Form()
+                    Using s = db.NewSession()
+                        NewArticle(s, "B1", 1D)
+                        Call New CodiciABarre(s) With {.gid = Guid.NewGuid(), .codiceABarre = "8001234567890", .idArticolo = NewArticle(s, "A1", 2D)}.Save()
+                    End Using
+                    Dim inv As New InventoryView()
+                    host.Controls.Add(inv)
+                    host.Show()
+                    inv.Execute()
+                    inv.SearchControl1.EditValue = "8001234567890"
+                    Assert.Equal(1, inv.GridView1.RowCount)
+                    Assert.Equal("A1", CType(inv.GridView1.GetRow(0), inventario).idArticolo)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

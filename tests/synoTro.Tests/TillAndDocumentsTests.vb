@@ -558,4 +558,27 @@ Public Class TillAndDocumentsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TillServiceFlyoutAndPrizePickerOpenInsideTheScreen()
+        Dim wa = Screen.PrimaryScreen.WorkingArea
+        Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = wa}, bar As New ToolbarControl With {.Dock = DockStyle.Top}
+            host.Controls.Add(bar)
+            host.Show()
+            bar.cmdMore.Left = bar.ClientSize.Width - bar.cmdMore.Width
+            bar.cmdMore.PerformClick()
+            Assert.True(wa.Contains(bar.FlyoutPanel1.FindForm().Bounds))
+        End Using
+        Using db As New TestDatabase()
+            Using s = db.NewSession()
+                Call New fidelityPremio(s) With {.gid = Guid.NewGuid(), .descrizione = "Phon", .punti = 40}.Save()
+            End Using
+            Dim bounds As System.Drawing.Rectangle
+            Using f As New frmFidelityScaricoPunti With {.puntiDisponibili = 50}, closer As New DialogCloser(DialogResult.Cancel, Sub(d) bounds = d.Bounds)
+                Invoke(f, "frmFidelityScaricoPunti_Load", f, EventArgs.Empty)
+                Invoke(f, "cmdScegliPremio_Click", f, EventArgs.Empty)
+            End Using
+            Assert.True(wa.Contains(bounds))
+        End Using
+    End Sub
+
 End Class

@@ -105,7 +105,12 @@ Namespace Global.DevExpress.Utils
             popup.Controls.Add(Me)
             Dock = DockStyle.Fill
             Visible = True
-            If OwnerControl IsNot Nothing AndAlso OwnerControl.IsHandleCreated Then popup.Location = OwnerControl.PointToScreen(New Point(0, OwnerControl.Height))
+            If OwnerControl IsNot Nothing AndAlso OwnerControl.IsHandleCreated Then
+                ' Under its owner, inside the screen's working area: right-aligned with the owner (or above it) where it would not fit.
+                Dim o = OwnerControl.RectangleToScreen(OwnerControl.ClientRectangle), wa = Screen.FromControl(OwnerControl).WorkingArea
+                Dim x = If(o.Left + popup.Width > wa.Right, o.Right - popup.Width, o.Left), y = If(o.Bottom + popup.Height > wa.Bottom, o.Top - popup.Height, o.Bottom)
+                popup.Location = New Point(Math.Max(wa.Left, Math.Min(x, wa.Right - popup.Width)), Math.Max(wa.Top, Math.Min(y, wa.Bottom - popup.Height)))
+            End If
             popup.Show(OwnerControl?.FindForm())
         End Sub
         Public Sub HideBeakForm(Optional immediate As Boolean = False)
