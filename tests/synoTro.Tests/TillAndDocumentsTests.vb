@@ -561,14 +561,13 @@ Public Class TillAndDocumentsTests
     <Fact>
     Public Sub TillServiceFlyoutAndPrizePickerOpenInsideTheScreen()
         Dim wa = Screen.PrimaryScreen.WorkingArea
-        Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = wa}, bar As New ToolbarControl With {.Dock = DockStyle.Top}
-            host.Controls.Add(bar)
-            host.Show()
-            bar.cmdMore.Left = bar.ClientSize.Width - bar.cmdMore.Width
-            bar.cmdMore.PerformClick()
-            Assert.True(wa.Contains(bar.FlyoutPanel1.FindForm().Bounds))
-        End Using
-        Using db As New TestDatabase()
+        Using db As New TestDatabase(), box As New Sandbox()
+            Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = wa}, till As New AppointmentEditor With {.Dock = DockStyle.Fill}, closer As New DialogCloser(DialogResult.OK)
+                host.Controls.Add(till)
+                host.Show()
+                till._checkoutButton.PerformClick()
+                Assert.True(wa.Contains(Application.OpenForms.Cast(Of Form)().Single(Function(f) AllOf(f).OfType(Of FiscalPrinterControl)().Any()).Bounds))
+            End Using
             Using s = db.NewSession()
                 Call New fidelityPremio(s) With {.gid = Guid.NewGuid(), .descrizione = "Phon", .punti = 40}.Save()
             End Using
@@ -580,5 +579,9 @@ Public Class TillAndDocumentsTests
             Assert.True(wa.Contains(bounds))
         End Using
     End Sub
+
+    Private Shared Function AllOf(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllOf(x)))
+    End Function
 
 End Class
