@@ -305,12 +305,15 @@ Namespace DevExpress.XtraLayout
             MyBase.OnSizeChanged(e)
             If Not anchored Then ApplyLayout()
         End Sub
-        ' A user control that scales itself (its own AutoScaleMode) takes the size its item gives it, scaled with the panel.
+        ' A user control that scales itself (its own AutoScaleMode) takes the size its item gives it, scaled with the panel (its content with it).
         Private Sub KeepInItem(ci As LayoutControlItem)
             Dim c = TryCast(ci.Control, ContainerControl)
             If inLayout OrElse c Is Nothing OrElse c.AutoScaleMode = AutoScaleMode.Inherit OrElse ci.Size.IsEmpty OrElse c.Parent IsNot Me OrElse c.Dock <> DockStyle.None OrElse (ci.TextVisible AndAlso ci.Text <> "") Then Return
             Dim sz As New Size(CInt((ci.Size.Width - ci.Padding.Left - ci.Padding.Right) * fScale.Width), CInt((ci.Size.Height - ci.Padding.Top - ci.Padding.Bottom) * fScale.Height))
-            If c.Size <> sz Then c.Size = sz
+            If c.Size = sz Then Return
+            Dim at = c.Location
+            c.Scale(New SizeF(CSng(sz.Width / c.Width), CSng(sz.Height / c.Height)))
+            c.Bounds = New Rectangle(at, sz)
         End Sub
         ' Anchors are set once the panel holds its controls (a panel docked after EndInit still has its default size then).
         Private Function ContentFits() As Boolean
