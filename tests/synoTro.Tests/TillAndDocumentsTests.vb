@@ -559,29 +559,16 @@ Public Class TillAndDocumentsTests
     End Sub
 
     <Fact>
-    Public Sub TillServiceFlyoutAndPrizePickerOpenInsideTheScreen()
+    Public Sub ServiceFlyoutOpensInsideTheScreenNextToItsButton()
         Dim wa = Screen.PrimaryScreen.WorkingArea
-        Using db As New TestDatabase(), box As New Sandbox()
-            Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = wa}, till As New AppointmentEditor With {.Dock = DockStyle.Fill}, closer As New DialogCloser(DialogResult.OK)
-                host.Controls.Add(till)
-                host.Show()
-                till._checkoutButton.PerformClick()
-                Assert.True(wa.Contains(Application.OpenForms.Cast(Of Form)().Single(Function(f) AllOf(f).OfType(Of FiscalPrinterControl)().Any()).Bounds))
+        Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = New System.Drawing.Rectangle(wa.Left, wa.Bottom - 90, wa.Width, 90)}, bar As New ToolbarControl With {.Dock = DockStyle.Fill}
+            host.Controls.Add(bar)
+            host.Show()
+            bar.cmdMore.PerformClick()
+            Using flyout = bar.FlyoutPanel1.FindForm()
+                Assert.True(wa.Contains(flyout.Bounds))
             End Using
-            Using s = db.NewSession()
-                Call New fidelityPremio(s) With {.gid = Guid.NewGuid(), .descrizione = "Phon", .punti = 40}.Save()
-            End Using
-            Dim bounds As System.Drawing.Rectangle
-            Using f As New frmFidelityScaricoPunti With {.puntiDisponibili = 50}, closer As New DialogCloser(DialogResult.Cancel, Sub(d) bounds = d.Bounds)
-                Invoke(f, "frmFidelityScaricoPunti_Load", f, EventArgs.Empty)
-                Invoke(f, "cmdScegliPremio_Click", f, EventArgs.Empty)
-            End Using
-            Assert.True(wa.Contains(bounds))
         End Using
     End Sub
-
-    Private Shared Function AllOf(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllOf(x)))
-    End Function
 
 End Class

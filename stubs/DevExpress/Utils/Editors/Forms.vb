@@ -42,14 +42,6 @@ Namespace Global.DevExpress.XtraEditors
         Public Property AllowFormGlass As DefaultBoolean
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public Property HtmlText As String
-        ' As on Windows, a centred form is no larger than the working area of its screen and starts inside it.
-        Protected Overrides Sub OnLoad(e As EventArgs)
-            MyBase.OnLoad(e)
-            If IsMdiChild OrElse TopLevel = False OrElse WindowState <> FormWindowState.Normal OrElse (StartPosition <> FormStartPosition.CenterScreen AndAlso StartPosition <> FormStartPosition.CenterParent) Then Return
-            Dim wa = Screen.FromControl(Me).WorkingArea
-            Size = New Size(Math.Min(Width, wa.Width), Math.Min(Height, wa.Height))
-            Location = New Point(Math.Max(wa.Left, Math.Min(Left, wa.Right - Width)), Math.Max(wa.Top, Math.Min(Top, wa.Bottom - Height)))
-        End Sub
     End Class
 
     Public Class XtraUserControl
