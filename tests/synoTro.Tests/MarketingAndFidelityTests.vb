@@ -386,6 +386,7 @@ Public Class MarketingAndFidelityTests
             End Using
             Dim offered As New List(Of String)
             Dim pickTile = Sub(d As Form)
+                               Assert.True(Screen.FromControl(d).WorkingArea.Contains(d.Bounds))
                                Dim tiles = AllControls(d).OfType(Of Button)().Where(Function(b) b.Text.Contains("Costo")).ToList()
                                offered.AddRange(tiles.Select(Function(b) b.Text))
                                tiles.FirstOrDefault()?.PerformClick()

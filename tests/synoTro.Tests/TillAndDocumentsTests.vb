@@ -558,4 +558,17 @@ Public Class TillAndDocumentsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ServiceFlyoutOpensInsideTheScreenNextToItsButton()
+        Dim wa = Screen.PrimaryScreen.WorkingArea
+        Using host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = New System.Drawing.Rectangle(wa.Left, wa.Bottom - 90, wa.Width, 90)}, bar As New ToolbarControl With {.Dock = DockStyle.Fill}
+            host.Controls.Add(bar)
+            host.Show()
+            bar.cmdMore.PerformClick()
+            Using flyout = bar.FlyoutPanel1.FindForm()
+                Assert.True(wa.Contains(flyout.Bounds))
+            End Using
+        End Using
+    End Sub
+
 End Class
