@@ -393,4 +393,29 @@ Public Class StartupAndMenuTests
         Assert.DoesNotContain(AppUtilities.GetStatusLabel(CType(99, AppConfiguration.DocumentKind)), labels)
     End Sub
 
+    <Fact>
+    Public Sub FirstRunReplacesAnExistingDatabaseFileWhenTheUserAgreesAndLeavesNoProbeFile()
+        Using box As New Sandbox()
+            Directory.CreateDirectory(AppConfiguration.GetDataFolder())
+            File.WriteAllText(AppConfiguration.GetDatabasePath(), "old")
+            Using closer As New DialogCloser(DialogResult.Yes,
+                    Sub(d)
+                        Dim w = TryCast(d, FirstRunWizard)
+                        If w Is Nothing Then Return
+                        w.scontrinPath = box.Dir
+                        w.WizardControl1.SelectedPage = w.WizardPage2
+                        w.WizardControl1.SelectNext()
+                    End Sub)
+                Assert.True(CBool(Run(GetType(Startup), "CheckDatabase", AppConfiguration.GetConnectionString())))
+                Assert.Equal(2, closer.Seen.Count)
+            End Using
+            Assert.Empty(Directory.GetFiles(box.Dir))
+            Assert.True(AppUtilities.IsDirectoryWritable(box.Dir))
+            Assert.Empty(Directory.GetFiles(box.Dir))
+            Using layer = XpoDefault.GetDataLayer(AppConfiguration.GetConnectionString(), AutoCreateOption.None), s As New Session(layer)
+                Assert.Equal(10, Count(Of cliente)(s))
+            End Using
+        End Using
+    End Sub
+
 End Class
