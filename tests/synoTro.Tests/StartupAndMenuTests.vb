@@ -418,4 +418,26 @@ Public Class StartupAndMenuTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub KeyFailingInTheArticleEditorEndsInTheErrorDialogAndTheEditorStaysInUse()
+        Dim filter As New Startup.KeyMessageFilter()
+        Dim handler = CType([Delegate].CreateDelegate(GetType(Threading.ThreadExceptionEventHandler), GetType(Startup).GetMethod("ThreadExceptionHandler", BindingFlags.NonPublic Or BindingFlags.Static)), Threading.ThreadExceptionEventHandler)
+        Using box As New Sandbox(), db As New TestDatabase(), s = db.NewSession(), ed As New ArticleForm(New articolo(s), Nothing)
+            AddHandler Application.ThreadException, handler
+            Try
+                ed.Show()
+                ed.TextEdit2.Focus()
+                ed.TextEdit2.EditValue = "10"
+                Dim tab = Message.Create(ed.TextEdit2.MaskBox.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero)
+                Using closer As New DialogCloser(DialogResult.Cancel)
+                    Assert.True(filter.PreFilterMessage(tab))
+                    Assert.IsType(Of frmErrore)(closer.Seen.Last())
+                End Using
+                Assert.True(ed.Visible AndAlso ed.ContainsFocus)
+            Finally
+                RemoveHandler Application.ThreadException, handler
+            End Try
+        End Using
+    End Sub
+
 End Class
