@@ -147,7 +147,7 @@ Partial Public NotInheritable Class ClientAccountForm
         ' "3331234567".
         Dim cellulareFormattato As String = _customer.cellulare.Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
         If cellulareFormattato.StartsWith("+39") Then
-            cellulareFormattato = Mid(cellulareFormattato, 3)
+            cellulareFormattato = Mid(cellulareFormattato, 4)
         End If
         Dim sms As New ClientRecord
         ' The second name is preferred and descrizione is used when it is blank; IIf evaluates
@@ -225,7 +225,7 @@ Partial Public NotInheritable Class ClientAccountForm
 
         Dim cellulareFormattato As String = _customer.cellulare.Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
         If cellulareFormattato.StartsWith("+39") Then
-            cellulareFormattato = Mid(cellulareFormattato, 3)
+            cellulareFormattato = Mid(cellulareFormattato, 4)
         End If
         Dim sms As New ClientRecord
         sms.SetFirstValue(CStr(IIf(String.IsNullOrWhiteSpace(_customer.descrizione1), _customer.descrizione, _customer.descrizione1)))

@@ -29,7 +29,10 @@ Public NotInheritable Class LoadPanel
             For Each c In clients
                 Dim sms As New ClientRecord
                 sms.SetFirstValue(If(String.IsNullOrWhiteSpace(c.descrizione1), c.descrizione, c.descrizione1))
-                sms.SetThirdValue(c.cellulare)
+                ' As the client form's send path: separators and the country prefix are stripped.
+                Dim cell As String = (c.cellulare & String.Empty).Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
+                If cell.StartsWith("+39") Then cell = Mid(cell, 4)
+                sms.SetThirdValue(cell)
                 frmSms.AddRecipientEntry(sms)
             Next
             frmSms.ShowDialog(Me)

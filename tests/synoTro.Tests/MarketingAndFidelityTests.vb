@@ -623,6 +623,56 @@ Public Class MarketingAndFidelityTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BirthdayPageSendsTheNumbersWithoutSeparatorsAndCountryPrefixToTheGateway()
+        Using box As New Sandbox(), db As New TestDatabase(), listener As New HttpListener(), host As New Form()
+            Using s = db.NewSession()
+                Call New cliente(s) With {.gid = Guid.NewGuid(), .idCliente = 1, .descrizione = "Rossi", .cellulare = "333 123 4567", .dataNascita = Today.AddYears(-30)}.Save()
+                Call New cliente(s) With {.gid = Guid.NewGuid(), .idCliente = 2, .descrizione = "Bianchi", .cellulare = "+39 347 987 6543", .dataNascita = Today.AddYears(-40)}.Save()
+            End Using
+            MarketingClient.WriteAccountId("salone")
+            MarketingClient.WriteAccountKey("segreto")
+            MarketingClient.WriteNumericCode("3331234567")
+            Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+            probe.Start()
+            Dim port = DirectCast(probe.LocalEndpoint, IPEndPoint).Port
+            probe.Stop()
+            listener.Prefixes.Add("http://*:" & port & "/")
+            listener.Start()
+            Dim body As String = Nothing
+            Dim served = Threading.Tasks.Task.Run(
+                Sub()
+                    Dim ctx = listener.GetContext()
+                    body = New StreamReader(ctx.Request.InputStream).ReadToEnd()
+                    ctx.Response.Close()
+                End Sub)
+            Dim oldProxy = WebRequest.DefaultWebProxy
+            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port & "/")
+            Try
+                Dim page As New LoadPanel()
+                host.Controls.Add(page)
+                host.Show()
+                page.Execute()
+                Using New DialogCloser(DialogResult.Cancel,
+                        Sub(f)
+                            Dim m = TryCast(f, MarketingMessageForm)
+                            If m Is Nothing Then Return
+                            m.UcSMSTextEdit1.SetMessage("Auguri")
+                            m.cboTipoMessaggio.SelectedIndex = 0
+                            Click(m, "cmdSend_Click")
+                        End Sub)
+                    page.Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().Single().PerformClick()
+                End Using
+                Assert.True(served.Wait(10000))
+            Finally
+                WebRequest.DefaultWebProxy = oldProxy
+            End Try
+            Dim fields = body.Split("&"c).Select(Function(p) WebUtility.UrlDecode(p)).ToList()
+            Assert.Contains(fields, Function(x) x.EndsWith(";insert 3331234567"))
+            Assert.Contains(fields, Function(x) x.EndsWith(";insert 3479876543"))
+        End Using
+    End Sub
+
 #End Region
 
 End Class
