@@ -186,7 +186,7 @@ Partial Class DocumentRowPicker
 	  '
 	  'colsconto
 	  '
-	  Me.colsconto.FieldName = "scon_perc"
+	  Me.colsconto.FieldName = "sconto"
 	  Me.colsconto.Name = "colsconto"
 	  Me.colsconto.OptionsColumn.AllowEdit = False
 	  Me.colsconto.OptionsColumn.ReadOnly = True
