@@ -413,4 +413,51 @@ Public Class StartupAndMenuTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
+    <Fact>
+    Public Sub FirstRunReplacesAnExistingDatabaseFileWhenTheUserAgreesAndLeavesNoProbeFile()
+        Using box As New Sandbox()
+            Directory.CreateDirectory(AppConfiguration.GetDataFolder())
+            File.WriteAllText(AppConfiguration.GetDatabasePath(), "old")
+            Using closer As New DialogCloser(DialogResult.Yes,
+                    Sub(d)
+                        Dim w = TryCast(d, FirstRunWizard)
+                        If w Is Nothing Then Return
+                        w.scontrinPath = box.Dir
+                        w.WizardControl1.SelectedPage = w.WizardPage2
+                        w.WizardControl1.SelectNext()
+                    End Sub)
+                Assert.True(CBool(Run(GetType(Startup), "CheckDatabase", AppConfiguration.GetConnectionString())))
+                Assert.Equal(2, closer.Seen.Count)
+            End Using
+            Assert.Empty(Directory.GetFiles(box.Dir))
+            Assert.True(AppUtilities.IsDirectoryWritable(box.Dir))
+            Assert.Empty(Directory.GetFiles(box.Dir))
+            Using layer = XpoDefault.GetDataLayer(AppConfiguration.GetConnectionString(), AutoCreateOption.None), s As New Session(layer)
+                Assert.Equal(10, Count(Of cliente)(s))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KeyFailingInTheArticleEditorEndsInTheErrorDialogAndTheEditorStaysInUse()
+        Dim filter As New Startup.KeyMessageFilter()
+        Dim handler = CType([Delegate].CreateDelegate(GetType(Threading.ThreadExceptionEventHandler), GetType(Startup).GetMethod("ThreadExceptionHandler", BindingFlags.NonPublic Or BindingFlags.Static)), Threading.ThreadExceptionEventHandler)
+        Using box As New Sandbox(), db As New TestDatabase(), s = db.NewSession(), ed As New ArticleForm(New articolo(s), Nothing)
+            AddHandler Application.ThreadException, handler
+            Try
+                ed.Show()
+                ed.TextEdit2.Focus()
+                ed.TextEdit2.EditValue = "10"
+                Dim tab = Message.Create(ed.TextEdit2.MaskBox.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero)
+                Using closer As New DialogCloser(DialogResult.Cancel)
+                    Assert.True(filter.PreFilterMessage(tab))
+                    Assert.IsType(Of frmErrore)(closer.Seen.Last())
+                End Using
+                Assert.True(ed.Visible AndAlso ed.ContainsFocus)
+            Finally
+                RemoveHandler Application.ThreadException, handler
+            End Try
+        End Using
+    End Sub
+
 End Class
