@@ -248,4 +248,28 @@ Public Class StockAndOrdersTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub StockLoadOutsideOrdersMovesFromThePickedArticleToTheTypedQuantity()
+        WithTempAppData(
+            Sub()
+                Using db As New TestDatabase(), host As New Form()
+                    Using s = db.NewSession()
+                        Call New articolo(s) With {.gid = Guid.NewGuid(), .idArticolo = "A1", .descrizione = "Crema mani 50 ml", .movimentaMagazzino = True}.Save()
+                    End Using
+                    Dim ctl As New ExtraOrderLoadForm()
+                    host.Controls.Add(ctl)
+                    host.Show()
+                    ctl.gleIdArticolo.Focus()
+                    ctl.gleIdArticolo.ItemIndex = 0
+                    Application.DoEvents()
+                    Assert.True(ctl.txtQta.ContainsFocus)
+                    ctl.txtQta.EditValue = 5D
+                    Using New DialogCloser(DialogResult.OK)
+                        ctl.cmdCarica.PerformClick()
+                    End Using
+                    Assert.Equal(5D, Stored(db, "A1").carico)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

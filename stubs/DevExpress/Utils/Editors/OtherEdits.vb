@@ -28,11 +28,11 @@ Namespace Global.DevExpress.XtraEditors
             End Get
         End Property
         Protected Overrides Sub OnPropertiesChanged()
-            MyBase.OnPropertiesChanged()
             Box.Text = Properties.Caption
             Box.ThreeState = Properties.AllowGrayed
             Box.CheckAlign = If(Properties.GlyphAlignment = HorzAlignment.Far, ContentAlignment.MiddleRight, ContentAlignment.MiddleLeft)
             If TypeOf Me Is ToggleSwitch Then Box.Appearance = Appearance.Button
+            MyBase.OnPropertiesChanged()
         End Sub
         Protected Overrides Sub ShowValue(value As Object)
             Box.CheckState = CheckStateOf(value)
@@ -102,6 +102,7 @@ Namespace Global.DevExpress.XtraEditors
         End Property
         Public Event Toggled As EventHandler
         Protected Overrides Sub OnEditValueChanged()
+            UpdateInner()
             MyBase.OnEditValueChanged()
             RaiseEvent Toggled(Me, EventArgs.Empty)
         End Sub
@@ -150,7 +151,7 @@ Namespace Global.DevExpress.XtraEditors
             n.Minimum = If(p.MinValue = 0 AndAlso p.MaxValue = 0, Decimal.MinValue, p.MinValue)
             n.Maximum = If(p.MinValue = 0 AndAlso p.MaxValue = 0, Decimal.MaxValue, Math.Max(p.MinValue, p.MaxValue))
             n.DecimalPlaces = If(p.IsFloatValue, Math.Max(0, DecimalsOf(p)), 0)
-            n.TextAlign = If(p.Appearance.TextOptions.HAlignment = HorzAlignment.Near, HorizontalAlignment.Left, HorizontalAlignment.Right)
+            n.TextAlign = If(p.Appearance.TextOptions.HAlignment = HorzAlignment.Far, HorizontalAlignment.Right, HorizontalAlignment.Left)
         End Sub
         Private Shared Function DecimalsOf(p As RepositoryItemSpinEdit) As Integer
             Dim f = If(p.DisplayFormat.FormatString <> "", p.DisplayFormat.FormatString, p.Mask.EditMask)

@@ -158,6 +158,10 @@ Namespace Global.DevExpress.XtraEditors
         End Sub
         Protected Overrides Sub OnInnerTextChanged()
         End Sub
+        ' The mask applies to typed text, not to the display text of a picked row.
+        Protected Overrides Function TypedText() As String
+            Return If(Combo.SelectedIndex >= 0, "", Combo.Text)
+        End Function
         Protected Overrides Sub OnItemPicked(index As Integer)
             SetValueFromUser(If(index >= 0 AndAlso index < rows.Count, Properties.GetRowValue(rows(index)), Nothing))
         End Sub

@@ -62,14 +62,14 @@ Namespace Global.DevExpress.XtraEditors
             SetValueFromUser(e.Value)
         End Sub
         Private Sub BoxKeyPress(sender As Object, e As KeyPressEventArgs)
-            If Properties.Mask.MaskType = MaskType.Numeric AndAlso Not Char.IsControl(e.KeyChar) Then
+            If Properties.Mask.MaskType <> MaskType.None AndAlso Not Char.IsControl(e.KeyChar) Then
                 Dim b = CType(Inner, TextBox)
                 Dim t = b.Text.Remove(b.SelectionStart, b.SelectionLength).Insert(b.SelectionStart, e.KeyChar)
                 If Not Properties.Mask.IsValid(t) Then e.Handled = True
             End If
         End Sub
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
-            If Not Properties.Mask.IsValid(Inner.Text) Then
+            If Not Properties.Mask.IsValid(TypedText()) Then
                 Dim a As New InvalidValueExceptionEventArgs("Invalid value", Inner.Text)
                 RaiseInvalidValue(a)
                 If a.ExceptionMode = ExceptionMode.DisplayError OrElse a.ExceptionMode = ExceptionMode.ThrowException Then ErrorText = a.ErrorText : e.Cancel = True : Return
@@ -77,6 +77,10 @@ Namespace Global.DevExpress.XtraEditors
             Properties.RaiseValidating(Me, e)
             MyBase.OnValidating(e)
         End Sub
+        ' Text the mask checks: what the box holds.
+        Protected Overridable Function TypedText() As String
+            Return Inner.Text
+        End Function
         Public Overrides Property Text As String
             Get
                 Return Inner.Text
