@@ -110,13 +110,17 @@ Namespace Global.DevExpress.XtraWizard
         Inherits BaseWizardPage
     End Class
 
-    ' A page with a large intro text (IntroductionText / FinishText) and a line at the bottom (ProceedText).
+    ' A page with its title (Text) in large type, a large intro text (IntroductionText / FinishText) and a line at the bottom (ProceedText).
     Public Class TextWizardPage
         Inherits BaseWizardPage
         Protected ReadOnly Body As New Label With {.Dock = DockStyle.Top, .AutoSize = False, .Height = 80}
         Protected ReadOnly Proceed As New Label With {.Dock = DockStyle.Bottom, .AutoSize = False, .Height = 24}
+        Private ReadOnly Title As New Label With {.Dock = DockStyle.Top, .AutoSize = False, .Height = 48, .Font = New Font(SystemFonts.DefaultFont.FontFamily, 16, FontStyle.Bold)}
         Public Sub New()
-            Controls.Add(Body) : Controls.Add(Proceed)
+            Controls.Add(Body) : Controls.Add(Proceed) : Controls.Add(Title)
+        End Sub
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e) : Title.Text = Text
         End Sub
         Public Property ProceedText As String
             Get
@@ -177,9 +181,9 @@ Namespace Global.DevExpress.XtraWizard
         Private ReadOnly title As New Label With {.Dock = DockStyle.Top, .Height = 24, .Font = New Font(SystemFonts.DefaultFont, FontStyle.Bold), .Padding = New Padding(8, 4, 0, 0)}
         Private ReadOnly description As New Label With {.Dock = DockStyle.Fill, .Padding = New Padding(16, 0, 0, 0)}
         Private ReadOnly nav As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 40, .FlowDirection = FlowDirection.RightToLeft, .Padding = New Padding(4)}
-        Private ReadOnly btnCancel As New Button With {.Text = "Cancel"}
-        Private ReadOnly btnNext As New Button With {.Text = "Next >"}
-        Private ReadOnly btnBack As New Button With {.Text = "< Back"}
+        Private ReadOnly btnCancel As New Button With {.Text = "Cancel", .AutoSize = True}
+        Private ReadOnly btnNext As New Button With {.Text = "Next >", .AutoSize = True}
+        Private ReadOnly btnBack As New Button With {.Text = "< Back", .AutoSize = True}
         Private fSelected As BaseWizardPage
         Private fNextText As String = "&Next >", fFinishText As String = "&Finish"
 
