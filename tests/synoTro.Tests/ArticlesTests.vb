@@ -359,6 +359,7 @@ Public Class ArticlesTests
                 f.Show()
                 Assert.False(f.UcTastierinoNumerico1.Bounds.IntersectsWith(f.cmdConferma.Bounds))
                 Assert.True(f.LayoutControl1.ClientRectangle.Contains(f.cmdConferma.Bounds))
+                Assert.True(f.UcTastierinoNumerico1.cmd0.Parent.ClientRectangle.Contains(f.UcTastierinoNumerico1.cmd0.Bounds))
             End Using
         End Using
     End Sub

@@ -46,7 +46,7 @@ Namespace DevExpress.XtraLayout
         Inherits ContainerControl
         Implements ISupportInitialize
         Private fRoot As LayoutControlGroup, initCount As Integer, anchored As Boolean, applying As Boolean
-        Private fScale As New SizeF(1, 1), inLayout As Boolean
+        Private fScale As New SizeF(1, 1), inLayout As Boolean, scaling As Boolean, lastSize As Size
         Public ReadOnly Property OptionsItemText As New OptionsItemText
         Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
         Public ReadOnly Property OptionsFocus As New OptionsFocus
@@ -288,7 +288,9 @@ Namespace DevExpress.XtraLayout
         ' The panel's own scaling (autoscale) applies to the items' sizes too.
         Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
             If (specified And BoundsSpecified.Size) <> 0 Then fScale = New SizeF(fScale.Width * factor.Width, fScale.Height * factor.Height)
+            scaling = True
             MyBase.ScaleControl(factor, specified)
+            scaling = False
             For Each ci In Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing)
                 KeepInItem(ci)
             Next
@@ -303,8 +305,18 @@ Namespace DevExpress.XtraLayout
         End Sub
         Protected Overrides Sub OnSizeChanged(e As EventArgs)
             MyBase.OnSizeChanged(e)
+            If anchored AndAlso Not scaling AndAlso FreeItems() AndAlso lastSize.Width > 0 AndAlso lastSize.Height > 0 Then
+                For Each c As Control In Controls
+                    c.Scale(New SizeF(CSng(Width / lastSize.Width), CSng(Height / lastSize.Height)))
+                Next
+            End If
+            lastSize = Size
             If Not anchored Then ApplyLayout()
         End Sub
+        ' Items whose sizes the designer left free (custom constraints, no maximum) are stretched and shrunk with the panel.
+        Private Function FreeItems() As Boolean
+            Return Items().OfType(Of LayoutControlItem).All(Function(i) i.SizeConstraintsType = SizeConstraintsType.Custom AndAlso i.MaxSize.IsEmpty)
+        End Function
         ' A user control that scales itself (its own AutoScaleMode) takes the size its item gives it, scaled with the panel (its content with it).
         Private Sub KeepInItem(ci As LayoutControlItem)
             Dim c = TryCast(ci.Control, ContainerControl)
@@ -323,6 +335,7 @@ Namespace DevExpress.XtraLayout
         ' Controls on the right/bottom edge follow the panel when it grows: the rightmost widen; tall ones (grids, memos)
         ' grow downwards and whatever lies under a tall one moves down with the bottom edge.
         Private Sub SetAnchors()
+            If FreeItems() Then Return
             Dim ctls = Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing AndAlso i.Control.Parent Is Me AndAlso i.Control.Dock = DockStyle.None).ToList()
             Dim tall = ctls.Where(Function(i) i.Control.Height > 60 AndAlso Not (i.SizeConstraintsType = SizeConstraintsType.Custom AndAlso i.MaxSize.Height > 0)).Select(Function(i) i.Control).ToList()
             Dim overlapsH = Function(x As Control, y As Control) x.Left < y.Right AndAlso y.Left < x.Right
