@@ -364,4 +364,16 @@ Public Class ArticlesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ProducerEditorLetsTheFocusLeaveItsEmptyFields()
+        Using db As New TestDatabase(), s = db.NewSession()
+            Dim p As New Produttore(s)
+            Using f As New ProduttoreEditForm(p, Nothing)
+                f.Show()
+                f.codiceAlfaTextEdit.DataBindings(0).WriteValue() ' as leaving the untouched field does
+                Assert.Null(p.codiceAlfa)
+            End Using
+        End Using
+    End Sub
+
 End Class

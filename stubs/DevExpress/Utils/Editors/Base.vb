@@ -42,6 +42,11 @@ Namespace Global.DevExpress.XtraEditors
         Public Sub New()
             SetStyle(ControlStyles.Selectable Or ControlStyles.ContainerControl, False)
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            ' An empty EditValue goes back to the source as Nothing: Mono's binding writes it back even unchanged, and DBNull fits no String.
+            AddHandler DataBindings.CollectionChanged, Sub(s, e)
+                                                           Dim b = TryCast(e.Element, Binding)
+                                                           If b IsNot Nothing Then AddHandler b.Parse, Sub(o, p) If TypeOf p.Value Is DBNull AndAlso Not p.DesiredType.IsValueType Then p.Value = Nothing
+                                                       End Sub
         End Sub
 
         Protected Overridable Function CreateRepositoryItem() As RepositoryItem
