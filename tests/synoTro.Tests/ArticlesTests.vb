@@ -359,6 +359,19 @@ Public Class ArticlesTests
                 f.Show()
                 Assert.False(f.UcTastierinoNumerico1.Bounds.IntersectsWith(f.cmdConferma.Bounds))
                 Assert.True(f.LayoutControl1.ClientRectangle.Contains(f.cmdConferma.Bounds))
+                Assert.True(f.UcTastierinoNumerico1.cmd0.Parent.ClientRectangle.Contains(f.UcTastierinoNumerico1.cmd0.Bounds))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProducerEditorLetsTheFocusLeaveItsEmptyFields()
+        Using db As New TestDatabase(), s = db.NewSession()
+            Dim p As New Produttore(s)
+            Using f As New ProduttoreEditForm(p, Nothing)
+                f.Show()
+                f.codiceAlfaTextEdit.DataBindings(0).WriteValue() ' as leaving the untouched field does
+                Assert.Null(p.codiceAlfa)
             End Using
         End Using
     End Sub
