@@ -363,4 +363,13 @@ Public Class ArticlesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FiscalPrinterSettingsFitTheirDialogWithoutSidewaysScrolling()
+        Using f As New frmRCHSettings()
+            f.Show()
+            Assert.True(f.LayoutControl1.ClientRectangle.Contains(f.cmdApply.Bounds))
+            Assert.False(f.LayoutControl1.HorizontalScroll.Visible)
+        End Using
+    End Sub
+
 End Class

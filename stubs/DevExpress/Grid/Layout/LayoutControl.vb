@@ -183,11 +183,19 @@ Namespace DevExpress.XtraLayout
         End Function
 
         Private Function NewCaption(item As BaseLayoutItem, target As Control) As Label
-            Dim l As New Label With {.AutoEllipsis = True, .BackColor = Color.Transparent}
+            Dim l = If(target Is Nothing, New Label, New ItemCaption)
+            l.AutoEllipsis = True : l.BackColor = Color.Transparent
             AddHandler l.Click, Sub() If target IsNot Nothing AndAlso target.CanFocus Then target.Focus()
             Controls.Add(l)
             Return l
         End Function
+
+        ' An item's caption is placed after its control (which the panel's scaling moves), so the scaling leaves it alone.
+        Private Class ItemCaption
+            Inherits Label
+            Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            End Sub
+        End Class
 
         Private Sub ApplyCaption(ci As LayoutControlItem, shown As Boolean)
             Dim want = ci.TextVisible AndAlso ci.Text <> ""
@@ -288,6 +296,11 @@ Namespace DevExpress.XtraLayout
         ' The panel's own scaling (autoscale) applies to the items' sizes too.
         Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
             If (specified And BoundsSpecified.Size) <> 0 Then fScale = New SizeF(fScale.Width * factor.Width, fScale.Height * factor.Height)
+            ' Anchors set before the scaling would stretch the scaled controls a second time: set them again once they fit.
+            If anchored Then
+                anchored = False
+                Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing).ToList().ForEach(Sub(i) i.Control.Anchor = AnchorStyles.Top Or AnchorStyles.Left)
+            End If
             MyBase.ScaleControl(factor, specified)
             For Each ci In Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing)
                 KeepInItem(ci)
