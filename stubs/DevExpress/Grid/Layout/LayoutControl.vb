@@ -297,7 +297,7 @@ Namespace DevExpress.XtraLayout
         Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
             If (specified And BoundsSpecified.Size) <> 0 Then fScale = New SizeF(fScale.Width * factor.Width, fScale.Height * factor.Height)
             ' Anchors set before the scaling would stretch the scaled controls a second time: set them again once they fit.
-            If anchored Then
+            If anchored AndAlso TypeOf Parent Is Form Then
                 anchored = False
                 Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing).ToList().ForEach(Sub(i) i.Control.Anchor = AnchorStyles.Top Or AnchorStyles.Left)
             End If
