@@ -133,6 +133,18 @@ Partial Public NotInheritable Class ClientAccountForm
     End Function
 
     ''' <summary>
+    ''' The number as it is sent: separators are stripped, for example "333 12/34-567" becomes
+    ''' "3331234567", and so is the country prefix "+39".
+    ''' </summary>
+    Friend Shared Function FormatMobileNumber(ByVal cellulare As String) As String
+        Dim cellulareFormattato As String = cellulare.Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
+        If cellulareFormattato.StartsWith("+39") Then
+            cellulareFormattato = Mid(cellulareFormattato, 4)
+        End If
+        Return cellulareFormattato
+    End Function
+
+    ''' <summary>
     ''' Procedura invio messaggio per fidelizzazione cliente
     ''' </summary>
     '''<remarks>Raggruppo i messaggi sms</remarks>
@@ -143,12 +155,7 @@ Partial Public NotInheritable Class ClientAccountForm
             Return
         End If
 
-        ' Separators are stripped before sending, for example "333 12/34-567" becomes
-        ' "3331234567".
-        Dim cellulareFormattato As String = _customer.cellulare.Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
-        If cellulareFormattato.StartsWith("+39") Then
-            cellulareFormattato = Mid(cellulareFormattato, 4)
-        End If
+        Dim cellulareFormattato As String = FormatMobileNumber(_customer.cellulare)
         Dim sms As New ClientRecord
         ' The second name is preferred and descrizione is used when it is blank; IIf evaluates
         ' both properties either way.
@@ -223,10 +230,7 @@ Partial Public NotInheritable Class ClientAccountForm
             Return
         End If
 
-        Dim cellulareFormattato As String = _customer.cellulare.Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
-        If cellulareFormattato.StartsWith("+39") Then
-            cellulareFormattato = Mid(cellulareFormattato, 4)
-        End If
+        Dim cellulareFormattato As String = FormatMobileNumber(_customer.cellulare)
         Dim sms As New ClientRecord
         sms.SetFirstValue(CStr(IIf(String.IsNullOrWhiteSpace(_customer.descrizione1), _customer.descrizione, _customer.descrizione1)))
         sms.SetThirdValue(cellulareFormattato)

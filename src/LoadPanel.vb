@@ -29,10 +29,7 @@ Public NotInheritable Class LoadPanel
             For Each c In clients
                 Dim sms As New ClientRecord
                 sms.SetFirstValue(If(String.IsNullOrWhiteSpace(c.descrizione1), c.descrizione, c.descrizione1))
-                ' As the client form's send path: separators and the country prefix are stripped.
-                Dim cell As String = (c.cellulare & String.Empty).Replace(" ", String.Empty).Replace("/", String.Empty).Replace("-", String.Empty).Replace(".", String.Empty).Replace("#", String.Empty)
-                If cell.StartsWith("+39") Then cell = Mid(cell, 4)
-                sms.SetThirdValue(cell)
+                sms.SetThirdValue(ClientAccountForm.FormatMobileNumber(c.cellulare & String.Empty))
                 frmSms.AddRecipientEntry(sms)
             Next
             frmSms.ShowDialog(Me)
