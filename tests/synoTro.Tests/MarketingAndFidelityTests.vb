@@ -73,16 +73,17 @@ Public Class MarketingAndFidelityTests
 #Region "Marketing"
 
     ' The gateway stand-in is reached through the proxy setting; it listens on any host name since the post names the gateway's.
-    <Fact>
-    Public Sub SendScreenPostsTheMessageWithItsMergeFieldAndTheStoredAccountToTheGateway()
-        Using box As New Sandbox(), db As New TestDatabase(), listener As New HttpListener()
-            MarketingClient.WriteAccountId("salone")
-            MarketingClient.WriteAccountKey("segreto")
-            MarketingClient.WriteNumericCode("3331234567")
-            Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-            probe.Start()
-            Dim port = DirectCast(probe.LocalEndpoint, IPEndPoint).Port
-            probe.Stop()
+    ' With the stored account set, runs send while a local gateway, reached through the proxy setting, takes one post
+    ' and answers OK; returns the post's fields.
+    Private Shared Function PostedToLocalGateway(send As Action) As List(Of String)
+        MarketingClient.WriteAccountId("salone")
+        MarketingClient.WriteAccountKey("segreto")
+        MarketingClient.WriteNumericCode("3331234567")
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = DirectCast(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Using listener As New HttpListener()
             listener.Prefixes.Add("http://*:" & port & "/")
             listener.Start()
             Dim body As String = Nothing
@@ -97,17 +98,27 @@ Public Class MarketingAndFidelityTests
             Dim oldProxy = WebRequest.DefaultWebProxy
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port & "/")
             Try
-                Using f As New MarketingMessageForm()
-                    f.AddRecipientEntry(Recipient("Mario", "3401112222"))
-                    f.UcSMSTextEdit1.SetMessage("Ciao " & StringDecoder.GetString(1379111935))
-                    f.cboTipoMessaggio.SelectedIndex = 0
-                    Click(f, "cmdSend_Click")
-                End Using
+                send()
                 Assert.True(served.Wait(10000))
             Finally
                 WebRequest.DefaultWebProxy = oldProxy
             End Try
-            Dim fields = body.Split("&"c).Select(Function(p) WebUtility.UrlDecode(p)).ToList()
+            Return body.Split("&"c).Select(Function(p) WebUtility.UrlDecode(p)).ToList()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub SendScreenPostsTheMessageWithItsMergeFieldAndTheStoredAccountToTheGateway()
+        Using box As New Sandbox(), db As New TestDatabase()
+            Dim fields = PostedToLocalGateway(
+                Sub()
+                    Using f As New MarketingMessageForm()
+                        f.AddRecipientEntry(Recipient("Mario", "3401112222"))
+                        f.UcSMSTextEdit1.SetMessage("Ciao " & StringDecoder.GetString(1379111935))
+                        f.cboTipoMessaggio.SelectedIndex = 0
+                        Click(f, "cmdSend_Click")
+                    End Using
+                End Sub)
             Assert.Contains("0;insert 3401112222", fields)
             Assert.Contains("0=Mario;" & StringDecoder.GetString(1379111935), fields)
             Assert.Contains("messaggio=Ciao " & StringDecoder.GetString(1379111935), fields)
@@ -626,49 +637,28 @@ Public Class MarketingAndFidelityTests
 
     <Fact>
     Public Sub BirthdayPageSendsTheNumbersWithoutSeparatorsAndCountryPrefixToTheGateway()
-        Using box As New Sandbox(), db As New TestDatabase(), listener As New HttpListener(), host As New Form()
+        Using box As New Sandbox(), db As New TestDatabase(), host As New Form()
             Using s = db.NewSession()
                 Call New cliente(s) With {.gid = Guid.NewGuid(), .idCliente = 1, .descrizione = "Rossi", .cellulare = "333 123 4567", .dataNascita = Today.AddYears(-30)}.Save()
                 Call New cliente(s) With {.gid = Guid.NewGuid(), .idCliente = 2, .descrizione = "Bianchi", .cellulare = "+39 347 987 6543", .dataNascita = Today.AddYears(-40)}.Save()
             End Using
-            MarketingClient.WriteAccountId("salone")
-            MarketingClient.WriteAccountKey("segreto")
-            MarketingClient.WriteNumericCode("3331234567")
-            Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-            probe.Start()
-            Dim port = DirectCast(probe.LocalEndpoint, IPEndPoint).Port
-            probe.Stop()
-            listener.Prefixes.Add("http://*:" & port & "/")
-            listener.Start()
-            Dim body As String = Nothing
-            Dim served = Threading.Tasks.Task.Run(
+            Dim fields = PostedToLocalGateway(
                 Sub()
-                    Dim ctx = listener.GetContext()
-                    body = New StreamReader(ctx.Request.InputStream).ReadToEnd()
-                    ctx.Response.Close()
+                    Dim page As New LoadPanel()
+                    host.Controls.Add(page)
+                    host.Show()
+                    page.Execute()
+                    Using New DialogCloser(DialogResult.Cancel,
+                            Sub(f)
+                                Dim m = TryCast(f, MarketingMessageForm)
+                                If m Is Nothing Then Return
+                                m.UcSMSTextEdit1.SetMessage("Auguri")
+                                m.cboTipoMessaggio.SelectedIndex = 0
+                                Click(m, "cmdSend_Click")
+                            End Sub)
+                        page.Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().Single().PerformClick()
+                    End Using
                 End Sub)
-            Dim oldProxy = WebRequest.DefaultWebProxy
-            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port & "/")
-            Try
-                Dim page As New LoadPanel()
-                host.Controls.Add(page)
-                host.Show()
-                page.Execute()
-                Using New DialogCloser(DialogResult.Cancel,
-                        Sub(f)
-                            Dim m = TryCast(f, MarketingMessageForm)
-                            If m Is Nothing Then Return
-                            m.UcSMSTextEdit1.SetMessage("Auguri")
-                            m.cboTipoMessaggio.SelectedIndex = 0
-                            Click(m, "cmdSend_Click")
-                        End Sub)
-                    page.Controls.OfType(Of DevExpress.XtraEditors.SimpleButton)().Single().PerformClick()
-                End Using
-                Assert.True(served.Wait(10000))
-            Finally
-                WebRequest.DefaultWebProxy = oldProxy
-            End Try
-            Dim fields = body.Split("&"c).Select(Function(p) WebUtility.UrlDecode(p)).ToList()
             Assert.Contains(fields, Function(x) x.EndsWith(";insert 3331234567"))
             Assert.Contains(fields, Function(x) x.EndsWith(";insert 3479876543"))
         End Using
