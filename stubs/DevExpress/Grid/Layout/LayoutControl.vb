@@ -296,17 +296,16 @@ Namespace DevExpress.XtraLayout
         ' The panel's own scaling (autoscale) applies to the items' sizes too.
         Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
             If (specified And BoundsSpecified.Size) <> 0 Then fScale = New SizeF(fScale.Width * factor.Width, fScale.Height * factor.Height)
+            Dim withControl = Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing).ToList()
             ' Anchors set before the scaling would stretch the scaled controls a second time: set them again once they fit.
             If anchored AndAlso TypeOf Parent Is Form Then
                 anchored = False
-                Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing).ToList().ForEach(Sub(i) i.Control.Anchor = AnchorStyles.Top Or AnchorStyles.Left)
+                withControl.ForEach(Sub(i) i.Control.Anchor = AnchorStyles.Top Or AnchorStyles.Left)
             End If
             scaling = True
             MyBase.ScaleControl(factor, specified)
             scaling = False
-            For Each ci In Items().OfType(Of LayoutControlItem).Where(Function(i) i.Control IsNot Nothing)
-                KeepInItem(ci)
-            Next
+            withControl.ForEach(AddressOf KeepInItem)
         End Sub
         Protected Overrides Sub OnLayout(e As LayoutEventArgs)
             inLayout = True
