@@ -428,7 +428,7 @@ Public Class MarketingAndFidelityTests
         End Using
     End Sub
 
-    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+    Friend Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
         For Each child As Control In c.Controls
             Yield child
             For Each d In AllControls(child)

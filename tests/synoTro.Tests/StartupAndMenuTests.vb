@@ -400,7 +400,7 @@ Public Class StartupAndMenuTests
             menu.WindowsUIView1.ActivateContainer(menu.tlcTabelleDati)
             Find(Of Button)(menu, menu.tleDatiAzienda.Name).PerformClick()
             For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-            Dim back = AllControls(menu).OfType(Of Button)().First(Function(b) b.Text = "<")
+            Dim back = MarketingAndFidelityTests.AllControls(menu).OfType(Of Button)().First(Function(b) b.Text = "<")
             For Each msg In {&H201, &H202}
                 Run(back, "WndProc", Message.Create(back.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr(10 + 10 * 65536)))
             Next
@@ -408,10 +408,6 @@ Public Class StartupAndMenuTests
             menu.Hide()
         End Using
     End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     <Fact>
     Public Sub FirstRunReplacesAnExistingDatabaseFileWhenTheUserAgreesAndLeavesNoProbeFile()
