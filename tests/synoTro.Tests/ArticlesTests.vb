@@ -385,4 +385,34 @@ Public Class ArticlesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SupplierCreatedInTheArticleEditorIsSavedWithTheArticleWhileTheDemoListHoldsAnother()
+        Using db As New TestDatabase(), host As New Form()
+            SeedMasterData(db)
+            Using s = db.NewSession()
+                Call New fornitore(s) With {.gid = Guid.NewGuid(), .descrizione = "F1", .idFornitore = 1}.Save()
+            End Using
+            Dim list = Shown(host, New ArticleListForm())
+            Using New DialogCloser(DialogResult.OK,
+                    Sub(f)
+                        Dim ed = TryCast(f, ArticleForm)
+                        If ed Is Nothing Then Return
+                        For Each x In {Tuple.Create(ed.TextEdit2, "0101"), Tuple.Create(ed.TextEdit1, "Shampoo"), Tuple.Create(ed.TextEdit3, "Shampoo")}
+                            x.Item1.EditValue = x.Item2
+                            x.Item1.DoValidate()
+                        Next
+                        Dim typed = ed.LookUpEdit2.Controls.OfType(Of ComboBox)().Single()
+                        typed.Text = "F2"
+                        Using New DialogCloser(DialogResult.Yes, Sub(d) If TypeOf d Is SupplierEditForm Then CType(d, SupplierEditForm).descrizioneTextEdit.EditValue = "F2" : CType(d, SupplierEditForm).descrizioneTextEdit.DoValidate() : CType(d, SupplierEditForm).salvaDati())
+                            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(typed, {EventArgs.Empty})
+                        End Using
+                        ed.LookUpEdit2.DoValidate()
+                        ed.salvaDati()
+                    End Sub)
+                list.UcGridCommands1.cmdAddNew.PerformClick()
+            End Using
+            Assert.Equal("F2", Find(Of articolo)(db, "idArticolo = '0101'").fornitore.descrizione)
+        End Using
+    End Sub
+
 End Class

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ' While it lives, closes every modal window that opens (message boxes, dialogs) with the chosen result,
-' after handing it to an optional action; Seen counts the windows it closed.
+' after handing it to an optional action (which may answer it itself); Seen counts the windows it closed.
 Public NotInheritable Class DialogCloser
     Implements IDisposable
 
@@ -16,7 +16,7 @@ Public NotInheritable Class DialogCloser
                     _done.Add(f)
                     Seen.Add(f)
                     If onDialog IsNot Nothing Then onDialog(f)
-                    If f.Visible Then f.DialogResult = result
+                    If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = result
                 Next
             End Sub
         _timer.Start()

@@ -101,7 +101,10 @@ Namespace Global.DevExpress.XtraEditors
                                     If c.Value Is Nothing OrElse TypeOf c.Value Is DBNull Then
                                         If Not c.DesiredType.IsValueType Then c.Value = Nothing
                                     ElseIf Not c.DesiredType.IsInstanceOfType(c.Value) AndAlso Not IsRowObject(c.Value) AndAlso Not c.DesiredType.IsValueType AndAlso c.DesiredType IsNot GetType(String) Then
-                                        c.Value = Properties.GetDataSourceRowByKeyValue(c.Value)
+                                        ' A key the list does not hold leaves the bound object's value as it is.
+                                        Dim r = Properties.GetDataSourceRowByKeyValue(c.Value)
+                                        If r Is Nothing AndAlso b.BindingManagerBase IsNot Nothing AndAlso b.BindingManagerBase.Position >= 0 Then r = b.BindingManagerBase.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True)?.GetValue(b.BindingManagerBase.Current)
+                                        c.Value = r
                                     End If
                                 End Sub
         End Sub
