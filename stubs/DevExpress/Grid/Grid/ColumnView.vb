@@ -109,7 +109,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         Private dirty As Boolean = True, bound As Boolean, rebuilding As Boolean, refreshQueued As Boolean, syncing As Boolean
         Private fFocused As Integer = InvalidRowHandle, fFocusedRow As Object, fFocusedColumn As GridColumn, rowModified As Boolean
         Private fFilter As CriteriaOperator, fFind As String = ""
-        Private fGrid As ViewGrid, fHost As Panel, footer As Label
+        Private fGrid As ViewGrid, fHost As Panel, footer As Label, filterText As Label
         Private fEditor As BaseEdit, editColumn As GridColumn, editHandle As Integer
 
         Private Class GroupRow
@@ -592,6 +592,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             End Get
             Set(value As CriteriaOperator)
                 fFilter = value
+                UpdateFilterPanel()
                 RefreshData()
                 RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
             End Set
@@ -691,7 +692,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
 #End Region
 
 #Region "User interface"
-        ' The panel that shows this view: rows and footer.
+        ' The panel that shows this view: rows, footer and, while a filter is active, the filter panel (its text and an x that clears it).
         Friend ReadOnly Property Host As Panel
             Get
                 EnsureHost()
@@ -711,6 +712,13 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             footer = New Label With {.Dock = DockStyle.Bottom, .Height = 20, .Visible = False, .TextAlign = ContentAlignment.MiddleRight, .BorderStyle = BorderStyle.FixedSingle}
             fHost.Controls.Add(fGrid)
             fHost.Controls.Add(footer)
+            Dim filterPanel As New Panel With {.Dock = DockStyle.Bottom, .Height = 24, .BorderStyle = BorderStyle.FixedSingle}
+            Dim clear As New Button With {.Text = "x", .Dock = DockStyle.Left, .Width = 24, .TabStop = False}
+            AddHandler clear.Click, Sub() ActiveFilterCriteria = Nothing
+            filterText = New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleLeft}
+            filterPanel.Controls.AddRange(New Control() {filterText, clear})
+            fHost.Controls.Add(filterPanel)
+            UpdateFilterPanel()
             AddHandler fGrid.CellValueNeeded, AddressOf OnCellValueNeeded
             AddHandler fGrid.CellFormatting, AddressOf OnCellFormatting
             AddHandler fGrid.CurrentCellChanged, AddressOf OnGridCurrentCellChanged
@@ -842,6 +850,11 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             e.Handled = True
         End Sub
 
+        Private Sub UpdateFilterPanel()
+            If filterText Is Nothing Then Return
+            filterText.Text = If(ReferenceEquals(fFilter, Nothing), "", fFilter.ToString())
+            filterText.Parent.Visible = Not ReferenceEquals(fFilter, Nothing)
+        End Sub
         ' Footer with the columns' summaries (Sum, Min, Max, Count, Average, Custom through CustomSummaryCalculate).
         Private Sub UpdateFooter()
             If footer Is Nothing Then Return
