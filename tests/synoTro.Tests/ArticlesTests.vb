@@ -387,7 +387,7 @@ Public Class ArticlesTests
 
     <Fact>
     Public Sub SupplierCreatedInTheArticleEditorIsSavedWithTheArticleWhileTheDemoListHoldsAnother()
-        Using db As New TestDatabase(), host As New Form()
+        Using db As New TestDatabase(), menu As New frmMenu(), host As New Form()
             SeedMasterData(db)
             Using s = db.NewSession()
                 Call New fornitore(s) With {.gid = Guid.NewGuid(), .descrizione = "F1", .idFornitore = 1}.Save()

@@ -571,4 +571,22 @@ Public Class TillAndDocumentsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ServiceFlyoutClosesOnAClickElsewhereOnTheTill()
+        Using db As New TestDatabase(), box As New Sandbox(), closer As New DialogCloser(DialogResult.OK), host As New Form With {.StartPosition = FormStartPosition.Manual, .Bounds = Screen.PrimaryScreen.WorkingArea}, till As New AppointmentEditor With {.Dock = DockStyle.Fill}
+            host.Controls.Add(till)
+            host.Show()
+            Dim flyout = MarketingAndFidelityTests.AllControls(till).OfType(Of DevExpress.Utils.FlyoutPanel)().Single()
+            CType(flyout.OwnerControl, DevExpress.XtraEditors.SimpleButton).PerformClick()
+            Assert.True(flyout.IsPopupOpen)
+            Dim p = till.PointToScreen(New System.Drawing.Point(10, till.Height - 10))
+            Process.Start("xdotool", $"mousemove {p.X} {p.Y} click 1").WaitForExit()
+            Dim until = Date.Now.AddSeconds(5)
+            While flyout.IsPopupOpen AndAlso Date.Now < until
+                Application.DoEvents()
+            End While
+            Assert.False(flyout.IsPopupOpen)
+        End Using
+    End Sub
+
 End Class

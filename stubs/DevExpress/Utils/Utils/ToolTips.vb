@@ -72,10 +72,11 @@ Namespace Global.DevExpress.Utils
         Public Property Caption As String Implements DevExpress.XtraEditors.ButtonPanel.IBaseButton.Caption
     End Class
 
-    ' A panel that pops up in a borderless window next to its owner control.
+    ' A panel that pops up in a borderless window next to its owner control; with CloseOnOuterClick a mouse
+    ' button pressed outside that window closes it.
     Public Class FlyoutPanel
         Inherits Panel
-        Implements ISupportInitialize
+        Implements ISupportInitialize, IMessageFilter
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -98,8 +99,8 @@ Namespace Global.DevExpress.Utils
         Public Sub ShowPopup(Optional immediate As Boolean = False)
             If popup Is Nothing Then
                 popup = New Form With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual}
-                AddHandler popup.Deactivate, Sub() If Options.CloseOnOuterClick Then HidePopup()
             End If
+            If Options.CloseOnOuterClick AndAlso Not IsPopupOpen Then Application.AddMessageFilter(Me)
             popup.ClientSize = Size
             Parent?.Controls.Remove(Me)
             popup.Controls.Add(Me)
@@ -117,8 +118,14 @@ Namespace Global.DevExpress.Utils
             HidePopup()
         End Sub
         Public Sub HidePopup(Optional immediate As Boolean = False)
+            Application.RemoveMessageFilter(Me)
             If popup IsNot Nothing Then popup.Hide()
         End Sub
+        Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            Dim target = Control.FromChildHandle(m.HWnd)
+            If (m.Msg = &H201 OrElse m.Msg = &H204 OrElse m.Msg = &H207) AndAlso Not (target Is popup OrElse popup.Contains(target)) Then HidePopup()
+            Return False
+        End Function
     End Class
     Public Class FlyoutPanelControl
         Inherits Panel
