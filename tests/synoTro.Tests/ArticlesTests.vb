@@ -402,10 +402,12 @@ Public Class ArticlesTests
                             x.Item1.DoValidate()
                         Next
                         Dim typed = ed.LookUpEdit2.Controls.OfType(Of ComboBox)().Single()
+                        Dim leave = Sub() GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(typed, {EventArgs.Empty})
                         typed.Text = "F2"
                         Using New DialogCloser(DialogResult.Yes, Sub(d) If TypeOf d Is SupplierEditForm Then CType(d, SupplierEditForm).descrizioneTextEdit.EditValue = "F2" : CType(d, SupplierEditForm).descrizioneTextEdit.DoValidate() : CType(d, SupplierEditForm).salvaDati())
-                            GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(typed, {EventArgs.Empty})
+                            leave()
                         End Using
+                        leave() ' the focus comes back to the lookup from the supplier's dialog and leaves it for Salva
                         ed.LookUpEdit2.DoValidate()
                         ed.salvaDati()
                     End Sub)

@@ -169,9 +169,11 @@ Namespace Global.DevExpress.XtraEditors
             SetValueFromUser(If(index >= 0 AndAlso index < rows.Count, Properties.GetRowValue(rows(index)), Nothing))
         End Sub
         ' Typed text: a row with that display text is selected; other text goes to ProcessNewValue; empty text clears.
+        ' Text left as the value shows it keeps the value, even one the list does not hold.
         Private Sub CommitText()
             If Updating > 0 OrElse Properties.ReadOnly OrElse Combo.DropDownStyle = ComboBoxStyle.DropDownList Then Return
             Dim t = Combo.Text
+            If t = Text Then Return
             Dim i = rows.FindIndex(Function(r) String.Equals(Properties.GetRowDisplayText(r), t, StringComparison.CurrentCultureIgnoreCase))
             If i >= 0 Then
                 OnItemPicked(i)
