@@ -404,7 +404,13 @@ Public Class ArticlesTests
                         Dim typed = ed.LookUpEdit2.Controls.OfType(Of ComboBox)().Single()
                         Dim leave = Sub() GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(typed, {EventArgs.Empty})
                         typed.Text = "F2"
-                        Using New DialogCloser(DialogResult.Yes, Sub(d) If TypeOf d Is SupplierEditForm Then CType(d, SupplierEditForm).descrizioneTextEdit.EditValue = "F2" : CType(d, SupplierEditForm).descrizioneTextEdit.DoValidate() : CType(d, SupplierEditForm).salvaDati())
+                        Using New DialogCloser(DialogResult.Yes,
+                                Sub(d)
+                                    Dim sup = TryCast(d, SupplierEditForm)
+                                    If sup Is Nothing Then Return
+                                    sup.descrizioneTextEdit.EditValue = "F2" : sup.descrizioneTextEdit.DoValidate()
+                                    sup.salvaDati()
+                                End Sub)
                             leave()
                         End Using
                         leave() ' the focus comes back to the lookup from the supplier's dialog and leaves it for Salva

@@ -306,7 +306,7 @@ Public Class StockAndOrdersTests
     End Sub
 
     <Fact>
-    Public Sub InventorySearchBoxFindsAnArticleByItsBarcode()
+    Public Sub InventorySearchBoxFindsAnArticleByItsBarcodeAndTheGridsFilterPanelTakesTheFilterOff()
         WithTempAppData(
             Sub()
                 Using db As New TestDatabase(), menu As New frmMenu(), host As New Form()
@@ -321,25 +321,6 @@ Public Class StockAndOrdersTests
                     inv.SearchControl1.EditValue = "8001234567890"
                     Assert.Equal(1, inv.GridView1.RowCount)
                     Assert.Equal("A1", CType(inv.GridView1.GetRow(0), inventario).idArticolo)
-                End Using
-            End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub InventoryBarcodeFilterIsTakenOffFromTheGridsFilterPanel()
-        WithTempAppData(
-            Sub()
-                Using db As New TestDatabase(), menu As New frmMenu(), host As New Form()
-                    Using s = db.NewSession()
-                        NewArticle(s, "B1", 1D)
-                        Call New CodiciABarre(s) With {.gid = Guid.NewGuid(), .codiceABarre = "8001234567890", .idArticolo = NewArticle(s, "A1", 2D)}.Save()
-                    End Using
-                    Dim inv As New InventoryView()
-                    host.Controls.Add(inv)
-                    host.Show()
-                    inv.Execute()
-                    inv.SearchControl1.EditValue = "8001234567890"
-                    Assert.Equal(1, inv.GridView1.RowCount)
                     MarketingAndFidelityTests.AllControls(inv.GridControl1).OfType(Of Button)().Single(Function(b) b.Visible).PerformClick()
                     Assert.Equal(2, inv.GridView1.RowCount)
                 End Using
