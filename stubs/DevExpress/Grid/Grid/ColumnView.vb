@@ -713,7 +713,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
             fHost.Controls.Add(fGrid)
             fHost.Controls.Add(footer)
             Dim filterPanel As New Panel With {.Dock = DockStyle.Bottom, .Height = 24, .BorderStyle = BorderStyle.FixedSingle}
-            Dim clear As New Button With {.Text = "x", .Dock = DockStyle.Left, .Width = 24, .TabStop = False}
+            Dim clear As New Button With {.Text = "x", .Dock = DockStyle.Left, .Width = 24, .TabStop = False, .Font = Control.DefaultFont}
             AddHandler clear.Click, Sub() ActiveFilterCriteria = Nothing
             filterText = New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleLeft}
             filterPanel.Controls.AddRange(New Control() {filterText, clear})
