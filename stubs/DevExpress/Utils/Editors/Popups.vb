@@ -98,14 +98,12 @@ Namespace Global.DevExpress.XtraEditors
                                      If IsRowObject(c.Value) AndAlso Properties.ValueMember <> "" Then c.Value = Properties.GetRowValue(c.Value)
                                  End Sub
             AddHandler b.Parse, Sub(s, c)
-                                    If c.Value Is Nothing OrElse TypeOf c.Value Is DBNull Then
-                                        If Not c.DesiredType.IsValueType Then c.Value = Nothing
-                                    ElseIf Not c.DesiredType.IsInstanceOfType(c.Value) AndAlso Not IsRowObject(c.Value) AndAlso Not c.DesiredType.IsValueType AndAlso c.DesiredType IsNot GetType(String) Then
-                                        ' A key the list does not hold leaves the bound object's value as it is.
-                                        Dim r = Properties.GetDataSourceRowByKeyValue(c.Value)
-                                        If r Is Nothing AndAlso b.BindingManagerBase IsNot Nothing AndAlso b.BindingManagerBase.Position >= 0 Then r = b.BindingManagerBase.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True)?.GetValue(b.BindingManagerBase.Current)
-                                        c.Value = r
-                                    End If
+                                    ' An empty value is left to BaseEdit's parse (DBNull to Nothing).
+                                    If c.Value Is Nothing OrElse TypeOf c.Value Is DBNull OrElse c.DesiredType.IsInstanceOfType(c.Value) OrElse IsRowObject(c.Value) OrElse c.DesiredType.IsValueType OrElse c.DesiredType Is GetType(String) Then Return
+                                    ' A key the list does not hold leaves the bound object's value as it is.
+                                    Dim r = Properties.GetDataSourceRowByKeyValue(c.Value)
+                                    If r Is Nothing AndAlso b.BindingManagerBase IsNot Nothing AndAlso b.BindingManagerBase.Position >= 0 Then r = b.BindingManagerBase.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True)?.GetValue(b.BindingManagerBase.Current)
+                                    c.Value = r
                                 End Sub
         End Sub
         Private Shared Function IsRowObject(v As Object) As Boolean
