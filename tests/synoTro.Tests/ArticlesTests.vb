@@ -20,6 +20,14 @@ Public Class ArticlesTests
         End Using
     End Function
 
+    ' Each text goes into its editor, which is then left, as the user types and tabs on.
+    Private Shared Sub TypeInto(ParamArray entries As Tuple(Of DevExpress.XtraEditors.TextEdit, String)())
+        For Each x In entries
+            x.Item1.EditValue = x.Item2
+            x.Item1.DoValidate()
+        Next
+    End Sub
+
     Private Shared Function Shown(Of T As Control)(host As Form, c As T) As T
         host.Controls.Add(c)
         host.Show()
@@ -35,10 +43,7 @@ Public Class ArticlesTests
                     Sub(f)
                         Dim ed = TryCast(f, ArticleForm)
                         If ed Is Nothing Then Return
-                        For Each x In {Tuple.Create(ed.TextEdit2, "0101"), Tuple.Create(ed.TextEdit1, "Shampoo"), Tuple.Create(ed.TextEdit3, "Shampoo"), Tuple.Create(ed.TextEdit6, "12.20"), Tuple.Create(ed.TextEdit10, "3")}
-                            x.Item1.EditValue = x.Item2
-                            x.Item1.DoValidate()
-                        Next
+                        TypeInto(Tuple.Create(ed.TextEdit2, "0101"), Tuple.Create(ed.TextEdit1, "Shampoo"), Tuple.Create(ed.TextEdit3, "Shampoo"), Tuple.Create(ed.TextEdit6, "12.20"), Tuple.Create(ed.TextEdit10, "3"))
                         ed.salvaDati()
                     End Sub)
                 list.UcGridCommands1.cmdAddNew.PerformClick()
@@ -397,10 +402,7 @@ Public Class ArticlesTests
                     Sub(f)
                         Dim ed = TryCast(f, ArticleForm)
                         If ed Is Nothing Then Return
-                        For Each x In {Tuple.Create(ed.TextEdit2, "0101"), Tuple.Create(ed.TextEdit1, "Shampoo"), Tuple.Create(ed.TextEdit3, "Shampoo")}
-                            x.Item1.EditValue = x.Item2
-                            x.Item1.DoValidate()
-                        Next
+                        TypeInto(Tuple.Create(ed.TextEdit2, "0101"), Tuple.Create(ed.TextEdit1, "Shampoo"), Tuple.Create(ed.TextEdit3, "Shampoo"))
                         Dim typed = ed.LookUpEdit2.Controls.OfType(Of ComboBox)().Single()
                         Dim leave = Sub() GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(typed, {EventArgs.Empty})
                         typed.Text = "F2"
