@@ -183,27 +183,31 @@ Partial Public NotInheritable Class AppointmentEditor
         ' This writer is given a file name, so it creates the file or overwrites an existing one.
         ' WriteStartDocument(True) declares the XML as standalone.
         Dim wrtr As New XmlTextWriter(DataPaths.GetReportsFolder(), System.Text.Encoding.UTF8)
-        wrtr.WriteStartDocument(True)
-        wrtr.Formatting = System.Xml.Formatting.Indented
-        wrtr.Indentation = 3
+        Try
+            wrtr.WriteStartDocument(True)
+            wrtr.Formatting = System.Xml.Formatting.Indented
+            wrtr.Indentation = 3
 
-        wrtr.WriteStartElement("scontrino")
-        ' Here the device attribute is DocumentNumber, whereas the command file always writes 1.
-        wrtr.WriteAttributeString("id_device", CStr(DocumentNumber))
-        If Not String.IsNullOrWhiteSpace(Memo) Then
-            wrtr.WriteAttributeString("id_operatore", Memo)
-        End If
-        For Each r As docRig In action.docRigs
-            If r.idArticolo Is Nothing Then
-                TextUtils.WriteTextRecord(wrtr, r.desCassa)
-            Else
-                TextUtils.WriteRecord(wrtr, r.repartoCassa.idRepartoCassa, r.qta, r.listinoIvato, r.desCassa)
+            wrtr.WriteStartElement("scontrino")
+            ' Here the device attribute is DocumentNumber, whereas the command file always writes 1.
+            wrtr.WriteAttributeString("id_device", CStr(DocumentNumber))
+            If Not String.IsNullOrWhiteSpace(Memo) Then
+                wrtr.WriteAttributeString("id_operatore", Memo)
             End If
-        Next
-        wrtr.WriteEndElement()
-        wrtr.WriteEndDocument()
-        wrtr.Close()
-        wrtr = Nothing
+            For Each r As docRig In action.docRigs
+                If r.idArticolo Is Nothing Then
+                    TextUtils.WriteTextRecord(wrtr, r.desCassa)
+                Else
+                    TextUtils.WriteRecord(wrtr, r.repartoCassa.idRepartoCassa, r.qta, r.listinoIvato, r.desCassa)
+                End If
+            Next
+            wrtr.WriteEndElement()
+            wrtr.WriteEndDocument()
+            wrtr.Close()
+            wrtr = Nothing
+        Finally
+            If wrtr IsNot Nothing Then wrtr.Close()
+        End Try
     End Sub
 
 #Region "Cliente"
@@ -443,6 +447,7 @@ Partial Public NotInheritable Class AppointmentEditor
             v = True
         Catch ex As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
             XtraMessageBox.Show("Cliente già esistente", "Modifica Scheda", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If nuovo Then r.gid = Guid.Empty
             ' Exit Sub still runs the Finally block, so the nested session is disposed here too.
             Exit Sub
         Catch ex As Exception
