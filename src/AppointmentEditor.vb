@@ -159,6 +159,10 @@ Partial Public NotInheritable Class AppointmentEditor
         If disposing AndAlso _components IsNot Nothing Then
             _components.Dispose()
         End If
+        If disposing AndAlso GetReadSession() IsNot Nothing Then
+            GetReadSession().DataLayer.Dispose()
+            GetReadSession().Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
