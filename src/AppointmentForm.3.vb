@@ -138,8 +138,10 @@ Partial Public NotInheritable Class AppointmentForm
             If XtraMessageBox.Show(StringDecoder.GetString(1379098745), StringDecoder.GetString(1379099572), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
                 If _appointmentController.EditedPattern IsNot Nothing Then
-                    ' Assumes at least one selected appointment, and leaves the form open.
+                    ' Assumes at least one selected appointment, then closes the form.
                     _schedulerControl.SelectedAppointments(0).RecurrencePattern.Delete()
+                    Me.DialogResult = Windows.Forms.DialogResult.Abort
+                    Me.Close()
                 Else
                     _appointmentController.DeleteAppointment()
                     ' Abort lets the caller tell a deletion apart from OK or Cancel.
