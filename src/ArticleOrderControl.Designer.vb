@@ -292,7 +292,7 @@ Partial Class ArticleOrderControl
         Me.colConsiglio.Name = "colConsiglio"
         Me.colConsiglio.OptionsColumn.ReadOnly = True
         Me.colConsiglio.UnboundExpression = "iif([giacenza] + [carico] - [scarico] <= [scortaMinima], true(), false())"
-        Me.colConsiglio.UnboundType = DevExpress.Data.UnboundColumnType.[Decimal]
+        Me.colConsiglio.UnboundType = DevExpress.Data.UnboundColumnType.[Boolean]
         Me.colConsiglio.Visible = True
         Me.colConsiglio.VisibleIndex = 5
         Me.colConsiglio.Width = 68
