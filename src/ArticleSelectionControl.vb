@@ -52,7 +52,7 @@ Public NotInheritable Class ArticleSelectionControl
 
         If e.KeyCode = Keys.Enter Then
             If Me.newOp Is Nothing AndAlso Me.GridView1.SelectedRowsCount > 0 Then
-                DevExpress.XtraEditors.XtraMessageBox.Show("Premere 'invio' per aprire il modulo di stampa", "info")
+                Me.cmdStampa_Click(sender, EventArgs.Empty)
                 e.Handled = True
             End If
 
