@@ -46,7 +46,7 @@ Public NotInheritable Class ArticleStock
     End Function
 
     Friend Shared Function BuildGroupCriteria() As DevExpress.Data.Filtering.CriteriaOperator
-        Return New DevExpress.Data.Filtering.GroupOperator(DevExpress.Data.Filtering.CriteriaOperator.And(), ArticleStock.BuildKnownCodeCriteria, New DevExpress.Data.Filtering.BinaryOperator(StringDecoder.GetString(1379127642), False))
+        Return New DevExpress.Data.Filtering.GroupOperator(DevExpress.Data.Filtering.GroupOperatorType.And, ArticleStock.BuildKnownCodeCriteria, New DevExpress.Data.Filtering.BinaryOperator(StringDecoder.GetString(1379127642), False))
     End Function
 
     ''' <summary>
@@ -222,7 +222,7 @@ Public NotInheritable Class ArticleStock
 
                 ' A promotion with no customer type applies to every customer. Otherwise the type
                 ' must match the customer's.
-                If (pScontiPromozione(0).idPromozione.idTipoCliente Is Nothing) OrElse (pScontiPromozione(0).idPromozione.idTipoCliente.gid = pCliente.tipoCliente.gid) Then
+                If (pScontiPromozione(0).idPromozione.idTipoCliente Is Nothing) OrElse (pCliente.tipoCliente IsNot Nothing AndAlso pScontiPromozione(0).idPromozione.idTipoCliente.gid = pCliente.tipoCliente.gid) Then
 
                     If pScontiPromozione(0).idPromozione.soloConTessera = True Then
                         ' Card-only promotions apply only when idCliente is above 99.
