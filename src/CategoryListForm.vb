@@ -227,13 +227,16 @@ Partial Public NotInheritable Class CategoryListForm
             End If
         Finally
             editFrm.Dispose()
+            ReleaseUow()
         End Try
     End Sub
 
     Private Sub Sa_exec_Edit() Handles UcGridCommands1.ClickbtnEdit
         Dim current As synoTro.dradeTor.SalesCategory = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.SalesCategory)(Me.MainGridView)
+        If current Is Nothing Then Exit Sub
         ' Editing uses a separate unit of work, so changes reach the grid only through the reload
         ' after OK.
+        ReleaseUow()
         Me.nUow = New DevExpress.Xpo.UnitOfWork()
         Dim record As synoTro.dradeTor.SalesCategory = Me.nUow.GetObjectByKey(Of synoTro.dradeTor.SalesCategory)(current.gid)
         If record IsNot Nothing Then
@@ -250,6 +253,14 @@ Partial Public NotInheritable Class CategoryListForm
             Finally
                 editFrm.Dispose()
             End Try
+        End If
+        ReleaseUow()
+    End Sub
+
+    Private Sub ReleaseUow()
+        If Me.nUow IsNot Nothing Then
+            Me.nUow.Dispose()
+            Me.nUow = Nothing
         End If
     End Sub
 
