@@ -157,6 +157,7 @@ Public NotInheritable Class ClientCardForm
                 myReport.ShowRibbonPreviewDialog()
 
             Catch ex As Exception
+                Startup.GetMainMenu().CloseWaitForm()
                 Throw ex
             Finally
                 myReport.Dispose()
