@@ -95,7 +95,8 @@ Public NotInheritable Class ClientsForm
 
 
         Catch ex As Exception
-
+            Dim eri As New ErrorReporter(String.Empty, ex, StringDecoder.GetString(1379128200))
+            eri.ShowErrorDialog(True)
         Finally
             GridView1.EndUpdate()
         End Try
@@ -119,9 +120,9 @@ Public NotInheritable Class ClientsForm
     End Sub
 
     ''' <summary>
-    ''' Callback for ClientAccountForm. successfulClosing tells the dialog whether it may close. The
-    ''' Finally block always disposes and clears _sessioneUoW, so each call uses it up. A later save
-    ''' starts a fresh nested unit of work from Session1.
+    ''' Callback for ClientAccountForm. successfulClosing tells the dialog whether it may close. A
+    ''' successful save disposes and clears _sessioneUoW, so a later save starts a fresh nested unit
+    ''' of work from Session1. A failed save keeps it, so a retry saves through the same one.
     ''' </summary>
     Friend Sub SaveClient(ByRef pObject As synoTro.dradeTor.XPO_BASE, ByRef successfulClosing As Boolean)
         successfulClosing = False
@@ -154,6 +155,8 @@ Public NotInheritable Class ClientsForm
             ' The counter is committed only after the client changes commit.
             If Not cod_uni Is Nothing Then cod_uni.Commit()
             successfulClosing = True
+            Me._sessioneUoW.Dispose()
+            _sessioneUoW = Nothing
 
         Catch ex As ConstraintViolationException
             If pippo Then pObject.gid = Guid.Empty
@@ -169,8 +172,6 @@ Public NotInheritable Class ClientsForm
             myd.ShowErrorDialog(True)
             Exit Sub
         Finally
-            Me._sessioneUoW.Dispose()
-            _sessioneUoW = Nothing
             If Not cod_uni Is Nothing Then cod_uni.Dispose()
         End Try
 
