@@ -41,6 +41,10 @@ Public NotInheritable Class DataHelper
         Catch exc As DevExpress.Xpo.DB.Exceptions.ConstraintViolationException
             'rileviamo se ci sono violazioni dei vincoli di univocità dei dati.
             XtraMessageBox.Show("La modifica effettuata non e' valida e non e' salvabile", "Salvataggio dati non riuscito", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            ' Clearing the id makes a retry be treated as new again, with a fresh client number.
+            If bIsNuovo Then
+                ent.gid = Nothing
+            End If
         Catch exc As Exception
             XtraMessageBox.Show("La nuova anagrafica non e' valida e non e' salvabile", "impossibile salvare l'anagrafica", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             ' Clearing the id makes a retry be treated as new again, with a fresh client number.
