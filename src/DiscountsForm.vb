@@ -159,6 +159,10 @@ Public NotInheritable Class DiscountsForm
         ' Edits go to a copy loaded into its own UnitOfWork by gid. SaveRecord then commits this
         ' unit instead of opening a nested one, and cancelling throws the copy away without
         ' touching the grid's objects.
+        If uow IsNot Nothing Then
+            uow.RollbackTransaction()
+            uow.Dispose()
+        End If
         uow = New DevExpress.Xpo.UnitOfWork
         Dim myObj As sconto = uow.GetObjectByKey(Of sconto)(selObj.gid)
 
@@ -188,7 +192,7 @@ Public NotInheritable Class DiscountsForm
             XtraMessageBox.Show("Non è possibile cancellare l'oggetto", "Selezionare un record", MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
         End If
 
-        If XtraMessageBox.Show(String.Format("Sei sicuro di voler cancellare l'associazione tra il produttore '{0}' e la merceologica '{1}'", obj.produttore.descrizione, obj.merceologica.descrizione), "Attenzione cancellazione record", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        If XtraMessageBox.Show(String.Format("Sei sicuro di voler cancellare l'associazione tra il produttore '{0}' e la merceologica '{1}'", If(obj.produttore IsNot Nothing, obj.produttore.descrizione, String.Empty), obj.merceologica.descrizione), "Attenzione cancellazione record", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             Try
                 obj.Delete()
                 Me.XpCollection1.Remove(obj)
