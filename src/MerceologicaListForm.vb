@@ -142,6 +142,7 @@ Partial Public NotInheritable Class MerceologicaListForm
         ' ************************************************
         ' creo l'unitofWork per modificare l'oggetto
         ' ************************************************
+        If _nUow IsNot Nothing Then _nUow.Dispose()
         _nUow = New UnitOfWork
         ' The row is fetched again by key inside the new unit of work, so edits made in the dialog
         ' stay out of Session1 until SaveEntity commits them.
@@ -151,6 +152,7 @@ Partial Public NotInheritable Class MerceologicaListForm
         Try
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Try
+                    Me.Session1.DropIdentityMap()
                     Me.XpCollection1.Reload()
                 Catch ex As Exception
                     Dim msg As String = dradeTor.appMessagesERR.errModifyObj
