@@ -63,7 +63,7 @@ Public NotInheritable Class MessageTemplateForm
                 ' Resetting gid lets a retry pass the Guid.Empty check above and get a fresh
                 ' identifier instead of throwing.
                 oTmpl.gid = Guid.Empty
-                XtraMessageBox.Show("Errore nel salvataggio del modello del messaggio; un elemento con lo stesso nome è già presente nel database")
+                XtraMessageBox.Show("Errore nel salvataggio del modello del messaggio: " & ex.Message)
             End Try
         End If
     End Sub
