@@ -23,9 +23,12 @@ Public NotInheritable Class SmsCounterControl
 
 #Region "Progress Control   "
     Private Sub calculateMessage(ByVal intText As Integer)
+        calculateMessage(intText, Me.MessageMemo.Text)
+    End Sub
+    Private Sub calculateMessage(ByVal intText As Integer, ByVal strText As String)
         ' Each "<br />" counts as one more character on top of its own six.
-        If Me.MessageMemo.Text.Contains("<br />") Then
-            intText = intText + System.Text.RegularExpressions.Regex.Matches(Me.MessageMemo.Text, System.Text.RegularExpressions.Regex.Escape("<br />")).Count
+        If strText.Contains("<br />") Then
+            intText = intText + System.Text.RegularExpressions.Regex.Matches(strText, System.Text.RegularExpressions.Regex.Escape("<br />")).Count
         End If
 
         ' Past one message, each part holds intLenghtMessage minus intMaxMessage characters. With
@@ -46,6 +49,7 @@ Public NotInheritable Class SmsCounterControl
             ProgressBar.Properties.Maximum = intCurMaxLength
             ProgressBar.EditValue = intCurMaxLength - intResult
         Else
+            ProgressBar.Properties.Maximum = intLenghtMessage
             ProgressBar.EditValue = intText
             LabelStatus.Text = String.Format("{0} caratteri disponibili", intLenghtMessage - intText)
         End If
@@ -55,7 +59,8 @@ Public NotInheritable Class SmsCounterControl
     End Sub
 
     Private Sub txtMessaggio_EditValueChanging(sender As Object, e As ChangingEventArgs) Handles MessageMemo.EditValueChanging
-        calcolaMessaggio()
+        Dim strNew As String = If(e.NewValue Is Nothing, String.Empty, e.NewValue.ToString())
+        calculateMessage(strNew.Length, strNew)
     End Sub
 #End Region
 
