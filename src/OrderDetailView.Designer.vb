@@ -222,7 +222,7 @@ Partial Class OrderDetailView
         Me.colFornitore.FieldName = "colFornitore"
         Me.colFornitore.Name = "colFornitore"
         Me.colFornitore.UnboundExpression = "Count([ordineRighe])"
-        Me.colFornitore.UnboundType = DevExpress.Data.UnboundColumnType.[String]
+        Me.colFornitore.UnboundType = DevExpress.Data.UnboundColumnType.[Integer]
         Me.colFornitore.Visible = True
         Me.colFornitore.VisibleIndex = 2
         '
