@@ -498,7 +498,7 @@ Public NotInheritable Class ProductImporter
                 If mappingPrdDes.da.indice = -9 Then
                     prod = mappingPrdDes.valoreFisso
                 Else
-                    prod = row(mappingPrdDes.da.indice).Value.TextValue
+                    prod = If(row(mappingPrdDes.da.indice).Value.TextValue, String.Empty)
                 End If
 
                 If cacheProduttori.ContainsKey(prod) Then
@@ -546,7 +546,7 @@ Public NotInheritable Class ProductImporter
                 End If
             Else
                 Dim merc As String = String.Empty
-                If mappingMercDes.da.indice = -9 Then merc = mappingMercDes.valoreFisso Else merc = row(mappingMercDes.da.indice).Value.TextValue
+                If mappingMercDes.da.indice = -9 Then merc = mappingMercDes.valoreFisso Else merc = If(row(mappingMercDes.da.indice).Value.TextValue, String.Empty)
                 If cacheMerceologiche.ContainsKey(merc) Then
                     objMerceologica = cacheMerceologiche(merc)
                 Else
@@ -663,8 +663,8 @@ Public NotInheritable Class ProductImporter
             If ivaXPO Is Nothing Then
                 Dim msg As String = String.Empty
                 ' codIvaId is -9 only in fixed-value mode, so the message quotes valoreFisso there
-                ' and the cell value otherwise.
-                If codIvaId = -9 Then
+                ' or when no VAT column is mapped, and the cell value otherwise.
+                If codIva.da Is Nothing OrElse codIvaId = -9 Then
                     msg = String.Format(StringDecoder.GetString(1379137141), codIva.valoreFisso, StringDecoder.GetString(1379127300))
                 Else
                     msg = String.Format(StringDecoder.GetString(1379137141), row(codIva.da.indice).Value.NumericValue, StringDecoder.GetString(1379127300))
@@ -767,6 +767,8 @@ Public NotInheritable Class ProductImporter
             End If
             If mapPL.da Is Nothing Then
                 If iCI > 0 Then iCL = AppUtilities.AddAmounts(iCI, ivaXPO.percentuale)
+            ElseIf mapPL.da.indice = -9 Then
+                iCL = CDec(mapPL.valoreFisso)
             Else
                 iCL = New Decimal(row(mapPL.da.indice).Value.NumericValue)
             End If
@@ -776,7 +778,7 @@ Public NotInheritable Class ProductImporter
                     iCL = 0
                     iCI = 0
                 Else
-                    iCI = MoneyMath.AddPercentRounded(iCI, ivaXPO.percentuale)
+                    iCL = MoneyMath.AddPercentRounded(iCI, ivaXPO.percentuale)
                 End If
             End If
             ' A net purchase price still missing here is derived from the gross one.
