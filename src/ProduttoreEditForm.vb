@@ -30,9 +30,13 @@ Public NotInheritable Class ProduttoreEditForm
         If mm.gid = Guid.Empty Then
             Me.Text = "Nuovo produttore"
             Dim produttoreSeq As New ConstantCounter(Me.CurrentSession.DataLayer, StringResources.GetPrimaryLabel(), StringResources.GetSecondaryLabel(), Guid.Empty)
-            ' This ID is only shown to the user; a new record gets its stored ID from Increment at
-            ' save time, so the saved value can differ from the one displayed.
-            produttoreCorrente.idProduttore = produttoreSeq.ReadNextValue(False)
+            Try
+                ' This ID is only shown to the user; a new record gets its stored ID from Increment at
+                ' save time, so the saved value can differ from the one displayed.
+                produttoreCorrente.idProduttore = produttoreSeq.ReadNextValue(False)
+            Finally
+                produttoreSeq.Dispose()
+            End Try
 
             ShowDateCaptions(DateTime.Now, DateTime.Now)
         Else
