@@ -392,6 +392,7 @@ Partial Class PromotionEditForm
         Me.cboTipo.Size = New System.Drawing.Size(698, 20)
         Me.cboTipo.StyleController = Me.DataLayoutControl1
         Me.cboTipo.TabIndex = 7
+        ConditionValidationRule4.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
         ConditionValidationRule4.ErrorText = StringDecoder.GetString(1379042730)
         Me.DxValidationProvider1.SetValidationRule(Me.cboTipo, ConditionValidationRule4)
         '
