@@ -346,9 +346,8 @@ Public NotInheritable Class PromotionEditForm
     End Sub
 
     Private Sub ritPrezzoIvato_ParseEditValue(sender As System.Object, e As DevExpress.XtraEditors.Controls.ConvertEditValueEventArgs) Handles ritPrezzoIvato.ParseEditValue
-        ' Only Nothing and DBNull are skipped here. Any other text, blank included, goes to
-        ' Decimal.Parse.
-        If e.Value Is Nothing Or e.Value Is DBNull.Value Then Return
+        ' Blank input is left to the editor's own parsing.
+        If e.Value Is Nothing Or e.Value Is DBNull.Value Or String.IsNullOrWhiteSpace(e.Value & String.Empty) Then Return
 
         Dim str As String = e.Value.ToString
         If str.Contains(AppConfiguration.GetDecimalSeparator()) = False Then
