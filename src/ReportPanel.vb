@@ -190,8 +190,11 @@ Public NotInheritable Class ReportPanel
 
         Dim obj As fornitore = AppUtilities.GetFocusedRowValue(Of fornitore)(GridView1)
 
+        If obj Is Nothing Then Exit Sub
+
         Dim temp As fornitore = obj
         ' A fresh UnitOfWork replaces the field, so saveRecord commits the object loaded here.
+        If uow IsNot Nothing Then uow.Dispose()
         uow = New UnitOfWork()
         Dim pers As fornitore = uow.GetObjectByKey(Of fornitore)(temp.gid)
 
@@ -208,6 +211,11 @@ Public NotInheritable Class ReportPanel
                 End If
             End Using
 
+        End If
+
+        If uow IsNot Nothing Then
+            uow.Dispose()
+            uow = Nothing
         End If
 
     End Sub
