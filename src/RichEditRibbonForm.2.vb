@@ -122,9 +122,11 @@ Partial Friend NotInheritable Class RichEditRibbonForm
         If _fileIconsByExtension.ContainsKey(fileInfo.Extension) Then
             glyphIcon = _fileIconsByExtension(fileInfo.Extension)
         End If
-        ' Only the top-left 16x16 pixels of the icon bitmap are drawn into the glyph bounds.
-        sourceRect = New System.Drawing.Rectangle(System.Drawing.Point.Empty, New System.Drawing.Size(16, 16))
-        e.Cache.Paint.DrawImage(e.Graphics, glyphIcon.ToBitmap(), e.GlyphBounds, sourceRect, True)
+        ' The whole icon bitmap is drawn into the glyph bounds.
+        Using glyphBitmap As System.Drawing.Bitmap = glyphIcon.ToBitmap()
+            sourceRect = New System.Drawing.Rectangle(System.Drawing.Point.Empty, glyphBitmap.Size)
+            e.Cache.Paint.DrawImage(e.Graphics, glyphBitmap, e.GlyphBounds, sourceRect, True)
+        End Using
     End Sub
 
     Private Sub ConfirmButton_Click(sender As Object, e As EventArgs) Handles _sendButton.Click
