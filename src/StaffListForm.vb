@@ -122,11 +122,16 @@ Public NotInheritable Class StaffListForm
 
     Private Sub EditProcess()
         Dim b As staff = AppUtilities.GetFocusedRowValue(Of staff)(Me.GridView1)
+        If b Is Nothing Then
+            Exit Sub
+        End If
         ' Edits a copy loaded in its own UnitOfWork, so the grid's object in Session is not
         ' touched. The grid sees the change only through the Reload after OK.
         Me.uow = New UnitOfWork
         Dim buff As staff = CType(uow.GetObjectByKey(Of staff)(b.gid), staff)
         If buff Is Nothing Then
+            Me.uow.Dispose()
+            Me.uow = Nothing
             Exit Sub
         End If
         With buff
@@ -142,6 +147,10 @@ Public NotInheritable Class StaffListForm
                     End Try
                 End If
             End Using
+            If Me.uow IsNot Nothing Then
+                Me.uow.Dispose()
+                Me.uow = Nothing
+            End If
         End With
     End Sub
 
