@@ -251,7 +251,7 @@ Partial Class SubscriptionForm
         Me.TaxedListPriceEdit.Size = New System.Drawing.Size(392, 28)
         Me.TaxedListPriceEdit.StyleController = Me.DetailLayout
         Me.TaxedListPriceEdit.TabIndex = 16
-        ConditionValidationRule1.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.NotAnyOf
+        ConditionValidationRule1.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
         ConditionValidationRule1.ErrorText = StringDecoder.GetString(1379091352)
         Me.ValidationProvider.SetValidationRule(Me.TaxedListPriceEdit, ConditionValidationRule1)
         '
