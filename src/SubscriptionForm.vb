@@ -197,7 +197,7 @@ Public NotInheritable Class SubscriptionForm
     ''' becomes "12,50". Setting Handled keeps the parsed Decimal as the edit value.
     ''' </summary>
     Private Sub codiceArticoloValidating(sender As Object, e As ConvertEditValueEventArgs) Handles ListPriceEdit.ParseEditValue, TaxedListPriceEdit.ParseEditValue
-        If e.Value Is Nothing Or e.Value Is DBNull.Value Or String.IsNullOrWhiteSpace(e.Value.ToString + String.Empty) Then
+        If e.Value Is Nothing OrElse e.Value Is DBNull.Value OrElse String.IsNullOrWhiteSpace(e.Value.ToString + String.Empty) Then
             Exit Sub
         End If
 
@@ -475,13 +475,13 @@ Public NotInheritable Class SubscriptionForm
 
                         _articolo.Save()
 
-                        If _abb.Session.GetType() Is GetType(DevExpress.Xpo.NestedUnitOfWork) Then
-                            CType(_abb.Session, DevExpress.Xpo.NestedUnitOfWork).CommitChanges()
-                        End If
-
                         .descrizione = Me.DescriptionEdit.Text
 
                         .Save()
+
+                        If _abb.Session.GetType() Is GetType(DevExpress.Xpo.NestedUnitOfWork) Then
+                            CType(_abb.Session, DevExpress.Xpo.NestedUnitOfWork).CommitChanges()
+                        End If
                     Catch ex As Exception
                         _abb.gid = Guid.Empty
                         Dim x As New ErrorReporter(StringDecoder.GetString(1379092448), ex, StringDecoder.GetString(1379092432))
