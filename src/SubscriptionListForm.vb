@@ -117,7 +117,7 @@ Public NotInheritable Class SubscriptionListForm
             miViewResultMessage.ShowErrorDialog(True)
         Finally
             ' The unit of work is kept after a failure so the dialog can retry in it; it is
-            ' dropped only after a successful commit.
+            ' dropped after a successful commit, or by Edit once its dialog closes.
             If a_RESULT Then
                 unitaDiLavoro.Dispose()
                 unitaDiLavoro = Nothing
@@ -196,6 +196,11 @@ Public NotInheritable Class SubscriptionListForm
                     End Try
                 End If
             End Using
+        End If
+
+        If unitaDiLavoro IsNot Nothing Then
+            unitaDiLavoro.Dispose()
+            unitaDiLavoro = Nothing
         End If
     End Sub
 
