@@ -17,8 +17,9 @@ Partial Public Class SupplierEditForm
 
         If fornitore.gid = Guid.Empty Then
             Me.Text = "Nuovo fornitore"
-            Dim seq As ConstantCounter = New ConstantCounter(CurrentSession.DataLayer, StringResources.GetConstantCode(), StringResources.GetConstantDescription(), Guid.Empty)
-            Me.fornitore.idFornitore = seq.ReadNextValue(False)
+            Using seq As ConstantCounter = New ConstantCounter(CurrentSession.DataLayer, StringResources.GetConstantCode(), StringResources.GetConstantDescription(), Guid.Empty)
+                Me.fornitore.idFornitore = seq.ReadNextValue(False)
+            End Using
             Me.ShowDateCaptions(Date.Now, Date.Now)
             Me.Icon = Global.DevExpress.Utils.ResourceImageHelper.CreateIconFromResourcesEx("dradeTor.ico", GetType(SalonEditForm).Assembly)
         Else
