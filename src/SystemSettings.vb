@@ -107,9 +107,12 @@ Public NotInheritable Class SystemSettings
 
             Using stampa As New DevExpress.XtraReports.UI.ReportPrintTool(report)
                 Startup.GetMainMenu().ShowWaitForm()
-                ' Printer name is the value stored under STAMPAINFO_DA.
-                stampa.Print(LoadPrivacyPath())
-                Startup.GetMainMenu().CloseWaitForm()
+                Try
+                    ' Printer name is the value stored under STAMPAINFO_DA.
+                    stampa.Print(LoadPrivacyPath())
+                Finally
+                    Startup.GetMainMenu().CloseWaitForm()
+                End Try
             End Using
         End Using
     End Sub
