@@ -31,7 +31,7 @@ Partial Public Class frmMenu
             If (art IsNot Nothing) Then
                 Dim prn_art As New dradeTor.abbonamentoArticoli(session)
                 prn_art.abbonamento = prn
-                prn_art.articolo = prn_frz
+                prn_art.articolo = art
                 prn_art.qta = 5
                 prn_art.Save()
 
