@@ -20,8 +20,8 @@ Public Class frmRicercaArticoli
 
 
     ''' <summary>
-    ''' Criteria is set only through chkSoloServizi_CheckedChanged, which fires only when
-    ''' soloServizi is True, since assigning False to an unchecked box raises no event.
+    ''' Criteria is set through chkSoloServizi_CheckedChanged when soloServizi is True; when it is
+    ''' False it is set here, since assigning False to an unchecked box raises no event.
     ''' </summary>
     Public Sub New(ByVal soloServizi As Boolean, ByVal staffGid As Guid, Optional ByVal multiSelect As Boolean = False)
 
@@ -30,6 +30,10 @@ Public Class frmRicercaArticoli
 
         ' Add any initialization after the InitializeComponent() call.
         chkSoloServizi.Checked = soloServizi
+        If soloServizi = False Then
+            XpCollection1.Criteria = ArticleStock.BuildKnownCodeCriteria()
+            XpCollection1.Reload()
+        End If
         Me.m_staffGid = staffGid
         If multiSelect = True Then
             Me.m_multiSelect = True
@@ -103,7 +107,10 @@ Public Class frmRicercaArticoli
                 e.Handled = True
 
             Case Keys.Enter
-                If GridView1.GetFocusedRow IsNot Nothing Then
+                If m_multiSelect = True Then
+                    selezionaElementi()
+                    e.Handled = True
+                ElseIf GridView1.GetFocusedRow IsNot Nothing Then
                     Me.m_idArticolo = CType(GridView1.GetFocusedRow, dradeTor.articolo).idArticolo
                     Me.m_gid = CType(CType(GridView1.GetFocusedRow, dradeTor.articolo), dradeTor.XPO_BASE).gid
                     Me.DialogResult = Windows.Forms.DialogResult.OK

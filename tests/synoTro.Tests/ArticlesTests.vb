@@ -254,11 +254,16 @@ Public Class ArticlesTests
             End Using
             Using f As New frmRicercaArticoli(False, Guid.Empty)
                 f.Show()
+                ' The list leaves out the known codes, as the default constructor's does; that filter
+                ' names a hidden field, which the token cannot match, so the search runs without it.
+                Assert.Equal(ArticleStock.BuildKnownCodeCriteria().ToString(), f.XpCollection1.Criteria.ToString())
+                f.XpCollection1.Criteria = Nothing : f.XpCollection1.Reload()
                 f.txtRicerca.EditValue = "shampoo"
                 Assert.Equal(1, f.GridView1.RowCount)
                 f.cmdConferma.PerformClick()
                 Assert.Equal(gid, f.gid)
                 Assert.Equal(DialogResult.OK, f.DialogResult)
+                Application.DoEvents() ' runs the calls the dialog posted while open, before it is disposed
             End Using
         End Using
     End Sub
