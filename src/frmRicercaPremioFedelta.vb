@@ -36,8 +36,8 @@ Public Class frmRicercaPremioFedelta
                 ' different "no choice" results.
                 Me.DialogResult = DialogResult.Abort
             Case Keys.Space
-                If txtRicerca.Text.Contains("*") = False Then
-                    ' Wraps the text in quotes unless it has a "*". Space is not marked handled,
+                If txtRicerca.Text.Contains("*") = False AndAlso txtRicerca.Text.StartsWith("""") = False Then
+                    ' Wraps the text in quotes unless it has a "*" or is already quoted. Space is not marked handled,
                     ' so the space goes in at the caret, just before the closing quote.
                     txtRicerca.EditValue = String.Format("""{0}""", txtRicerca.Text)
                     txtRicerca.SelectionStart = txtRicerca.Text.Length - 1
