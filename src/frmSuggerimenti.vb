@@ -64,6 +64,10 @@ Public Class frmSuggerimenti
                         End If
 
                         Dim body As String = response.BodyStr
+                        If response.StatusCode < 200 OrElse response.StatusCode >= 300 Then
+                            XtraMessageBox.Show("il web service ha restituito un errore: " & response.StatusCode.ToString(), "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            Return
+                        End If
                         XtraMessageBox.Show("invío effettuato" _
                              , "Suggerimenti", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
