@@ -63,7 +63,7 @@ Public Class frmVisualSearch
         idCat = CType(CType(sender, DevExpress.XtraBars.Docking2010.Views.WindowsUI.Tile).Tag, Guid)
         Try
             Dim obj = Session1.GetObjectByKey(Of SalesCategory)(idCat)
-            Me.desCat = obj.descrizione
+            Me.desCat = If(obj IsNot Nothing, obj.descrizione, "Familiari")
             ' If the lookup fails, articles are drawn in DarkGreen instead of the category colour.
             If Not obj Is Nothing Then catColor = obj.CColor Else catColor = Color.DarkGreen
         Catch ex As Exception
