@@ -142,7 +142,7 @@ Friend NotInheritable Class SaleTicketWriter
             For Each righe As docRig In fatt.docRigs
                 Try
                     If righe.idArticolo Is Nothing Then
-                        writer.WriteLine(String.Format(StringDecoder.GetString(1379134233), righe.desCassa))
+                        writer.WriteLine(String.Format(StringDecoder.GetString(1379134233), TextUtils.ReplaceSeparators(righe.desCassa)))
                         Continue For
                     End If
                     ' Rows with an article are written as article id plus description.
@@ -458,16 +458,17 @@ Public NotInheritable Class ErrorReporter
         If (unlockSuccess <> True) Then
             Throw New Exception(StringDecoder.GetString(1379125066))
         End If
-        Dim pubKey As New Chilkat.PublicKey()
+        Using pubKey As New Chilkat.PublicKey()
 
-        unlockSuccess = pubKey.LoadOpenSslPem(GetPublicKeyPem())
-        If (unlockSuccess <> True) Then
-            Throw New Exception(StringDecoder.GetString(1379124873))
-        End If
-        ' The encoding mode is set before the key is imported, and it decides how EncryptStringENC
-        ' encodes its output.
-        rsaDecryptor.EncodingMode = StringDecoder.GetString(1379124929)
-        unlockSuccess = rsaDecryptor.ImportPublicKey(pubKey.GetXml())
+            unlockSuccess = pubKey.LoadOpenSslPem(GetPublicKeyPem())
+            If (unlockSuccess <> True) Then
+                Throw New Exception(StringDecoder.GetString(1379124873))
+            End If
+            ' The encoding mode is set before the key is imported, and it decides how EncryptStringENC
+            ' encodes its output.
+            rsaDecryptor.EncodingMode = StringDecoder.GetString(1379124929)
+            unlockSuccess = rsaDecryptor.ImportPublicKey(pubKey.GetXml())
+        End Using
         If (unlockSuccess <> True) Then
             Throw New Exception(StringDecoder.GetString(1379124940))
         End If
