@@ -142,7 +142,7 @@ Public NotInheritable Class MoneyMath
                 Return Math.Round(decImporto / 0.05, MidpointRounding.AwayFromZero) * 0.05
             Case Is = 3
                 ' Integer division truncates toward zero, so -1.04 gives -1.00.
-                Return ((CLng(decImporto * 100) \ 5) / 20)
+                Return ((CLng(Math.Truncate(decImporto * 100)) \ 5) / 20)
             Case Else
                 'Any Error ? Do Nothing...
         End Select
