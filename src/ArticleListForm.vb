@@ -381,6 +381,7 @@ Public NotInheritable Class ArticleListForm
         xpsNestedEditor = xpcArticoli.Session.BeginNestedUnitOfWork
 
         Dim art = AppUtilities.GetFocusedRowValue(Of articolo)(GridView1)
+        If art Is Nothing Then Exit Sub
         ' il datasource che uso deve avere la stessa NestedUnitOfWork che gli ho assegnato io e che ho inizializzato subito sopra
         Using f As New ArticleForm(xpsNestedEditor.GetObjectByKey(Of articolo)(art.gid), AddressOf Me.SaveArticle)
 

@@ -132,6 +132,7 @@ Public NotInheritable Class CashDepartmentsForm
 
     Private Sub MacroEdit() Handles UcGridCommands1.ClickbtnEdit
         Dim oAnagrafica As synoTro.dradeTor.repartoCassa = AppUtilities.GetFocusedRowValue(Of synoTro.dradeTor.repartoCassa)(Me.GridView1)
+        If oAnagrafica Is Nothing Then Exit Sub
         ' The flag is captured before editing, so only a change from not default to default resets
         ' the other departments.
         Dim bDefaultUnset As Boolean = oAnagrafica.isDefault

@@ -266,6 +266,7 @@ Public NotInheritable Class ClientsForm
 
 
         Dim riferimento As dradeTor.cliente = AppUtilities.GetFocusedRowValue(Of dradeTor.cliente)(Me.GridView1)
+        If riferimento Is Nothing Then Exit Sub
 
         Dim riferimento2 As dradeTor.cliente = riferimento
 

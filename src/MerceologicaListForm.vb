@@ -138,6 +138,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
     Private Sub _Modify() Handles UcGridCommands1.ClickbtnEdit
         Dim obj As merceologica = AppUtilities.GetFocusedRowValue(Of merceologica)(Me.GridView1)
+        If obj Is Nothing Then Exit Sub
 
         ' ************************************************
         ' creo l'unitofWork per modificare l'oggetto

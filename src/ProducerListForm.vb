@@ -153,6 +153,7 @@ Public NotInheritable Class ProducerListForm
         Dim obj As Produttore
 
         obj = AppUtilities.GetFocusedRowValue(Of Produttore)(Me.ProducersView)
+        If obj Is Nothing Then Exit Sub
 
         Me.uow = New DevExpress.Xpo.UnitOfWork
 

@@ -107,6 +107,7 @@ Public NotInheritable Class VatCodesForm
         Dim selected As codiceIVA
 
         selected = AppUtilities.GetFocusedRowValue(Of codiceIVA)(GridView1)
+        If selected Is Nothing Then Exit Sub
         ' The record is edited in its own unit of work, apart from DefaultUOW, until SaveRecord
         ' commits it.
         _nestedUOW = New UnitOfWork()
