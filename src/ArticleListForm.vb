@@ -456,8 +456,8 @@ Public NotInheritable Class ArticleListForm
 
     Private Sub LookUpEdit1_ParseEditValue(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ConvertEditValueEventArgs) Handles ritListinoVendita.ParseEditValue, ritListinoIvato.ParseEditValue, ritPrezzoAcquisto.ParseEditValue, ritAcquistoIvato.ParseEditValue
 
-        ' Nothing or DBNull leaves e.Handled False, so the editor's own parsing applies.
-        If ((e.Value Is Nothing Or e.Value Is DBNull.Value)) Then
+        ' Nothing, DBNull or blank text leaves e.Handled False, so the editor's own parsing applies.
+        If ((e.Value Is Nothing Or e.Value Is DBNull.Value Or String.IsNullOrWhiteSpace(e.Value & String.Empty))) Then
             Return
         End If
 
