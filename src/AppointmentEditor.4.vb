@@ -114,7 +114,7 @@ Partial Public NotInheritable Class AppointmentEditor
         End Try
 
         Try
-            If ActivePromotions(0).idPromozione.idTipoCliente IsNot Nothing AndAlso ActivePromotions(0).idPromozione.idTipoCliente.gid <> Customer.tipoCliente.gid Then Exit Sub
+            If ActivePromotions(0).idPromozione.idTipoCliente IsNot Nothing AndAlso (Customer.tipoCliente Is Nothing OrElse ActivePromotions(0).idPromozione.idTipoCliente.gid <> Customer.tipoCliente.gid) Then Exit Sub
         Catch ex As Exception
             Dim erroreFestiva As New ErrorReporter(StringDecoder.GetString(1379120288), ex, StringDecoder.GetString(1379120313))
             erroreFestiva.ShowErrorDialog(True)
@@ -202,7 +202,7 @@ Partial Public NotInheritable Class AppointmentEditor
         If PromotionCatalog.Count = 1 Then
             Dim checkTipoCliente As Boolean = False
             ' A promotion with no customer type applies to every type.
-            If PromotionCatalog(0).idPromozione.idTipoCliente Is Nothing OrElse (PromotionCatalog(0).idPromozione.idTipoCliente IsNot Nothing AndAlso (CType(PromotionCatalog(0).idPromozione.idTipoCliente, XPO_BASE)).gid = Customer.tipoCliente.gid) Then
+            If PromotionCatalog(0).idPromozione.idTipoCliente Is Nothing OrElse (PromotionCatalog(0).idPromozione.idTipoCliente IsNot Nothing AndAlso Customer.tipoCliente IsNot Nothing AndAlso (CType(PromotionCatalog(0).idPromozione.idTipoCliente, XPO_BASE)).gid = Customer.tipoCliente.gid) Then
                 checkTipoCliente = True
             End If
             If checkTipoCliente Then
