@@ -138,7 +138,11 @@ Public NotInheritable Class ArticleLabelPrintForm
                 ' attached before ShowRibbonPreviewDialog, which blocks until the preview closes.
                 Startup.GetMainMenu().ShowWaitForm()
                 AddHandler printTool.PreviewRibbonForm.Shown, AddressOf PreviewRibbonForm_Shown
-                printTool.ShowRibbonPreviewDialog()
+                Try
+                    printTool.ShowRibbonPreviewDialog()
+                Finally
+                    Startup.GetMainMenu().CloseWaitForm()
+                End Try
             End Using
         End Using
     End Sub
@@ -160,7 +164,11 @@ Public NotInheritable Class ArticleLabelPrintForm
             Using printTool As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
                 Startup.GetMainMenu().ShowWaitForm()
                 AddHandler printTool.PreviewRibbonForm.Shown, AddressOf PreviewRibbonForm_Shown
-                printTool.ShowRibbonPreviewDialog()
+                Try
+                    printTool.ShowRibbonPreviewDialog()
+                Finally
+                    Startup.GetMainMenu().CloseWaitForm()
+                End Try
             End Using
         End Using
     End Sub

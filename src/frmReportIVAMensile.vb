@@ -60,7 +60,11 @@ Public Class frmReportIVAMensile
                         report.Parameters("xRange").Value = String.Format("Periodo considerato: dal {0} al {1}", CDate(dteDaData.EditValue).ToShortDateString, CDate(dteAData.EditValue).ToShortDateString)
                         Using xRep As New ReportPrintTool(report)
                             AddHandler xRep.PreviewRibbonForm.Shown, AddressOf showHandler
-                            Call xRep.ShowRibbonPreviewDialog()
+                            Try
+                                Call xRep.ShowRibbonPreviewDialog()
+                            Finally
+                                Call Startup.GetMainMenu().CloseWaitForm()
+                            End Try
                         End Using
                     End Using
 
