@@ -85,6 +85,10 @@ Public NotInheritable Class CashDepartmentsForm
             Me.unitOfWork.CommitChanges()
 
             bDone = True
+            ' The unit of work is disposed and cleared once saved, so the next save starts from
+            ' scratch. A failed save keeps it, so a retry from the dialog saves through the same one.
+            Me.unitOfWork.Dispose()
+            Me.unitOfWork = Nothing
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show(frmStringhe.Errore_Save, frmStringhe.Errore_Generico, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -95,10 +99,6 @@ Public NotInheritable Class CashDepartmentsForm
             End If
 
             bDone = False
-        Finally
-            ' The unit of work is always disposed and cleared, so every save starts from scratch.
-            Me.unitOfWork.Dispose()
-            Me.unitOfWork = Nothing
         End Try
 
     End Sub
@@ -128,6 +128,7 @@ Public NotInheritable Class CashDepartmentsForm
                 End Try
             End If
         End Using
+        If Me.unitOfWork IsNot Nothing Then Me.unitOfWork.Dispose() : Me.unitOfWork = Nothing
     End Sub
 
     Private Sub MacroEdit() Handles UcGridCommands1.ClickbtnEdit
@@ -171,6 +172,7 @@ Public NotInheritable Class CashDepartmentsForm
                 End Try
             End If
         End Using
+        If Me.unitOfWork IsNot Nothing Then Me.unitOfWork.Dispose() : Me.unitOfWork = Nothing
     End Sub
 
     Private Sub MacroDelete() Handles UcGridCommands1.ClickbtnDelete

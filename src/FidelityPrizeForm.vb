@@ -81,8 +81,8 @@ Public NotInheritable Class FidelityPrizeForm
 
     ''' <summary>
     ''' Callback used by the edit dialog. It commits through the unit of work opened by EditRecord,
-    ''' or opens a nested one on the collection's session when none is pending. The Finally block
-    ''' always disposes and clears it, so each call consumes one unit of work.
+    ''' or opens a nested one on the collection's session when none is pending. A successful save
+    ''' disposes and clears it; a failed one keeps it, so a retry saves through the same one.
     ''' </summary>
     Friend Sub SaveRecord(ByRef p_record As XPO_BASE, ByRef p_result As Boolean)
 
@@ -106,6 +106,8 @@ Public NotInheritable Class FidelityPrizeForm
             oCurrentUow.CommitChanges()
 
             p_result = True
+            oCurrentUow.Dispose()
+            oCurrentUow = Nothing
 
         Catch ex As Exception
 
@@ -120,9 +122,6 @@ Public NotInheritable Class FidelityPrizeForm
             With New ErrorReporter(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
                 .ShowErrorDialog(True)
             End With
-        Finally
-            oCurrentUow.Dispose()
-            oCurrentUow = Nothing
         End Try
 
     End Sub
@@ -149,6 +148,7 @@ Public NotInheritable Class FidelityPrizeForm
             End If
 
         End Using
+        If oCurrentUow IsNot Nothing Then oCurrentUow.Dispose() : oCurrentUow = Nothing
 
 
     End Sub
@@ -189,6 +189,7 @@ Public NotInheritable Class FidelityPrizeForm
             End If
 
         End Using
+        If oCurrentUow IsNot Nothing Then oCurrentUow.Dispose() : oCurrentUow = Nothing
 
     End Sub
 

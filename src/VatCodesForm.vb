@@ -62,6 +62,10 @@ Public NotInheritable Class VatCodesForm
             record.Save()
             _nestedUOW.CommitChanges()
             saved = True
+            ' The unit of work is disposed and cleared once saved, so it commits at most once. A
+            ' failed save keeps it, so a retry from the dialog saves through the same one.
+            _nestedUOW.Dispose()
+            _nestedUOW = Nothing
         Catch ex As Exception
             XtraMessageBox.Show(StringDecoder.GetString(1379129332), StringDecoder.GetString(1379129142), MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' A new record gets an empty gid back, so a retry is treated as new again and gets a
@@ -70,11 +74,6 @@ Public NotInheritable Class VatCodesForm
                 record.gid = Guid.Empty
             End If
             saved = False
-        Finally
-            ' Every call ends by disposing and clearing the unit of work, so it commits at most
-            ' once.
-            _nestedUOW.Dispose()
-            _nestedUOW = Nothing
         End Try
     End Sub
 
@@ -99,6 +98,7 @@ Public NotInheritable Class VatCodesForm
                 End Try
             End If
         End Using
+        If _nestedUOW IsNot Nothing Then _nestedUOW.Dispose() : _nestedUOW = Nothing
     End Sub
 
     Private Sub EditVatCode() Handles UcGridCommands1.ClickbtnEdit
