@@ -162,6 +162,7 @@ Public Class ArticlesTests
         Using db As New TestDatabase(), host As New Form()
             Dim list = Shown(host, New CategoryListForm())
             Dim ok As Boolean
+            list.UcGridCommands1.cmdEdit.PerformClick() ' no row to edit: nothing happens
             list.SaveItem(New SalesCategory(list.Session1) With {.idCategoria = 1, .descrizione = "Capelli", .colore = Drawing.Color.Red.ToArgb()}, ok)
             Assert.True(ok)
             Assert.Equal(Drawing.Color.Red.ToArgb(), Find(Of SalesCategory)(db, "idCategoria = 1").colore)
@@ -170,6 +171,16 @@ Public Class ArticlesTests
                 list.UcGridCommands1.cmdAddNew.PerformClick()
                 Assert.Equal("MessageBoxForm", dc.Seen.Single().GetType().Name)
             End Using
+            ' An edit left with Cancel is not saved by the next save.
+            Using New DialogCloser(DialogResult.Cancel,
+                    Sub(f)
+                        Dim ed = DirectCast(f, CategoryEditForm)
+                        ed.descrizioneTextEdit.EditValue = "Unghie" : ed.descrizioneTextEdit.DoValidate()
+                    End Sub)
+                list.UcGridCommands1.cmdEdit.PerformClick()
+            End Using
+            list.SaveItem(New SalesCategory(list.Session1) With {.idCategoria = 2, .descrizione = "Viso"}, ok)
+            Assert.Equal("Capelli", Find(Of SalesCategory)(db, "idCategoria = 1").descrizione)
         End Using
     End Sub
 
