@@ -505,6 +505,19 @@ Public Class MarketingAndFidelityTests
     End Sub
 
     <Fact>
+    Public Sub PromotionForAClientTypeDiscountsItsClientsAndNotAClientWithoutType()
+        Using db As New TestDatabase(), s = db.NewSession(), closer As New DialogCloser(DialogResult.OK)
+            Dim gold = NewType(s, "Gold")
+            NewPromotion(s, gold)
+            Dim a = s.FindObject(Of articolo)(Nothing)
+            Dim promos As New XPCollection(Of promozioneArticolo)(s)
+            Assert.Equal(10D, ArticleStock.CalculateDiscount(a, New cliente(s) With {.tipoCliente = gold}, promos))
+            Assert.Equal(0D, ArticleStock.CalculateDiscount(a, New cliente(s), promos))
+            Assert.Equal(1, closer.Seen.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DemoRefusesASecondPromotionAndDeletingOneTakesItsArticlesWithIt()
         Using db As New TestDatabase()
             Using s = db.NewSession()
