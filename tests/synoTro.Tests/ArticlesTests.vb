@@ -276,6 +276,16 @@ Public Class ArticlesTests
                 Assert.Equal(DialogResult.OK, f.DialogResult)
                 Application.DoEvents() ' runs the calls the dialog posted while open, before it is disposed
             End Using
+            ' Enter in the multi-select dialog returns the checked articles.
+            Using menu As New frmMenu(), f As New frmRicercaArticoli(False, Guid.Empty, True)
+                f.Show()
+                f.XpCollection1.Criteria = Nothing : f.XpCollection1.Reload()
+                f.GridView1.SelectAll()
+                f.GetType().GetMethod("txtRicerca_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.txtRicerca, New KeyEventArgs(Keys.Enter)})
+                Assert.Equal(2, f.gids.Length)
+                Assert.Equal(DialogResult.OK, f.DialogResult)
+                Application.DoEvents()
+            End Using
         End Using
     End Sub
 
