@@ -315,7 +315,7 @@ Public NotInheritable Class ArticleListForm
 
     End Sub
 
-    Private Sub azPersonalizza() Handles UcGridCommands1.clickedFilters
+    Private Sub azPersonalizza() Handles UcGridCommands1.ClickbtnCustomize
         GridView1.ShowCustomization()
         ' per utilizzare il pannello dei comandi, bisogna gestire manualmente il salvataggio
         ' tramite questo evento
@@ -420,7 +420,7 @@ Public NotInheritable Class ArticleListForm
         End If
     End Sub
 
-    Private Sub azFiltraPer() Handles UcGridCommands1.ceckedFilters
+    Private Sub azFiltraPer() Handles UcGridCommands1.ClickbtnFilter
 
         Using f As New frmBASE_Filter
             f.SetGridControl(GridControl1)
@@ -529,7 +529,7 @@ Public NotInheritable Class ArticleListForm
         End If
     End Sub
 
-    Private Sub Stampa() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub Stampa() Handles UcGridCommands1.ClickbtnPrint
         ' IsPrintingAvailable is False when the printing library cannot be loaded. In that case
         ' the preview is skipped.
         If GridControl1.IsPrintingAvailable Then

@@ -23,8 +23,8 @@ Public NotInheritable Class BarcodeForm
         InitializeComponent()
 
         ' Setup della barra standard.
-        UcGridCommands1.ShowEditItem()
-        UcGridCommands1.ShowMoreItem()
+        UcGridCommands1.HideEditItem()
+        UcGridCommands1.HideMoreItem()
         UcGridCommands1.SetSearchClient(GridControl1)
 
         ' Check Versione

@@ -198,7 +198,7 @@ Public NotInheritable Class CashDepartmentsForm
 
     End Sub
 
-    Private Sub MacroFilter() Handles UcGridCommands1.ceckedFilters
+    Private Sub MacroFilter() Handles UcGridCommands1.ClickbtnFilter
         Using f As New synoTro.frmBASE_Filter
             f.SetGridControl(Me.GridControl1)
 
@@ -246,7 +246,7 @@ Public NotInheritable Class CashDepartmentsForm
 
     End Sub
 
-    Private Sub MacroCustomizeLayout() Handles UcGridCommands1.clickedFilters
+    Private Sub MacroCustomizeLayout() Handles UcGridCommands1.ClickbtnCustomize
         Me.GridView1.ShowCustomization()
 
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf Macro_ShowCustomization_FormClosed
@@ -262,7 +262,7 @@ Public NotInheritable Class CashDepartmentsForm
         oAnagrafica.Save()
     End Sub
 
-    Private Sub Macro_PrintPreview() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub Macro_PrintPreview() Handles UcGridCommands1.ClickbtnPrint
         If (Me.GridControl1.IsPrintingAvailable) Then
             Me.GridControl1.ShowRibbonPrintPreview()
         End If

@@ -18,8 +18,8 @@ Partial Public NotInheritable Class CategoryListForm
         Me.UcGridCommands1.SetSearchClient(Me.MainGrid)
 
         AddHandler MyBase.UcGridCommands1.CheckLocked, AddressOf AbilitaDisabilita_readOnly
-        AddHandler MyBase.UcGridCommands1.ceckedFilters, AddressOf Sa_exec_Filter
-        AddHandler MyBase.UcGridCommands1.clickedFilters, AddressOf Sa_exec_Customize
+        AddHandler MyBase.UcGridCommands1.ClickbtnFilter, AddressOf Sa_exec_Filter
+        AddHandler MyBase.UcGridCommands1.ClickbtnCustomize, AddressOf Sa_exec_Customize
 
         Dim isGenuineLocal As synoTro.IsGenuineResult = synoTro.IsGenuineResult.NotGenuine
         Try
@@ -264,7 +264,7 @@ Partial Public NotInheritable Class CategoryListForm
         End If
     End Sub
 
-    Private Sub Sa_exec_Print() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub Sa_exec_Print() Handles UcGridCommands1.ClickbtnPrint
         If Me.MainGrid.IsPrintingAvailable Then
             Me.MainGrid.ShowRibbonPrintPreview()
         End If

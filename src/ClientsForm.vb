@@ -340,7 +340,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub filtraArticoli() Handles UcGridCommands1.ceckedFilters
+    Private Sub filtraArticoli() Handles UcGridCommands1.ClickbtnFilter
         Dim fl As New frmBASE_Filter
 
         Using fl
@@ -400,7 +400,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub customizeLayout() Handles UcGridCommands1.clickedFilters
+    Private Sub customizeLayout() Handles UcGridCommands1.ClickbtnCustomize
 
         GridView1.ShowCustomization()
         ' Runs giveMeCount when the customization form closes, attached once.
@@ -418,7 +418,7 @@ Public NotInheritable Class ClientsForm
 
     End Sub
 
-    Private Sub stampaElencoClienti() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub stampaElencoClienti() Handles UcGridCommands1.ClickbtnPrint
 
         If GridControl1.IsPrintingAvailable Then
             GridControl1.ShowRibbonPrintPreview()

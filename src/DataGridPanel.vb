@@ -15,7 +15,7 @@ Partial Public Class DataGridPanel
     End Sub
 
     Protected Friend Sub ReloadGrid()
-        UcGridCommands1.ShowMoreItem()
+        UcGridCommands1.HideMoreItem()
     End Sub
 
     Protected Friend Overridable Sub ConfigureGridView(ByVal dxView As GridView, ByVal ro As Boolean)

@@ -205,7 +205,7 @@ Public NotInheritable Class DiscountsForm
 
     End Sub
 
-    Private Sub handleBtnFilter() Handles UcGridCommands1.ceckedFilters
+    Private Sub handleBtnFilter() Handles UcGridCommands1.ClickbtnFilter
         Using dlg As New frmBASE_Filter
             dlg.SetGridControl(Me.GridControl1)
             dlg.FilterControl1.FilterCriteria = Me.GridView1.ActiveFilterCriteria
@@ -256,7 +256,7 @@ Public NotInheritable Class DiscountsForm
         'FINE CUSTOMIZZAZIONE CLIENTI
     End Sub
 
-    Private Sub gridCustomization_menuClick() Handles UcGridCommands1.clickedFilters
+    Private Sub gridCustomization_menuClick() Handles UcGridCommands1.ClickbtnCustomize
         Me.GridView1.ShowCustomization()
         RemoveHandler Me.GridView1.HideCustomizationForm, AddressOf gr_HideCustomizationForm
         AddHandler Me.GridView1.HideCustomizationForm, AddressOf gr_HideCustomizationForm

@@ -221,7 +221,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub PrintPREVIEW() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub PrintPREVIEW() Handles UcGridCommands1.ClickbtnPrint
 
         If Me.GridControl.IsPrintingAvailable Then
             Me.GridControl.ShowRibbonPrintPreview()
@@ -229,7 +229,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub FilterDATA() Handles UcGridCommands1.ceckedFilters
+    Private Sub FilterDATA() Handles UcGridCommands1.ClickbtnFilter
 
         Using oFrmFilter As New frmBASE_Filter
             oFrmFilter.SetGridControl(GridControl)
@@ -286,7 +286,7 @@ Public NotInheritable Class FidelityPrizeForm
 
     End Sub
 
-    Private Sub FORMAT() Handles UcGridCommands1.clickedFilters
+    Private Sub FORMAT() Handles UcGridCommands1.ClickbtnCustomize
 
         Me.GridView.ShowCustomization()
 

@@ -208,7 +208,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
 #Region "     *** _ApriFiltri    ***        "
 
-    Private Sub _ApriFiltri() Handles UcGridCommands1.ceckedFilters
+    Private Sub _ApriFiltri() Handles UcGridCommands1.ClickbtnFilter
         Dim frm As New frmBASE_Filter
 
         Try
@@ -278,7 +278,7 @@ Partial Public NotInheritable Class MerceologicaListForm
 
     End Sub
 
-    Private Sub _SetLayoutExternalControl() Handles UcGridCommands1.clickedFilters
+    Private Sub _SetLayoutExternalControl() Handles UcGridCommands1.ClickbtnCustomize
         Me.GridView1.ShowCustomization()
 
         ' **********************************
@@ -313,7 +313,7 @@ Partial Public NotInheritable Class MerceologicaListForm
     ''' <summary>
     ''' Stampa griglia
     ''' </summary>
-    Private Sub _stampagriglia() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub _stampagriglia() Handles UcGridCommands1.ClickbtnPrint
         If Me.GridControl1.IsPrintingAvailable = True Then Me.GridControl1.ShowRibbonPrintPreview()
 
     End Sub

@@ -212,7 +212,7 @@ Public NotInheritable Class ProducerListForm
     End Sub
 
 
-    Private Sub wwFiltro() Handles UcGridCommands1.ceckedFilters
+    Private Sub wwFiltro() Handles UcGridCommands1.ClickbtnFilter
         Using dlg As New synoTro.frmBASE_Filter
             Dim genuineResult As synoTro.IsGenuineResult
 
@@ -272,7 +272,7 @@ Public NotInheritable Class ProducerListForm
         Me.ProducersView.SaveLayoutToRegistry(AppConfiguration.FormatTitle(Me.LayoutKey))
     End Sub
 
-    Private Sub wwLayout() Handles UcGridCommands1.clickedFilters
+    Private Sub wwLayout() Handles UcGridCommands1.ClickbtnCustomize
         ' interfaccia per la modifica del layout della griglia utente
         Me.ProducersView.ShowCustomization()
         AddHandler Me.ProducersView.HideCustomizationForm, AddressOf GridView1_HideCustomizationForm
@@ -296,7 +296,7 @@ Public NotInheritable Class ProducerListForm
         gd.Save()
     End Sub
 
-    Private Sub wwStampa() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub wwStampa() Handles UcGridCommands1.ClickbtnPrint
         If Me.Grid.IsPrintingAvailable Then
             Me.Grid.ShowRibbonPrintPreview()
 

@@ -32,7 +32,7 @@ Public NotInheritable Class PromotionsForm
         '
         ' inizializzazione della barra degli strumenti
         '
-        Me.UcGridCommands1.HideCopyItem()
+        Me.UcGridCommands1.ShowCopyItem()
 
         '
         ' setup del datasource per il controllo
@@ -350,7 +350,7 @@ Public NotInheritable Class PromotionsForm
 #End Region
 
 #Region "filtro su DATI"
-    Private Sub disableColumnFilter() Handles UcGridCommands1.ceckedFilters
+    Private Sub disableColumnFilter() Handles UcGridCommands1.ClickbtnFilter
 
         Dim filterProducer As New frmBASE_Filter
 
@@ -418,7 +418,7 @@ Public NotInheritable Class PromotionsForm
 
     End Sub
 
-    Private Sub customizeGridView() Handles UcGridCommands1.clickedFilters
+    Private Sub customizeGridView() Handles UcGridCommands1.ClickbtnCustomize
         '
         ' e abilito la personalizzazione delle colonne
         '
@@ -427,7 +427,7 @@ Public NotInheritable Class PromotionsForm
         ' Adds one handler per call; saveLayoutFisso decides when it is removed.
         AddHandler Me.MainView.HideCustomizationForm, AddressOf saveLayoutFisso
     End Sub
-    Private Sub printGrid() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub printGrid() Handles UcGridCommands1.ClickbtnPrint
 
         If Me.GridControl.IsPrintingAvailable = True Then
             Me.GridControl.ShowRibbonPrintPreview()

@@ -20,8 +20,8 @@ Public NotInheritable Class ReportPanel
         AddHandler UcGridCommands1.ClickbtnNew, AddressOf create
         AddHandler UcGridCommands1.ClickbtnEdit, AddressOf visualizza
         AddHandler UcGridCommands1.CheckLocked, AddressOf lockGrid
-        AddHandler UcGridCommands1.ceckedFilters, AddressOf configFilter
-        AddHandler UcGridCommands1.clickedFilters, AddressOf custom
+        AddHandler UcGridCommands1.ClickbtnFilter, AddressOf configFilter
+        AddHandler UcGridCommands1.ClickbtnCustomize, AddressOf custom
 
         Dim val As IsGenuineResult = IsGenuineResult.NotGenuine
 
@@ -309,7 +309,7 @@ Public NotInheritable Class ReportPanel
 
     End Sub
 
-    Private Sub printGrid() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub printGrid() Handles UcGridCommands1.ClickbtnPrint
 
         If Me.GridControl1.IsPrintingAvailable Then
             Me.GridControl1.ShowRibbonPrintPreview()

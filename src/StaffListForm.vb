@@ -15,8 +15,8 @@ Public NotInheritable Class StaffListForm
         AddHandler MyBase.UcGridCommands1.ClickbtnNew, AddressOf NewProcess
         AddHandler MyBase.UcGridCommands1.ClickbtnEdit, AddressOf EditProcess
         AddHandler MyBase.UcGridCommands1.CheckLocked, AddressOf ReadOnlyProcess
-        AddHandler MyBase.UcGridCommands1.ceckedFilters, AddressOf FilterProcess
-        AddHandler MyBase.UcGridCommands1.clickedFilters, AddressOf customLayoutProcess
+        AddHandler MyBase.UcGridCommands1.ClickbtnFilter, AddressOf FilterProcess
+        AddHandler MyBase.UcGridCommands1.ClickbtnCustomize, AddressOf customLayoutProcess
         ' A check that throws counts as not genuine. p2 stays True, the limited mode, unless the
         ' license is accepted and the date is not expired.
         Try
@@ -232,7 +232,7 @@ Public NotInheritable Class StaffListForm
         r.Save()
     End Sub
 
-    Private Sub StampaProcess() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub StampaProcess() Handles UcGridCommands1.ClickbtnPrint
         If Me.GridControl1.IsPrintingAvailable Then
             Me.GridControl1.ShowRibbonPrintPreview()
         End If

@@ -218,7 +218,7 @@ Public NotInheritable Class SubscriptionListForm
         End If
     End Sub
 
-    Private Sub fxt_adFormatta() Handles UcGridCommands1.ceckedFilters
+    Private Sub fxt_adFormatta() Handles UcGridCommands1.ClickbtnFilter
         Using F As New frmBASE_Filter
             F.SetGridControl(Me.MainGrid)
 
@@ -266,7 +266,7 @@ Public NotInheritable Class SubscriptionListForm
         RemoveHandler Me.MainView.HideCustomizationForm, AddressOf MainView_HideCustomizationForm
     End Sub
 
-    Private Sub fxt_adPersonalizza() Handles UcGridCommands1.clickedFilters
+    Private Sub fxt_adPersonalizza() Handles UcGridCommands1.ClickbtnCustomize
         Me.MainView.ShowCustomization()
         ' Removing first keeps repeated opens from attaching the handler twice, which would save
         ' twice.

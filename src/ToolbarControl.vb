@@ -18,13 +18,13 @@ Partial Public NotInheritable Class ToolbarControl
     End Sub
 
     Public Delegate Sub AddNewHandler()
-    Public Delegate Sub ShowMoreFirstHandler()
+    Public Delegate Sub PrintHandler()
     Public Delegate Sub CopyHandler()
-    Public Delegate Sub ShowMoreSecondHandler()
+    Public Delegate Sub FilterHandler()
     Public Delegate Sub EditHandler()
     Public Delegate Sub LockChangedHandler(ByVal IsLocked As Boolean)
     Public Delegate Sub DeleteHandler()
-    Public Delegate Sub ShowMoreThirdHandler()
+    Public Delegate Sub CustomizeHandler()
 
     Public Shadows Event ClickbtnCopia As CopyHandler
 
@@ -33,26 +33,26 @@ Partial Public NotInheritable Class ToolbarControl
 
     Public Event ClickbtnDelete As DeleteHandler
 
-    Public Event ClickbtnFilters As ShowMoreFirstHandler
+    Public Event ClickbtnPrint As PrintHandler
 
     Public Event CheckLocked As LockChangedHandler
 
-    Public Event ceckedFilters As ShowMoreSecondHandler
+    Public Event ClickbtnFilter As FilterHandler
 
-    Public Event clickedFilters As ShowMoreThirdHandler
+    Public Event ClickbtnCustomize As CustomizeHandler
 
 
-    Friend Sub ShowEditItem()
+    Friend Sub HideEditItem()
         layEdit.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
     End Sub
 
-    Friend Sub ShowMoreItem()
+    Friend Sub HideMoreItem()
         layMore.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
 
     End Sub
 
-    Friend Sub HideCopyItem()
+    Friend Sub ShowCopyItem()
         layCopy.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
     End Sub
 
@@ -102,19 +102,19 @@ Partial Public NotInheritable Class ToolbarControl
         ' whatever the host shows.
         Me.FlyoutPanel1.HideBeakForm()
 
-        RaiseEvent clickedFilters()
+        RaiseEvent ClickbtnCustomize()
 
     End Sub
 
     Private Sub UcShowMore1_FilterRequested() Handles UcShowMore1.FilterRequested
         Me.FlyoutPanel1.HideBeakForm()
-        RaiseEvent ceckedFilters()
+        RaiseEvent ClickbtnFilter()
 
     End Sub
 
     Private Sub UcShowMore1_PrintRequested() Handles UcShowMore1.PrintRequested
         Me.FlyoutPanel1.HideBeakForm()
-        RaiseEvent ClickbtnFilters()
+        RaiseEvent ClickbtnPrint()
 
     End Sub
 

@@ -165,7 +165,7 @@ Public NotInheritable Class VatCodesForm
         End If
     End Sub
 
-    Private Sub ShowFilter() Handles UcGridCommands1.ceckedFilters
+    Private Sub ShowFilter() Handles UcGridCommands1.ClickbtnFilter
         Using filterForm As New frmBASE_Filter()
             filterForm.SetGridControl(GridControl1)
             filterForm.FilterControl1.FilterCriteria = GridView1.ActiveFilterCriteria
@@ -208,7 +208,7 @@ Public NotInheritable Class VatCodesForm
         GridView1.SaveLayoutToRegistry(AppConfiguration.FormatTitle(LayoutKey))
     End Sub
 
-    Private Sub ShowColumnChooser() Handles UcGridCommands1.clickedFilters
+    Private Sub ShowColumnChooser() Handles UcGridCommands1.ClickbtnCustomize
         GridView1.ShowCustomization()
         AddHandler GridView1.HideCustomizationForm, AddressOf GridView1_HideCustomizationForm
     End Sub
@@ -222,7 +222,7 @@ Public NotInheritable Class VatCodesForm
         vatCode.Save()
     End Sub
 
-    Private Sub ShowPrintPreview() Handles UcGridCommands1.ClickbtnFilters
+    Private Sub ShowPrintPreview() Handles UcGridCommands1.ClickbtnPrint
         If GridControl1.IsPrintingAvailable Then
             GridControl1.ShowRibbonPrintPreview()
         End If
