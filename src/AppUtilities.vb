@@ -74,7 +74,7 @@ Public NotInheritable Class AppUtilities
         a.Handled = True
     End Sub
 
-    Friend Shared Function CreateNumberRegex() As Regex
+    Friend Shared Function CreateEmailRegex() As Regex
         Return New Regex(StringDecoder.GetString(1379113021), RegexOptions.Compiled)
 
     End Function

@@ -148,14 +148,14 @@ Partial Friend NotInheritable Class RichEditRibbonForm
     Private Sub ToTokenEdit_ValidateToken(sender As Object, e As TokenEditValidateTokenEventArgs) Handles _toTokenEdit.ValidateToken
         ' The description is lowercased before matching, and tokens that fail the pattern are
         ' marked invalid.
-        e.IsValid = AppUtilities.CreateNumberRegex().IsMatch(e.Description.ToLower())
+        e.IsValid = AppUtilities.CreateEmailRegex().IsMatch(e.Description.ToLower())
     End Sub
 
     ''' <summary>
     ''' Cc and Bcc use the same rule as To.
     ''' </summary>
     Private Sub CopyTokenEdit_ValidateToken(sender As Object, e As TokenEditValidateTokenEventArgs) Handles _bccTokenEdit.ValidateToken, _ccTokenEdit.ValidateToken
-        e.IsValid = AppUtilities.CreateNumberRegex().IsMatch(e.Description.ToLower())
+        e.IsValid = AppUtilities.CreateEmailRegex().IsMatch(e.Description.ToLower())
     End Sub
 
     Private Sub AddToButton_Click(sender As Object, e As EventArgs) Handles _addToButton.Click

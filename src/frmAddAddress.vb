@@ -15,7 +15,7 @@ Public Class frmAddAddress
 
     Private Sub cmdApplica_Click(sender As Object, e As EventArgs) Handles ApplyButton.Click
         ' Matched on lowercased text, so the pattern never sees uppercase.
-        If AppUtilities.CreateNumberRegex().IsMatch(EmailTextEdit.Text.ToLower()) Then
+        If AppUtilities.CreateEmailRegex().IsMatch(EmailTextEdit.Text.ToLower()) Then
             ' Closes the modal dialog; the invalid branch leaves it open.
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
