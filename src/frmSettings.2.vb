@@ -133,20 +133,20 @@ Partial Public Class frmSettings
 
         SchedulerMainForm.SetUseDefaultWorkTime(CBool(AllDayRadioGroup.EditValue))
 
-        If BreakEndEdit.EditValue.GetType() Is GetType(TimeSpan) Then
-            ts = CType(BreakEndEdit.EditValue, TimeSpan)
+        If BreakStartEdit.EditValue.GetType() Is GetType(TimeSpan) Then
+            ts = CType(BreakStartEdit.EditValue, TimeSpan)
             SchedulerMainForm.SetLunchStart(ts.ToString())
         Else
-            d = CDate(BreakEndEdit.EditValue)
+            d = CDate(BreakStartEdit.EditValue)
             ts = New TimeSpan(d.Hour, d.Minute, d.Second)
             SchedulerMainForm.SetLunchStart(ts.ToString())
         End If
 
-        If BreakStartEdit.EditValue.GetType() Is GetType(TimeSpan) Then
-            ts = CType(BreakStartEdit.EditValue, TimeSpan)
+        If BreakEndEdit.EditValue.GetType() Is GetType(TimeSpan) Then
+            ts = CType(BreakEndEdit.EditValue, TimeSpan)
             SchedulerMainForm.SetLunchEnd(ts.ToString())
         Else
-            d = CDate(BreakStartEdit.EditValue)
+            d = CDate(BreakEndEdit.EditValue)
             ts = New TimeSpan(d.Hour, d.Minute, d.Second)
             SchedulerMainForm.SetLunchEnd(ts.ToString())
         End If
@@ -298,8 +298,8 @@ Partial Public Class frmSettings
     ''' </summary>
     Private Sub ToggleSmtpFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllDayRadioGroup.EditValueChanged
         Dim b As Boolean = CBool(AllDayRadioGroup.EditValue)
-        BreakEndEdit.Enabled = Not b
         BreakStartEdit.Enabled = Not b
+        BreakEndEdit.Enabled = Not b
     End Sub
 
     Private Sub SyncReportCheckbox(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoStartCheckEdit.CheckedChanged

@@ -20,8 +20,8 @@ Partial Class frmSettings
         Me.AutoStartCheckEdit = New DevExpress.XtraEditors.CheckEdit()
         Me.MinimizeCheckEdit = New DevExpress.XtraEditors.CheckEdit()
         Me.LanguageRadioGroup = New DevExpress.XtraEditors.RadioGroup()
-        Me.BreakStartEdit = New DevExpress.XtraEditors.TimeEdit()
         Me.BreakEndEdit = New DevExpress.XtraEditors.TimeEdit()
+        Me.BreakStartEdit = New DevExpress.XtraEditors.TimeEdit()
         Me.AllDayRadioGroup = New DevExpress.XtraEditors.RadioGroup()
         Me.StartTimeEdit = New DevExpress.XtraEditors.TimeEdit()
         Me.EndTimeEdit = New DevExpress.XtraEditors.TimeEdit()
@@ -141,8 +141,8 @@ Partial Class frmSettings
         CType(Me.AutoStartCheckEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MinimizeCheckEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.LanguageRadioGroup.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.BreakStartEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BreakEndEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BreakStartEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.AllDayRadioGroup.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StartTimeEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.EndTimeEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -260,8 +260,8 @@ Partial Class frmSettings
         Me.LayoutControl1.Controls.Add(Me.AutoStartCheckEdit)
         Me.LayoutControl1.Controls.Add(Me.MinimizeCheckEdit)
         Me.LayoutControl1.Controls.Add(Me.LanguageRadioGroup)
-        Me.LayoutControl1.Controls.Add(Me.BreakStartEdit)
         Me.LayoutControl1.Controls.Add(Me.BreakEndEdit)
+        Me.LayoutControl1.Controls.Add(Me.BreakStartEdit)
         Me.LayoutControl1.Controls.Add(Me.AllDayRadioGroup)
         Me.LayoutControl1.Controls.Add(Me.StartTimeEdit)
         Me.LayoutControl1.Controls.Add(Me.EndTimeEdit)
@@ -415,27 +415,27 @@ Partial Class frmSettings
         Me.LanguageRadioGroup.StyleController = Me.LayoutControl1
         Me.LanguageRadioGroup.TabIndex = 41
         '
-        'BreakStartEdit
-        '
-        Me.BreakStartEdit.EditValue = New Date(2015, 6, 8, 0, 0, 0, 0)
-        Me.BreakStartEdit.Location = New System.Drawing.Point(271, 224)
-        Me.BreakStartEdit.Name = StringDecoder.GetString(1379050177)
-        Me.BreakStartEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
-        Me.BreakStartEdit.Properties.TimeEditStyle = DevExpress.XtraEditors.Repository.TimeEditStyle.TouchUI
-        Me.BreakStartEdit.Size = New System.Drawing.Size(699, 20)
-        Me.BreakStartEdit.StyleController = Me.LayoutControl1
-        Me.BreakStartEdit.TabIndex = 40
-        '
         'BreakEndEdit
         '
         Me.BreakEndEdit.EditValue = New Date(2015, 6, 8, 0, 0, 0, 0)
-        Me.BreakEndEdit.Location = New System.Drawing.Point(271, 200)
-        Me.BreakEndEdit.Name = StringDecoder.GetString(1379050194)
+        Me.BreakEndEdit.Location = New System.Drawing.Point(271, 224)
+        Me.BreakEndEdit.Name = StringDecoder.GetString(1379050177)
         Me.BreakEndEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
         Me.BreakEndEdit.Properties.TimeEditStyle = DevExpress.XtraEditors.Repository.TimeEditStyle.TouchUI
         Me.BreakEndEdit.Size = New System.Drawing.Size(699, 20)
         Me.BreakEndEdit.StyleController = Me.LayoutControl1
-        Me.BreakEndEdit.TabIndex = 39
+        Me.BreakEndEdit.TabIndex = 40
+        '
+        'BreakStartEdit
+        '
+        Me.BreakStartEdit.EditValue = New Date(2015, 6, 8, 0, 0, 0, 0)
+        Me.BreakStartEdit.Location = New System.Drawing.Point(271, 200)
+        Me.BreakStartEdit.Name = StringDecoder.GetString(1379050194)
+        Me.BreakStartEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Clear)})
+        Me.BreakStartEdit.Properties.TimeEditStyle = DevExpress.XtraEditors.Repository.TimeEditStyle.TouchUI
+        Me.BreakStartEdit.Size = New System.Drawing.Size(699, 20)
+        Me.BreakStartEdit.StyleController = Me.LayoutControl1
+        Me.BreakStartEdit.TabIndex = 39
         '
         'AllDayRadioGroup
         '
@@ -1135,7 +1135,7 @@ Partial Class frmSettings
         '
         'BreakStartItem
         '
-        Me.BreakStartItem.Control = Me.BreakEndEdit
+        Me.BreakStartItem.Control = Me.BreakStartEdit
         Me.BreakStartItem.CustomizationFormText = StringDecoder.GetString(1379052895)
         Me.BreakStartItem.Location = New System.Drawing.Point(0, 132)
         Me.BreakStartItem.Name = StringDecoder.GetString(1379052720)
@@ -1145,7 +1145,7 @@ Partial Class frmSettings
         '
         'BreakEndItem
         '
-        Me.BreakEndItem.Control = Me.BreakStartEdit
+        Me.BreakEndItem.Control = Me.BreakEndEdit
         Me.BreakEndItem.CustomizationFormText = StringDecoder.GetString(1379052679)
         Me.BreakEndItem.Location = New System.Drawing.Point(0, 156)
         Me.BreakEndItem.Name = StringDecoder.GetString(1379052694)
@@ -1558,8 +1558,8 @@ Partial Class frmSettings
         CType(Me.AutoStartCheckEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MinimizeCheckEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LanguageRadioGroup.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.BreakStartEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BreakEndEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BreakStartEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.AllDayRadioGroup.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.StartTimeEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EndTimeEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()

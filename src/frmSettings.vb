@@ -14,8 +14,8 @@ Partial Public Class frmSettings
     Friend WithEvents ScheduleSpacer As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents StartTimeItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents EndTimeItem As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BreakStartEdit As DevExpress.XtraEditors.TimeEdit
     Friend WithEvents BreakEndEdit As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents BreakStartEdit As DevExpress.XtraEditors.TimeEdit
     Friend WithEvents AllDayRadioGroup As DevExpress.XtraEditors.RadioGroup
     Friend WithEvents AllDayItem As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents BreakStartItem As DevExpress.XtraLayout.LayoutControlItem
@@ -179,10 +179,10 @@ Partial Public Class frmSettings
         Dim useDefaultTime As Boolean = SchedulerMainForm.GetUseDefaultWorkTime()
         Me.AllDayRadioGroup.EditValue = useDefaultTime
         ' Break times are editable only when the default working time is not in use.
-        Me.BreakEndEdit.Enabled = Not useDefaultTime
         Me.BreakStartEdit.Enabled = Not useDefaultTime
-        Me.BreakEndEdit.EditValue = TimeSpan.Parse(SchedulerMainForm.GetLunchStart())
-        Me.BreakStartEdit.EditValue = TimeSpan.Parse(SchedulerMainForm.GetLunchEnd())
+        Me.BreakEndEdit.Enabled = Not useDefaultTime
+        Me.BreakStartEdit.EditValue = TimeSpan.Parse(SchedulerMainForm.GetLunchStart())
+        Me.BreakEndEdit.EditValue = TimeSpan.Parse(SchedulerMainForm.GetLunchEnd())
         Me.MinimizeCheckEdit.Checked = SchedulerMainForm.GetVisibleTimeLimited()
         Me.TrayIconCheckEdit.Checked = ProductPanel.GetTrayFlag()
         ' This item is always hidden, but its checkbox is still loaded below.
