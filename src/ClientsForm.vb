@@ -129,7 +129,7 @@ Public NotInheritable Class ClientsForm
         If _sessioneUoW Is Nothing Then _sessioneUoW = Session1.BeginNestedUnitOfWork()
 
         Dim cod_uni As ConstantCounter = Nothing
-        Dim pippo As Boolean
+        Dim bIsNew As Boolean
 
 
         Try
@@ -140,7 +140,7 @@ Public NotInheritable Class ClientsForm
             If pObject.gid = Nothing Then
                 pObject.gid = System.Guid.NewGuid()
                 pObject.dataCreazione = Date.Now
-                pippo = True
+                bIsNew = True
                 cod_uni = New ConstantCounter(_sessioneUoW.DataLayer, StringDecoder.GetString(1379128403), StringDecoder.GetString(1379128413), Guid.Empty)
                 CType(pObject, dradeTor.cliente).idCliente = cod_uni.Increment(False)
 
@@ -159,13 +159,13 @@ Public NotInheritable Class ClientsForm
             _sessioneUoW = Nothing
 
         Catch ex As ConstraintViolationException
-            If pippo Then pObject.gid = Guid.Empty
+            If bIsNew Then pObject.gid = Guid.Empty
             XtraMessageBox.Show(StringDecoder.GetString(1379129271), StringDecoder.GetString(1379129238), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         Catch ex As Exception
 
             ' Resets the gid so a retry is again treated as a new client and gets a new number.
-            If pippo Then pObject.gid = Guid.Empty
+            If bIsNew Then pObject.gid = Guid.Empty
             successfulClosing = False
 
             Dim myd As New ErrorReporter(StringDecoder.GetString(1379129332), ex, StringDecoder.GetString(1379128200))
