@@ -202,6 +202,13 @@ Public Class TillAndDocumentsTests
             Dim sent = File.ReadAllText(DataPaths.GetReportsFolder())
             Assert.Contains("<scontrino id_device=""0"">", sent)
             Assert.Equal(3, sent.Split({"<" & StringDecoder.GetString(1379095526) & ">"}, StringSplitOptions.None).Length)
+            ' A line the writer fails on leaves the file closed for the next sale.
+            doc.docRigs(0).repartoCassa = Nothing
+            Using till As New AppointmentEditor()
+                Assert.ThrowsAny(Of Exception)(Sub() Invoke(till, "StampaDocumento", doc, Nothing))
+            End Using
+            Using New FileStream(DataPaths.GetReportsFolder(), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            End Using
         End Using
     End Sub
 
