@@ -37,8 +37,8 @@ Public Class frmRicercaPremioFedelta
                 Me.DialogResult = DialogResult.Abort
             Case Keys.Space
                 If txtRicerca.Text.Contains("*") = False AndAlso txtRicerca.Text.StartsWith("""") = False Then
-                    ' Wraps the text in quotes unless it has a "*" or is already quoted. Space is not marked handled,
-                    ' so the space goes in at the caret, just before the closing quote.
+                    ' Wraps the text in quotes unless it has a "*" or is already quoted. Space is not
+                    ' marked handled, so the space goes in at the caret, just before the closing quote.
                     txtRicerca.EditValue = String.Format("""{0}""", txtRicerca.Text)
                     txtRicerca.SelectionStart = txtRicerca.Text.Length - 1
                 End If
