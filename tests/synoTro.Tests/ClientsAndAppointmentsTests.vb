@@ -157,6 +157,27 @@ Public Class ClientsAndAppointmentsTests
                     Assert.Equal(answer = DialogResult.No, New XPCollection(Of appuntamento)(s).Count = 1)
                 End Using
             Next
+            ' A recurring series deleted from its open form closes the form as a deletion.
+            Using s = db.NewSession()
+                Dim series = NewAppointment(s, NewClient(s, "Bianchi"), Today.AddHours(12))
+                series.type = AppointmentType.Pattern : series.Save()
+            End Using
+            Dim result As DialogResult
+            Using f As New SchedulerMainForm(), closer As New DialogCloser(DialogResult.Cancel,
+                    Sub(d)
+                        Dim form = TryCast(d, AppointmentForm)
+                        If form Is Nothing Then Return
+                        Using New DialogCloser(DialogResult.Yes)
+                            form.CmdQuery.PerformClick()
+                        End Using
+                        result = form.DialogResult
+                    End Sub)
+                f.Show()
+                Dim apt = f.SchedulerStorage1.Appointments.Items.Single()
+                f.SchedulerControl1.SelectAppointment(apt)
+                f.SchedulerControl1.ShowEditAppointmentForm(apt)
+            End Using
+            Assert.Equal(DialogResult.Abort, result)
         End Using
     End Sub
 
