@@ -38,7 +38,7 @@ Partial Public NotInheritable Class MarketingClient
 #Region " constructor "
 
     Friend Sub New()
-        urlPostMarketingDB = "http://sms-gateway.example/gsa/gsaservice.aspx?pagina=importapr1"
+        urlPostMarketingDB = "https://sms-gateway.example/gsa/gsaservice.aspx?pagina=importapr1"
         fornitore = String.Empty
         numero = String.Empty
         shopCliente = String.Empty

@@ -72,39 +72,66 @@ Public Class MarketingAndFidelityTests
 
 #Region "Marketing"
 
-    ' The gateway stand-in is reached through the proxy setting; it listens on any host name since the post names the gateway's.
-    ' With the stored account set, runs send while a local gateway, reached through the proxy setting, takes one post
-    ' and answers OK; returns the post's fields.
+    ' With the stored account set, runs send while a local gateway takes one post and answers OK; returns the post's fields.
+    ' The gateway is reached through the proxy setting: the proxy opens the tunnel that the HTTPS post asks for, and the
+    ' gateway answers in it with a test certificate for the gateway's name, which only this helper trusts.
     Private Shared Function PostedToLocalGateway(send As Action) As List(Of String)
         MarketingClient.WriteAccountId("salone")
         MarketingClient.WriteAccountKey("segreto")
         MarketingClient.WriteNumericCode("3331234567")
-        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = DirectCast(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        Using listener As New HttpListener()
-            listener.Prefixes.Add("http://*:" & port & "/")
-            listener.Start()
-            Dim body As String = Nothing
-            Dim served = Threading.Tasks.Task.Run(
-                Sub()
-                    Dim ctx = listener.GetContext()
-                    body = New StreamReader(ctx.Request.InputStream).ReadToEnd()
-                    Dim reply = Text.Encoding.UTF8.GetBytes("esito=OK&id=1")
-                    ctx.Response.OutputStream.Write(reply, 0, reply.Length)
-                    ctx.Response.Close()
-                End Sub)
-            Dim oldProxy = WebRequest.DefaultWebProxy
-            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port & "/")
-            Try
-                send()
-                Assert.True(served.Wait(10000))
-            Finally
-                WebRequest.DefaultWebProxy = oldProxy
-            End Try
-            Return body.Split("&"c).Select(Function(p) WebUtility.UrlDecode(p)).ToList()
-        End Using
+        Dim cert As New System.Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "gateway.pfx"), "")
+        Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port = DirectCast(listener.LocalEndpoint, IPEndPoint).Port
+        Dim body As String = Nothing
+        Dim served = Threading.Tasks.Task.Run(
+            Sub()
+                Using client = listener.AcceptTcpClient(), net = client.GetStream()
+                    Assert.StartsWith("CONNECT sms-gateway.example:443 ", ReadHead(net))
+                    Dim tunnel = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 Connection established" & vbCrLf & vbCrLf)
+                    net.Write(tunnel, 0, tunnel.Length)
+                    Using tls As New System.Net.Security.SslStream(net)
+                        tls.AuthenticateAsServer(cert)
+                        Dim head = ReadHead(tls)
+                        If head.IndexOf("100-continue", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                            Dim goOn = Text.Encoding.ASCII.GetBytes("HTTP/1.1 100 Continue" & vbCrLf & vbCrLf)
+                            tls.Write(goOn, 0, goOn.Length)
+                        End If
+                        Dim length = CInt(Text.RegularExpressions.Regex.Match(head, "Content-Length: *(\d+)", Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value)
+                        Dim data(length - 1) As Byte, got = 0
+                        While got < length
+                            got += tls.Read(data, got, length - got)
+                        End While
+                        body = Text.Encoding.UTF8.GetString(data)
+                        Dim reply = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 13" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "esito=OK&id=1")
+                        tls.Write(reply, 0, reply.Length)
+                    End Using
+                End Using
+            End Sub)
+        Dim oldProxy = WebRequest.DefaultWebProxy
+        Dim oldCheck = ServicePointManager.ServerCertificateValidationCallback
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port & "/")
+        ServicePointManager.ServerCertificateValidationCallback = Function(sender, c, chain, errors) c IsNot Nothing AndAlso c.GetCertHashString() = cert.GetCertHashString()
+        Try
+            send()
+            Assert.True(served.Wait(10000))
+        Finally
+            WebRequest.DefaultWebProxy = oldProxy
+            ServicePointManager.ServerCertificateValidationCallback = oldCheck
+            listener.Stop()
+        End Try
+        Return body.Split("&"c).Select(Function(p) WebUtility.UrlDecode(p)).ToList()
+    End Function
+
+    ' Reads an HTTP head up to its blank line, a byte at a time, so that nothing after it is taken.
+    Private Shared Function ReadHead(s As Stream) As String
+        Dim head As New Text.StringBuilder()
+        While Not head.ToString().EndsWith(vbCrLf & vbCrLf)
+            Dim b = s.ReadByte()
+            If b < 0 Then Exit While
+            head.Append(ChrW(b))
+        End While
+        Return head.ToString()
     End Function
 
     <Fact>
