@@ -137,6 +137,11 @@ Partial Public NotInheritable Class AppointmentEditor
                             totalQty = CInt(totalQty + item.qta)
                         Next
 
+                        If totalQty <= 0 Then
+                            XtraMessageBox.Show(StringDecoder.GetString(1379116019), StringDecoder.GetString(1379115821), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            Exit Sub
+                        End If
+
                         ' Per-unit share of the shortfall, truncated (not rounded) to cents so the
                         ' share never exceeds the difference. For example, 10.00 over 3 units
                         ' gives 3.33.
@@ -155,11 +160,6 @@ Partial Public NotInheritable Class AppointmentEditor
                                 shortQty = CInt(shortQty + item.qta)
                             End If
                         Next
-
-                        If totalQty < 0 Then
-                            XtraMessageBox.Show(StringDecoder.GetString(1379116019), StringDecoder.GetString(1379115821), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                            Exit Sub
-                        End If
 
                         ' The cents lost by truncation are kept as a remainder. In the example,
                         ' 10.00 - 3.33 * 3 leaves 0.01.

@@ -366,6 +366,31 @@ Public Class TillAndDocumentsTests
     End Sub
 
     <Fact>
+    Public Sub TillSpreadsNoShortfallOverChosenLinesWhoseQuantitiesCancelOut()
+        Using db As New TestDatabase(), box As New Sandbox(), host As New Form()
+            Dim till As AppointmentEditor
+            Using New DialogCloser(DialogResult.OK)
+                till = New AppointmentEditor()
+                host.Controls.Add(till)
+                host.Show()
+            End Using
+            Dim rs = CType(Invoke(till, "GetReadSession"), Session)
+            Row(rs, "Shampoo", 10D, 12.2D, 1D, 22D).Save()
+            Row(rs, "Reso", 5D, 6.1D, -1D, 22D).Save()
+            CType(Invoke(till, "GetTempDocCollection"), XPCollection(Of tmpDoc)).Reload()
+            ' The total due and the amount typed as paid, as the till's totals and the user leave them.
+            GetType(AppointmentEditor).GetField("_amountValue", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(till, 6.1D)
+            CType(Invoke(till, "GetDescriptionEdit"), DevExpress.XtraEditors.TextEdit).Text = "5"
+            Using closer As New DialogCloser(DialogResult.OK, Sub(f) If TypeOf f Is DocumentRowPicker Then Invoke(f, "cmdConferma_Click", f, EventArgs.Empty))
+                Application.DoEvents() ' calls that earlier windows posted run now, not inside the picker
+                Invoke(till, "OnRecalculateClick", till, EventArgs.Empty)
+                Assert.Equal(2, closer.Seen.Count)
+            End Using
+            Assert.Equal({12.2D, 6.1D}, New XPCollection(Of tmpDoc)(rs).Select(Function(r) r.listinoIvato).OrderByDescending(Function(p) p))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TextPairSplitsBackslashTextAndRefusesAnyOther()
         Dim p As New TextPair("\a\b\c")
         Assert.Equal("a", p.GetLeft())
