@@ -464,15 +464,15 @@ Public NotInheritable Class ArticleListForm
         'qui e.Value potrebbe essere anche una stringa
         Dim asString As String = e.Value.ToString()
 
-        ' Text without the configured separator has its commas turned into dots, but only when the
-        ' separator is ".". Text that has it gets every dot replaced by the separator. Example:
-        ' with separator "." the input "12,5" becomes "12.5".
+        ' Text without the configured separator has the other mark turned into it; text that has it
+        ' is left as typed, so a thousands mark still parses. Example: with separator "." the input
+        ' "12,5" becomes "12.5", and with separator "," the input "12.5" becomes "12,5".
         If asString.Contains(AppConfiguration.GetDecimalSeparator()) = False Then
             If AppConfiguration.GetDecimalSeparator() = "." Then
                 asString = asString.Replace(",", AppConfiguration.GetDecimalSeparator())
+            Else
+                asString = asString.Replace(".", AppConfiguration.GetDecimalSeparator())
             End If
-        Else
-            asString = asString.Replace(".", AppConfiguration.GetDecimalSeparator())
         End If
 
         ' Decimal.Parse uses the current thread culture, so the normalised text parses as intended

@@ -58,6 +58,25 @@ Public Class ArticlesTests
     End Sub
 
     <Fact>
+    Public Sub PriceTypedInTheArticleListTakesEitherDecimalMarkUnderACommaCulture()
+        Dim oldCulture = Threading.Thread.CurrentThread.CurrentCulture
+        Using db As New TestDatabase(), host As New Form()
+            Dim list = Shown(host, New ArticleListForm())
+            Dim cell = CType(list.ritListinoIvato.CreateEditor(), DevExpress.XtraEditors.TextEdit)
+            host.Controls.Add(cell)
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+            Try
+                For Each typed In {"12.5", "12,5", "1.234,50"}
+                    cell.MaskBox.Text = typed
+                    Assert.Equal(If(typed = "1.234,50", 1234.5D, 12.5D), CDec(cell.EditValue))
+                Next
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = oldCulture
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ArticleDeleteRemovesOneWithoutDocumentsAndRefusesOneWithDocuments()
         Using db As New TestDatabase(), host As New Form()
             Using s = db.NewSession()
