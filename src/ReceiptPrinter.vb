@@ -40,14 +40,14 @@ Public NotInheritable Class ReceiptPrinter
                     ' price. The line goes out at the net price, followed by an &SC discount of
                     ' (net - list) * qty. Example: net 30.00, list 25.00, qty 2 gives "&SC10.00".
                     If AppointmentEditor.onlyDifference() AndAlso (riga.qta > 0 And riga.listinoNettoIvato - riga.listinoIvato > 0) Then
-                        ' Amounts use two decimals with commas turned into dots. Apostrophes in
-                        ' the description become spaces.
-                        porta.Write(String.Format(";{0},{1},{2}*{3}", riga.repartoCassa.idRepartoCassa, riga.qta.ToString("N2").Replace(","c, "."c), riga.listinoNettoIvato.ToString("N2").Replace(","c, "."c).Replace("???", String.Empty), riga.desCassa.Replace("'"c, " "c)))
-                        porta.WriteLine(String.Format("&SC" & ((riga.listinoNettoIvato - riga.listinoIvato) * riga.qta).ToString("N2").Replace(","c, "."c).Replace("???", String.Empty)))
+                        ' Amounts use two decimals and no thousands mark, with commas turned into
+                        ' dots. Apostrophes in the description become spaces.
+                        porta.Write(String.Format(";{0},{1},{2}*{3}", riga.repartoCassa.idRepartoCassa, riga.qta.ToString("F2").Replace(","c, "."c), riga.listinoNettoIvato.ToString("F2").Replace(","c, "."c).Replace("???", String.Empty), riga.desCassa.Replace("'"c, " "c)))
+                        porta.WriteLine(String.Format("&SC" & ((riga.listinoNettoIvato - riga.listinoIvato) * riga.qta).ToString("F2").Replace(","c, "."c).Replace("???", String.Empty)))
                     Else
                         ' Quantity is sent unsigned. A negative quantity is a return and gets the
                         ' &SV prefix. Example: qty -1 at 15.00 gives "&SV;dept,1.00,15.00*desc".
-                        Dim linea As String = String.Format(";{0},{1},{2}*{3}", riga.repartoCassa.idRepartoCassa, Math.Abs(riga.qta).ToString("N2").Replace(","c, "."c), riga.listinoIvato.ToString("N2").Replace(","c, "."c).Replace("???", String.Empty), riga.desCassa.Replace("'"c, " "c))
+                        Dim linea As String = String.Format(";{0},{1},{2}*{3}", riga.repartoCassa.idRepartoCassa, Math.Abs(riga.qta).ToString("F2").Replace(","c, "."c), riga.listinoIvato.ToString("F2").Replace(","c, "."c).Replace("???", String.Empty), riga.desCassa.Replace("'"c, " "c))
                         If riga.qta < 0 Then
                             linea = "&SV" & linea
                         End If
