@@ -238,6 +238,11 @@ Partial Public Class frmAggiornaDaXLS
         mapSecondaria = Me.XpCollection1.Session.FindObject(Of memMaps.map)(CriteriaOperator.Parse("importaIn=?", StringDecoder.GetString(1379127651)))
         mapNetto = Me.XpCollection1.Session.FindObject(Of memMaps.map)(CriteriaOperator.Parse("importaIn=?", StringDecoder.GetString(1379137502)))
         mapIva = Me.XpCollection1.Session.FindObject(Of memMaps.map)(CriteriaOperator.Parse("importaIn=?", StringDecoder.GetString(1379137330)))
+        ' Without a net or a gross price column no price can be read, so nothing is imported.
+        If mapNetto.da Is Nothing AndAlso mapIva.da Is Nothing Then
+            XtraMessageBox.Show("Mappare il listino netto o il listino ivato.", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return
+        End If
 
         dRow = Nothing
         righeDaAggiornare = New List(Of DevExpress.Spreadsheet.Row)
@@ -331,8 +336,8 @@ Partial Public Class frmAggiornaDaXLS
                     ' Keeps the sheet row index of each unmatched row for the export below.
                     listNoImport.Add(i)
                 Else
-                    ' Decimal.MinValue marks "no price read". The > 0 test below keeps it out of
-                    ' AddAmounts when neither the net nor the gross column is mapped.
+                    ' Decimal.MinValue marks "no price read". The import stops before the rows when
+                    ' neither the net nor the gross column is mapped, so one of them is read here.
                     tempNetto = New Decimal(-1, -1, -1, True, 0)
                     tempIvato = New Decimal(-1, -1, -1, True, 0)
 

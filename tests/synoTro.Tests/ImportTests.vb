@@ -87,6 +87,12 @@ Public Class ImportTests
                     f.Show()
                     MapColumn(f.XpCollection1, f.xpDestCols, StringDecoder.GetString(1379138011), 0)
                     MapColumn(f.XpCollection1, f.xpDestCols, "descrizione", 1)
+                    ' With no price column mapped the import is refused and the form stays open.
+                    Using closer As New DialogCloser(DialogResult.OK)
+                        f.cmdImport.PerformClick()
+                        Assert.Equal(1, closer.Seen.Count)
+                    End Using
+                    Assert.Equal(DialogResult.None, f.DialogResult)
                     MapColumn(f.XpCollection1, f.xpDestCols, StringDecoder.GetString(1379137502), 2)
                     Using New DialogCloser(DialogResult.Cancel, AddressOf ClickImportButton)
                         f.cmdImport.PerformClick()
