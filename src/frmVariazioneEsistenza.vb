@@ -119,9 +119,16 @@ Public Class frmVariazioneEsistenza
             Exit Sub
         End If
         Dim qty As Decimal
+        Dim nuova As Decimal
+        ' Text that is not a number books nothing and sends focus back to the input.
+        If Not Decimal.TryParse(txtNuovaEsistenza.Text, nuova) Then
+            DevExpress.XtraEditors.XtraMessageBox.Show("Nuova esistenza non valida", "Esistenza", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.BeginInvoke(New MethodInvoker(Sub() layoutControl1.FocusHelper.FocusElement(layNuovaEsistenza, True)))
+            Exit Sub
+        End If
         ' Difference = current stock minus the new level. For example, 10 and 7 give 3, booked
         ' with False; 10 and 12 give -2, negated to 2 and booked with True.
-        qty = rArticolo.esistenza - Decimal.Parse(txtNuovaEsistenza.Text)
+        qty = rArticolo.esistenza - nuova
         Select Case qty
             Case Is > 0
                 ArticleStock.AdjustStock(rArticolo, qty, False)

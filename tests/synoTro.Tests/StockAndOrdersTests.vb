@@ -140,8 +140,16 @@ Public Class StockAndOrdersTests
             Using f As New frmVariazioneEsistenza()
                 f.Show()
                 f.lueArticolo.EditValue = gid
+                ' A mistyped level is refused with a message and books nothing.
+                f.txtNuovaEsistenza.EditValue = "7a"
+                Using closer As New DialogCloser(DialogResult.OK)
+                    f.cmdApply.PerformClick()
+                    Assert.Equal(1, closer.Seen.Count)
+                End Using
+                Assert.Equal(10D, Stored(db, "A1").esistenza)
                 f.txtNuovaEsistenza.EditValue = "7"
                 f.cmdApply.PerformClick()
+                Application.DoEvents()
             End Using
             Dim a = Stored(db, "A1")
             Assert.Equal(3D, a.scarico)
