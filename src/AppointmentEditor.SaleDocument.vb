@@ -277,7 +277,10 @@ Partial Public NotInheritable Class AppointmentEditor
                 GetTempDocCollection().Reload()
             End If
         Catch ex As Exception
-
+            ' A row that could not be stored is reported, and nothing further is worked out from it.
+            Dim report As New ErrorReporter(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
+            report.ShowErrorDialog(True)
+            Return
         End Try
 
         ' quantityChanged is set only after row was taken from the focused row, so row is not
