@@ -103,7 +103,8 @@ Public Class MarketingAndFidelityTests
                             got += tls.Read(data, got, length - got)
                         End While
                         body = Text.Encoding.UTF8.GetString(data)
-                        Dim reply = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 13" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "esito=OK&id=1")
+                        Dim answer = "esito=OK&id=1"
+                        Dim reply = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: " & answer.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & answer)
                         tls.Write(reply, 0, reply.Length)
                     End Using
                 End Using
