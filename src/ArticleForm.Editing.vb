@@ -383,6 +383,9 @@ Partial Public NotInheritable Class ArticleForm
                             End Using
                         End If
                     Catch ex As Exception
+                        ' The article is already saved; a stock change that could not be stored is reported.
+                        Dim report As New ErrorReporter(CLS_MESSAGGI.MSG_ERR_INASPETTATO, ex, "")
+                        report.ShowErrorDialog(True)
                     End Try
                     MyBase.salvaDati()
                 End If
