@@ -811,8 +811,6 @@ Public NotInheritable Class MemMapImportForm
 
             Startup.GetMainMenu().ShowWaitForm()
             Startup.GetMainMenu().SetWaitCaption(StringDecoder.GetString(1379138555))
-            ' If this phase throws, the error is shown but the handler does not exit. The result
-            ' tested below is the value left over from the categories phase.
             result = frm.ImportSuppliers(numLastFront)
 
         Catch ex As Exception
@@ -821,6 +819,7 @@ Public NotInheritable Class MemMapImportForm
             Dim dejjd As New ErrorReporter(StringDecoder.GetString(1379066561),
                                          ex, StringDecoder.GetString(1379128200))
             dejjd.ShowErrorDialog(True)
+            Exit Sub
 
         End Try
 
