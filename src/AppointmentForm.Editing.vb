@@ -425,6 +425,7 @@ Partial Public NotInheritable Class AppointmentForm
 
 
         Else
+            Me._selectedClient = Nothing
             Me.Nombre.Text = String.Empty
             Me.Recurso.Text = String.Empty
             Me.Opcnl2.Text = String.Empty

@@ -139,6 +139,25 @@ Public Class ClientsAndAppointmentsTests
                 Assert.True(app.inizio > app.dataInizio)
                 Assert.Equal(art.gid, app.appuntamentoArticolis.Single().articolo.gid)
             End Using
+            ' A search cleared after a client was shown leaves no client on the appointment.
+            Using f As New SchedulerMainForm(), closer As New DialogCloser(DialogResult.OK,
+                    Sub(d)
+                        Dim form = CType(d, AppointmentForm)
+                        form.LueCliente.EditValue = c.gid
+                        form.AppointmentResource.ResourceId = st.gid
+                        form.Fecha.DateTime = start.AddDays(1).AddHours(1)
+                        form.HrCta.DateTime = start.AddDays(1)
+                        form.Nombre.Text = ""
+                        Invoke(form, "OnSearchValidating", form.Nombre, EventArgs.Empty)
+                        Invoke(form, "SaveAppointment", form, EventArgs.Empty)
+                    End Sub)
+                f.SchedulerControl1.CreateNewAppointment()
+            End Using
+            Using s = db.NewSession()
+                Dim apps = New XPCollection(Of appuntamento)(s).Cast(Of appuntamento)().ToList()
+                Assert.Equal(2, apps.Count)
+                Assert.Single(apps.Where(Function(a) a.cliente IsNot Nothing))
+            End Using
         End Using
     End Sub
 
