@@ -69,8 +69,10 @@ Public NotInheritable Class AppUtilities
         End If
 
         ' Currency style accepts thousands separators and a currency symbol under the current
-        ' culture.
-        a.Value = Decimal.Parse(sstr, System.Globalization.NumberStyles.Currency)
+        ' culture. Text that is not a number is left to the editor's own parsing.
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(sstr, System.Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Return
+        a.Value = parsed
         a.Handled = True
     End Sub
 
