@@ -290,7 +290,7 @@ Partial Public Class frmAggiornaDaXLS
 
                 Dim descrizioneXls As String = String.Empty
                 Try
-                    descrizioneXls = curRow(origDescCol).Value.TextValue.Trim
+                    If origDescCol = -9 Then descrizioneXls = mapDescri.valoreFisso.Trim Else descrizioneXls = curRow(origDescCol).Value.TextValue.Trim
                 Catch ex As Exception
                     descrizioneXls = String.Empty
                 End Try
@@ -344,11 +344,11 @@ Partial Public Class frmAggiornaDaXLS
                     ' The net column wins. The net is derived from the gross column only when no
                     ' net column is mapped.
                     If mapNetto.da IsNot Nothing Then
-                        tempNetto = New Decimal(curRow(mapNetto.da.indice).Value.NumericValue)
+                        If mapNetto.da.indice = -9 Then tempNetto = CDec(mapNetto.valoreFisso) Else tempNetto = New Decimal(curRow(mapNetto.da.indice).Value.NumericValue)
 
                     ElseIf mapIva.da IsNot Nothing Then
 
-                        tempIvato = New Decimal(curRow(mapIva.da.indice).Value.NumericValue)
+                        If mapIva.da.indice = -9 Then tempIvato = CDec(mapIva.valoreFisso) Else tempIvato = New Decimal(curRow(mapIva.da.indice).Value.NumericValue)
                         tempNetto = AppUtilities.SubtractAmounts(tempIvato, art.codiceIVA.percentuale)
 
                     End If
@@ -357,6 +357,8 @@ Partial Public Class frmAggiornaDaXLS
                         If tempNetto > 0 Then
                             tempIvato = AppUtilities.AddAmounts(tempNetto, art.codiceIVA.percentuale)
                         End If
+                    ElseIf mapIva.da.indice = -9 Then
+                        tempIvato = CDec(mapIva.valoreFisso)
                     Else
                         tempIvato = New Decimal(curRow(mapIva.da.indice).Value.NumericValue)
                     End If

@@ -19,9 +19,10 @@ Public Class ImportTests
     End Function
 
     ' Points the map row named importaIn at the sheet column with that index, as the user does in the mapping grid.
-    Private Shared Sub MapColumn(maps As XPCollection, columns As XPCollection, importaIn As String, indice As Integer)
+    Private Shared Sub MapColumn(maps As XPCollection, columns As XPCollection, importaIn As String, indice As Integer, Optional valoreFisso As String = Nothing)
         Dim m = maps.Cast(Of memMaps.map)().First(Function(x) x.importaIn = importaIn)
         m.da = columns.Cast(Of memMaps.campiDaImportare)().First(Function(x) x.indice = indice)
+        m.valoreFisso = valoreFisso
         m.Save()
     End Sub
 
@@ -104,6 +105,21 @@ Public Class ImportTests
                     Assert.Equal(11D, a.listinoNetto)
                     Assert.Equal(13.42D, a.listinoIvato)
                     Assert.Equal("nuova", a.descrizione)
+                End Using
+                ' A description and a gross price mapped to the no-column choice take their fixed values.
+                Using f As New frmAggiornaDaXLS With {.fileName = xlsx, .idProduttore = producer}
+                    f.Show()
+                    MapColumn(f.XpCollection1, f.xpDestCols, StringDecoder.GetString(1379138011), 0)
+                    MapColumn(f.XpCollection1, f.xpDestCols, "descrizione", -9, "fissa")
+                    MapColumn(f.XpCollection1, f.xpDestCols, StringDecoder.GetString(1379137330), -9, "24")
+                    Using New DialogCloser(DialogResult.Cancel, AddressOf ClickImportButton)
+                        f.cmdImport.PerformClick()
+                    End Using
+                End Using
+                Using s = db.NewSession()
+                    Dim a = s.FindObject(Of articolo)(CriteriaOperator.Parse("idArticolo = 'A1'"))
+                    Assert.Equal(24D, a.listinoIvato)
+                    Assert.Equal("fissa", a.descrizione)
                 End Using
             End Using
         Finally
