@@ -222,9 +222,9 @@ Public NotInheritable Class ArticleListForm
                     If iva Is Nothing Then
                         XtraMessageBox.Show(StringDecoder.GetString(1379013419), StringDecoder.GetString(1379073960), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Else
-                        ' Only listinoIvato is set here. No Save or modification date is written
-                        ' in this branch.
                         art.listinoIvato = AppUtilities.AddAmounts(art.listinoNetto, art.codiceIVA.percentuale)
+                        art.dataUltimaModifica = Date.Now
+                        art.Save()
                     End If
                 End If
             Case collistinoIvato.Name
@@ -475,15 +475,21 @@ Public NotInheritable Class ArticleListForm
             End If
         End If
 
-        ' Decimal.Parse uses the current thread culture, so the normalised text parses as intended
-        ' only when that culture's separator matches GetDecimalSeparator.
-        e.Value = Decimal.Parse(asString, System.Globalization.NumberStyles.Currency)
+        ' Parsing uses the current thread culture, so the normalised text parses as intended only
+        ' when that culture's separator matches GetDecimalSeparator. Text that is not a number is
+        ' left to the editor's own parsing.
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(asString, System.Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Return
+        e.Value = parsed
         e.Handled = True
     End Sub
 
     Private Sub lueIVA_EditValueChanged(sender As Object, e As EventArgs) _
                     Handles lueIVA.EditValueChanged, ritListinoVendita.EditValueChanged
 
+        ' The in-place editor's value reaches the row only when posted, so it is posted first and
+        ' the gross price is worked out from the new VAT code or net price.
+        GridView1.PostEditor()
         Dim art = AppUtilities.GetFocusedRowValue(Of articolo)(GridView1)
 
         Dim iva = art.codiceIVA

@@ -70,9 +70,30 @@ Public Class ArticlesTests
                     cell.MaskBox.Text = typed
                     Assert.Equal(If(typed = "1.234,50", 1234.5D, 12.5D), CDec(cell.EditValue))
                 Next
+                ' Text that is not a number is left to the editor instead of failing in the handler.
+                cell.MaskBox.Text = "abc"
+                Assert.Equal("abc", cell.EditValue)
             Finally
                 Threading.Thread.CurrentThread.CurrentCulture = oldCulture
             End Try
+        End Using
+        ' A net price typed in the grid's own editor is stored with the gross price worked out from it
+        ' while the editor is still open.
+        Using db As New TestDatabase(), host As New Form()
+            Using s = db.NewSession()
+                Dim vat As New codiceIVA(s) With {.gid = Guid.NewGuid(), .percentuale = 22D}
+                s.Save(New Object() {vat, New articolo(s) With {.gid = Guid.NewGuid(), .idArticolo = "1", .codiceIVA = vat, .listinoNetto = 10D, .listinoIvato = 12.2D}})
+            End Using
+            Dim list = Shown(host, New ArticleListForm())
+            list.GridView1.OptionsBehavior.ReadOnly = False
+            list.GridView1.FocusedRowHandle = 0
+            list.GridView1.FocusedColumn = list.collistinoNetto
+            Dim view = GetType(DevExpress.XtraGrid.Views.Base.ColumnView)
+            view.GetMethod("ShowEditor", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list.GridView1, {Nothing})
+            CType(view.GetField("fEditor", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(list.GridView1), DevExpress.XtraEditors.TextEdit).MaskBox.Text = "30"
+            Dim a = Find(Of articolo)(db, "idArticolo = '1'")
+            Assert.Equal(30D, a.listinoNetto)
+            Assert.Equal(36.6D, a.listinoIvato)
         End Using
     End Sub
 

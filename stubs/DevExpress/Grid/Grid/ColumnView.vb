@@ -645,11 +645,22 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
                 e.Handled = True
             End If
         End Sub
-        ' Validates the editor's value (ValidatingEditor, InvalidValueException) and writes it to the cell.
+        ' Writes the open editor's value to its cell and leaves the editor open; False when the cell refuses it.
+        Public Function PostEditor() As Boolean
+            Dim ed = fEditor
+            If ed Is Nothing OrElse Not ed.IsModified Then Return True
+            Try
+                SetRowCellValue(editHandle, editColumn, ed.EditValue)
+                Return True
+            Catch ex As Exception
+                Return False
+            End Try
+        End Function
+        ' Validates the editor's value (ValidatingEditor, InvalidValueException) and writes it to the cell unless it holds it already.
         Private Function CloseEditorCore() As Boolean
             Dim ed = fEditor
             If ed Is Nothing Then Return True
-            If ed.IsModified Then
+            If ed.IsModified AndAlso Not Object.Equals(ed.EditValue, ToKey(editColumn, GetRowCellValue(editHandle, editColumn))) Then
                 Dim e As New BaseContainerValidateEditorEventArgs(ed.EditValue)
                 RaiseEvent ValidatingEditor(Me, e)
                 Dim err = If(e.Valid, Nothing, e.ErrorText)
