@@ -163,6 +163,8 @@ Public NotInheritable Class PromotionsForm
 
         Finally
             frmx.Dispose()
+            ' A failed save keeps its unit for a retry; it is dropped once the dialog closes.
+            If unitWorkSConti IsNot Nothing Then unitWorkSConti.Dispose() : unitWorkSConti = Nothing
         End Try
     End Sub
     ''' <summary>
