@@ -514,8 +514,10 @@ Partial Public NotInheritable Class ArticleForm
         End If
 
         ' This parses with NumberStyles.Currency in the current culture. Text that still does not
-        ' parse throws out of this handler.
-        e.Value = Decimal.Parse(str, NumberStyles.Currency)
+        ' parse is left to the editor's own parsing.
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(str, NumberStyles.Currency, CultureInfo.CurrentCulture, parsed) Then Return
+        e.Value = parsed
 
         ' This tells the editor to use the decimal set above.
         e.Handled = True

@@ -291,8 +291,10 @@ Public NotInheritable Class DiscountsForm
                 val = val.Replace(StringDecoder.GetString(1379113013), AppConfiguration.GetDecimalSeparator())
             End If
             ' NumberStyles.Currency accepts thousands separators and currency symbols. Non-numeric
-            ' text makes Parse throw.
-            e.Value = Decimal.Parse(val, System.Globalization.NumberStyles.Currency)
+            ' text is left to the editor's own parsing.
+            Dim parsed As Decimal
+            If Not Decimal.TryParse(val, System.Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Return
+            e.Value = parsed
             e.Handled = True
 
         End If

@@ -1025,7 +1025,10 @@ Public NotInheritable Class MemMapImportForm
             valore = valore.Replace(StringDecoder.GetString(1379113013), AppConfiguration.GetDecimalSeparator())
         End If
 
-        e.Value = Decimal.Parse(valore, Globalization.NumberStyles.Currency)
+        ' Text that does not parse is left to the editor, and the import's check reports it.
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(valore, Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Exit Sub
+        e.Value = parsed
         e.Handled = True
 
     End Sub

@@ -246,9 +246,11 @@ Public NotInheritable Class PromotionEditForm
         Else
             str = str.Replace(StringDecoder.GetString(1379113013), AppConfiguration.GetDecimalSeparator())
         End If
-        ' Currency style uses the current culture and throws on text it cannot read. Handled makes
-        ' the editor keep this value.
-        e.Value = Decimal.Parse(str, System.Globalization.NumberStyles.Currency)
+        ' Currency style uses the current culture; text it cannot read is left to the editor's own
+        ' parsing. Handled makes the editor keep this value.
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(str, System.Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Return
+        e.Value = parsed
         e.Handled = True
     End Sub
 
@@ -357,7 +359,9 @@ Public NotInheritable Class PromotionEditForm
         Else
             str = str.Replace(StringDecoder.GetString(1379113013), AppConfiguration.GetDecimalSeparator())
         End If
-        e.Value = Decimal.Parse(str, System.Globalization.NumberStyles.Currency)
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(str, System.Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Return
+        e.Value = parsed
         e.Handled = True
     End Sub
 

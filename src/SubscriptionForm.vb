@@ -209,7 +209,9 @@ Public NotInheritable Class SubscriptionForm
         Else
             str = str.Replace(",", AppConfiguration.GetDecimalSeparator())
         End If
-        e.Value = Decimal.Parse(str, NumberStyles.Currency)
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(str, NumberStyles.Currency, CultureInfo.CurrentCulture, parsed) Then Exit Sub
+        e.Value = parsed
         e.Handled = True
     End Sub
 

@@ -164,8 +164,9 @@ Partial Public Class frmAggiornaDaXLS
         End If
 
         Try
-            ' Runs after ParseEditValue has already turned the text into a Decimal. A value other
-            ' than 1 asks for confirmation, and a value below 1 asks a second time.
+            ' Runs after ParseEditValue has turned a number into a Decimal; other text fails here and
+            ' is reported below. A value other than 1 asks for confirmation, and a value below 1 asks
+            ' a second time.
             Me.moltiplicatore = Decimal.Parse(CStr(Me.txtMoltiplicatore.EditValue))
             If Me.moltiplicatore <> 1 Then
                 If XtraMessageBox.Show("Stai utilizzando un moltiplicatore di '" & Me.moltiplicatore & "', sicuro di continuare...", "Conferma moltiplicatore", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return False
@@ -536,8 +537,10 @@ Partial Public Class frmAggiornaDaXLS
             strToParse = strToParse.Replace(StringDecoder.GetString(1379113013), AppConfiguration.GetDecimalSeparator())
         End If
         ' Currency style also accepts group separators and a currency symbol. Text that still does
-        ' not parse throws here.
-        e.Value = Decimal.Parse(strToParse, Globalization.NumberStyles.Currency)
+        ' not parse is left to the editor, and the import's check reports it.
+        Dim parsed As Decimal
+        If Not Decimal.TryParse(strToParse, Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, parsed) Then Exit Sub
+        e.Value = parsed
         e.Handled = True
     End Sub
 

@@ -88,7 +88,14 @@ Public Class ImportTests
                     f.Show()
                     MapColumn(f.XpCollection1, f.xpDestCols, StringDecoder.GetString(1379138011), 0)
                     MapColumn(f.XpCollection1, f.xpDestCols, "descrizione", 1)
-                    ' With no price column mapped the import is refused and the form stays open.
+                    ' A multiplier that is not a number is refused with a message, as is a missing price
+                    ' column; the form stays open.
+                    f.txtMoltiplicatore.MaskBox.Text = "x"
+                    Using closer As New DialogCloser(DialogResult.OK)
+                        f.cmdImport.PerformClick()
+                        Assert.Equal(1, closer.Seen.Count)
+                    End Using
+                    f.txtMoltiplicatore.MaskBox.Text = "1"
                     Using closer As New DialogCloser(DialogResult.OK)
                         f.cmdImport.PerformClick()
                         Assert.Equal(1, closer.Seen.Count)
