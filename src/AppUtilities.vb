@@ -50,8 +50,8 @@ Public NotInheritable Class AppUtilities
 
     ''' <summary>
     ''' Null, DBNull and blank values are left unhandled for the editor's default conversion.
-    ''' Handled is set only after Decimal.Parse succeeds. Text that does not parse throws
-    ''' FormatException out of the handler.
+    ''' Handled is set only when the text parses; text that does not parse is left to the editor's
+    ''' own parsing too.
     ''' </summary>
     Friend Shared Sub NormalizeDecimalEdit(ByVal a As ConvertEditValueEventArgs)
         If a.Value Is Nothing Or a.Value Is DBNull.Value Or

@@ -94,6 +94,16 @@ Public Class ArticlesTests
             Dim a = Find(Of articolo)(db, "idArticolo = '1'")
             Assert.Equal(30D, a.listinoNetto)
             Assert.Equal(36.6D, a.listinoIvato)
+            ' A gross price is stored, with its net price, when its editor closes.
+            Dim closeEditor = Sub() view.GetMethod("CloseEditorCore", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list.GridView1, Nothing)
+            closeEditor()
+            list.GridView1.FocusedColumn = list.collistinoIvato
+            view.GetMethod("ShowEditor", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(list.GridView1, {Nothing})
+            CType(view.GetField("fEditor", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(list.GridView1), DevExpress.XtraEditors.TextEdit).MaskBox.Text = "61"
+            closeEditor()
+            a = Find(Of articolo)(db, "idArticolo = '1'")
+            Assert.Equal(61D, a.listinoIvato)
+            Assert.Equal(50D, a.listinoNetto)
         End Using
     End Sub
 

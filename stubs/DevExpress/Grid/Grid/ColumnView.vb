@@ -660,7 +660,7 @@ Namespace Global.DevExpress.XtraGrid.Views.Base
         Private Function CloseEditorCore() As Boolean
             Dim ed = fEditor
             If ed Is Nothing Then Return True
-            If ed.IsModified AndAlso Not Object.Equals(ed.EditValue, ToKey(editColumn, GetRowCellValue(editHandle, editColumn))) Then
+            If ed.IsModified AndAlso Not Object.Equals(ed.EditValue, ToKey(editColumn, GetValue(GetRow(editHandle), editColumn))) Then
                 Dim e As New BaseContainerValidateEditorEventArgs(ed.EditValue)
                 RaiseEvent ValidatingEditor(Me, e)
                 Dim err = If(e.Valid, Nothing, e.ErrorText)
