@@ -222,9 +222,9 @@ Public NotInheritable Class ArticleListForm
                     If iva Is Nothing Then
                         XtraMessageBox.Show(StringDecoder.GetString(1379013419), StringDecoder.GetString(1379073960), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Else
+                        ' Only listinoIvato is set here. The editor's change handler posts the net
+                        ' price, works out the same gross price and saves the article.
                         art.listinoIvato = AppUtilities.AddAmounts(art.listinoNetto, art.codiceIVA.percentuale)
-                        art.dataUltimaModifica = Date.Now
-                        art.Save()
                     End If
                 End If
             Case collistinoIvato.Name
